@@ -1,0 +1,49 @@
+Partial Class frmIDE
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents smnuHelpDFSC As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents smnuHelpDFPRO As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents smnuHelpDFPW As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents smnuHelpDFPW2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents smnuHelpDF4I As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents smnuHelpDF4IL As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents smnuHelpDF8I As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents smnuHelpDF8IL As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents smnuHelpDFIR As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents smnuHelpDFWRX As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents smnuHelpDFAI As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents smnuHelpDF2R As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents smnuHelpDF4R As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents smnuHelpDF4RP As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents smnuHelpDFTP As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents smnuHelpDFTPI As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents smnuHelpDFTR As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents smnuHelpDFDM As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents smnuHelpDFDI As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents smnuHelpDFDV As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents smnuHelpDFDMX As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents smnuHelpDFTA As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents smnuHelpDFCT As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents smnuHelpDFCL As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents smnuHelpDFCK As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents smnuHelpDFCK2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents smnuHelpDFGSM As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents smnuHelpDFGSM2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents smnuHelpDFCC As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents smnuHelpDFLUX As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents smnuHelpDFSUN As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents smnuHelpDFMETEO As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents smnuHelpMETEO As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuProg As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents smnuProgAddress As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem8 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents smnuProgProgram As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents smnuProgRead As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsbProgAddress As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbProgProgram As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbProgRead As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator13 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuTest As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents smnuTestMemory As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents smnuTestSpy As System.Windows.Forms.ToolStripMenuItem
+End Class

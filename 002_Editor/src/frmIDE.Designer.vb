@@ -1,0 +1,60 @@
+Partial Class frmIDE
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents mnuMain As System.Windows.Forms.MenuStrip
+    Friend WithEvents mnuFile As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents smnuFileNew As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents smnuFileOpen As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents toolStripSeparator0 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents smnuFileSave As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents smnuFileSaveAs As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents toolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents smnuFilePrint As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents smnuFilePrintSetup As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents toolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents smnuFileExit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuEdit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents smnuEditUndo As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents smnuEditRedo As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents toolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents smnuEditCut As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents smnuEditCopy As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents smnuEditPaste As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents toolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents smnuEditSelectAll As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuOptions As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents smnuOptionsFont As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents smnuOptionsLanguage As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuHelp As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents smnuHelpAbout As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents dlgFont As System.Windows.Forms.FontDialog
+    Friend WithEvents sbStatus As System.Windows.Forms.StatusStrip
+    Friend WithEvents tbEditor As System.Windows.Forms.ToolStrip
+    Friend WithEvents dlgOpen As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents dlgSave As System.Windows.Forms.SaveFileDialog
+    Friend WithEvents tsbNew As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbOpen As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbSave As System.Windows.Forms.ToolStripButton
+    Friend WithEvents toolStripSeparator6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsbCut As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbCopy As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbPaste As System.Windows.Forms.ToolStripButton
+    Friend WithEvents toolStripSeparator7 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents smnuOptionsColors As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents splResources As System.Windows.Forms.SplitContainer
+    Friend WithEvents splEditor As System.Windows.Forms.SplitContainer
+    Friend WithEvents rtbColor As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbEditor As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCompiler As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbResources As System.Windows.Forms.RichTextBox
+    Friend WithEvents mnuCompile As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents smnuCompileCompile As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents smnuCompileDecompile As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents toolStripSeparator8 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents smnuCompileResult As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents smnuCompileResources As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents sbClock As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents sbINS As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents sbLine As System.Windows.Forms.ToolStripStatusLabel
+
+End Class

@@ -1,0 +1,52 @@
+Partial Class DaliConfigForm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents btnSnapshot As System.Windows.Forms.Button
+    Friend WithEvents btnReproduce As System.Windows.Forms.Button
+    Friend WithEvents grpPolling As System.Windows.Forms.GroupBox
+    Friend WithEvents dgvStatus As System.Windows.Forms.DataGridView
+    Friend WithEvents btnGrpOn0 As System.Windows.Forms.Button
+    Friend WithEvents btnGrpOff0 As System.Windows.Forms.Button
+    Friend WithEvents btnOn32 As System.Windows.Forms.Button
+    Friend WithEvents btnOff32 As System.Windows.Forms.Button
+    Friend WithEvents btnGrpOn15 As System.Windows.Forms.Button
+    Friend WithEvents btnGrpOff15 As System.Windows.Forms.Button
+    Friend WithEvents btnGrpOn14 As System.Windows.Forms.Button
+    Friend WithEvents btnGrpOff14 As System.Windows.Forms.Button
+    Friend WithEvents btnGrpOn13 As System.Windows.Forms.Button
+    Friend WithEvents btnGrpOff13 As System.Windows.Forms.Button
+    Friend WithEvents btnGrpOn12 As System.Windows.Forms.Button
+    Friend WithEvents btnGrpOff12 As System.Windows.Forms.Button
+    Friend WithEvents btnGrpOn11 As System.Windows.Forms.Button
+    Friend WithEvents btnGrpOff11 As System.Windows.Forms.Button
+    Friend WithEvents btnGrpOn10 As System.Windows.Forms.Button
+    Friend WithEvents btnGrpOff10 As System.Windows.Forms.Button
+    Friend WithEvents btnGrpOn9 As System.Windows.Forms.Button
+    Friend WithEvents btnGrpOff9 As System.Windows.Forms.Button
+    Friend WithEvents btnGrpOn8 As System.Windows.Forms.Button
+    Friend WithEvents btnGrpOff8 As System.Windows.Forms.Button
+    Friend WithEvents btnGrpOn7 As System.Windows.Forms.Button
+    Friend WithEvents btnGrpOff7 As System.Windows.Forms.Button
+    Friend WithEvents btnGrpOn6 As System.Windows.Forms.Button
+    Friend WithEvents btnGrpOff6 As System.Windows.Forms.Button
+    Friend WithEvents btnGrpOn5 As System.Windows.Forms.Button
+    Friend WithEvents btnGrpOff5 As System.Windows.Forms.Button
+    Friend WithEvents btnGrpOn4 As System.Windows.Forms.Button
+    Friend WithEvents btnGrpOff4 As System.Windows.Forms.Button
+    Friend WithEvents btnGrpOn3 As System.Windows.Forms.Button
+    Friend WithEvents btnGrpOff3 As System.Windows.Forms.Button
+    Friend WithEvents btnGrpOn2 As System.Windows.Forms.Button
+    Friend WithEvents btnGrpOff2 As System.Windows.Forms.Button
+    Friend WithEvents btnGrpOn1 As System.Windows.Forms.Button
+    Friend WithEvents btnGrpOff1 As System.Windows.Forms.Button
+    Friend WithEvents btnOn63 As System.Windows.Forms.Button
+    Friend WithEvents btnOn62 As System.Windows.Forms.Button
+    Friend WithEvents btnOn61 As System.Windows.Forms.Button
+    Friend WithEvents btnOn60 As System.Windows.Forms.Button
+    Friend WithEvents btnOn59 As System.Windows.Forms.Button
+    Friend WithEvents btnOn58 As System.Windows.Forms.Button
+    Friend WithEvents btnOn57 As System.Windows.Forms.Button
+    Friend WithEvents btnOn56 As System.Windows.Forms.Button
+    Friend WithEvents btnOn55 As System.Windows.Forms.Button
+    Friend WithEvents btnOn54 As System.Windows.Forms.Button
+End Class

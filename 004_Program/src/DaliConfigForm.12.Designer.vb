@@ -1,0 +1,54 @@
+Partial Class DaliConfigForm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents btnOn53 As System.Windows.Forms.Button
+    Friend WithEvents btnOn52 As System.Windows.Forms.Button
+    Friend WithEvents btnOn51 As System.Windows.Forms.Button
+    Friend WithEvents btnOn50 As System.Windows.Forms.Button
+    Friend WithEvents btnOn49 As System.Windows.Forms.Button
+    Friend WithEvents btnOn48 As System.Windows.Forms.Button
+    Friend WithEvents btnOn47 As System.Windows.Forms.Button
+    Friend WithEvents btnOn46 As System.Windows.Forms.Button
+    Friend WithEvents btnOn45 As System.Windows.Forms.Button
+    Friend WithEvents btnOn44 As System.Windows.Forms.Button
+    Friend WithEvents btnOn43 As System.Windows.Forms.Button
+    Friend WithEvents btnOn42 As System.Windows.Forms.Button
+    Friend WithEvents btnOn41 As System.Windows.Forms.Button
+    Friend WithEvents btnOn40 As System.Windows.Forms.Button
+    Friend WithEvents btnOn39 As System.Windows.Forms.Button
+    Friend WithEvents btnOn38 As System.Windows.Forms.Button
+    Friend WithEvents btnOn37 As System.Windows.Forms.Button
+    Friend WithEvents btnOn36 As System.Windows.Forms.Button
+    Friend WithEvents btnOn35 As System.Windows.Forms.Button
+    Friend WithEvents btnOn34 As System.Windows.Forms.Button
+    Friend WithEvents btnOn33 As System.Windows.Forms.Button
+    Friend WithEvents btnOff63 As System.Windows.Forms.Button
+    Friend WithEvents btnOff62 As System.Windows.Forms.Button
+    Friend WithEvents btnOff61 As System.Windows.Forms.Button
+    Friend WithEvents btnOff60 As System.Windows.Forms.Button
+    Friend WithEvents btnOff59 As System.Windows.Forms.Button
+    Friend WithEvents btnOff58 As System.Windows.Forms.Button
+    Friend WithEvents btnOff57 As System.Windows.Forms.Button
+    Friend WithEvents btnOff56 As System.Windows.Forms.Button
+    Friend WithEvents btnOff55 As System.Windows.Forms.Button
+    Friend WithEvents btnOff54 As System.Windows.Forms.Button
+    Friend WithEvents btnOff53 As System.Windows.Forms.Button
+    Friend WithEvents btnOff52 As System.Windows.Forms.Button
+    Friend WithEvents btnOff51 As System.Windows.Forms.Button
+    Friend WithEvents btnOff50 As System.Windows.Forms.Button
+    Friend WithEvents btnOff49 As System.Windows.Forms.Button
+    Friend WithEvents btnOff48 As System.Windows.Forms.Button
+    Friend WithEvents btnOff47 As System.Windows.Forms.Button
+    Friend WithEvents btnOff46 As System.Windows.Forms.Button
+    Friend WithEvents btnOff45 As System.Windows.Forms.Button
+    Friend WithEvents btnOff44 As System.Windows.Forms.Button
+    Friend WithEvents btnOff43 As System.Windows.Forms.Button
+    Friend WithEvents btnOff42 As System.Windows.Forms.Button
+    Friend WithEvents btnOff41 As System.Windows.Forms.Button
+    Friend WithEvents btnOff40 As System.Windows.Forms.Button
+    Friend WithEvents btnOff39 As System.Windows.Forms.Button
+    Friend WithEvents btnOff38 As System.Windows.Forms.Button
+    Friend WithEvents btnOff37 As System.Windows.Forms.Button
+    Friend WithEvents btnOff36 As System.Windows.Forms.Button
+    Friend WithEvents btnOff35 As System.Windows.Forms.Button
+End Class

@@ -1,0 +1,54 @@
+Partial Class DaliConfigForm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents DataGridViewTextBoxColumn7 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn8 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column20 As System.Windows.Forms.DataGridViewCheckBoxColumn
+    Friend WithEvents btnSaveIV As System.Windows.Forms.Button
+    Friend WithEvents btnLoadIV As System.Windows.Forms.Button
+    Friend WithEvents btnSaveReg As System.Windows.Forms.Button
+    Friend WithEvents btnLoadReg As System.Windows.Forms.Button
+    Friend WithEvents chkReg As System.Windows.Forms.CheckBox
+    Friend WithEvents btnPowerOn As System.Windows.Forms.Button
+    Friend WithEvents btnM15 As System.Windows.Forms.Button
+    Friend WithEvents txtPowerOn As System.Windows.Forms.TextBox
+    Friend WithEvents lblPowerOn As System.Windows.Forms.Label
+    Friend WithEvents btnM14 As System.Windows.Forms.Button
+    Friend WithEvents btnM13 As System.Windows.Forms.Button
+    Friend WithEvents btnM12 As System.Windows.Forms.Button
+    Friend WithEvents btnM11 As System.Windows.Forms.Button
+    Friend WithEvents btnM10 As System.Windows.Forms.Button
+    Friend WithEvents btnM9 As System.Windows.Forms.Button
+    Friend WithEvents btnM8 As System.Windows.Forms.Button
+    Friend WithEvents btnM7 As System.Windows.Forms.Button
+    Friend WithEvents btnM6 As System.Windows.Forms.Button
+    Friend WithEvents btnM5 As System.Windows.Forms.Button
+    Friend WithEvents btnM4 As System.Windows.Forms.Button
+    Friend WithEvents btnM3 As System.Windows.Forms.Button
+    Friend WithEvents btnM2 As System.Windows.Forms.Button
+    Friend WithEvents btnM1 As System.Windows.Forms.Button
+    Friend WithEvents btnM0 As System.Windows.Forms.Button
+    Friend WithEvents btnRamp As System.Windows.Forms.Button
+    Friend WithEvents btnBusF As System.Windows.Forms.Button
+    Friend WithEvents btnMax As System.Windows.Forms.Button
+    Friend WithEvents btnMin As System.Windows.Forms.Button
+    Friend WithEvents grpDestination As System.Windows.Forms.GroupBox
+    Friend WithEvents txtSingle As System.Windows.Forms.TextBox
+    Friend WithEvents txtGroup As System.Windows.Forms.TextBox
+    Friend WithEvents optSingle As System.Windows.Forms.RadioButton
+    Friend WithEvents optGroup As System.Windows.Forms.RadioButton
+    Friend WithEvents optBroadcast As System.Windows.Forms.RadioButton
+    Friend WithEvents cmbRamp As System.Windows.Forms.ComboBox
+    Friend WithEvents chkMax As System.Windows.Forms.CheckBox
+    Friend WithEvents chkMin As System.Windows.Forms.CheckBox
+    Friend WithEvents txtBusF As System.Windows.Forms.TextBox
+    Friend WithEvents txtMax As System.Windows.Forms.TextBox
+    Friend WithEvents lblRamp As System.Windows.Forms.Label
+    Friend WithEvents lblBusF As System.Windows.Forms.Label
+    Friend WithEvents txtMin As System.Windows.Forms.TextBox
+    Friend WithEvents lblMax As System.Windows.Forms.Label
+    Friend WithEvents lblMin As System.Windows.Forms.Label
+    Friend WithEvents btnMemory15 As System.Windows.Forms.Button
+    Friend WithEvents btnMemory14 As System.Windows.Forms.Button
+    Friend WithEvents btnMemory13 As System.Windows.Forms.Button
+End Class

@@ -1,0 +1,52 @@
+Partial Class DaliConfigForm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents btnOff2 As System.Windows.Forms.Button
+    Friend WithEvents chkMap2 As System.Windows.Forms.CheckBox
+    Friend WithEvents btnOn2 As System.Windows.Forms.Button
+    Friend WithEvents txtNewAdd2 As System.Windows.Forms.TextBox
+    Friend WithEvents lblRemap2 As System.Windows.Forms.Label
+    Friend WithEvents txtOldAdd1 As System.Windows.Forms.TextBox
+    Friend WithEvents btnOff1 As System.Windows.Forms.Button
+    Friend WithEvents btnOn1 As System.Windows.Forms.Button
+    Friend WithEvents lblRemap1 As System.Windows.Forms.Label
+    Friend WithEvents txtNewAdd1 As System.Windows.Forms.TextBox
+    Friend WithEvents chkMap1 As System.Windows.Forms.CheckBox
+    Friend WithEvents txtOldAdd31 As System.Windows.Forms.TextBox
+    Friend WithEvents txtNewAdd28 As System.Windows.Forms.TextBox
+    Friend WithEvents btnOn29 As System.Windows.Forms.Button
+    Friend WithEvents btnOff16 As System.Windows.Forms.Button
+    Friend WithEvents btnOn30 As System.Windows.Forms.Button
+    Friend WithEvents btnOn16 As System.Windows.Forms.Button
+    Friend WithEvents btnOff24 As System.Windows.Forms.Button
+    Friend WithEvents lblRemap16 As System.Windows.Forms.Label
+    Friend WithEvents btnOff31 As System.Windows.Forms.Button
+    Friend WithEvents txtNewAdd16 As System.Windows.Forms.TextBox
+    Friend WithEvents btnOn24 As System.Windows.Forms.Button
+    Friend WithEvents chkMap16 As System.Windows.Forms.CheckBox
+    Friend WithEvents btnOff28 As System.Windows.Forms.Button
+    Friend WithEvents txtOldAdd16 As System.Windows.Forms.TextBox
+    Friend WithEvents lblRemap24 As System.Windows.Forms.Label
+    Friend WithEvents chkMap17 As System.Windows.Forms.CheckBox
+    Friend WithEvents lblRemap31 As System.Windows.Forms.Label
+    Friend WithEvents txtNewAdd17 As System.Windows.Forms.TextBox
+    Friend WithEvents txtNewAdd24 As System.Windows.Forms.TextBox
+    Friend WithEvents lblRemap17 As System.Windows.Forms.Label
+    Friend WithEvents btnOn28 As System.Windows.Forms.Button
+    Friend WithEvents btnOn17 As System.Windows.Forms.Button
+    Friend WithEvents chkMap24 As System.Windows.Forms.CheckBox
+    Friend WithEvents btnOff17 As System.Windows.Forms.Button
+    Friend WithEvents chkMap31 As System.Windows.Forms.CheckBox
+    Friend WithEvents txtOldAdd17 As System.Windows.Forms.TextBox
+    Friend WithEvents txtOldAdd24 As System.Windows.Forms.TextBox
+    Friend WithEvents lblRemap18 As System.Windows.Forms.Label
+    Friend WithEvents lblRemap28 As System.Windows.Forms.Label
+    Friend WithEvents txtNewAdd18 As System.Windows.Forms.TextBox
+    Friend WithEvents chkMap25 As System.Windows.Forms.CheckBox
+    Friend WithEvents btnOn18 As System.Windows.Forms.Button
+    Friend WithEvents txtNewAdd31 As System.Windows.Forms.TextBox
+    Friend WithEvents chkMap18 As System.Windows.Forms.CheckBox
+    Friend WithEvents txtNewAdd25 As System.Windows.Forms.TextBox
+    Friend WithEvents btnOff18 As System.Windows.Forms.Button
+    Friend WithEvents txtOldAdd18 As System.Windows.Forms.TextBox
+End Class

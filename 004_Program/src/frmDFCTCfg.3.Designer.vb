@@ -1,0 +1,49 @@
+Partial Class frmDFCTCfg
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents txtIAuto As System.Windows.Forms.TextBox
+    Friend WithEvents txtIManual As System.Windows.Forms.TextBox
+    Friend WithEvents txtIVAuto As System.Windows.Forms.TextBox
+    Friend WithEvents txtIVMan As System.Windows.Forms.TextBox
+    Friend WithEvents txtIV1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtIV2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtIV3 As System.Windows.Forms.TextBox
+    Friend WithEvents txtIVOff As System.Windows.Forms.TextBox
+    Friend WithEvents txtISP1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtISP2 As System.Windows.Forms.TextBox
+    Friend WithEvents grpInput As System.Windows.Forms.GroupBox
+    Friend WithEvents txtISPm As System.Windows.Forms.TextBox
+    Friend WithEvents txtISPOff As System.Windows.Forms.TextBox
+    Friend WithEvents txtISummer As System.Windows.Forms.TextBox
+    Friend WithEvents txtISP3 As System.Windows.Forms.TextBox
+    Friend WithEvents txtIWinter As System.Windows.Forms.TextBox
+    Friend WithEvents lblISPm As System.Windows.Forms.Label
+    Friend WithEvents lblISummer As System.Windows.Forms.Label
+    Friend WithEvents lblISPOff As System.Windows.Forms.Label
+    Friend WithEvents lblIWinter As System.Windows.Forms.Label
+    Friend WithEvents lblISP2 As System.Windows.Forms.Label
+    Friend WithEvents lblIMan As System.Windows.Forms.Label
+    Friend WithEvents lblISP1 As System.Windows.Forms.Label
+    Friend WithEvents lblIAuto As System.Windows.Forms.Label
+    Friend WithEvents lblIV3 As System.Windows.Forms.Label
+    Friend WithEvents lblISP3 As System.Windows.Forms.Label
+    Friend WithEvents lblIVOff As System.Windows.Forms.Label
+    Friend WithEvents lblIV2 As System.Windows.Forms.Label
+    Friend WithEvents lblIV1 As System.Windows.Forms.Label
+    Friend WithEvents lblIVMan As System.Windows.Forms.Label
+    Friend WithEvents lblIVAuto As System.Windows.Forms.Label
+    Friend WithEvents txtValue As System.Windows.Forms.TextBox
+    Friend WithEvents btnDefault As System.Windows.Forms.Button
+    Friend WithEvents btnSave As System.Windows.Forms.Button
+    Friend WithEvents btnLoad As System.Windows.Forms.Button
+    Friend WithEvents dlgOpen As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents dlgSave As System.Windows.Forms.SaveFileDialog
+    Friend WithEvents btnScheduler As System.Windows.Forms.Button
+    Friend WithEvents chkExtProbe As System.Windows.Forms.CheckBox
+    Friend WithEvents txtExtProbe As System.Windows.Forms.TextBox
+    Friend WithEvents chkNoFan1 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkRegulation As System.Windows.Forms.CheckBox
+    Friend WithEvents grpConfiguration As System.Windows.Forms.GroupBox
+    Friend WithEvents chkTemperature As System.Windows.Forms.CheckBox
+    Friend WithEvents lblIDeltaSP As System.Windows.Forms.Label
+End Class

@@ -1,0 +1,54 @@
+Partial Class frmDFDALI64Cfg
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents lblRemap23 As System.Windows.Forms.Label
+    Friend WithEvents txtOldAdd29 As System.Windows.Forms.TextBox
+    Friend WithEvents btnOff20 As System.Windows.Forms.Button
+    Friend WithEvents btnOff27 As System.Windows.Forms.Button
+    Friend WithEvents btnOff23 As System.Windows.Forms.Button
+    Friend WithEvents txtOldAdd27 As System.Windows.Forms.TextBox
+    Friend WithEvents btnOn22 As System.Windows.Forms.Button
+    Friend WithEvents txtOldAdd23 As System.Windows.Forms.TextBox
+    Friend WithEvents txtOldAdd15 As System.Windows.Forms.TextBox
+    Friend WithEvents btnOn13 As System.Windows.Forms.Button
+    Friend WithEvents btnOn14 As System.Windows.Forms.Button
+    Friend WithEvents btnOff8 As System.Windows.Forms.Button
+    Friend WithEvents btnOff15 As System.Windows.Forms.Button
+    Friend WithEvents btnOn8 As System.Windows.Forms.Button
+    Friend WithEvents btnOff12 As System.Windows.Forms.Button
+    Friend WithEvents lblRemap8 As System.Windows.Forms.Label
+    Friend WithEvents lblRemap15 As System.Windows.Forms.Label
+    Friend WithEvents txtNewAdd8 As System.Windows.Forms.TextBox
+    Friend WithEvents btnOn12 As System.Windows.Forms.Button
+    Friend WithEvents chkMap8 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkMap15 As System.Windows.Forms.CheckBox
+    Friend WithEvents txtOldAdd8 As System.Windows.Forms.TextBox
+    Friend WithEvents lblRemap12 As System.Windows.Forms.Label
+    Friend WithEvents chkMap9 As System.Windows.Forms.CheckBox
+    Friend WithEvents txtNewAdd15 As System.Windows.Forms.TextBox
+    Friend WithEvents txtNewAdd9 As System.Windows.Forms.TextBox
+    Friend WithEvents txtNewAdd12 As System.Windows.Forms.TextBox
+    Friend WithEvents lblRemap9 As System.Windows.Forms.Label
+    Friend WithEvents btnOn15 As System.Windows.Forms.Button
+    Friend WithEvents btnOn9 As System.Windows.Forms.Button
+    Friend WithEvents chkMap12 As System.Windows.Forms.CheckBox
+    Friend WithEvents btnOff9 As System.Windows.Forms.Button
+    Friend WithEvents txtOldAdd14 As System.Windows.Forms.TextBox
+    Friend WithEvents txtOldAdd9 As System.Windows.Forms.TextBox
+    Friend WithEvents txtOldAdd12 As System.Windows.Forms.TextBox
+    Friend WithEvents lblRemap10 As System.Windows.Forms.Label
+    Friend WithEvents btnOff14 As System.Windows.Forms.Button
+    Friend WithEvents txtNewAdd10 As System.Windows.Forms.TextBox
+    Friend WithEvents chkMap13 As System.Windows.Forms.CheckBox
+    Friend WithEvents btnOn10 As System.Windows.Forms.Button
+    Friend WithEvents chkMap14 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkMap10 As System.Windows.Forms.CheckBox
+    Friend WithEvents txtNewAdd13 As System.Windows.Forms.TextBox
+    Friend WithEvents btnOff10 As System.Windows.Forms.Button
+    Friend WithEvents lblRemap13 As System.Windows.Forms.Label
+    Friend WithEvents txtOldAdd10 As System.Windows.Forms.TextBox
+    Friend WithEvents txtNewAdd14 As System.Windows.Forms.TextBox
+    Friend WithEvents btnOn11 As System.Windows.Forms.Button
+    Friend WithEvents txtNewAdd11 As System.Windows.Forms.TextBox
+    Friend WithEvents lblRemap14 As System.Windows.Forms.Label
+End Class

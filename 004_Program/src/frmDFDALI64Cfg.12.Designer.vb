@@ -1,0 +1,52 @@
+Partial Class frmDFDALI64Cfg
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents btnGrpOff14 As System.Windows.Forms.Button
+    Friend WithEvents btnGrpOn13 As System.Windows.Forms.Button
+    Friend WithEvents btnGrpOff13 As System.Windows.Forms.Button
+    Friend WithEvents btnGrpOn12 As System.Windows.Forms.Button
+    Friend WithEvents btnGrpOff12 As System.Windows.Forms.Button
+    Friend WithEvents btnGrpOn11 As System.Windows.Forms.Button
+    Friend WithEvents btnGrpOff11 As System.Windows.Forms.Button
+    Friend WithEvents btnGrpOn10 As System.Windows.Forms.Button
+    Friend WithEvents btnGrpOff10 As System.Windows.Forms.Button
+    Friend WithEvents btnGrpOn9 As System.Windows.Forms.Button
+    Friend WithEvents btnGrpOff9 As System.Windows.Forms.Button
+    Friend WithEvents btnGrpOn8 As System.Windows.Forms.Button
+    Friend WithEvents btnGrpOff8 As System.Windows.Forms.Button
+    Friend WithEvents btnGrpOn7 As System.Windows.Forms.Button
+    Friend WithEvents btnGrpOff7 As System.Windows.Forms.Button
+    Friend WithEvents btnGrpOn6 As System.Windows.Forms.Button
+    Friend WithEvents btnGrpOff6 As System.Windows.Forms.Button
+    Friend WithEvents btnGrpOn5 As System.Windows.Forms.Button
+    Friend WithEvents btnGrpOff5 As System.Windows.Forms.Button
+    Friend WithEvents btnGrpOn4 As System.Windows.Forms.Button
+    Friend WithEvents btnGrpOff4 As System.Windows.Forms.Button
+    Friend WithEvents btnGrpOn3 As System.Windows.Forms.Button
+    Friend WithEvents btnGrpOff3 As System.Windows.Forms.Button
+    Friend WithEvents btnGrpOn2 As System.Windows.Forms.Button
+    Friend WithEvents btnGrpOff2 As System.Windows.Forms.Button
+    Friend WithEvents btnGrpOn1 As System.Windows.Forms.Button
+    Friend WithEvents btnGrpOff1 As System.Windows.Forms.Button
+    Friend WithEvents btnOn63g As System.Windows.Forms.Button
+    Friend WithEvents btnOn62g As System.Windows.Forms.Button
+    Friend WithEvents btnOn61g As System.Windows.Forms.Button
+    Friend WithEvents btnOn60g As System.Windows.Forms.Button
+    Friend WithEvents btnOn59g As System.Windows.Forms.Button
+    Friend WithEvents btnOn58g As System.Windows.Forms.Button
+    Friend WithEvents btnOn57g As System.Windows.Forms.Button
+    Friend WithEvents btnOn56g As System.Windows.Forms.Button
+    Friend WithEvents btnOn55g As System.Windows.Forms.Button
+    Friend WithEvents btnOn54g As System.Windows.Forms.Button
+    Friend WithEvents btnOn53g As System.Windows.Forms.Button
+    Friend WithEvents btnOn52g As System.Windows.Forms.Button
+    Friend WithEvents btnOn51g As System.Windows.Forms.Button
+    Friend WithEvents btnOn50g As System.Windows.Forms.Button
+    Friend WithEvents btnOn49g As System.Windows.Forms.Button
+    Friend WithEvents btnOn48g As System.Windows.Forms.Button
+    Friend WithEvents btnOn47g As System.Windows.Forms.Button
+    Friend WithEvents btnOn46g As System.Windows.Forms.Button
+    Friend WithEvents btnOn45g As System.Windows.Forms.Button
+    Friend WithEvents btnOn44g As System.Windows.Forms.Button
+    Friend WithEvents btnOn43g As System.Windows.Forms.Button
+End Class

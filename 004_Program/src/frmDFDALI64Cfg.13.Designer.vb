@@ -1,0 +1,54 @@
+Partial Class frmDFDALI64Cfg
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents btnOn42g As System.Windows.Forms.Button
+    Friend WithEvents btnOn41g As System.Windows.Forms.Button
+    Friend WithEvents btnOn40g As System.Windows.Forms.Button
+    Friend WithEvents btnOn39g As System.Windows.Forms.Button
+    Friend WithEvents btnOn38g As System.Windows.Forms.Button
+    Friend WithEvents btnOn37g As System.Windows.Forms.Button
+    Friend WithEvents btnOn36g As System.Windows.Forms.Button
+    Friend WithEvents btnOn35g As System.Windows.Forms.Button
+    Friend WithEvents btnOn34g As System.Windows.Forms.Button
+    Friend WithEvents btnOn33g As System.Windows.Forms.Button
+    Friend WithEvents btnOff63g As System.Windows.Forms.Button
+    Friend WithEvents btnOff62g As System.Windows.Forms.Button
+    Friend WithEvents btnOff61g As System.Windows.Forms.Button
+    Friend WithEvents btnOff60g As System.Windows.Forms.Button
+    Friend WithEvents btnOff59g As System.Windows.Forms.Button
+    Friend WithEvents btnOff58g As System.Windows.Forms.Button
+    Friend WithEvents btnOff57g As System.Windows.Forms.Button
+    Friend WithEvents btnOff56g As System.Windows.Forms.Button
+    Friend WithEvents btnOff55g As System.Windows.Forms.Button
+    Friend WithEvents btnOff54g As System.Windows.Forms.Button
+    Friend WithEvents btnOff53g As System.Windows.Forms.Button
+    Friend WithEvents btnOff52g As System.Windows.Forms.Button
+    Friend WithEvents btnOff51g As System.Windows.Forms.Button
+    Friend WithEvents btnOff50g As System.Windows.Forms.Button
+    Friend WithEvents btnOff49g As System.Windows.Forms.Button
+    Friend WithEvents btnOff48g As System.Windows.Forms.Button
+    Friend WithEvents btnOff47g As System.Windows.Forms.Button
+    Friend WithEvents btnOff46g As System.Windows.Forms.Button
+    Friend WithEvents btnOff45g As System.Windows.Forms.Button
+    Friend WithEvents btnOff44g As System.Windows.Forms.Button
+    Friend WithEvents btnOff43g As System.Windows.Forms.Button
+    Friend WithEvents btnOff42g As System.Windows.Forms.Button
+    Friend WithEvents btnOff41g As System.Windows.Forms.Button
+    Friend WithEvents btnOff40g As System.Windows.Forms.Button
+    Friend WithEvents btnOff39g As System.Windows.Forms.Button
+    Friend WithEvents btnOff38g As System.Windows.Forms.Button
+    Friend WithEvents btnOff37g As System.Windows.Forms.Button
+    Friend WithEvents btnOff36g As System.Windows.Forms.Button
+    Friend WithEvents btnOff35g As System.Windows.Forms.Button
+    Friend WithEvents btnOff34g As System.Windows.Forms.Button
+    Friend WithEvents btnOff33g As System.Windows.Forms.Button
+    Friend WithEvents btnPollOn0 As System.Windows.Forms.Button
+    Friend WithEvents btnPollOff0 As System.Windows.Forms.Button
+    Friend WithEvents txtValue As System.Windows.Forms.TextBox
+    Friend WithEvents lblGroups As System.Windows.Forms.Label
+    Friend WithEvents lblBallast As System.Windows.Forms.Label
+    Friend WithEvents dgvStatusHeader As System.Windows.Forms.DataGridView
+    Friend WithEvents tpgIV As System.Windows.Forms.TabPage
+    Friend WithEvents dgvIV As System.Windows.Forms.DataGridView
+    Friend WithEvents txtIV As System.Windows.Forms.TextBox
+End Class

@@ -1,0 +1,49 @@
+Partial Class frmDFDALI64Cfg
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents lblMemory7 As System.Windows.Forms.Label
+    Friend WithEvents txtMemory6 As System.Windows.Forms.TextBox
+    Friend WithEvents lblMemory6 As System.Windows.Forms.Label
+    Friend WithEvents txtMemory5 As System.Windows.Forms.TextBox
+    Friend WithEvents lblMemory5 As System.Windows.Forms.Label
+    Friend WithEvents txtMemory4 As System.Windows.Forms.TextBox
+    Friend WithEvents lblMemory4 As System.Windows.Forms.Label
+    Friend WithEvents txtMemory3 As System.Windows.Forms.TextBox
+    Friend WithEvents lblMemory3 As System.Windows.Forms.Label
+    Friend WithEvents txtMemory2 As System.Windows.Forms.TextBox
+    Friend WithEvents lblMemory2 As System.Windows.Forms.Label
+    Friend WithEvents txtMemory1 As System.Windows.Forms.TextBox
+    Friend WithEvents lblMemory1 As System.Windows.Forms.Label
+    Friend WithEvents txtMemory0 As System.Windows.Forms.TextBox
+    Friend WithEvents lblMemory0 As System.Windows.Forms.Label
+    Friend WithEvents txtPreset As System.Windows.Forms.TextBox
+    Friend WithEvents lblPreset As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents lblLastValue As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents btnOn53 As System.Windows.Forms.Button
+    Friend WithEvents btnOff32 As System.Windows.Forms.Button
+    Friend WithEvents txtOldAdd63 As System.Windows.Forms.TextBox
+    Friend WithEvents btnOn32 As System.Windows.Forms.Button
+    Friend WithEvents txtNewAdd60 As System.Windows.Forms.TextBox
+    Friend WithEvents lblRemap32 As System.Windows.Forms.Label
+    Friend WithEvents btnOn61 As System.Windows.Forms.Button
+    Friend WithEvents txtNewAdd32 As System.Windows.Forms.TextBox
+    Friend WithEvents btnOff48 As System.Windows.Forms.Button
+    Friend WithEvents chkMap32 As System.Windows.Forms.CheckBox
+    Friend WithEvents btnOn62 As System.Windows.Forms.Button
+    Friend WithEvents txtOldAdd32 As System.Windows.Forms.TextBox
+    Friend WithEvents btnOn48 As System.Windows.Forms.Button
+    Friend WithEvents chkMap33 As System.Windows.Forms.CheckBox
+    Friend WithEvents btnOff56 As System.Windows.Forms.Button
+    Friend WithEvents txtNewAdd33 As System.Windows.Forms.TextBox
+    Friend WithEvents lblRemap48 As System.Windows.Forms.Label
+    Friend WithEvents lblRemap33 As System.Windows.Forms.Label
+    Friend WithEvents btnOff63 As System.Windows.Forms.Button
+    Friend WithEvents btnOn33 As System.Windows.Forms.Button
+    Friend WithEvents txtNewAdd48 As System.Windows.Forms.TextBox
+    Friend WithEvents btnOff33 As System.Windows.Forms.Button
+    Friend WithEvents btnOn56 As System.Windows.Forms.Button
+    Friend WithEvents txtOldAdd33 As System.Windows.Forms.TextBox
+    Friend WithEvents chkMap48 As System.Windows.Forms.CheckBox
+End Class

@@ -1,0 +1,54 @@
+Partial Class frmDFDALI64Cfg
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents lblRemap34 As System.Windows.Forms.Label
+    Friend WithEvents btnOff60 As System.Windows.Forms.Button
+    Friend WithEvents txtNewAdd34 As System.Windows.Forms.TextBox
+    Friend WithEvents txtOldAdd48 As System.Windows.Forms.TextBox
+    Friend WithEvents btnOn34 As System.Windows.Forms.Button
+    Friend WithEvents lblRemap56 As System.Windows.Forms.Label
+    Friend WithEvents chkMap34 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkMap49 As System.Windows.Forms.CheckBox
+    Friend WithEvents btnOff34 As System.Windows.Forms.Button
+    Friend WithEvents lblRemap63 As System.Windows.Forms.Label
+    Friend WithEvents txtOldAdd34 As System.Windows.Forms.TextBox
+    Friend WithEvents txtNewAdd49 As System.Windows.Forms.TextBox
+    Friend WithEvents btnOn35 As System.Windows.Forms.Button
+    Friend WithEvents txtNewAdd56 As System.Windows.Forms.TextBox
+    Friend WithEvents txtNewAdd35 As System.Windows.Forms.TextBox
+    Friend WithEvents lblRemap49 As System.Windows.Forms.Label
+    Friend WithEvents chkMap35 As System.Windows.Forms.CheckBox
+    Friend WithEvents btnOn60 As System.Windows.Forms.Button
+    Friend WithEvents lblRemap35 As System.Windows.Forms.Label
+    Friend WithEvents btnOn49 As Button
+    Friend WithEvents btnOff35 As Button
+    Friend WithEvents chkMap56 As CheckBox
+    Friend WithEvents txtOldAdd35 As TextBox
+    Friend WithEvents btnOff49 As Button
+    Friend WithEvents txtOldAdd37 As TextBox
+    Friend WithEvents chkMap63 As CheckBox
+    Friend WithEvents btnOff37 As Button
+    Friend WithEvents txtOldAdd49 As TextBox
+    Friend WithEvents lblRemap38 As Label
+    Friend WithEvents txtOldAdd56 As System.Windows.Forms.TextBox
+    Friend WithEvents btnOn37 As System.Windows.Forms.Button
+    Friend WithEvents lblRemap50 As System.Windows.Forms.Label
+    Friend WithEvents txtNewAdd38 As System.Windows.Forms.TextBox
+    Friend WithEvents lblRemap60 As System.Windows.Forms.Label
+    Friend WithEvents lblRemap37 As System.Windows.Forms.Label
+    Friend WithEvents txtNewAdd50 As System.Windows.Forms.TextBox
+    Friend WithEvents txtNewAdd37 As System.Windows.Forms.TextBox
+    Friend WithEvents chkMap57 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkMap38 As System.Windows.Forms.CheckBox
+    Friend WithEvents btnOn50 As System.Windows.Forms.Button
+    Friend WithEvents chkMap37 As System.Windows.Forms.CheckBox
+    Friend WithEvents txtNewAdd63 As System.Windows.Forms.TextBox
+    Friend WithEvents btnOff38 As System.Windows.Forms.Button
+    Friend WithEvents chkMap50 As System.Windows.Forms.CheckBox
+    Friend WithEvents txtOldAdd36 As System.Windows.Forms.TextBox
+    Friend WithEvents txtNewAdd57 As System.Windows.Forms.TextBox
+    Friend WithEvents txtOldAdd38 As System.Windows.Forms.TextBox
+    Friend WithEvents btnOff50 As System.Windows.Forms.Button
+    Friend WithEvents chkMap36 As System.Windows.Forms.CheckBox
+    Friend WithEvents txtOldAdd50 As System.Windows.Forms.TextBox
+End Class

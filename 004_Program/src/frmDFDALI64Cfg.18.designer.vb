@@ -1,0 +1,54 @@
+Partial Class frmDFDALI64Cfg
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents btnOn39 As System.Windows.Forms.Button
+    Friend WithEvents lblRemap57 As System.Windows.Forms.Label
+    Friend WithEvents txtNewAdd36 As System.Windows.Forms.TextBox
+    Friend WithEvents btnOn51 As System.Windows.Forms.Button
+    Friend WithEvents txtNewAdd39 As System.Windows.Forms.TextBox
+    Friend WithEvents btnOn63 As System.Windows.Forms.Button
+    Friend WithEvents lblRemap36 As System.Windows.Forms.Label
+    Friend WithEvents txtNewAdd51 As System.Windows.Forms.TextBox
+    Friend WithEvents chkMap39 As System.Windows.Forms.CheckBox
+    Friend WithEvents btnOn57 As System.Windows.Forms.Button
+    Friend WithEvents btnOn36 As System.Windows.Forms.Button
+    Friend WithEvents chkMap51 As System.Windows.Forms.CheckBox
+    Friend WithEvents lblRemap39 As System.Windows.Forms.Label
+    Friend WithEvents chkMap60 As System.Windows.Forms.CheckBox
+    Friend WithEvents btnOff36 As System.Windows.Forms.Button
+    Friend WithEvents lblRemap51 As System.Windows.Forms.Label
+    Friend WithEvents btnOff39 As System.Windows.Forms.Button
+    Friend WithEvents btnOff57 As System.Windows.Forms.Button
+    Friend WithEvents btnOn38 As System.Windows.Forms.Button
+    Friend WithEvents btnOff51 As System.Windows.Forms.Button
+    Friend WithEvents txtOldAdd39 As System.Windows.Forms.TextBox
+    Friend WithEvents txtOldAdd62 As System.Windows.Forms.TextBox
+    Friend WithEvents txtOldAdd43 As System.Windows.Forms.TextBox
+    Friend WithEvents txtOldAdd51 As System.Windows.Forms.TextBox
+    Friend WithEvents btnOff43 As System.Windows.Forms.Button
+    Friend WithEvents txtOldAdd57 As System.Windows.Forms.TextBox
+    Friend WithEvents txtOldAdd45 As System.Windows.Forms.TextBox
+    Friend WithEvents txtOldAdd53 As System.Windows.Forms.TextBox
+    Friend WithEvents lblRemap43 As System.Windows.Forms.Label
+    Friend WithEvents txtOldAdd60 As System.Windows.Forms.TextBox
+    Friend WithEvents btnOff45 As System.Windows.Forms.Button
+    Friend WithEvents btnOff53 As System.Windows.Forms.Button
+    Friend WithEvents chkMap43 As System.Windows.Forms.CheckBox
+    Friend WithEvents lblRemap58 As System.Windows.Forms.Label
+    Friend WithEvents lblRemap46 As System.Windows.Forms.Label
+    Friend WithEvents lblRemap54 As System.Windows.Forms.Label
+    Friend WithEvents txtNewAdd43 As System.Windows.Forms.TextBox
+    Friend WithEvents btnOff62 As System.Windows.Forms.Button
+    Friend WithEvents btnOn43 As System.Windows.Forms.Button
+    Friend WithEvents txtNewAdd46 As System.Windows.Forms.TextBox
+    Friend WithEvents txtNewAdd58 As System.Windows.Forms.TextBox
+    Friend WithEvents txtOldAdd42 As System.Windows.Forms.TextBox
+    Friend WithEvents txtNewAdd54 As System.Windows.Forms.TextBox
+    Friend WithEvents lblRemap45 As System.Windows.Forms.Label
+    Friend WithEvents chkMap61 As System.Windows.Forms.CheckBox
+    Friend WithEvents btnOff42 As System.Windows.Forms.Button
+    Friend WithEvents lblRemap53 As System.Windows.Forms.Label
+    Friend WithEvents txtNewAdd45 As System.Windows.Forms.TextBox
+    Friend WithEvents btnOn58 As System.Windows.Forms.Button
+    Friend WithEvents chkMap42 As System.Windows.Forms.CheckBox
+End Class

@@ -1,0 +1,51 @@
+Partial Class frmDFDALI64Cfg
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents txtNewAdd53 As System.Windows.Forms.TextBox
+    Friend WithEvents chkMap46 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkMap62 As System.Windows.Forms.CheckBox
+    Friend WithEvents btnOn42 As System.Windows.Forms.Button
+    Friend WithEvents chkMap54 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkMap45 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkMap58 As System.Windows.Forms.CheckBox
+    Friend WithEvents txtNewAdd42 As System.Windows.Forms.TextBox
+    Friend WithEvents chkMap53 As System.Windows.Forms.CheckBox
+    Friend WithEvents btnOff46 As System.Windows.Forms.Button
+    Friend WithEvents txtNewAdd61 As System.Windows.Forms.TextBox
+    Friend WithEvents lblRemap42 As System.Windows.Forms.Label
+    Friend WithEvents btnOff54 As System.Windows.Forms.Button
+    Friend WithEvents txtOldAdd44 As System.Windows.Forms.TextBox
+    Friend WithEvents btnOff58 As System.Windows.Forms.Button
+    Friend WithEvents txtOldAdd41 As System.Windows.Forms.TextBox
+    Friend WithEvents txtOldAdd52 As System.Windows.Forms.TextBox
+    Friend WithEvents txtOldAdd46 As System.Windows.Forms.TextBox
+    Friend WithEvents lblRemap61 As System.Windows.Forms.Label
+    Friend WithEvents btnOff41 As System.Windows.Forms.Button
+    Friend WithEvents txtOldAdd54 As System.Windows.Forms.TextBox
+    Friend WithEvents chkMap44 As System.Windows.Forms.CheckBox
+    Friend WithEvents txtOldAdd58 As System.Windows.Forms.TextBox
+    Friend WithEvents btnOn41 As System.Windows.Forms.Button
+    Friend WithEvents chkMap52 As System.Windows.Forms.CheckBox
+    Friend WithEvents btnOn47 As System.Windows.Forms.Button
+    Friend WithEvents txtNewAdd62 As System.Windows.Forms.TextBox
+    Friend WithEvents lblRemap41 As System.Windows.Forms.Label
+    Friend WithEvents btnOn55 As System.Windows.Forms.Button
+    Friend WithEvents txtNewAdd44 As System.Windows.Forms.TextBox
+    Friend WithEvents btnOn59 As System.Windows.Forms.Button
+    Friend WithEvents txtNewAdd41 As System.Windows.Forms.TextBox
+    Friend WithEvents txtNewAdd52 As System.Windows.Forms.TextBox
+    Friend WithEvents txtNewAdd47 As System.Windows.Forms.TextBox
+    Friend WithEvents txtNewAdd59 As System.Windows.Forms.TextBox
+    Friend WithEvents chkMap41 As System.Windows.Forms.CheckBox
+    Friend WithEvents txtNewAdd55 As System.Windows.Forms.TextBox
+    Friend WithEvents lblRemap44 As System.Windows.Forms.Label
+    Friend WithEvents lblRemap62 As System.Windows.Forms.Label
+    Friend WithEvents txtOldAdd40 As System.Windows.Forms.TextBox
+    Friend WithEvents lblRemap52 As System.Windows.Forms.Label
+    Friend WithEvents chkMap47 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkMap59 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkMap40 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkMap55 As System.Windows.Forms.CheckBox
+    Friend WithEvents btnOn44 As System.Windows.Forms.Button
+    Friend WithEvents btnOff61 As System.Windows.Forms.Button
+End Class

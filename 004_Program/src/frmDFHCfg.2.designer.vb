@@ -1,0 +1,54 @@
+Partial Class frmDFHCfg
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents btnProgram As System.Windows.Forms.Button
+    Friend WithEvents btnClose As System.Windows.Forms.Button
+    Friend WithEvents dgvConf As System.Windows.Forms.DataGridView
+    Friend WithEvents Column1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column2 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dlgOpen As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents grpType As System.Windows.Forms.GroupBox
+    Friend WithEvents lblDF4I As System.Windows.Forms.Label
+    Friend WithEvents lblDFTPI As System.Windows.Forms.Label
+    Friend WithEvents lblDFAI As System.Windows.Forms.Label
+    Friend WithEvents lblDFLUX As System.Windows.Forms.Label
+    Friend WithEvents lblDF4RPI As System.Windows.Forms.Label
+    Friend WithEvents lblDF8I As System.Windows.Forms.Label
+    Friend WithEvents lblDFIR As System.Windows.Forms.Label
+    Friend WithEvents lblDFMETEO As System.Windows.Forms.Label
+    Friend WithEvents lblDFAIN16 As System.Windows.Forms.Label
+    Friend WithEvents lblDFTAE As System.Windows.Forms.Label
+    Friend WithEvents lblDFGSM As System.Windows.Forms.Label
+    Friend WithEvents lblDFDIN16 As System.Windows.Forms.Label
+    Friend WithEvents lblDFTAN As System.Windows.Forms.Label
+    Friend WithEvents lblARCS As System.Windows.Forms.Label
+    Friend WithEvents lblDFCK3 As System.Windows.Forms.Label
+    Friend WithEvents lblDF8IL As System.Windows.Forms.Label
+    Friend WithEvents lblDFCP As System.Windows.Forms.Label
+    Friend WithEvents lblDFCT As System.Windows.Forms.Label
+    Friend WithEvents lblDF4IV As System.Windows.Forms.Label
+    Friend WithEvents lblDF4IL As System.Windows.Forms.Label
+    Friend WithEvents lblBRIDGE88 As System.Windows.Forms.Label
+    Friend WithEvents lblDFART As System.Windows.Forms.Label
+    Friend WithEvents lblDFAOUT16 As System.Windows.Forms.Label
+    Friend WithEvents lblDFDMX As System.Windows.Forms.Label
+    Friend WithEvents lblDFDM As System.Windows.Forms.Label
+    Friend WithEvents lblDFDOUT16 As System.Windows.Forms.Label
+    Friend WithEvents lblDFDV As System.Windows.Forms.Label
+    Friend WithEvents lblDF4RP As System.Windows.Forms.Label
+    Friend WithEvents lblDFTR As System.Windows.Forms.Label
+    Friend WithEvents lblDFDI2 As System.Windows.Forms.Label
+    Friend WithEvents lblDF2R As System.Windows.Forms.Label
+    Friend WithEvents lblDFTP As System.Windows.Forms.Label
+    Friend WithEvents lblDFDI As System.Windows.Forms.Label
+    Friend WithEvents lblDF4R As System.Windows.Forms.Label
+    Friend WithEvents lblDFGSM3 As System.Windows.Forms.Label
+    Friend WithEvents lblDFNONE As System.Windows.Forms.Label
+    Friend WithEvents btnClear As System.Windows.Forms.Button
+    Friend WithEvents btnToEqu As System.Windows.Forms.Button
+    Friend WithEvents btnFromEqu As System.Windows.Forms.Button
+    Friend WithEvents dlgSave As System.Windows.Forms.SaveFileDialog
+    Friend WithEvents lblDFDALI As System.Windows.Forms.Label
+    Friend WithEvents lblDFANA As System.Windows.Forms.Label
+    Friend WithEvents lblDFIGlass As System.Windows.Forms.Label
+End Class

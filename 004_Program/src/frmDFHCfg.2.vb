@@ -1,0 +1,4 @@
+Partial Public Class frmDFHCfg
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,57 @@
+Partial Class mdiMaps
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents smnuWindowsArrangeIcons As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents smnuWindowsCloseAll As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuWindows As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents smnuWindowsCascade As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents smnuWindowsTileHorizontal As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents smnuToolsFromEquation As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tltSupervisor As System.Windows.Forms.ToolTip
+    Friend WithEvents sbCom As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents sbStatus As System.Windows.Forms.StatusStrip
+    Friend WithEvents tsbNew As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tbSupervisor As System.Windows.Forms.ToolStrip
+    Friend WithEvents tsbOpen As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbSave As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents smnuVisioDFCC As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents smnuVisioDFCK As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents smnuVisioExit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents smnuVisioDFTS As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents smnuVisioSaveAs As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents smnuVisioNew As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuMaps As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents smnuVisioOpen As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents smnuVisioSave As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSupervisor As System.Windows.Forms.MenuStrip
+    Friend WithEvents mnuZoom As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents smnuZoomIn As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents smnuZoomOut As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuTools As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents smnuToolsFromField As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents smnuToolsFromFieldFast As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents smnuToolsOutputOFF As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents smnuZoomShowLabels As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents smnuZoomHideLabels As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tmrPoll As System.Windows.Forms.Timer
+    Friend WithEvents tsbCascade As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbTileHorizontal As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsbZoomIn As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbZoomOut As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbShowLabels As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbHideLabels As System.Windows.Forms.ToolStripButton
+    Friend WithEvents smnuVisioAddModule As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents smnuVisioPasteModule As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents smnuVisioNewProject As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents smnuVisioOpenProject As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents smnuVisioSaveProject As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents smnuVisioSaveProjectAs As System.Windows.Forms.ToolStripMenuItem
+End Class

@@ -1,0 +1,53 @@
+Partial Class mdiMaps
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents tsbOpenProject As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbSaveProject As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsbAddModule As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator7 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsbFromEquations As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbFromField As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbFromFieldFast As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator8 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents dlgSave As System.Windows.Forms.SaveFileDialog
+    Friend WithEvents dlgOpen As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents tsbPasteModule As System.Windows.Forms.ToolStripButton
+    Friend WithEvents smnuWindowsFitHorizontal As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsbFitHorizontal As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tmrStatus As System.Windows.Forms.Timer
+    Friend WithEvents mnuComm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents smnuCommEnable As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents smnuCommDisable As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsbCommEnable As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbCommDisable As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator9 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuHelp As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents smnuHelpAbout As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuCollaudo As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents smnuCollaudoDFCK As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents smnuCollaudoDFCKI As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents smnuCollaudoDFCKII As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents smnuCollaudoDFCKIII As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents smnuCollaudoInterfacce As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents smnuCollaudoPasso1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents smnuCollaudoPasso2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents smnuCollaudoPasso3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents smnuCollaudoPasso4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents smnuToolsDFCCMonitor As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents smnuToolsDataMonitor As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents smnuCollaudoIngressi As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents smnuCollaudoDF4I As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents smnuCollaudoDF8I As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents smnuCollaudoDF4IL As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents smnuCollaudoDF4IV As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents smnuCollaudoDF8IL As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents smnuCollaudoDFIR As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents smnuCollaudoDFWRX As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents smnuCollaudoUscite As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents smnuCollaudoDFAI As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents smnuCollaudoDF2R As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents smnuCollaudoDF4R As System.Windows.Forms.ToolStripMenuItem
+End Class

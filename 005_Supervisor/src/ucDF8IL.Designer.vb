@@ -1,0 +1,666 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class ucDF8IL
+    Inherits System.Windows.Forms.UserControl
+
+    'UserControl overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.shpIN4 = New Microsoft.VisualBasic.PowerPacks.OvalShape
+        Me.shpIN3 = New Microsoft.VisualBasic.PowerPacks.OvalShape
+        Me.shpIN2 = New Microsoft.VisualBasic.PowerPacks.OvalShape
+        Me.shpIN1 = New Microsoft.VisualBasic.PowerPacks.OvalShape
+        Me.shpVIRT1 = New Microsoft.VisualBasic.PowerPacks.RectangleShape
+        Me.shpVIRT2 = New Microsoft.VisualBasic.PowerPacks.RectangleShape
+        Me.shpVIRT3 = New Microsoft.VisualBasic.PowerPacks.RectangleShape
+        Me.shpVIRT4 = New Microsoft.VisualBasic.PowerPacks.RectangleShape
+        Me.shpVIRT8 = New Microsoft.VisualBasic.PowerPacks.RectangleShape
+        Me.shpVIRT7 = New Microsoft.VisualBasic.PowerPacks.RectangleShape
+        Me.shpVIRT5 = New Microsoft.VisualBasic.PowerPacks.RectangleShape
+        Me.shpVIRT6 = New Microsoft.VisualBasic.PowerPacks.RectangleShape
+        Me.ShapeContainer1 = New Microsoft.VisualBasic.PowerPacks.ShapeContainer
+        Me.shpIN8 = New Microsoft.VisualBasic.PowerPacks.OvalShape
+        Me.shpIN7 = New Microsoft.VisualBasic.PowerPacks.OvalShape
+        Me.shpIN6 = New Microsoft.VisualBasic.PowerPacks.OvalShape
+        Me.shpIN5 = New Microsoft.VisualBasic.PowerPacks.OvalShape
+        Me.shpFrame = New Microsoft.VisualBasic.PowerPacks.RectangleShape
+        Me.shpModule1 = New Microsoft.VisualBasic.PowerPacks.RectangleShape
+        Me.shpModule4 = New Microsoft.VisualBasic.PowerPacks.RectangleShape
+        Me.shpModule3 = New Microsoft.VisualBasic.PowerPacks.RectangleShape
+        Me.shpModule2 = New Microsoft.VisualBasic.PowerPacks.RectangleShape
+        Me.lblAdd4 = New System.Windows.Forms.Label
+        Me.lblAdd3 = New System.Windows.Forms.Label
+        Me.lblAdd2 = New System.Windows.Forms.Label
+        Me.lblDesc16 = New System.Windows.Forms.Label
+        Me.lblDesc15 = New System.Windows.Forms.Label
+        Me.lblDesc14 = New System.Windows.Forms.Label
+        Me.lblDesc13 = New System.Windows.Forms.Label
+        Me.lblDesc12 = New System.Windows.Forms.Label
+        Me.lblDesc11 = New System.Windows.Forms.Label
+        Me.lblDesc10 = New System.Windows.Forms.Label
+        Me.lblDesc9 = New System.Windows.Forms.Label
+        Me.lblDesc8 = New System.Windows.Forms.Label
+        Me.lblDesc7 = New System.Windows.Forms.Label
+        Me.lblDesc6 = New System.Windows.Forms.Label
+        Me.lblDesc5 = New System.Windows.Forms.Label
+        Me.lblDesc4 = New System.Windows.Forms.Label
+        Me.lblDesc3 = New System.Windows.Forms.Label
+        Me.lblDesc2 = New System.Windows.Forms.Label
+        Me.lblDesc1 = New System.Windows.Forms.Label
+        Me.lblName = New System.Windows.Forms.Label
+        Me.lblAdd1 = New System.Windows.Forms.Label
+        Me.SuspendLayout()
+        '
+        'shpIN4
+        '
+        Me.shpIN4.BackColor = System.Drawing.Color.Lime
+        Me.shpIN4.BackStyle = Microsoft.VisualBasic.PowerPacks.BackStyle.Opaque
+        Me.shpIN4.FillColor = System.Drawing.Color.Black
+        Me.shpIN4.FillGradientColor = System.Drawing.Color.Lime
+        Me.shpIN4.FillGradientStyle = Microsoft.VisualBasic.PowerPacks.FillGradientStyle.Central
+        Me.shpIN4.FillStyle = Microsoft.VisualBasic.PowerPacks.FillStyle.Solid
+        Me.shpIN4.Location = New System.Drawing.Point(12, 76)
+        Me.shpIN4.Name = "shpIN4"
+        Me.shpIN4.Size = New System.Drawing.Size(16, 16)
+        Me.shpIN4.Tag = "IN4"
+        '
+        'shpIN3
+        '
+        Me.shpIN3.BackColor = System.Drawing.Color.Lime
+        Me.shpIN3.BackStyle = Microsoft.VisualBasic.PowerPacks.BackStyle.Opaque
+        Me.shpIN3.FillColor = System.Drawing.Color.Black
+        Me.shpIN3.FillGradientColor = System.Drawing.Color.Lime
+        Me.shpIN3.FillGradientStyle = Microsoft.VisualBasic.PowerPacks.FillGradientStyle.Central
+        Me.shpIN3.FillStyle = Microsoft.VisualBasic.PowerPacks.FillStyle.Solid
+        Me.shpIN3.Location = New System.Drawing.Point(12, 60)
+        Me.shpIN3.Name = "shpIN3"
+        Me.shpIN3.Size = New System.Drawing.Size(16, 16)
+        Me.shpIN3.Tag = "IN3"
+        '
+        'shpIN2
+        '
+        Me.shpIN2.BackColor = System.Drawing.Color.Lime
+        Me.shpIN2.BackStyle = Microsoft.VisualBasic.PowerPacks.BackStyle.Opaque
+        Me.shpIN2.FillColor = System.Drawing.Color.Black
+        Me.shpIN2.FillGradientColor = System.Drawing.Color.Lime
+        Me.shpIN2.FillGradientStyle = Microsoft.VisualBasic.PowerPacks.FillGradientStyle.Central
+        Me.shpIN2.FillStyle = Microsoft.VisualBasic.PowerPacks.FillStyle.Solid
+        Me.shpIN2.Location = New System.Drawing.Point(12, 44)
+        Me.shpIN2.Name = "shpIN2"
+        Me.shpIN2.Size = New System.Drawing.Size(16, 16)
+        Me.shpIN2.Tag = "IN2"
+        '
+        'shpIN1
+        '
+        Me.shpIN1.BackColor = System.Drawing.Color.Lime
+        Me.shpIN1.BackStyle = Microsoft.VisualBasic.PowerPacks.BackStyle.Opaque
+        Me.shpIN1.FillColor = System.Drawing.Color.Black
+        Me.shpIN1.FillGradientColor = System.Drawing.Color.Lime
+        Me.shpIN1.FillGradientStyle = Microsoft.VisualBasic.PowerPacks.FillGradientStyle.Central
+        Me.shpIN1.FillStyle = Microsoft.VisualBasic.PowerPacks.FillStyle.Solid
+        Me.shpIN1.Location = New System.Drawing.Point(12, 28)
+        Me.shpIN1.Name = "shpIN1"
+        Me.shpIN1.Size = New System.Drawing.Size(16, 16)
+        Me.shpIN1.Tag = "IN1"
+        '
+        'shpVIRT1
+        '
+        Me.shpVIRT1.AccessibleDescription = "1"
+        Me.shpVIRT1.BackColor = System.Drawing.Color.Green
+        Me.shpVIRT1.CornerRadius = 3
+        Me.shpVIRT1.FillGradientColor = System.Drawing.Color.Lime
+        Me.shpVIRT1.FillGradientStyle = Microsoft.VisualBasic.PowerPacks.FillGradientStyle.Central
+        Me.shpVIRT1.FillStyle = Microsoft.VisualBasic.PowerPacks.FillStyle.Solid
+        Me.shpVIRT1.Location = New System.Drawing.Point(252, 28)
+        Me.shpVIRT1.Name = "shpVIRT1"
+        Me.shpVIRT1.Size = New System.Drawing.Size(16, 16)
+        Me.shpVIRT1.Tag = "VIRT1"
+        '
+        'shpVIRT2
+        '
+        Me.shpVIRT2.AccessibleDescription = "2"
+        Me.shpVIRT2.BackColor = System.Drawing.Color.Green
+        Me.shpVIRT2.CornerRadius = 3
+        Me.shpVIRT2.FillGradientColor = System.Drawing.Color.Lime
+        Me.shpVIRT2.FillGradientStyle = Microsoft.VisualBasic.PowerPacks.FillGradientStyle.Central
+        Me.shpVIRT2.FillStyle = Microsoft.VisualBasic.PowerPacks.FillStyle.Solid
+        Me.shpVIRT2.Location = New System.Drawing.Point(252, 44)
+        Me.shpVIRT2.Name = "shpVIRT2"
+        Me.shpVIRT2.Size = New System.Drawing.Size(16, 16)
+        Me.shpVIRT2.Tag = "VIRT2"
+        '
+        'shpVIRT3
+        '
+        Me.shpVIRT3.AccessibleDescription = "3"
+        Me.shpVIRT3.BackColor = System.Drawing.Color.Green
+        Me.shpVIRT3.CornerRadius = 3
+        Me.shpVIRT3.FillGradientColor = System.Drawing.Color.Lime
+        Me.shpVIRT3.FillGradientStyle = Microsoft.VisualBasic.PowerPacks.FillGradientStyle.Central
+        Me.shpVIRT3.FillStyle = Microsoft.VisualBasic.PowerPacks.FillStyle.Solid
+        Me.shpVIRT3.Location = New System.Drawing.Point(252, 60)
+        Me.shpVIRT3.Name = "shpVIRT3"
+        Me.shpVIRT3.Size = New System.Drawing.Size(16, 16)
+        Me.shpVIRT3.Tag = "VIRT3"
+        '
+        'shpVIRT4
+        '
+        Me.shpVIRT4.AccessibleDescription = "4"
+        Me.shpVIRT4.BackColor = System.Drawing.Color.Green
+        Me.shpVIRT4.CornerRadius = 3
+        Me.shpVIRT4.FillGradientColor = System.Drawing.Color.Lime
+        Me.shpVIRT4.FillGradientStyle = Microsoft.VisualBasic.PowerPacks.FillGradientStyle.Central
+        Me.shpVIRT4.FillStyle = Microsoft.VisualBasic.PowerPacks.FillStyle.Solid
+        Me.shpVIRT4.Location = New System.Drawing.Point(252, 76)
+        Me.shpVIRT4.Name = "shpVIRT4"
+        Me.shpVIRT4.Size = New System.Drawing.Size(16, 16)
+        Me.shpVIRT4.Tag = "VIRT4"
+        '
+        'shpVIRT8
+        '
+        Me.shpVIRT8.AccessibleDescription = "4"
+        Me.shpVIRT8.BackColor = System.Drawing.Color.Green
+        Me.shpVIRT8.CornerRadius = 3
+        Me.shpVIRT8.FillGradientColor = System.Drawing.Color.Lime
+        Me.shpVIRT8.FillGradientStyle = Microsoft.VisualBasic.PowerPacks.FillGradientStyle.Central
+        Me.shpVIRT8.FillStyle = Microsoft.VisualBasic.PowerPacks.FillStyle.Solid
+        Me.shpVIRT8.Location = New System.Drawing.Point(372, 76)
+        Me.shpVIRT8.Name = "shpVIRT8"
+        Me.shpVIRT8.Size = New System.Drawing.Size(16, 16)
+        Me.shpVIRT8.Tag = "VIRT4"
+        '
+        'shpVIRT7
+        '
+        Me.shpVIRT7.AccessibleDescription = "3"
+        Me.shpVIRT7.BackColor = System.Drawing.Color.Green
+        Me.shpVIRT7.CornerRadius = 3
+        Me.shpVIRT7.FillGradientColor = System.Drawing.Color.Lime
+        Me.shpVIRT7.FillGradientStyle = Microsoft.VisualBasic.PowerPacks.FillGradientStyle.Central
+        Me.shpVIRT7.FillStyle = Microsoft.VisualBasic.PowerPacks.FillStyle.Solid
+        Me.shpVIRT7.Location = New System.Drawing.Point(372, 60)
+        Me.shpVIRT7.Name = "shpVIRT11"
+        Me.shpVIRT7.Size = New System.Drawing.Size(16, 16)
+        Me.shpVIRT7.Tag = "VIRT3"
+        '
+        'shpVIRT5
+        '
+        Me.shpVIRT5.AccessibleDescription = "1"
+        Me.shpVIRT5.BackColor = System.Drawing.Color.Green
+        Me.shpVIRT5.CornerRadius = 3
+        Me.shpVIRT5.FillGradientColor = System.Drawing.Color.Lime
+        Me.shpVIRT5.FillGradientStyle = Microsoft.VisualBasic.PowerPacks.FillGradientStyle.Central
+        Me.shpVIRT5.FillStyle = Microsoft.VisualBasic.PowerPacks.FillStyle.Solid
+        Me.shpVIRT5.Location = New System.Drawing.Point(372, 28)
+        Me.shpVIRT5.Name = "shpVIRT9"
+        Me.shpVIRT5.Size = New System.Drawing.Size(16, 16)
+        Me.shpVIRT5.Tag = "VIRT1"
+        '
+        'shpVIRT6
+        '
+        Me.shpVIRT6.AccessibleDescription = "2"
+        Me.shpVIRT6.BackColor = System.Drawing.Color.Green
+        Me.shpVIRT6.CornerRadius = 3
+        Me.shpVIRT6.FillGradientColor = System.Drawing.Color.Lime
+        Me.shpVIRT6.FillGradientStyle = Microsoft.VisualBasic.PowerPacks.FillGradientStyle.Central
+        Me.shpVIRT6.FillStyle = Microsoft.VisualBasic.PowerPacks.FillStyle.Solid
+        Me.shpVIRT6.Location = New System.Drawing.Point(372, 44)
+        Me.shpVIRT6.Name = "shpVIRT6"
+        Me.shpVIRT6.Size = New System.Drawing.Size(16, 16)
+        Me.shpVIRT6.Tag = "VIRT2"
+        '
+        'ShapeContainer1
+        '
+        Me.ShapeContainer1.Location = New System.Drawing.Point(0, 0)
+        Me.ShapeContainer1.Margin = New System.Windows.Forms.Padding(0)
+        Me.ShapeContainer1.Name = "ShapeContainer1"
+        Me.ShapeContainer1.Shapes.AddRange(New Microsoft.VisualBasic.PowerPacks.Shape() {Me.shpIN8, Me.shpIN7, Me.shpIN6, Me.shpIN5, Me.shpVIRT6, Me.shpVIRT5, Me.shpVIRT7, Me.shpVIRT8, Me.shpVIRT4, Me.shpVIRT3, Me.shpVIRT2, Me.shpVIRT1, Me.shpIN1, Me.shpIN2, Me.shpIN3, Me.shpIN4, Me.shpFrame, Me.shpModule1, Me.shpModule4, Me.shpModule3, Me.shpModule2})
+        Me.ShapeContainer1.Size = New System.Drawing.Size(480, 200)
+        Me.ShapeContainer1.TabIndex = 0
+        Me.ShapeContainer1.TabStop = False
+        '
+        'shpIN8
+        '
+        Me.shpIN8.BackColor = System.Drawing.Color.Lime
+        Me.shpIN8.BackStyle = Microsoft.VisualBasic.PowerPacks.BackStyle.Opaque
+        Me.shpIN8.FillColor = System.Drawing.Color.Black
+        Me.shpIN8.FillGradientColor = System.Drawing.Color.Lime
+        Me.shpIN8.FillGradientStyle = Microsoft.VisualBasic.PowerPacks.FillGradientStyle.Central
+        Me.shpIN8.FillStyle = Microsoft.VisualBasic.PowerPacks.FillStyle.Solid
+        Me.shpIN8.Location = New System.Drawing.Point(132, 76)
+        Me.shpIN8.Name = "shpIN8"
+        Me.shpIN8.Size = New System.Drawing.Size(16, 16)
+        Me.shpIN8.Tag = "IN4"
+        '
+        'shpIN7
+        '
+        Me.shpIN7.BackColor = System.Drawing.Color.Lime
+        Me.shpIN7.BackStyle = Microsoft.VisualBasic.PowerPacks.BackStyle.Opaque
+        Me.shpIN7.FillColor = System.Drawing.Color.Black
+        Me.shpIN7.FillGradientColor = System.Drawing.Color.Lime
+        Me.shpIN7.FillGradientStyle = Microsoft.VisualBasic.PowerPacks.FillGradientStyle.Central
+        Me.shpIN7.FillStyle = Microsoft.VisualBasic.PowerPacks.FillStyle.Solid
+        Me.shpIN7.Location = New System.Drawing.Point(132, 60)
+        Me.shpIN7.Name = "shpIN7"
+        Me.shpIN7.Size = New System.Drawing.Size(16, 16)
+        Me.shpIN7.Tag = "IN3"
+        '
+        'shpIN6
+        '
+        Me.shpIN6.BackColor = System.Drawing.Color.Lime
+        Me.shpIN6.BackStyle = Microsoft.VisualBasic.PowerPacks.BackStyle.Opaque
+        Me.shpIN6.FillColor = System.Drawing.Color.Black
+        Me.shpIN6.FillGradientColor = System.Drawing.Color.Lime
+        Me.shpIN6.FillGradientStyle = Microsoft.VisualBasic.PowerPacks.FillGradientStyle.Central
+        Me.shpIN6.FillStyle = Microsoft.VisualBasic.PowerPacks.FillStyle.Solid
+        Me.shpIN6.Location = New System.Drawing.Point(132, 44)
+        Me.shpIN6.Name = "shpIN6"
+        Me.shpIN6.Size = New System.Drawing.Size(16, 16)
+        Me.shpIN6.Tag = "IN2"
+        '
+        'shpIN5
+        '
+        Me.shpIN5.BackColor = System.Drawing.Color.Lime
+        Me.shpIN5.BackStyle = Microsoft.VisualBasic.PowerPacks.BackStyle.Opaque
+        Me.shpIN5.FillColor = System.Drawing.Color.Black
+        Me.shpIN5.FillGradientColor = System.Drawing.Color.Lime
+        Me.shpIN5.FillGradientStyle = Microsoft.VisualBasic.PowerPacks.FillGradientStyle.Central
+        Me.shpIN5.FillStyle = Microsoft.VisualBasic.PowerPacks.FillStyle.Solid
+        Me.shpIN5.Location = New System.Drawing.Point(132, 28)
+        Me.shpIN5.Name = "shpIN5"
+        Me.shpIN5.Size = New System.Drawing.Size(16, 16)
+        Me.shpIN5.Tag = "IN1"
+        '
+        'shpFrame
+        '
+        Me.shpFrame.BorderColor = System.Drawing.Color.Lime
+        Me.shpFrame.BorderWidth = 2
+        Me.shpFrame.Cursor = System.Windows.Forms.Cursors.Default
+        Me.shpFrame.Enabled = False
+        Me.shpFrame.Location = New System.Drawing.Point(0, 0)
+        Me.shpFrame.Name = "shpFrame"
+        Me.shpFrame.Size = New System.Drawing.Size(480, 200)
+        '
+        'shpModule1
+        '
+        Me.shpModule1.BackColor = System.Drawing.Color.Green
+        Me.shpModule1.BackStyle = Microsoft.VisualBasic.PowerPacks.BackStyle.Opaque
+        Me.shpModule1.BorderColor = System.Drawing.Color.ForestGreen
+        Me.shpModule1.BorderWidth = 2
+        Me.shpModule1.Location = New System.Drawing.Point(0, 0)
+        Me.shpModule1.Name = "shpModule1"
+        Me.shpModule1.Size = New System.Drawing.Size(120, 200)
+        '
+        'shpModule4
+        '
+        Me.shpModule4.BackColor = System.Drawing.Color.Green
+        Me.shpModule4.BackStyle = Microsoft.VisualBasic.PowerPacks.BackStyle.Opaque
+        Me.shpModule4.BorderColor = System.Drawing.Color.ForestGreen
+        Me.shpModule4.BorderWidth = 2
+        Me.shpModule4.Location = New System.Drawing.Point(360, 0)
+        Me.shpModule4.Name = "shpModule4"
+        Me.shpModule4.Size = New System.Drawing.Size(120, 200)
+        '
+        'shpModule3
+        '
+        Me.shpModule3.BackColor = System.Drawing.Color.Green
+        Me.shpModule3.BackStyle = Microsoft.VisualBasic.PowerPacks.BackStyle.Opaque
+        Me.shpModule3.BorderColor = System.Drawing.Color.ForestGreen
+        Me.shpModule3.BorderWidth = 2
+        Me.shpModule3.Location = New System.Drawing.Point(240, 0)
+        Me.shpModule3.Name = "shpModule3"
+        Me.shpModule3.Size = New System.Drawing.Size(120, 200)
+        '
+        'shpModule2
+        '
+        Me.shpModule2.BackColor = System.Drawing.Color.Green
+        Me.shpModule2.BackStyle = Microsoft.VisualBasic.PowerPacks.BackStyle.Opaque
+        Me.shpModule2.BorderColor = System.Drawing.Color.ForestGreen
+        Me.shpModule2.BorderWidth = 2
+        Me.shpModule2.Location = New System.Drawing.Point(120, 0)
+        Me.shpModule2.Name = "shpModule2"
+        Me.shpModule2.Size = New System.Drawing.Size(120, 200)
+        '
+        'lblAdd4
+        '
+        Me.lblAdd4.BackColor = System.Drawing.Color.White
+        Me.lblAdd4.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.lblAdd4.Font = New System.Drawing.Font("Microsoft Sans Serif", 6.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblAdd4.ForeColor = System.Drawing.SystemColors.ControlDark
+        Me.lblAdd4.Location = New System.Drawing.Point(364, 4)
+        Me.lblAdd4.Name = "lblAdd4"
+        Me.lblAdd4.Size = New System.Drawing.Size(112, 16)
+        Me.lblAdd4.TabIndex = 49
+        Me.lblAdd4.Text = "4"
+        Me.lblAdd4.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'lblAdd3
+        '
+        Me.lblAdd3.BackColor = System.Drawing.Color.White
+        Me.lblAdd3.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.lblAdd3.Font = New System.Drawing.Font("Microsoft Sans Serif", 6.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblAdd3.ForeColor = System.Drawing.SystemColors.ControlDark
+        Me.lblAdd3.Location = New System.Drawing.Point(244, 4)
+        Me.lblAdd3.Name = "lblAdd3"
+        Me.lblAdd3.Size = New System.Drawing.Size(112, 16)
+        Me.lblAdd3.TabIndex = 48
+        Me.lblAdd3.Text = "3"
+        Me.lblAdd3.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'lblAdd2
+        '
+        Me.lblAdd2.BackColor = System.Drawing.Color.White
+        Me.lblAdd2.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.lblAdd2.Font = New System.Drawing.Font("Microsoft Sans Serif", 6.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblAdd2.ForeColor = System.Drawing.SystemColors.ControlDark
+        Me.lblAdd2.Location = New System.Drawing.Point(124, 4)
+        Me.lblAdd2.Name = "lblAdd2"
+        Me.lblAdd2.Size = New System.Drawing.Size(112, 16)
+        Me.lblAdd2.TabIndex = 47
+        Me.lblAdd2.Text = "2"
+        Me.lblAdd2.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'lblDesc16
+        '
+        Me.lblDesc16.BackColor = System.Drawing.Color.LightGray
+        Me.lblDesc16.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.lblDesc16.Font = New System.Drawing.Font("Microsoft Sans Serif", 6.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblDesc16.Location = New System.Drawing.Point(402, 76)
+        Me.lblDesc16.Name = "lblDesc16"
+        Me.lblDesc16.Size = New System.Drawing.Size(74, 14)
+        Me.lblDesc16.TabIndex = 46
+        Me.lblDesc16.Text = "VIRT4"
+        Me.lblDesc16.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'lblDesc15
+        '
+        Me.lblDesc15.BackColor = System.Drawing.Color.LightGray
+        Me.lblDesc15.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.lblDesc15.Font = New System.Drawing.Font("Microsoft Sans Serif", 6.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblDesc15.Location = New System.Drawing.Point(402, 60)
+        Me.lblDesc15.Name = "lblDesc15"
+        Me.lblDesc15.Size = New System.Drawing.Size(74, 14)
+        Me.lblDesc15.TabIndex = 45
+        Me.lblDesc15.Text = "VIRT3"
+        Me.lblDesc15.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'lblDesc14
+        '
+        Me.lblDesc14.BackColor = System.Drawing.Color.LightGray
+        Me.lblDesc14.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.lblDesc14.Font = New System.Drawing.Font("Microsoft Sans Serif", 6.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblDesc14.Location = New System.Drawing.Point(402, 44)
+        Me.lblDesc14.Name = "lblDesc14"
+        Me.lblDesc14.Size = New System.Drawing.Size(74, 14)
+        Me.lblDesc14.TabIndex = 44
+        Me.lblDesc14.Text = "VIRT2"
+        Me.lblDesc14.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'lblDesc13
+        '
+        Me.lblDesc13.BackColor = System.Drawing.Color.LightGray
+        Me.lblDesc13.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.lblDesc13.Font = New System.Drawing.Font("Microsoft Sans Serif", 6.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblDesc13.Location = New System.Drawing.Point(402, 28)
+        Me.lblDesc13.Name = "lblDesc13"
+        Me.lblDesc13.Size = New System.Drawing.Size(74, 14)
+        Me.lblDesc13.TabIndex = 43
+        Me.lblDesc13.Text = "VIRT1"
+        Me.lblDesc13.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'lblDesc12
+        '
+        Me.lblDesc12.BackColor = System.Drawing.Color.LightGray
+        Me.lblDesc12.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.lblDesc12.Font = New System.Drawing.Font("Microsoft Sans Serif", 6.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblDesc12.Location = New System.Drawing.Point(282, 76)
+        Me.lblDesc12.Name = "lblDesc12"
+        Me.lblDesc12.Size = New System.Drawing.Size(74, 14)
+        Me.lblDesc12.TabIndex = 42
+        Me.lblDesc12.Text = "VIRT4"
+        Me.lblDesc12.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'lblDesc11
+        '
+        Me.lblDesc11.BackColor = System.Drawing.Color.LightGray
+        Me.lblDesc11.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.lblDesc11.Font = New System.Drawing.Font("Microsoft Sans Serif", 6.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblDesc11.Location = New System.Drawing.Point(282, 60)
+        Me.lblDesc11.Name = "lblDesc11"
+        Me.lblDesc11.Size = New System.Drawing.Size(74, 14)
+        Me.lblDesc11.TabIndex = 41
+        Me.lblDesc11.Text = "VIRT3"
+        Me.lblDesc11.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'lblDesc10
+        '
+        Me.lblDesc10.BackColor = System.Drawing.Color.LightGray
+        Me.lblDesc10.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.lblDesc10.Font = New System.Drawing.Font("Microsoft Sans Serif", 6.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblDesc10.Location = New System.Drawing.Point(282, 44)
+        Me.lblDesc10.Name = "lblDesc10"
+        Me.lblDesc10.Size = New System.Drawing.Size(74, 14)
+        Me.lblDesc10.TabIndex = 40
+        Me.lblDesc10.Text = "VIRT2"
+        Me.lblDesc10.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'lblDesc9
+        '
+        Me.lblDesc9.BackColor = System.Drawing.Color.LightGray
+        Me.lblDesc9.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.lblDesc9.Font = New System.Drawing.Font("Microsoft Sans Serif", 6.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblDesc9.Location = New System.Drawing.Point(282, 28)
+        Me.lblDesc9.Name = "lblDesc9"
+        Me.lblDesc9.Size = New System.Drawing.Size(74, 14)
+        Me.lblDesc9.TabIndex = 39
+        Me.lblDesc9.Text = "VIRT1"
+        Me.lblDesc9.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'lblDesc8
+        '
+        Me.lblDesc8.BackColor = System.Drawing.Color.LightGray
+        Me.lblDesc8.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.lblDesc8.Font = New System.Drawing.Font("Microsoft Sans Serif", 6.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblDesc8.Location = New System.Drawing.Point(162, 76)
+        Me.lblDesc8.Name = "lblDesc8"
+        Me.lblDesc8.Size = New System.Drawing.Size(74, 14)
+        Me.lblDesc8.TabIndex = 38
+        Me.lblDesc8.Text = "IN4"
+        Me.lblDesc8.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'lblDesc7
+        '
+        Me.lblDesc7.BackColor = System.Drawing.Color.LightGray
+        Me.lblDesc7.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.lblDesc7.Font = New System.Drawing.Font("Microsoft Sans Serif", 6.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblDesc7.Location = New System.Drawing.Point(162, 60)
+        Me.lblDesc7.Name = "lblDesc7"
+        Me.lblDesc7.Size = New System.Drawing.Size(74, 14)
+        Me.lblDesc7.TabIndex = 37
+        Me.lblDesc7.Text = "IN3"
+        Me.lblDesc7.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'lblDesc6
+        '
+        Me.lblDesc6.BackColor = System.Drawing.Color.LightGray
+        Me.lblDesc6.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.lblDesc6.Font = New System.Drawing.Font("Microsoft Sans Serif", 6.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblDesc6.Location = New System.Drawing.Point(162, 44)
+        Me.lblDesc6.Name = "lblDesc6"
+        Me.lblDesc6.Size = New System.Drawing.Size(74, 14)
+        Me.lblDesc6.TabIndex = 36
+        Me.lblDesc6.Text = "IN2"
+        Me.lblDesc6.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'lblDesc5
+        '
+        Me.lblDesc5.BackColor = System.Drawing.Color.LightGray
+        Me.lblDesc5.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.lblDesc5.Font = New System.Drawing.Font("Microsoft Sans Serif", 6.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblDesc5.Location = New System.Drawing.Point(162, 28)
+        Me.lblDesc5.Name = "lblDesc5"
+        Me.lblDesc5.Size = New System.Drawing.Size(74, 14)
+        Me.lblDesc5.TabIndex = 35
+        Me.lblDesc5.Text = "IN1"
+        Me.lblDesc5.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'lblDesc4
+        '
+        Me.lblDesc4.BackColor = System.Drawing.Color.LightGray
+        Me.lblDesc4.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.lblDesc4.Font = New System.Drawing.Font("Microsoft Sans Serif", 6.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblDesc4.Location = New System.Drawing.Point(42, 76)
+        Me.lblDesc4.Name = "lblDesc4"
+        Me.lblDesc4.Size = New System.Drawing.Size(74, 14)
+        Me.lblDesc4.TabIndex = 34
+        Me.lblDesc4.Text = "IN4"
+        Me.lblDesc4.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'lblDesc3
+        '
+        Me.lblDesc3.BackColor = System.Drawing.Color.LightGray
+        Me.lblDesc3.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.lblDesc3.Font = New System.Drawing.Font("Microsoft Sans Serif", 6.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblDesc3.Location = New System.Drawing.Point(42, 60)
+        Me.lblDesc3.Name = "lblDesc3"
+        Me.lblDesc3.Size = New System.Drawing.Size(74, 14)
+        Me.lblDesc3.TabIndex = 33
+        Me.lblDesc3.Text = "IN3"
+        Me.lblDesc3.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'lblDesc2
+        '
+        Me.lblDesc2.BackColor = System.Drawing.Color.LightGray
+        Me.lblDesc2.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.lblDesc2.Font = New System.Drawing.Font("Microsoft Sans Serif", 6.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblDesc2.Location = New System.Drawing.Point(42, 44)
+        Me.lblDesc2.Name = "lblDesc2"
+        Me.lblDesc2.Size = New System.Drawing.Size(74, 14)
+        Me.lblDesc2.TabIndex = 32
+        Me.lblDesc2.Text = "IN2"
+        Me.lblDesc2.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'lblDesc1
+        '
+        Me.lblDesc1.BackColor = System.Drawing.Color.LightGray
+        Me.lblDesc1.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.lblDesc1.Font = New System.Drawing.Font("Microsoft Sans Serif", 6.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblDesc1.Location = New System.Drawing.Point(42, 28)
+        Me.lblDesc1.Name = "lblDesc1"
+        Me.lblDesc1.Size = New System.Drawing.Size(74, 14)
+        Me.lblDesc1.TabIndex = 31
+        Me.lblDesc1.Text = "IN1"
+        Me.lblDesc1.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'lblName
+        '
+        Me.lblName.BackColor = System.Drawing.Color.White
+        Me.lblName.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.lblName.Font = New System.Drawing.Font("Microsoft Sans Serif", 6.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblName.Location = New System.Drawing.Point(4, 180)
+        Me.lblName.Name = "lblName"
+        Me.lblName.Size = New System.Drawing.Size(472, 16)
+        Me.lblName.TabIndex = 30
+        Me.lblName.Text = "DF8IL"
+        Me.lblName.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'lblAdd1
+        '
+        Me.lblAdd1.BackColor = System.Drawing.Color.White
+        Me.lblAdd1.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.lblAdd1.Font = New System.Drawing.Font("Microsoft Sans Serif", 6.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblAdd1.Location = New System.Drawing.Point(4, 4)
+        Me.lblAdd1.Name = "lblAdd1"
+        Me.lblAdd1.Size = New System.Drawing.Size(112, 16)
+        Me.lblAdd1.TabIndex = 29
+        Me.lblAdd1.Text = "1"
+        Me.lblAdd1.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'ucDF8IL
+        '
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
+        Me.Controls.Add(Me.lblAdd4)
+        Me.Controls.Add(Me.lblAdd3)
+        Me.Controls.Add(Me.lblAdd2)
+        Me.Controls.Add(Me.lblDesc16)
+        Me.Controls.Add(Me.lblDesc15)
+        Me.Controls.Add(Me.lblDesc14)
+        Me.Controls.Add(Me.lblDesc13)
+        Me.Controls.Add(Me.lblDesc12)
+        Me.Controls.Add(Me.lblDesc11)
+        Me.Controls.Add(Me.lblDesc10)
+        Me.Controls.Add(Me.lblDesc9)
+        Me.Controls.Add(Me.lblDesc8)
+        Me.Controls.Add(Me.lblDesc7)
+        Me.Controls.Add(Me.lblDesc6)
+        Me.Controls.Add(Me.lblDesc5)
+        Me.Controls.Add(Me.lblDesc4)
+        Me.Controls.Add(Me.lblDesc3)
+        Me.Controls.Add(Me.lblDesc2)
+        Me.Controls.Add(Me.lblDesc1)
+        Me.Controls.Add(Me.lblName)
+        Me.Controls.Add(Me.lblAdd1)
+        Me.Controls.Add(Me.ShapeContainer1)
+        Me.Name = "ucDF8IL"
+        Me.Size = New System.Drawing.Size(480, 200)
+        Me.ResumeLayout(False)
+
+    End Sub
+    Friend WithEvents shpIN4 As Microsoft.VisualBasic.PowerPacks.OvalShape
+    Friend WithEvents shpIN3 As Microsoft.VisualBasic.PowerPacks.OvalShape
+    Friend WithEvents shpIN2 As Microsoft.VisualBasic.PowerPacks.OvalShape
+    Friend WithEvents shpIN1 As Microsoft.VisualBasic.PowerPacks.OvalShape
+    Friend WithEvents shpVIRT1 As Microsoft.VisualBasic.PowerPacks.RectangleShape
+    Friend WithEvents shpVIRT2 As Microsoft.VisualBasic.PowerPacks.RectangleShape
+    Friend WithEvents shpVIRT3 As Microsoft.VisualBasic.PowerPacks.RectangleShape
+    Friend WithEvents shpVIRT4 As Microsoft.VisualBasic.PowerPacks.RectangleShape
+    Friend WithEvents shpVIRT8 As Microsoft.VisualBasic.PowerPacks.RectangleShape
+    Friend WithEvents shpVIRT7 As Microsoft.VisualBasic.PowerPacks.RectangleShape
+    Friend WithEvents shpVIRT5 As Microsoft.VisualBasic.PowerPacks.RectangleShape
+    Friend WithEvents shpVIRT6 As Microsoft.VisualBasic.PowerPacks.RectangleShape
+    Friend WithEvents ShapeContainer1 As Microsoft.VisualBasic.PowerPacks.ShapeContainer
+    Friend WithEvents shpIN8 As Microsoft.VisualBasic.PowerPacks.OvalShape
+    Friend WithEvents shpIN7 As Microsoft.VisualBasic.PowerPacks.OvalShape
+    Friend WithEvents shpIN6 As Microsoft.VisualBasic.PowerPacks.OvalShape
+    Friend WithEvents shpIN5 As Microsoft.VisualBasic.PowerPacks.OvalShape
+    Friend WithEvents lblAdd4 As System.Windows.Forms.Label
+    Friend WithEvents lblAdd3 As System.Windows.Forms.Label
+    Friend WithEvents lblAdd2 As System.Windows.Forms.Label
+    Friend WithEvents lblDesc16 As System.Windows.Forms.Label
+    Friend WithEvents lblDesc15 As System.Windows.Forms.Label
+    Friend WithEvents lblDesc14 As System.Windows.Forms.Label
+    Friend WithEvents lblDesc13 As System.Windows.Forms.Label
+    Friend WithEvents lblDesc12 As System.Windows.Forms.Label
+    Friend WithEvents lblDesc11 As System.Windows.Forms.Label
+    Friend WithEvents lblDesc10 As System.Windows.Forms.Label
+    Friend WithEvents lblDesc9 As System.Windows.Forms.Label
+    Friend WithEvents lblDesc8 As System.Windows.Forms.Label
+    Friend WithEvents lblDesc7 As System.Windows.Forms.Label
+    Friend WithEvents lblDesc6 As System.Windows.Forms.Label
+    Friend WithEvents lblDesc5 As System.Windows.Forms.Label
+    Friend WithEvents lblDesc4 As System.Windows.Forms.Label
+    Friend WithEvents lblDesc3 As System.Windows.Forms.Label
+    Friend WithEvents lblDesc2 As System.Windows.Forms.Label
+    Friend WithEvents lblDesc1 As System.Windows.Forms.Label
+    Friend WithEvents lblName As System.Windows.Forms.Label
+    Friend WithEvents lblAdd1 As System.Windows.Forms.Label
+    Friend WithEvents shpModule1 As Microsoft.VisualBasic.PowerPacks.RectangleShape
+    Friend WithEvents shpModule4 As Microsoft.VisualBasic.PowerPacks.RectangleShape
+    Friend WithEvents shpModule3 As Microsoft.VisualBasic.PowerPacks.RectangleShape
+    Friend WithEvents shpModule2 As Microsoft.VisualBasic.PowerPacks.RectangleShape
+    Friend WithEvents shpFrame As Microsoft.VisualBasic.PowerPacks.RectangleShape
+
+End Class
