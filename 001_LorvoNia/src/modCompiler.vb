@@ -20,6 +20,8 @@ Module modCompiler
             Res = GetDefines(FileName)
             If Res = True Then
                 Sr = New StreamReader(FileName)
+                ' GetDefines leaves Section at the last header it read; the compile pass starts in [ME].
+                Section = "[ME]"
                 LineCounter = 0
                 DCPIDEOffset = 0
                 Do
@@ -1171,6 +1173,7 @@ abort:
                         End If
                     Next
                     Res = Res + vbCrLf
+                    Exit For
                 End If
             Next
         Next

@@ -1806,6 +1806,56 @@ Partial Module modDecompiler
     End Sub
 
     ''' <summary>
+    ''' Loads a virtual module group (codes &H45, &H85, &H95), the inverse of FillEEPROMV: the
+    ''' image of the group's first address holds rows 1..3, output n of row c with its equation
+    ''' start at &H10 + 4c + n - 1, its dependency list at &H20 + 4c + n - 1 and its timeout at
+    ''' 10, &H10 or &H20 (+ n - 1) for c = 1, 2, 3.
+    ''' </summary>
+    Public Sub EEPROMVtoInfo(ByVal a As Integer)
+        Dim c, i, b, e, n, j As Integer
+        a = ((a - 1) And &HFFFC) + 1
+        For c = 0 To 3
+            For i = LBound(OInfo, 2) To UBound(OInfo, 2)
+                ReDim OInfo(a + c, i).Dep(256)
+                ReDim OInfo(a + c, i).Equation(256)
+                OInfo(a + c, i).EquLen = 0
+                OInfo(a + c, i).ClkTim = 0
+                OInfo(a + c, i).TOut = 0
+                OInfo(a + c, i).Ramp = 0
+                OInfo(a + c, i).Min = 0
+                OInfo(a + c, i).Max = 0
+                OInfo(a + c, i).IDCode = DFOUTEEPROM(a, 14)
+                OInfo(a + c, i).IDVersion = 0
+            Next
+        Next
+        For c = 1 To 3
+            For n = 1 To 4
+                e = DFOUTEEPROM(a, &H10 + 4 * c + n - 1)
+                b = DFOUTEEPROM(a, &H20 + 4 * c + n - 1)
+                j = 0
+                If b <> 0 Then
+                    Do
+                        OInfo(a + c, n).Dep(j) = DFOUTEEPROM(a, b)
+                        j += 1
+                        b += 1
+                    Loop While (b < 256) AndAlso (DFOUTEEPROM(a, b) <> 0)
+                End If
+                If e <> 0 Then
+                    Select Case c
+                        Case 1 : OInfo(a + c, n).TOut = DFOUTEEPROM(a, 10 + n - 1)
+                        Case 2 : OInfo(a + c, n).TOut = DFOUTEEPROM(a, &H10 + n - 1)
+                        Case 3 : OInfo(a + c, n).TOut = DFOUTEEPROM(a, &H20 + n - 1)
+                    End Select
+                    OInfo(a + c, n).EquLen = (256 - e)
+                    For i = e To 255
+                        OInfo(a + c, n).Equation(i - e) = DFOUTEEPROM(a, i)
+                    Next i
+                End If
+            Next n
+        Next c
+    End Sub
+
+    ''' <summary>
     ''' Loads modules with up to eight outputs: equation starts at 16 + j, dependency starts at
     ''' 24 + j, timeouts at 6 + j.
     ''' </summary>

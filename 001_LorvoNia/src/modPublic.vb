@@ -660,6 +660,24 @@ Public LineCounter As Integer
 Public Labels(255, 80) As t_DATABASE
 Public OInfo(255, 16) As t_EEMAP
 Public VInfo(255, 16) As Boolean
+''' <summary>
+''' VType(code, 0) marks the module codes whose outputs are virtual (built by FillEEPROMV);
+''' VType(code, j) marks the outputs j the decompiler names V.
+''' </summary>
+Public VType(,) As Boolean = InitVType()
+
+Private Function InitVType() As Boolean(,)
+    Dim t(255, 16) As Boolean
+    For Each c As Integer In New Integer() {&H45, &H85, &H95}
+        For j As Integer = 0 To 16
+            t(c, j) = True
+        Next
+    Next
+    For j As Integer = 5 To 8
+        t(&H4A, j) = True
+    Next
+    Return t
+End Function
 Public TimerInfo(255, 7) As Boolean
 Public DFINType(255) As Byte
 Public DFOUTType(255) As Byte

@@ -40,7 +40,7 @@ Public Class frmColors
         ' so Colorize must run before the copy.
         frmIDE.rtbColor.Text = frmIDE.rtbEditor.Text
         Colorize(frmIDE.rtbColor)
-        frmIDE.rtbEditor.Rtf = frmIDE.rtbColor.Rtf
+        PutColored(frmIDE.rtbEditor, frmIDE.rtbColor, True)
         frmIDE.SetColors()
         Me.Close()
     End Sub

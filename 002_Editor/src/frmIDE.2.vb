@@ -86,7 +86,7 @@ Partial Public Class frmIDE
             EQUFileName = "UNTITLED.EQU"
             rtbColor.Text = clsCompiler.Decompile()
             Colorize(rtbColor)
-            rtbEditor.Rtf = rtbColor.Rtf
+            PutColored(rtbEditor, rtbColor, True)
             defList.Clear()
             ' Rebinding the same list instance does not refresh the ListBox, so DataSource is
             ' cleared first to force a reload of defList.
@@ -94,7 +94,7 @@ Partial Public Class frmIDE
             lstDefine.DataSource = defList
             ' &HB9 is EM_SETMODIFY. A wParam of 1 marks the editor as modified, so the read-back
             ' program counts as unsaved even though it was loaded, not typed.
-            SendMessage(mh, &HB9, CType(1, IntPtr), CType(0, IntPtr))
+            rtbEditor.Modified = True
         End If
     End Sub
 

@@ -303,7 +303,7 @@ Partial Public Class frmIDE
         ' Length 0 inserts at the end without replacing editor text; the caret position is
         ' ignored.
         rtbEditor.SelectionLength = 0
-        rtbEditor.SelectedRtf = rtbColor.SelectedRtf
+        PutColored(rtbEditor, rtbColor)
     End Sub
 
 End Class

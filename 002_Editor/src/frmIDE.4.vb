@@ -240,7 +240,7 @@ Partial Public Class frmIDE
             'Ricolora il testo, variazione del font
             rtbColor.Text = rtbEditor.Text
             Colorize(rtbColor)
-            rtbEditor.Rtf = rtbColor.Rtf
+            PutColored(rtbEditor, rtbColor, True)
         End If
         BringToFront()
     End Sub
@@ -356,7 +356,7 @@ Partial Public Class frmIDE
         rtbColor.Text = rtbEditor.Text()
         CreateDefineList(rtbColor.Text)
         Colorize(rtbColor)
-        rtbEditor.Rtf = rtbColor.Rtf
+        PutColored(rtbEditor, rtbColor, True)
         BringToFront()
 
 
@@ -648,19 +648,19 @@ Partial Public Class frmIDE
             'Setta il filtro per la lingua
             Select Case Language
                 Case 0 'Italiano
-                    DFFiles = Directory.GetFiles(My.Application.Info.DirectoryPath & "\PDF\ITA\")
+                    DFFiles = Directory.GetFiles(IO.Path.Combine(My.Application.Info.DirectoryPath, "PDF", "ITA"))
                 Case 1  'Inglese
-                    DFFiles = Directory.GetFiles(My.Application.Info.DirectoryPath & "\PDF\UK\")
+                    DFFiles = Directory.GetFiles(IO.Path.Combine(My.Application.Info.DirectoryPath, "PDF", "UK"))
                 Case 2  'Russo
-                    DFFiles = Directory.GetFiles(My.Application.Info.DirectoryPath & "\PDF\RC\")
+                    DFFiles = Directory.GetFiles(IO.Path.Combine(My.Application.Info.DirectoryPath, "PDF", "RC"))
                 Case 3  'Francese
-                    DFFiles = Directory.GetFiles(My.Application.Info.DirectoryPath & "\PDF\FRA\")
+                    DFFiles = Directory.GetFiles(IO.Path.Combine(My.Application.Info.DirectoryPath, "PDF", "FRA"))
                 Case 4  'Tedesco
-                    DFFiles = Directory.GetFiles(My.Application.Info.DirectoryPath & "\PDF\GER\")
+                    DFFiles = Directory.GetFiles(IO.Path.Combine(My.Application.Info.DirectoryPath, "PDF", "GER"))
                 Case 5  'Spagnolo
-                    DFFiles = Directory.GetFiles(My.Application.Info.DirectoryPath & "\PDF\ESP\")
+                    DFFiles = Directory.GetFiles(IO.Path.Combine(My.Application.Info.DirectoryPath, "PDF", "ESP"))
                 Case Else
-                    DFFiles = Directory.GetFiles(My.Application.Info.DirectoryPath & "\PDF\UK\")
+                    DFFiles = Directory.GetFiles(IO.Path.Combine(My.Application.Info.DirectoryPath, "PDF", "UK"))
             End Select
 
             'Cerca archivio che rispetta i filtri
@@ -713,7 +713,7 @@ Partial Public Class frmIDE
         ' first. Answering no to the save prompt leaves everything unchanged.
         If AskForSaving(rtbEditor, EQUFileName) Then
             'Costruisce il percorso del file
-            Path = My.Application.Info.DirectoryPath & "\Language\ReleaseNotes-"
+            Path = IO.Path.Combine(My.Application.Info.DirectoryPath, "Language", "ReleaseNotes-")
             Select Case Language
                 Case 0
                     Path = Path & "IT.txt"
@@ -734,7 +734,7 @@ Partial Public Class frmIDE
 
             'Verifica la presenza del file di manuale in base alla lingua
             If New FileInfo(Path).Exists = False Then
-                Path = My.Application.Info.DirectoryPath & "\Language\ReleaseNotes-UK.txt"
+                Path = IO.Path.Combine(My.Application.Info.DirectoryPath, "Language", "ReleaseNotes-UK.txt")
                 If New FileInfo(Path).Exists = False Then
                     Exit Sub
                 End If
@@ -746,7 +746,7 @@ Partial Public Class frmIDE
             'Carica il file nell'RTB
             rtbColor.Text = Reader.ReadToEnd
             Colorize(rtbColor)
-            rtbEditor.Rtf = rtbColor.Rtf
+            PutColored(rtbEditor, rtbColor, True)
             ' The reader is closed only after its text has been copied into rtbColor.
             Reader.Close()
 
@@ -756,7 +756,7 @@ Partial Public Class frmIDE
             EQUFileName = Path
             ' The message is sent to the editor's native handle after the notes are loaded. The
             ' HandleRef keeps rtbEditor alive for the duration of the call.
-            SendMessage(m_Handle, &HB9, 0, 0)
+            rtbEditor.Modified = False
 
             'Disabilita la modifica del testo
             rtbEditor.ReadOnly = True

@@ -120,7 +120,7 @@ Partial Public Class frmIDE
             Colorize(rtbColor)
             rtbColor.SelectionStart = 0
             rtbColor.SelectionLength = rtbColor.TextLength
-            rtbEditor.SelectedRtf = rtbColor.SelectedRtf
+            PutColored(rtbEditor, rtbColor)
             rtbEditor.Focus()
         End If
     End Sub

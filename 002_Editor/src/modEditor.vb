@@ -36,7 +36,7 @@ Module modEditor
         Dim r As Integer
         Dim h As New HandleRef(rtb, rtb.Handle)
 
-        r = SendMessage(h, 1110, 0, 0)
+        r = Array.IndexOf(New String() {"Unknown", "Typing", "Delete", "DragDrop", "Cut", "Paste"}, rtb.UndoActionName)
         Select Case r
             Case 0
                 ' Result 0 means undo step by step until the 198 message turns nonzero or nothing
@@ -44,7 +44,7 @@ Module modEditor
                 ' other than 0 to 5 does nothing.
                 Do While r = 0 And rtb.CanUndo
                     rtb.Undo()
-                    r = SendMessage(h, 198, 0, 0) 'EM_CANUNDO = 198
+                    r = CInt(rtb.CanUndo) 'EM_CANUNDO = 198
                 Loop
                 If rtb.CanUndo = True Then rtb.Undo()
             Case 1, 2, 3, 4, 5
@@ -56,13 +56,13 @@ Module modEditor
         Dim r As Integer
         Dim h As New HandleRef(rtb, rtb.Handle)
 
-        r = SendMessage(h, 1110, 0, 0)
+        r = Array.IndexOf(New String() {"Unknown", "Typing", "Delete", "DragDrop", "Cut", "Paste"}, rtb.RedoActionName)
         Select Case r
             Case 0
                 ' Mirrors Undo: result 0 redoes repeatedly as one group, 1 to 5 redo once.
                 Do While r = 0 And rtb.CanRedo
                     rtb.Redo()
-                    r = SendMessage(h, 198, 0, 0) 'EM_CANUNDO = 198
+                    r = CInt(rtb.CanRedo)
                 Loop
                 If rtb.CanRedo = True Then rtb.Redo()
             Case 1, 2, 3, 4, 5
@@ -85,7 +85,7 @@ Module modEditor
         StartFind = index
         index = i.GetFirstCharIndexFromLine(i.GetLineFromCharIndex(index - 1))
         If index = 0 Then index = 1
-        startin = i.Find(vbCr, index, RichTextBoxFinds.NoHighlight)
+        startin = (InStr(index + 1, i.Text, vbLf) - 1)
         sout = MidStr(rtb.Text, index, startin - index + 1)
         ' Walk back while the line holds a backslash or is empty. StartFind ends on the first line
         ' of the statement.
@@ -93,19 +93,19 @@ Module modEditor
             StartFind = index
             index = i.GetFirstCharIndexFromLine(i.GetLineFromCharIndex(index - 1))
             If index = 0 Then index = 1
-            startin = i.Find(vbCr, index, RichTextBoxFinds.NoHighlight)
+            startin = (InStr(index + 1, i.Text, vbLf) - 1)
             sout = MidStr(rtb.Text, index, startin - index + 1)
         Loop
         index = i.GetFirstCharIndexOfCurrentLine
         If index = 0 Then index = 1
-        startin = i.Find(vbCr, index, RichTextBoxFinds.NoHighlight)
+        startin = (InStr(index + 1, i.Text, vbLf) - 1)
         ' Extend forward over backslash or empty lines, so startin ends at the line break that
         ' closes the statement.
         Do
             sout = MidStr(rtb.Text, index, startin - index + 1)
             If ((InStr(sout, "\") <> 0 Or sout = "")) Then
                 index = startin + 1
-                startin = i.Find(vbCr, startin + 1, RichTextBoxFinds.NoHighlight)
+                startin = (InStr(startin + 1 + 1, i.Text, vbLf) - 1)
             Else
                 Exit Do
             End If

@@ -9,7 +9,7 @@ Module modFiles
         Dim msgresp As MsgBoxResult
 
         ' A nonzero EM_GETMODIFY means the editor has changes since the last load or save.
-        Ret = SendMessage(hRT, EM_GETMODIFY, 0, 0)
+        Ret = CLng(rtb.Modified)
 
         If Ret <> 0 Then
             msgresp = MsgBox(LMsg(11) & Filename & "?", MsgBoxStyle.YesNoCancel + MsgBoxStyle.Question + MsgBoxStyle.SystemModal)
@@ -19,7 +19,7 @@ Module modFiles
                     AskForSaving = False
                 Case MsgBoxResult.Yes
                     SaveEQUFile(rtb)
-                    AskForSaving = True
+                    AskForSaving = Not rtb.Modified
                 Case MsgBoxResult.No
                     AskForSaving = True
             End Select
@@ -45,7 +45,7 @@ Module modFiles
 
         ' The marker is removed along with the character after it, which is why 12 characters are
         ' cut.
-        If Left(rtbColor.Text, 11) = "//[LORBETRO]" Then
+        If Left(rtbColor.Text, 12) = "//[LORBETRO]" Then
             rtbColor.Text = RightStr(rtbColor.Text, Len(rtbColor.Text) - 12)
         End If
 
@@ -63,7 +63,7 @@ Module modFiles
         ' editor.
         frmIDE.CreateDefineList(rtbColor.Text)
         Colorize(rtbColor)
-        rtb.Rtf = rtbColor.Rtf
+        PutColored(rtb, rtbColor, True)
 
         ' EQUFileName must be set before UpdateFileList, which files it into the recent list.
         EQUFileName = filename
@@ -71,7 +71,7 @@ Module modFiles
         Dim iDummy As Long
         ' Clearing the modify flag stops the freshly loaded text from counting as unsaved in
         ' AskForSaving.
-        iDummy = SendMessage(hRT, EM_SETMODIFY, 0, 0)
+        rtb.Modified = False
 
         UpdateFileList()
 
@@ -134,7 +134,7 @@ Module modFiles
         swOutput.Close()
 
         ' The buffer now matches the file, so the modify flag is cleared.
-        iDummy = SendMessage(hRT, EM_SETMODIFY, 0, 0)
+        rtb.Modified = False
 
         UpdateFileList()
 
@@ -194,14 +194,16 @@ Module modFiles
         Dim sFontName As String
         dDummy = 8
         sFontName = "Courier New"
+        UserFont.Name = sFontName
+        UserFont.Size = dDummy
 
-        fi = New FileInfo(My.Application.Info.DirectoryPath & "\LorbeTro.ini")
+        fi = New FileInfo(IO.Path.Combine(My.Application.Info.DirectoryPath, "LorbeTro.ini"))
 
         If Not (fi.Exists) Then
             Exit Sub
         End If
 
-        Dim srInput As StreamReader = New StreamReader(My.Application.Info.DirectoryPath & "\LorbeTro.ini")
+        Dim srInput As StreamReader = New StreamReader(IO.Path.Combine(My.Application.Info.DirectoryPath, "LorbeTro.ini"))
         Dim iScreenBounds As Rectangle = Screen.PrimaryScreen.Bounds
 
 
@@ -365,14 +367,14 @@ Module modFiles
         End If
 
         ' The whole settings file is rewritten each time.
-        srOutput = New StreamWriter(My.Application.Info.DirectoryPath & "\LorbeTro.ini")
+        srOutput = New StreamWriter(IO.Path.Combine(My.Application.Info.DirectoryPath, "LorbeTro.ini"))
         srOutput.Write(sTemp)
         srOutput.Close()
     End Sub
 
     Public Sub SaveProg(ByVal s As String)
         ' Each call replaces LorbeTro.prg in the application folder.
-        Dim sw As New StreamWriter(My.Application.Info.DirectoryPath & "\LorbeTro.prg")
+        Dim sw As New StreamWriter(IO.Path.Combine(My.Application.Info.DirectoryPath, "LorbeTro.prg"))
         sw.Write(s)
         sw.Close()
     End Sub
@@ -453,7 +455,7 @@ Module modFiles
             Dim srInput As StreamReader = New StreamReader(filename)
             rtbColor.Text = srInput.ReadToEnd
             srInput.Close()
-            If Left(rtbColor.Text, 11) = "//[LORBETRO]" Then
+            If Left(rtbColor.Text, 12) = "//[LORBETRO]" Then
                 rtbColor.Text = RightStr(rtbColor.Text, Len(rtbColor.Text) - 12)
             End If
             If InStr(rtbColor.Text, "[LORBETRO]") <> 0 Then
@@ -465,10 +467,10 @@ Module modFiles
             End If
             frmIDE.CreateDefineList(rtbColor.Text)
             Colorize(rtbColor)
-            rtb.Rtf = rtbColor.Rtf
+            PutColored(rtb, rtbColor, True)
             EQUFileName = filename
             Dim iDummy As Long
-            iDummy = SendMessage(hRT, EM_SETMODIFY, 0, 0)
+            rtb.Modified = False
             UpdateFileList()
         End If
     End Sub

@@ -742,8 +742,8 @@ NO_DEFINE:
 
         With rtbSource
 
-            iPos = .GetFirstCharIndexOfCurrentLine
-            iPosNew = .Find(vbCr, iPos, RichTextBoxFinds.NoHighlight)
+            iPos = .GetFirstCharIndexFromLine(.GetLineFromCharIndex(.SelectionStart))
+            iPosNew = (InStr(iPos + 1, .Text, vbLf) - 1)
             ' With no line end found after the caret line, the range runs to the end of the text.
             If iPosNew < 0 Or iPosNew < iPos Then iPosNew = .TextLength
             ' The -1/+1 adjustments convert the 0-based line start to the 1-based position used
@@ -757,16 +757,16 @@ NO_DEFINE:
 
             ' Repainting is locked while the line is replaced. Every path must reach
             ' LockWindowUpdate(0), or the control stays frozen.
-            LockWindowUpdate(.Handle.ToInt32)
+            .SuspendLayout()
             iSelStart = .SelectionStart
             iSelLen = .SelectionLength
             .Select(iPos, iPosNew - iPos)
-            .SelectedRtf = rtbColor.SelectedRtf
+            PutColored(rtbSource, rtbColor)
 
             ' Restores the user's caret and selection, which the Select above replaced.
             .SelectionStart = iSelStart
             .SelectionLength = iSelLen
-            LockWindowUpdate(0)
+            .ResumeLayout()
 
         End With
 
@@ -789,16 +789,16 @@ NO_DEFINE:
         Dim iSelLen As Integer
 
         With rtbSource
-            LockWindowUpdate(.Handle.ToInt32)
+            .SuspendLayout()
             iSelStart = .SelectionStart
             iSelLen = .SelectionLength
 
-            iPos = .GetFirstCharIndexOfCurrentLine
+            iPos = .GetFirstCharIndexFromLine(.GetLineFromCharIndex(.SelectionStart))
             .SelectionStart = iPos
             ' With no selection, the range is the whole current line.
             If iSelLen = 0 Then
 
-                iPosNext = .Find(vbCr, iPos, RichTextBoxFinds.NoHighlight)
+                iPosNext = (InStr(iPos + 1, .Text, vbLf) - 1)
                 If iPosNext < 0 Or iPosNext < iPos Then iPosNext = .TextLength
                 .SelectionLength = iPosNext - iPos
 
@@ -810,7 +810,7 @@ NO_DEFINE:
                 ' A selection ending in LF is shortened by one, so the line after the last
                 ' selected line does not receive a marker.
                 If MidStr(.SelectedText, .SelectionLength, 1) <> vbLf Then
-                    iCurrentPos = .Find(vbCr, iSelStart + iSelLen, RichTextBoxFinds.NoHighlight)
+                    iCurrentPos = (InStr(iSelStart + iSelLen + 1, .Text, vbLf) - 1)
                     If iCurrentPos > iSelStart And iSelStart <> 0 Then
                         .SelectionLength = iCurrentPos - iPos
                     End If
@@ -835,7 +835,7 @@ NO_DEFINE:
                 .SelectionStart = iPos
                 .SelectionLength = 0
                 .SelectedText = "//"
-                iPosNext = .Find(vbCr, iPos, RichTextBoxFinds.NoHighlight)
+                iPosNext = (InStr(iPos + 1, .Text, vbLf) - 1)
                 If iPosNext < 0 Or iPosNext < iPos Then iPosNext = .TextLength
                 ' Moves to the character after the line end, so the next
                 ' GetFirstCharIndexOfCurrentLine returns the next line.
@@ -849,8 +849,8 @@ NO_DEFINE:
         With rtbSource
             ' The selection in rtbSource still holds the computed range, so the recoloured block
             ' replaces exactly those lines.
-            .SelectedRtf = rtbColor.SelectedRtf
-            LockWindowUpdate(0)
+            PutColored(rtbSource, rtbColor)
+            .ResumeLayout()
         End With
 
     End Sub
@@ -867,10 +867,10 @@ NO_DEFINE:
         Dim iSelLen As Integer
 
         With rtbSource
-            LockWindowUpdate(.Handle.ToInt32)
+            .SuspendLayout()
             iSelStart = .SelectionStart
             iSelLen = .SelectionLength
-            iPos = .GetFirstCharIndexOfCurrentLine
+            iPos = .GetFirstCharIndexFromLine(.GetLineFromCharIndex(.SelectionStart))
             ' Moves the start back to the line start and grows the length by the same amount,
             ' keeping the end fixed. A caret at 10 with line start 6 and length 3 becomes start 6,
             ' length 7.
@@ -879,9 +879,9 @@ NO_DEFINE:
             iSelStart = .SelectionStart
             ' Guards against starting the search at -1 when the selection is empty at position 0.
             If iSelStart + iSelLen - 1 < 0 Then
-                iPosNext = .Find(vbCr, 0, RichTextBoxFinds.NoHighlight)
+                iPosNext = (InStr(0 + 1, .Text, vbLf) - 1)
             Else
-                iPosNext = .Find(vbCr, iSelStart + iSelLen - 1, RichTextBoxFinds.NoHighlight)
+                iPosNext = (InStr(iSelStart + iSelLen - 1 + 1, .Text, vbLf) - 1)
             End If
             If iPosNext = -1 Then iPosNext = .TextLength
             If iPosNext > iSelStart And iSelStart <> 0 Then
@@ -901,7 +901,7 @@ NO_DEFINE:
                     .SelectionLength = 2
                     .SelectedText = ""
                 End If
-                iPosNext = .Find(vbCr, iPos, RichTextBoxFinds.NoHighlight)
+                iPosNext = (InStr(iPos + 1, .Text, vbLf) - 1)
                 If iPosNext < 0 Or iPosNext < iPos Then iPosNext = .TextLength
                 .SelectionStart = iPosNext + 1
             Next
@@ -911,11 +911,11 @@ NO_DEFINE:
         End With
 
         With rtbSource
-            .SelectedRtf = rtbColor.SelectedRtf
+            PutColored(rtbSource, rtbColor)
             ' Reselects the replaced block using the new, shorter text length.
             .SelectionStart = iSelStart
             .SelectionLength = rtbColor.TextLength
-            LockWindowUpdate(0)
+            .ResumeLayout()
         End With
 
     End Sub
@@ -931,7 +931,7 @@ NO_DEFINE:
             Colorize(rtbColor)
             .SelectionStart = 0
             .SelectionLength = .TextLength
-            rtbSource.SelectedRtf = .SelectedRtf
+            PutColored(rtbSource, rtbColor)
         End With
 
     End Sub
@@ -951,15 +951,15 @@ NO_DEFINE:
         Dim iSelLen As Integer
 
         With rtbSource
-            LockWindowUpdate(.Handle.ToInt32)
+            .SuspendLayout()
             iSelStart = .SelectionStart
             iSelLen = .SelectionLength
 
-            iPos = .GetFirstCharIndexOfCurrentLine
+            iPos = .GetFirstCharIndexFromLine(.GetLineFromCharIndex(.SelectionStart))
             .SelectionStart = iPos
             If iSelLen = 0 Then
 
-                iPosNext = .Find(vbCr, iPos, RichTextBoxFinds.NoHighlight)
+                iPosNext = (InStr(iPos + 1, .Text, vbLf) - 1)
                 If iPosNext < 0 Or iPosNext < iPos Then iPosNext = .TextLength
                 .SelectionLength = iPosNext - iPos
 
@@ -967,7 +967,7 @@ NO_DEFINE:
 
                 .SelectionLength += iSelStart - iPos
                 If MidStr(.SelectedText, .SelectionLength, 1) <> vbLf Then
-                    iCurrentPos = .Find(vbCr, iSelStart + iSelLen, RichTextBoxFinds.NoHighlight)
+                    iCurrentPos = (InStr(iSelStart + iSelLen + 1, .Text, vbLf) - 1)
                     If iCurrentPos > iSelStart And iSelStart <> 0 Then
                         .SelectionLength = iCurrentPos - iPos
                     End If
@@ -990,7 +990,7 @@ NO_DEFINE:
                 .SelectionStart = iPos
                 .SelectionLength = 0
                 .SelectedText = vbTab
-                iPosNext = .Find(vbCr, iPos, RichTextBoxFinds.NoHighlight)
+                iPosNext = (InStr(iPos + 1, .Text, vbLf) - 1)
                 If iPosNext < 0 Or iPosNext < iPos Then iPosNext = .TextLength
                 .SelectionStart = iPosNext + 1
             Next
@@ -1000,8 +1000,8 @@ NO_DEFINE:
         End With
 
         With rtbSource
-            .SelectedRtf = rtbColor.SelectedRtf
-            LockWindowUpdate(0)
+            PutColored(rtbSource, rtbColor)
+            .ResumeLayout()
         End With
 
     End Sub
@@ -1017,17 +1017,17 @@ NO_DEFINE:
         Dim iSelLen As Integer
 
         With rtbSource
-            LockWindowUpdate(.Handle.ToInt32)
+            .SuspendLayout()
             iSelStart = .SelectionStart
             iSelLen = .SelectionLength
-            iPos = .GetFirstCharIndexOfCurrentLine
+            iPos = .GetFirstCharIndexFromLine(.GetLineFromCharIndex(.SelectionStart))
             .SelectionStart -= iSelStart - iPos
             iSelLen += iSelStart - iPos
             iSelStart = .SelectionStart
             If iSelStart + iSelLen - 1 < 0 Then
-                iPosNext = .Find(vbCr, 0, RichTextBoxFinds.NoHighlight)
+                iPosNext = (InStr(0 + 1, .Text, vbLf) - 1)
             Else
-                iPosNext = .Find(vbCr, iSelStart + iSelLen - 1, RichTextBoxFinds.NoHighlight)
+                iPosNext = (InStr(iSelStart + iSelLen - 1 + 1, .Text, vbLf) - 1)
             End If
             If iPosNext = -1 Then iPosNext = .TextLength
             If iPosNext > iSelStart And iSelStart <> 0 Then
@@ -1047,7 +1047,7 @@ NO_DEFINE:
                     .SelectionLength = 1
                     .SelectedText = ""
                 End If
-                iPosNext = .Find(vbCr, iPos, RichTextBoxFinds.NoHighlight)
+                iPosNext = (InStr(iPos + 1, .Text, vbLf) - 1)
                 If iPosNext < 0 Or iPosNext < iPos Then iPosNext = .TextLength
                 .SelectionStart = iPosNext + 1
             Next
@@ -1057,10 +1057,50 @@ NO_DEFINE:
         End With
 
         With rtbSource
-            .SelectedRtf = rtbColor.SelectedRtf
-            LockWindowUpdate(0)
+            PutColored(rtbSource, rtbColor)
+            .ResumeLayout()
         End With
 
+    End Sub
+
+    ''' <summary>
+    ''' Puts the text of rtbColor, with its colours, in place of the selection of rtb (or of all its
+    ''' text with Whole), as assigning rtbColor's RTF does. It goes by plain text and colour runs
+    ''' because Mono's RichTextBox misplaces the paragraphs of pasted RTF.
+    ''' </summary>
+    Public Sub PutColored(ByVal rtb As System.Windows.Forms.RichTextBox, ByVal rtbColor As System.Windows.Forms.RichTextBox, Optional ByVal Whole As Boolean = False)
+        Dim sText As String = rtbColor.Text
+        Dim iStart, iPos, iRun, iLen As Integer
+        Dim cRun As Color
+
+        If Whole Then
+            ' Replacing the whole text keeps the modified state it had.
+            Dim bModified As Boolean = rtb.Modified
+            rtb.Text = Replace(sText, vbCr, "")
+            rtb.Modified = bModified
+        Else
+            iStart = rtb.SelectionStart
+            rtb.SelectedText = Replace(sText, vbCr, "")
+        End If
+        ' iPos runs over rtbColor, iRun and iLen over the run in rtb, which has no CR.
+        iRun = iStart
+        For iPos = 0 To Len(sText) - 1
+            If sText.Chars(iPos) = vbCr Then Continue For
+            rtbColor.Select(iPos, 1)
+            If iLen > 0 And rtbColor.SelectionColor <> cRun Then
+                rtb.Select(iRun, iLen)
+                rtb.SelectionColor = cRun
+                iRun += iLen
+                iLen = 0
+            End If
+            cRun = rtbColor.SelectionColor
+            iLen += 1
+        Next
+        If iLen > 0 Then
+            rtb.Select(iRun, iLen)
+            rtb.SelectionColor = cRun
+        End If
+        rtb.Select(iRun + iLen, 0)
     End Sub
 
 End Module

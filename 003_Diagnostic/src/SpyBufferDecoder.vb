@@ -55,7 +55,7 @@ Module SpyBufferDecoder
 
                     Select Case b2
                         Case &H0
-                            If (b3 = &H0 And b3 = &H0 And b5 = 0) Then
+                            If (b3 = &H0 And b4 = &H0 And b5 = 0) Then
                                 If frm.chkDFCPNone.Checked = False Then GoTo NextFrame
                                 c = Color.Gray
                                 ' Each shown empty frame adds one to the count, except the first
@@ -149,7 +149,7 @@ Module SpyBufferDecoder
                             If frm.chkDFCPMemory.Checked = False Then GoTo NextFrame
                             Repeats = 0
                             c = Color.DarkBlue
-                            strTmp = strTmp & LMsg(21) & Format(((Value \ 16) - 2) And 15)
+                            strTmp = strTmp & LMsg(15) & Format(((Value \ 16) - 2) And 15)
                         Case &H46
                             If frm.chkDFCPMemory.Checked = False Then GoTo NextFrame
                             Repeats = 0
@@ -194,7 +194,7 @@ Module SpyBufferDecoder
                             If frm.chkDFCPMemory.Checked = False Then GoTo NextFrame
                             Repeats = 0
                             c = Color.DarkBlue
-                            strTmp = strTmp & LMsg(52) & Format(((Value \ 16) - 2) And 15)
+                            strTmp = strTmp & LMsg(40) & Format(((Value \ 16) - 2) And 15)
                         Case &H53, &H63
                             If frm.chkDFCPMemory.Checked = False Then GoTo NextFrame
                             Repeats = 0

@@ -280,6 +280,8 @@ Partial Public Class frmMessage
             RightStr("00" & Hex(dl), 2)
 
         Select Case c
+            Case &H0                                    ' no answer: a silent address
+                lblStatus.Text = LMsg(LMsgNum.LMSG_NOMESSAGE)
             Case &HB0, &HB1, &HB3                       ' relay status
                 ' Relay status and octanet replies show both data bytes, high then low. The other
                 ' data replies show only dl.
@@ -337,7 +339,7 @@ Partial Public Class frmMessage
     ''' chosen.
     ''' </summary>
     Private Sub opt00_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) _
-            Handles opt00.CheckedChanged
+            Handles RadioOption00.CheckedChanged
         MsgCode = &H82
         optDXP82.Checked = True
         ShowPanels(False, False, False, True)
@@ -348,7 +350,7 @@ Partial Public Class frmMessage
     End Sub
 
     Private Sub opt10_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) _
-            Handles opt10.CheckedChanged
+            Handles RadioOption10.CheckedChanged
         ShowPanels(True, False, False, False)
         ' Four data characters match the four-digit data field of codes &H10, &H12 and &H13.
         EnableMemory(False, True, 4)
@@ -356,28 +358,28 @@ Partial Public Class frmMessage
     End Sub
 
     Private Sub opt12_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) _
-            Handles opt12.CheckedChanged
+            Handles RadioOption12.CheckedChanged
         ShowPanels(True, False, False, False)
         EnableMemory(False, True, 4)
         BuildMessage(CInt(Val("&H" & MidStr(CType(sender, RadioButton).Name, 4, 2))))
     End Sub
 
     Private Sub opt13_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) _
-            Handles opt13.CheckedChanged
+            Handles RadioOption13.CheckedChanged
         ShowPanels(True, False, False, False)
         EnableMemory(False, True, 4)
         BuildMessage(CInt(Val("&H" & MidStr(CType(sender, RadioButton).Name, 4, 2))))
     End Sub
 
     Private Sub opt20_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) _
-            Handles opt20.CheckedChanged
+            Handles RadioOption20.CheckedChanged
         ShowPanels(True, False, False, False)
         EnableMemory(False, False)
         BuildMessage(CInt(Val("&H" & MidStr(CType(sender, RadioButton).Name, 4, 2))))
     End Sub
 
     Private Sub opt23_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) _
-            Handles opt23.CheckedChanged
+            Handles RadioOption23.CheckedChanged
         ShowPanels(True, True, False, False)
         EnableMemory(False, False)
         BuildMessage(CInt(Val("&H" & MidStr(CType(sender, RadioButton).Name, 4, 2))))
@@ -399,28 +401,28 @@ Partial Public Class frmMessage
     End Sub
 
     Private Sub opt30_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) _
-            Handles opt30.CheckedChanged
+            Handles RadioOption30.CheckedChanged
         ShowPanels(True, False, False, False)
         EnableMemory(False, False)
         BuildMessage(CInt(Val("&H" & MidStr(CType(sender, RadioButton).Name, 4, 2))))
     End Sub
 
     Private Sub opt31_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) _
-            Handles opt31.CheckedChanged
+            Handles RadioOption31.CheckedChanged
         ShowPanels(True, False, False, False)
         EnableMemory(False, False)
         BuildMessage(CInt(Val("&H" & MidStr(CType(sender, RadioButton).Name, 4, 2))))
     End Sub
 
     Private Sub opt33_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) _
-            Handles opt33.CheckedChanged
+            Handles RadioOption33.CheckedChanged
         ShowPanels(True, False, False, False)
         EnableMemory(False, False)
         BuildMessage(CInt(Val("&H" & MidStr(CType(sender, RadioButton).Name, 4, 2))))
     End Sub
 
     Private Sub opt42_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) _
-            Handles opt42.CheckedChanged
+            Handles RadioOption42.CheckedChanged
         ShowPanels(True, False, False, False)
         ' Only the memory address is used by this code, so the data box is disabled.
         EnableMemory(True, False)
@@ -428,7 +430,7 @@ Partial Public Class frmMessage
     End Sub
 
     Private Sub opt45_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) _
-            Handles opt45.CheckedChanged
+            Handles RadioOption45.CheckedChanged
         ShowPanels(True, False, False, False)
         ' Two data characters match the two-digit data field that BuildMessage uses for this code.
         EnableMemory(True, True, 2)
@@ -436,28 +438,28 @@ Partial Public Class frmMessage
     End Sub
 
     Private Sub opt46_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) _
-            Handles opt46.CheckedChanged
+            Handles RadioOption46.CheckedChanged
         ShowPanels(True, False, False, False)
         EnableMemory(True, False)
         BuildMessage(CInt(Val("&H" & MidStr(CType(sender, RadioButton).Name, 4, 2))))
     End Sub
 
     Private Sub opt47_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) _
-            Handles opt47.CheckedChanged
+            Handles RadioOption47.CheckedChanged
         ShowPanels(True, False, False, False)
         EnableMemory(True, True, 2)
         BuildMessage(CInt(Val("&H" & MidStr(CType(sender, RadioButton).Name, 4, 2))))
     End Sub
 
     Private Sub opt48_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) _
-            Handles opt48.CheckedChanged
+            Handles RadioOption48.CheckedChanged
         ShowPanels(True, False, False, False)
         EnableMemory(True, False)
         BuildMessage(CInt(Val("&H" & MidStr(CType(sender, RadioButton).Name, 4, 2))))
     End Sub
 
     Private Sub opt49_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) _
-            Handles opt49.CheckedChanged
+            Handles RadioOption49.CheckedChanged
         ShowPanels(True, False, False, False)
         EnableMemory(True, True, 2)
         BuildMessage(CInt(Val("&H" & MidStr(CType(sender, RadioButton).Name, 4, 2))))

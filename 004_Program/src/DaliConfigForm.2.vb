@@ -1,20 +1,6 @@
 Partial Public Class DaliConfigForm
     Inherits System.Windows.Forms.Form
 
-    Const CMD_SETSPECIFIEDADD = &HE0
-    Const CMD_SAVEADD = &HE1
-    Const CMD_SETADD = &HE2
-    Const CMD_RESTOREDEFAULT = &HE3
-    Const CMD_RESETADD = &HE4
-    Const CMD_SAVEGROUP = &HE5
-    Const CMD_SETGROUP = &HE6
-    Const CMD_RESETGROUP = &HE7
-    Const CMD_BYTE1 = &HE8
-    Const CMD_BYTE2 = &HE9
-    Const CMD_GENERICH = &HEA
-    Const CMD_GENERICL_ONCE = &HEB
-    Const CMD_GENERICL_TWICE = &HEC
-    Const ADDLAMPVALUE = 256
     ''' <summary>
     ''' Holds 100 entries, index 0 to 99, so an index of 100 or more throws. Values never
     ''' decrease, running from 85 to &amp;HFE (254), so a higher index never gives a lower
@@ -32,13 +18,6 @@ Partial Public Class DaliConfigForm
     ''' neighbouring indexes share a value.
     ''' </summary>
     Dim FadeTime As Int32() = New Int32(33) {0, 2, 4, 5, 6, 6, 7, 8, 8, 8, 9, 9, 9, 9, 10, 10, 10, 10, 10, 10, 11, 11, 11, 11, 11, 11, 11, 11, 12, 12, 12, 13, 13, 14}
-    Const STORE_DTR_MAX_LEVEL = &H2A
-    Const STORE_DTR_MIN_LEVEL = &H2B
-    Const STORE_DTR_SYSTEM_FAILURE = &H2C
-    Const STORE_DTR_POWERON_LEVEL = &H2D
-    Const STORE_DTR_FADE_TIME = &H2E
-    Const MAXCMD = &H3A
-    Const NROWSCMD = &HF
     ''' <summary>
     ''' A VB array bound is inclusive, so &amp;HFF gives 256 bytes (index 0 to 255) here and in
     ''' StatusMemory and RxBuffer.

@@ -4,18 +4,6 @@ Imports DXPDriver
 Partial Public Class DaliConfigForm
   Inherits System.Windows.Forms.Form
 
-  Const CMD_POLLOFF = 112
-  Const CMD_POLLON = 113
-  Const CMD_RECALL1 = 201
-  ''' <summary>
-  ''' Destination for group 1. Group N maps to &amp;H81 + N - 1, so group 3 gives &amp;H83.
-  ''' </summary>
-  Const CMD_GROUP1 = &H81
-  ''' <summary>
-  ''' Serves two purposes: the button tag that takes its destination from txtNewAdd32, and the last
-  ''' value sent by btnRecover.
-  ''' </summary>
-  Const STORE_DTR_SCENE = 64
 
   Private Sub btnID_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnID.Click
     Dim mLocked As IntPtr = Nothing

@@ -3,15 +3,7 @@ Imports DXPDriver
 Partial Public Class DaliConfigForm
     Inherits System.Windows.Forms.Form
 
-    Const BROADCAST As Integer = &HFF
-    ''' <summary>
-    ''' The monitor cell sits 32 bytes after the first lamp value, so it is read into
-    ''' StatusMemory(32) after the 32 lamp cells.
-    ''' </summary>
-    Const ADDLAMPVALUE As Integer = &H100
-    Const ADDMONITOR As Integer = &H120
 
-    Const CMD_GROUP1 As Integer = 129
 
 #Region " STATUS PAGE "
 

@@ -3,7 +3,6 @@ Option Explicit On
 
 Imports DXPDriver.clsDriver
 Imports LorvoNia.modLanguage
-Imports LorvoNia.modPublic
 Imports LorvoNia.modCommon
 
 Public Class DflsConfigForm

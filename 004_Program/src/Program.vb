@@ -4,7 +4,6 @@ Partial Public Class DfartConfigForm
     '
     Public dlgOpen As System.Windows.Forms.OpenFileDialog
     Public dlgSave As System.Windows.Forms.SaveFileDialog
-    Public Const MAXCMD As Integer = 255
     Private StartAdd As Integer
     Private StopAdd As Integer
     Private Compiled As Boolean

@@ -225,7 +225,7 @@ Partial Public Class ScheduleConfigForm
         Next
     End Sub
 
-    Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click
         Me.Hide()   'Do not allow user to close form.  Form instance variable must not be set to 
                     'nothing.
     End Sub
@@ -256,7 +256,7 @@ Partial Public Class ScheduleConfigForm
         Locked = 0  'All done, release device driver.
     End Sub
 
-    Private Sub btnRead_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnRead_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRead.Click
         Dim Block As Byte
         Dim i As Integer
 
@@ -315,7 +315,7 @@ Cleanup:
         Locked = 0  'All done, release device driver.
     End Sub
 
-    Private Sub btnProgram_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnProgram_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnProgram.Click
         Dim Block As Byte
         Dim i As Integer
 
@@ -402,7 +402,7 @@ Cleanup:
         Call UpdateGraph()
     End Sub
 
-    Private Sub btnCopy_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCopyWednesday.Click, btnCopyThursday.Click, btnCopyFriday.Click, btnCopySaturday.Click, btnCopySunday.Click
+    Private Sub btnCopy_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCopyMonday.Click, btnCopyTuesday.Click, btnCopyWednesday.Click, btnCopyThursday.Click, btnCopyFriday.Click, btnCopySaturday.Click, btnCopySunday.Click
         Dim i As Integer
         Dim day As Integer
         Dim PStart As Integer
@@ -542,7 +542,7 @@ Cleanup:
         Call UpdateGraph()
     End Sub
 
-    Private Sub dgvDFCK_CellClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub dgvDFCK_CellClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvDFCK.CellClick
         EditRow = e.RowIndex
         EditCol = e.ColumnIndex
 
@@ -564,7 +564,7 @@ Cleanup:
         End If
     End Sub
 
-    Private Sub dgvDFCK_CellDoubleClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub dgvDFCK_CellDoubleClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvDFCK.CellDoubleClick
         EditRow = e.RowIndex
         EditCol = e.ColumnIndex
 

@@ -13,7 +13,7 @@ Partial Public Class ScheduleConfigForm
     Dim Block As Integer
 
 #Region "Edit Control"
-    Private Sub txtValue_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub txtValue_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtValue.KeyPress
         Dim loc As Integer
 
         ' When InputDigit returns True the key is typed. Every other key is swallowed below.
@@ -77,7 +77,7 @@ Partial Public Class ScheduleConfigForm
         e.Handled = True
     End Sub
 
-    Private Sub txtValue_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtValue_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtValue.LostFocus
         ' An entry left without pressing Enter is not written to the image.
         txtValue.Visible = False
     End Sub
@@ -91,7 +91,7 @@ Partial Public Class ScheduleConfigForm
 
     End Sub
 
-    Private Sub txtAdd_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub txtAdd_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtAdd.KeyPress
 
         If InputDigit(Asc(e.KeyChar)) Then Exit Sub
 
@@ -132,7 +132,7 @@ Partial Public Class ScheduleConfigForm
         Next
     End Sub
 
-    Private Sub txtAdd_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtAdd_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtAdd.LostFocus
         Dim pt As TextBox
 
         pt = sender
@@ -169,7 +169,7 @@ Partial Public Class ScheduleConfigForm
         UpdateGraph()
     End Sub
 
-    Private Sub optOff_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles optWednesdayOff.Click, optThursdayOff.Click, optFridayOff.Click, optSaturdayOff.Click, optSundayOff.Click
+    Private Sub optOff_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles optMondayOff.Click, optTuesdayOff.Click, optWednesdayOff.Click, optThursdayOff.Click, optFridayOff.Click, optSaturdayOff.Click, optSundayOff.Click
         Dim day As Integer
 
         ' The Tag must be 0 to 7, or CByte(2 ^ day) overflows.
@@ -185,7 +185,7 @@ Partial Public Class ScheduleConfigForm
         UpdateGraph()
     End Sub
 
-    Private Sub opOn_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles optWednesdayOn.Click, optThursdayOn.Click, optFridayOn.Click, optSaturdayOn.Click, optSundayOn.Click
+    Private Sub opOn_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles optMondayOn.Click, optTuesdayOn.Click, optWednesdayOn.Click, optThursdayOn.Click, optFridayOn.Click, optSaturdayOn.Click, optSundayOn.Click
         Dim day As Integer
 
         day = CType(sender, RadioButton).Tag
@@ -197,7 +197,7 @@ Partial Public Class ScheduleConfigForm
         UpdateGraph()
     End Sub
 
-    Private Sub optAuto_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles optWednesdayAuto.Click, optThursdayAuto.Click, optFridayAuto.Click, optSaturdayAuto.Click, optSundayAuto.Click
+    Private Sub optAuto_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles optMondayAuto.Click, optTuesdayAuto.Click, optWednesdayAuto.Click, optThursdayAuto.Click, optFridayAuto.Click, optSaturdayAuto.Click, optSundayAuto.Click
         Dim day As Integer
 
         day = CType(sender, RadioButton).Tag

@@ -1,7 +1,6 @@
 Option Strict Off
 Option Explicit On
 Imports DXPDriver
-Imports LorvoNia.clsCompile
 
 Public Class frmAddress
 

@@ -282,7 +282,7 @@ L0:
             If chkInput.Checked = False Then tmp = tmp Or &H40
         End If
         If optManual.Checked Then tmp = tmp Or &H20
-        If Not ProgramDFOUTEEPROM(Add, 1, tmp, lblStatus) Then GoTo L0
+        If Not ProgramDFOUTXEEPROM(Add, 1, tmp, lblStatus) Then GoTo L0
 
         ' The reset runs only after every write has succeeded. Any failed step jumps to L0 and
         ' leaves the module unreset.

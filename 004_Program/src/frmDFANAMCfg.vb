@@ -119,6 +119,8 @@ Public Class frmDFANAMCfg
 
 
     Private Const DFANAMDLYEEWR As Integer = 300
+    Private Const DFANAMTYPE As Byte = 110
+    Private Const DFANAMVER As Byte = 229
 
 
 

@@ -317,4 +317,12 @@ Finish:
 
         UpdateTable()
     End Sub
+
+    Private Sub UpdateTable()
+        ' Each day control draws its own 12 bytes of DFCTEEPROM, so repainting them shows the table.
+        For Each uc As ucDFCTDay In New ucDFCTDay() {ucMonW, ucTueW, ucWedW, ucThuW, ucFriW, ucSatW, ucSunW, _
+                                                      ucMonS, ucTueS, ucWedS, ucThuS, ucFriS, ucSatS, ucSunS}
+            uc.Refresh()
+        Next
+    End Sub
 End Class

@@ -4,18 +4,6 @@ Partial Public Class frmDFDALI64Cfg
     'Requise par le Concepteur Windows Form
 
     'DALI Commands
-    Private Const CMD_SAVEADD As Integer = 225
-    Private Const CMD_SETADD As Integer = 226
-    Private Const CMD_RESTOREDEFAULT As Integer = 227
-    Private Const CMD_RESETADD As Integer = 228
-    Private Const CMD_SAVEGROUP As Integer = 229
-    Private Const CMD_SETGROUP As Integer = 230
-    Private Const CMD_RESETGROUP As Integer = 231
-    Private Const CMD_BYTE1 As Integer = 232
-    Private Const CMD_BYTE2 As Integer = 233
-    Private Const CMD_GENERICH As Integer = 234
-    Private Const CMD_GENERICL_ONCE As Integer = 235
-    Private Const CMD_GENERICL_TWICE As Integer = 236
     ''' <summary>
     ''' 100 entries (index 0 to 99), never decreasing, from &amp;H55 (85) at index 0 to &amp;HFE
     ''' (254) at index 99. An index above 99 throws IndexOutOfRangeException.
@@ -36,12 +24,6 @@ Partial Public Class frmDFDALI64Cfg
               9, 9, 9, 10, 10, 10, 10, 10, 10, 11, 11, 11, 11, 11, _
               11, 11, 11, 12, 12, 12, 13, 13, 14}
 
-    Private Const STORE_DTR_MAX_LEVEL As Integer = 42
-    Private Const STORE_DTR_MIN_LEVEL As Integer = 43
-    Private Const STORE_DTR_SYSTEM_FAILURE As Integer = 44
-    Private Const STORE_DTR_POWERON_LEVEL As Integer = 45
-    Private Const STORE_DTR_FADE_TIME As Integer = 46
-    Private Const STORE_DTR_SCENE As Integer = 64
 
     ''' <summary>
     ''' VB takes the upper bound here, so ADDLAMPVALUE - 1 = 255 gives 256 bytes, indexed 0 to 255.

@@ -5,11 +5,6 @@ Partial Class frmDFDALI64Cfg
 #Region "Windows Form Designer generated code "
 #End Region 
 	
-	Private Const CMD_POLLOFF As Integer = 112
-	Private Const CMD_POLLON As Integer = 113
-	Private Const CMD_NOP As Integer = 128
-	Private Const CMD_GROUP1 As Integer = 129
-	Private Const STORE_DTR_SCENE As Integer = 64
 	
 	Private Sub btnOn_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles btnOn0.Click, btnOn3.Click, btnOn2.Click, btnOn1.Click, btnOn29.Click, btnOn30.Click, btnOn16.Click, btnOn24.Click, btnOn28.Click, btnOn17.Click, btnOn18.Click, btnOn19.Click, btnOn31.Click, btnOn25.Click, btnOn21.Click, btnOn26.Click, btnOn23.Click, btnOn27.Click, btnOn20.Click, btnOn22.Click, btnOn13.Click, btnOn14.Click, btnOn8.Click, btnOn12.Click, btnOn15.Click, btnOn9.Click, btnOn10.Click, btnOn11.Click, btnOn6.Click, btnOn4.Click, btnOn7.Click, btnOn5.Click, btnOn53.Click, btnOn32.Click, btnOn61.Click, btnOn62.Click, btnOn48.Click, btnOn33.Click, btnOn56.Click, btnOn34.Click, btnOn35.Click, btnOn60.Click, btnOn49.Click, btnOn37.Click, btnOn50.Click, btnOn39.Click, btnOn51.Click, btnOn63.Click, btnOn57.Click, btnOn36.Click, btnOn38.Click, btnOn43.Click, btnOn58.Click, btnOn42.Click, btnOn41.Click, btnOn47.Click, btnOn55.Click, btnOn59.Click, btnOn44.Click, btnOn52.Click, btnOn40.Click, btnOn46.Click, btnOn45.Click, btnOn54.Click
 		Dim Btn As System.Windows.Forms.Button = eventSender

@@ -1,7 +1,6 @@
 Option Explicit On
 
 Imports DXPDriver.clsDriver
-Imports LorvoNia.clsIniFile
 
 Public Class frmDFDMCfg
 

@@ -236,6 +236,21 @@ Module modPublic
         LMSG_DFMBCDESCRIPTION14_2 '226
         LMSG_DFMBCDESCRIPTION14_6 '227
         LMSG_LAST
+        LMSG_HZ '229
+        LMSG_VD '230
+        LMSG_PC '231
+        LMSG_W '232
+        LMSG_KW '233
+        LMSG_PHSH '234
+        LMSG_VR '235
+        LMSG_VS '236
+        LMSG_VT '237
+        LMSG_VER '238
+        LMSG_ANM_OVER '239
+        LMSG_SETADDR '240
+        LMSG_ANM_FF = LMSG_ANAMFILE
+        LMSG_MODULE = LMSG_ADDRESSES
+        LMSG_DONE = LMSG_PROGRAMMINGDONE
     End Enum
 
     Public Const PIC876_sVER As String = "4.0"

@@ -79,7 +79,7 @@ Partial Public Class mdiMaps
     ' Each tick resumes one past the last address that answered and stops after the next answer,
     ' so modules are polled round robin, one per tick. Addresses 1-255 are inputs, 257-511
     ' outputs, 512-527 DF-CK and from 528 NAM.
-    For i = PollAddress + 1 To 581
+    For i = PollAddress + 1 To 590
       ' Output slot 0 is never polled, because its address 256 is always skipped.
       If i = 256 Then Continue For
 
@@ -166,9 +166,9 @@ Partial Public Class mdiMaps
         tmrPoll.Start()
       End If
     Next
-    ' The loop ran to the end without an answer, so i is 582. Restarting at 0 makes the next pass
+    ' The loop ran to the end without an answer, so i is 591. Restarting at 0 makes the next pass
     ' begin at address 1, so input 0 is never polled.
-    If i > 581 Then PollAddress = 0 'Restart
+    If i > 590 Then PollAddress = 0 'Restart
     DXPDriver.clsDriver.Locked = Nothing
 
   End Sub

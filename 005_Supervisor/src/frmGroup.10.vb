@@ -236,6 +236,7 @@ Partial Public Class frmGroup
                 Next
             Else
                 lblEdit.Text = txtGroup.Text
+                Modified = True
                 txtGroup.Visible = False
                 e.Handled = True
             End If

@@ -69,7 +69,7 @@ Partial Public Class mdiMaps
                 ElseIf PollAddress < &H24F Then  '591
                     '//  DFCC
                     '========================================================================
-                    Address = ((PollAddress - 528) \ 6) + 1
+                    Address = ((PollAddress - 528) \ 7) + 1
                     '//  Update diagnostic on all groups
                     For Each X As frmGroup In Me.MdiChildren
                         X.UpdateDiagnostic(Address, &H4, &H3)
@@ -176,9 +176,6 @@ Partial Public Class mdiMaps
                         ' The DFCC index is the high nibble of Address1 minus 4, e.g. 0x53 gives
                         ' 1; the range check drops replies with no matching entry.
                         If Address1 >= &H53 AndAlso IsIndexInArray(DFCC, (Address1 \ &H10) - 4) Then
-                            For Each X As frmGroup In Me.MdiChildren
-                                X.UpdateDiagnostic(((Address1 \ &H10) - 4), &H4, &H0)
-
                                 ' The field is chosen by the offset of PollAddress from 0x210
                                 ' modulo 7, e.g. 0x212 gives 2 and fills QPower.
                                 Select Case (PollAddress - &H210) Mod 7
@@ -197,6 +194,9 @@ Partial Public Class mdiMaps
                                     Case 6
                                         DFCC((Address1 \ &H10) - 4).MeanQPower = Value
                                 End Select
+
+                            For Each X As frmGroup In Me.MdiChildren
+                                X.UpdateDiagnostic(((Address1 \ &H10) - 4), &H4, &H0)
 
                                 ' The last argument is the field number 1 to 7, one more than the
                                 ' case just taken.

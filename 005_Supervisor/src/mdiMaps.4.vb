@@ -125,12 +125,12 @@ Partial Public Class mdiMaps
                     Call grp.AddModule(1, 66)
                     Call grp.AddModule(1, 15)
             End Select
-        End If
 
-        Call grp.AdjustWidth(False)
-        ' A newly built test group starts unmodified, so FormClosing does not treat it as unsaved
-        ' work.
-        grp.IsModified = False
+            Call grp.AdjustWidth(False)
+            ' A newly built test group starts unmodified, so FormClosing does not treat it as unsaved
+            ' work.
+            grp.IsModified = False
+        End If
     End Sub
     ''' <summary>
     ''' A project file lists one group-file path per line, as SaveProject writes it. Paths that no

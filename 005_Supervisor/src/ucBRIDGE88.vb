@@ -340,6 +340,7 @@ Public Class ucBRIDGE88
         ' This only hides the module; it stays in its parent's controls.
         Hide()
     End Sub
+    Private Const CMD_SENDDATA As Byte = &H10 'set output
     Private Sub SetOut(ByVal a As Byte, ByVal dh As Byte, ByVal dl As Byte)
         Dim wReturn As IntPtr
 

@@ -1,4 +1,5 @@
 Imports VB = Microsoft.VisualBasic
+Imports DXPDriver
 
 Public Class ucDF2R
 
@@ -150,6 +151,7 @@ Public Class ucDF2R
         Me.Hide()
     End Sub
 
+    Private Const DF2R_ID As Byte = &H10 'set output
     Private Sub SetOut(ByVal dh As Byte, ByVal dl As Byte)
         clsDriver.Locked = Me.Handle
         clsDriver.Transmit(DF2R_ID, DFXXAddress, dh, dl)
@@ -159,7 +161,7 @@ Public Class ucDF2R
             clsDriver.Process()
             If clsDriver.Ack Then
                 ' set polling highest priorirty
-                PollAddress = DF2R_ID + DFXXAddress
+                clsSupervisor.PollAddress = 255 + DFXXAddress
             End If
         End If
         ' ChangeHandle is never assigned, so this always resets Locked to IntPtr.Zero, whether or

@@ -171,6 +171,8 @@ Public Class ucDF8RITS
         Me.Hide()
     End Sub
 
+    Private Const ModOUT As Byte = &H10 'set output
+    Private Const MaxDevicePerModule As Integer = 255 'poll index of the outputs
     Private Sub SetOut(ByVal dh As Byte, ByVal dl As Byte)
         Dim OldHandle As IntPtr
 
@@ -181,7 +183,7 @@ Public Class ucDF8RITS
             clsDriver.Process()
             If clsDriver.Ack() Then
                 ' PollAddress changes only when the reply is acknowledged.
-                PollAddress = MaxDevicePerModule + DFXXAddress
+                clsSupervisor.PollAddress = MaxDevicePerModule + DFXXAddress
             End If
         End If
         clsDriver.Locked = OldHandle

@@ -148,8 +148,8 @@ Public Class ucDFANAM
             Text = LeftStr(Format(s, "0"), 6) : lblIn1.Text = Text
         Else 'OUTputs
             ' A nonzero masked bit shows red, a clear bit shows lime.
-            If s And b00000001 Then shpOUT1.FillGradientColor = Color.Red Else shpOUT1.FillGradientColor = Color.Lime
-            If s And b00000010 Then shpOUT2.FillGradientColor = Color.Red Else shpOUT2.FillGradientColor = Color.Lime
+            If s And &B00000001 Then shpOUT1.FillGradientColor = Color.Red Else shpOUT1.FillGradientColor = Color.Lime
+            If s And &B00000010 Then shpOUT2.FillGradientColor = Color.Red Else shpOUT2.FillGradientColor = Color.Lime
         End If
     End Sub
     Public Sub SetDiagnostic(ByVal d As Byte, ByVal a As Byte, ByVal t As Integer)

@@ -247,6 +247,9 @@ Public Class ucDFART
 #End Region
 
 #Region "Local Subroutines and Functions"
+    Private Enum Cmd As Byte
+        set_dac = &H10 'set output
+    End Enum
     Private Sub SetOut(ByVal a As Byte, ByVal dh As Byte, ByVal dl As Byte)
         Dim ActivePth As IntPtr
 
@@ -260,7 +263,7 @@ Public Class ucDFART
         If clsDriver.DataAvailable Then
             clsDriver.Process()
             ' On acknowledgement, PollAddress is set to one below this address.
-            If clsDriver.Ack Then PollAddress = a - 1
+            If clsDriver.Ack Then clsSupervisor.PollAddress = a - 1
         End If
 
         clsDriver.Locked = ActivePth

@@ -16,7 +16,7 @@ Public Class ucDFCK
     Private EditLbl As Integer
 #End Region
 #Region "Properties"
-    Public Property Address() As Byte
+    Public Property Address() As Byte Implements iModule.Address
         Get
             Return DFXXAddress
         End Get
@@ -51,6 +51,14 @@ Public Class ucDFCK
         End Get
         Set(ByVal value As String)
             lblName.Text = value
+        End Set
+    End Property
+    ' The clock has no point labels (DescriptionNum is 0).
+    Property Description(ByVal i As Integer) As String Implements iModule.Description
+        Get
+            Return ""
+        End Get
+        Set(ByVal value As String)
         End Set
     End Property
     ReadOnly Property DescriptionNum() As Integer Implements iModule.DescriptionNum

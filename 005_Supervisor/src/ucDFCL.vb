@@ -265,6 +265,7 @@ Public Class ucDFCL
     Public Sub Delete()
         Me.Hide()
     End Sub
+    Private Const cSetOut As Byte = &H10 'set output
     Private Sub SetOut(ByVal dh As Byte, ByVal dl As Byte)
         ' The driver is locked to this control's handle for the whole exchange and released
         ' afterwards.

@@ -345,6 +345,7 @@ Public Class ucDFDALI
 		Me.Hide()
 	End Sub
 
+	Private Const CTRL_BYTE_T As Byte = &H10 'set output
 	Private Sub SetOut(ByVal a As Byte, ByVal dh As Byte, ByVal dl As Byte)
 		Dim Res As IntPtr
 
@@ -356,7 +357,7 @@ Public Class ucDFDALI
 			clsDriver.Process()
 			If clsDriver.Ack() Then
 				' Set only on acknowledgement, e.g. 256 for address 1.
-				PollAddress = 255 + a
+				clsSupervisor.PollAddress = 255 + a
 			End If
 		End If
 

@@ -219,6 +219,7 @@ Public Class ucDFDI
         Me.Hide()
     End Sub
 
+    Private Const MODDFDI As Byte = &H10 'set output
     Private Sub SetOut(ByVal dh As Byte, ByVal dl As Byte)
         Dim lastHandle As IntPtr
         ' Locked holds this handle only while the transmit is in progress. lastHandle is never

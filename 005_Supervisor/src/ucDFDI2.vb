@@ -1,7 +1,6 @@
 #Region "Imports"
 
 Imports DXPDriver.clsDriver
-Imports LorvoNia.modCompiler
 Imports Microsoft.VisualBasic.PowerPacks
 #End Region
 

@@ -185,7 +185,7 @@ Public Class ucDFDI2B
         Locked = Me.Handle
         Transmit(&H10, Me.DFXXAddress, dh, dl)
         If DataAvailable = True Then Process()
-        If Ack(False) = True Then PollAddress = &HFF + (DFXXAddress)
+        If Ack(False) = True Then clsSupervisor.PollAddress = &HFF + (DFXXAddress)
         Locked = New IntPtr
     End Sub
 

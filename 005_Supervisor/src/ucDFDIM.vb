@@ -309,6 +309,7 @@ Public Class ucDFDIM
     Public Sub Delete()
         Me.Hide()
     End Sub
+    Private Const CmdSetOUT As Byte = &H10 'set output
     Private Sub SetOut(ByVal dh As Byte, ByVal dl As Byte)
         ' The driver holds this control's handle for the whole exchange. It is released whether or
         ' not a reply or an Ack came back.

@@ -232,6 +232,7 @@ Public Class ucDFDV
 #End Region
 
 #Region "Funzioni private"
+    Private Const SET_DFOT As Byte = &H10 'set output
     Private Sub SetOut(ByVal dh As Byte, ByVal dl As Byte)
         Dim h As IntPtr
         ' The driver is bound to this control for the exchange. It is then reset to h, which is

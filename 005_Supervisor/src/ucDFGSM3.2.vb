@@ -77,7 +77,7 @@ Partial Public Class ucDFGSM3
   ''' The index is 1-based and runs from 1 to 64. Any other value returns Nothing instead of raising
   ''' an error, so callers must check for Nothing.
   ''' </summary>
-  Public ReadOnly Property Description(i As Integer) As String
+  Public Property Description(i As Integer) As String
     Get
       Select Case i
         Case 1
@@ -212,6 +212,9 @@ Partial Public Class ucDFGSM3
           Return Nothing
       End Select
     End Get
+    Set(value As String)
+      SetDescription(i, value)
+    End Set
   End Property
 
 #End Region

@@ -5,8 +5,7 @@ Partial Class ucDFGSM3
     ''' Sets the text of description label i. Only 1 to 64 match a Case; any other index changes
     ''' nothing and raises no error.
     ''' </summary>
-    Public WriteOnly Property Description(ByVal i As Integer) As String
-        Set(ByVal value As String)
+    Private Sub SetDescription(ByVal i As Integer, ByVal value As String)
             'Description Set
             Select Case i
                 Case 1
@@ -138,8 +137,7 @@ Partial Class ucDFGSM3
                 Case 64
                     lblDesc64.Text = value
             End Select
-        End Set
-    End Property
+    End Sub
 
     ''' <summary>
     ''' Must stay equal to the number of Cases in Description and of lblDesc labels, since it

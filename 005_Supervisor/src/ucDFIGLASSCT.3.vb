@@ -500,7 +500,7 @@ Partial Public Class ucDFIGLASSCT
             Process()
             If Ack Then
                 ' PollAddress only moves on an acknowledged reply. For a = 5 it becomes 260.
-                PollAddress = CShort(255 + a)
+                clsSupervisor.PollAddress = CShort(255 + a)
             End If
         End If
         Locked = hTmp

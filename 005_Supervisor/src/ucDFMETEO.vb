@@ -606,6 +606,9 @@ Public Class ucDFMETEO
     End Sub
 
 
+    Private Const xxCODE_SET As Byte = &H10 'set output
+    Private Const xxOUT1_ADD_L As Byte = 0 'first output is the module address
+    Private Const xxNUM_XXXX As Integer = 255 'poll index of the outputs
     Private Sub SetOut(ByVal a As Byte, ByVal dh As Byte, ByVal dl As Byte)
         ' CurrentOwner is never assigned, so the line lock is set back to IntPtr.Zero.
         Dim CurrentOwner As IntPtr

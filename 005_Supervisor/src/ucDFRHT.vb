@@ -166,6 +166,7 @@ Public Class ucDFRHT
         End Set
     End Property
 
+    Private Const COM_DST_SET As Byte = &H10 'set output
     Private Sub SetOut(ByVal a As Byte, ByVal dh As Byte, ByVal dl As Byte)
 
         ' Locked holds this control's handle for the length of the exchange and is set back to 0

@@ -1,0 +1,258 @@
+Imports System.IO
+Imports System.Reflection
+
+''' <summary>
+''' The Editor (frmIDE) driven through its own menus and handlers. Each test works on the
+''' thread's default frmIDE, as modFiles and modSyntaxColor do, shown so that its Load has run.
+''' </summary>
+Public Class EditorTests
+
+    Private Shared Function IDE() As Editor.frmIDE
+        Dim f As Editor.frmIDE = Editor.My.MyProject.Forms.frmIDE
+        If Not f.Visible Then f.Show()
+        f.rtbEditor.ReadOnly = False
+        f.rtbEditor.Modified = False
+        Return f
+    End Function
+
+    Private Shared Sub Handler(ByVal f As Editor.frmIDE, ByVal name As String, ByVal sender As Object)
+        GetType(Editor.frmIDE).GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, New Object() {sender, EventArgs.Empty})
+    End Sub
+
+    Private Shared Function TempFile(ByVal text As String) As String
+        Dim p As String = Path.Combine(Path.GetTempPath(), "edt" & Guid.NewGuid.ToString("N").Substring(0, 8) & ".EQU")
+        File.WriteAllText(p, text)
+        Return p
+    End Function
+
+    ' E1 / E14: Save keeps a .bak of the previous file and writes CRLF; the file heads the recent
+    ' list; New clears the editor; the recent item opens the file again with its defines.
+    <Fact>
+    Public Sub FilesSaveNewAndRecent()
+        Dim f As Editor.frmIDE = IDE()
+        Dim p As String = TempFile("old")
+
+        f.smnuFileNew.PerformClick()
+        f.rtbEditor.Text = "DEFINE LAMP O1" & vbLf & "LAMP = I2"
+        Editor.modPublic.EQUFileName = p
+        f.smnuFileSave.PerformClick()
+
+        Assert.Equal("DEFINE LAMP O1" & vbCrLf & "LAMP = I2", File.ReadAllText(p))
+        Assert.Equal("old", File.ReadAllText(Path.ChangeExtension(p, ".bak")))
+        Assert.False(f.rtbEditor.Modified)
+        Assert.Equal(p, Editor.modPublic.UserRecentFile(0))
+        Assert.Equal("&1: " & p, f.ssmnuFileRecent1.Text)
+
+        f.smnuFileNew.PerformClick()
+        Assert.Equal("", f.rtbEditor.Text)
+        Assert.Equal("UNTITLED.EQU", Editor.modPublic.EQUFileName)
+        Assert.Equal(0, f.lstDefine.Items.Count)
+
+        f.ssmnuFileRecent1.PerformClick()
+        Assert.Equal(p, Editor.modPublic.EQUFileName)
+        Assert.Contains("LAMP = I2", f.rtbEditor.Text)
+        Assert.Equal("LAMP", f.lstDefine.Items(0).ToString)
+        Assert.False(f.rtbEditor.Modified)
+    End Sub
+
+    ' The recent list: a file already listed moves to the top, a new one pushes the last out.
+    <Fact>
+    Public Sub RecentListOrder()
+        IDE()
+        Dim r() As String = Editor.modPublic.UserRecentFile
+        r(0) = "A" : r(1) = "B" : r(2) = "C" : r(3) = "D"
+        Editor.modPublic.EQUFileName = "c"
+        Editor.modFiles.UpdateFileList()
+        Assert.Equal(New String() {"c", "A", "B", "D"}, r.Take(4).ToArray())
+        Editor.modPublic.EQUFileName = "E"
+        Editor.modFiles.UpdateFileList()
+        Assert.Equal(New String() {"E", "c", "A", "B"}, r.Take(4).ToArray())
+    End Sub
+
+    ' E10: the settings written on close are read back at start.
+    <Fact>
+    Public Sub IniRoundTrip()
+        Dim f As Editor.frmIDE = IDE()
+        Editor.modPublic.UserFont.Name = "Courier New"
+        Editor.modPublic.UserFont.Size = 11.25
+        Editor.modPublic.UserColor.Comment = Color.FromArgb(255, 1, 2, 3)
+        Editor.modPublic.UserPosition.Width = 640
+        Editor.modPublic.UserRecentFile(2) = "x.EQU"
+        Editor.modPublic.UserAutoCenabled = False
+        DXPDriver.clsDriver.ComSettings = "COM7:9600,N,8,1"
+        Editor.modFiles.SaveINIFile()
+
+        Editor.modPublic.UserFont.Size = 20
+        Editor.modPublic.UserColor.Comment = Color.Red
+        Editor.modPublic.UserPosition.Width = 1
+        Editor.modPublic.UserRecentFile(2) = ""
+        Editor.modPublic.UserAutoCenabled = True
+        Editor.modPublic.UserCOMSettings = ""
+        Editor.modFiles.LoadINIFile()
+
+        Assert.Equal(11.25F, Editor.modPublic.UserFont.Size)
+        Assert.Equal(Color.FromArgb(255, 1, 2, 3).ToArgb, Editor.modPublic.UserColor.Comment.ToArgb)
+        Assert.Equal(640, Editor.modPublic.UserPosition.Width)
+        Assert.Equal("x.EQU", Editor.modPublic.UserRecentFile(2))
+        Assert.False(Editor.modPublic.UserAutoCenabled)
+        Assert.Equal("COM7:9600,N,8,1", Editor.modPublic.UserCOMSettings)
+        File.Delete(Path.Combine(Path.GetDirectoryName(GetType(Editor.frmIDE).Assembly.Location), "LorbeTro.ini"))
+        Editor.modPublic.UserAutoCenabled = True
+    End Sub
+
+    ' E3: Comment / Uncomment and TAB / UnTAB work on every line of the selection, and the text
+    ' is coloured (inputs in the input colour).
+    <Fact>
+    Public Sub EditingBlocksAndColour()
+        Dim f As Editor.frmIDE = IDE()
+        f.smnuFileNew.PerformClick()
+        f.rtbEditor.Text = "O1 = I2" & vbLf & "O3 = I4"
+        f.rtbEditor.SelectAll()
+        f.smnuEditComment.PerformClick()
+        Assert.Equal("//O1 = I2" & vbLf & "//O3 = I4", f.rtbEditor.Text)
+        f.rtbEditor.SelectAll()
+        f.smnuEditUncomment.PerformClick()
+        Assert.Equal("O1 = I2" & vbLf & "O3 = I4", f.rtbEditor.Text)
+
+        f.rtbEditor.SelectAll()
+        Editor.modSyntaxColor.TABBlock(f.rtbEditor, f.rtbColor)
+        Assert.Equal(vbTab & "O1 = I2" & vbLf & vbTab & "O3 = I4", f.rtbEditor.Text)
+        f.rtbEditor.SelectAll()
+        Editor.modSyntaxColor.UnTABBlock(f.rtbEditor, f.rtbColor)
+        Assert.Equal("O1 = I2" & vbLf & "O3 = I4", f.rtbEditor.Text)
+
+        f.rtbEditor.Select(5, 2)
+        Assert.Equal("I2", f.rtbEditor.SelectedText)
+        Assert.Equal(Editor.modPublic.UserColor.I.ToArgb, f.rtbEditor.SelectionColor.ToArgb)
+    End Sub
+
+    ' E4: Find next selects the next match; Replace replaces the match and moves to the next.
+    <Fact>
+    Public Sub FindAndReplace()
+        Dim f As Editor.frmIDE = IDE()
+        f.smnuFileNew.PerformClick()
+        f.rtbEditor.Text = "O1 = I2" & vbLf & "O3 = I2"
+        f.rtbEditor.Select(0, 0)
+        Editor.My.MyProject.Forms.frmFind.txtFind.Text = "I2"
+        f.smnuEditFindNext.PerformClick()
+        Assert.Equal(5, f.rtbEditor.SelectionStart)
+        Assert.Equal("I2", f.rtbEditor.SelectedText)
+
+        Dim r As Editor.frmReplace = Editor.My.MyProject.Forms.frmReplace
+        r.txtFind.Text = "I2"
+        r.txtReplace.Text = "I9"
+        r.btnReplace.PerformClick()
+        Assert.Equal("O1 = I9" & vbLf & "O3 = I2", f.rtbEditor.Text)
+        Assert.Equal(13, f.rtbEditor.SelectionStart)
+        r.Hide()
+        Editor.My.MyProject.Forms.frmFind.Hide()
+    End Sub
+
+    ' E5 / E6: a double-clicked keyword inserts its template at the end; a define of the list is
+    ' inserted at the caret; CreateDefineList takes the names of DEFINE and #DEFINE lines.
+    <Fact>
+    Public Sub KeywordsAndDefines()
+        Dim f As Editor.frmIDE = IDE()
+        f.smnuFileNew.PerformClick()
+        f.rtbEditor.Text = "O1 = I2"
+        f.tabKeywords.SelectedIndex = 0
+        f.lstEquations.SelectedItem = "TIMER"
+        Handler(f, "lstKeywords_DoubleClick", f.lstEquations)
+        Assert.Equal("O1 = I2" & "O = TIMER( I, Te, Td)      // Te,Td in sec" & vbLf, f.rtbEditor.Text)
+
+        f.CreateDefineList("DEFINE LAMP O1 // hall" & vbCrLf & "#define" & vbTab & "FAN O2" & vbCrLf & "O1 = I2")
+        Assert.Equal(New String() {"LAMP", "FAN"}, f.lstDefine.Items.Cast(Of String).ToArray())
+        f.lstDefine.SelectedIndex = 0
+        f.smnuListPopupDown.PerformClick()
+        Assert.Equal(1, f.lstDefine.SelectedIndex)
+        f.smnuListPopupUp.PerformClick()
+        Assert.Equal(0, f.lstDefine.SelectedIndex)
+        f.rtbEditor.Select(0, 0)
+        f.smnuListPopupInsert.PerformClick()
+        Assert.StartsWith("LAMPO1 = I2", f.rtbEditor.Text)
+    End Sub
+
+    ' E7 / E8: Compile shows the result pane with the result and the resources; an error line
+    ' double-clicked selects its line in the editor; Decompile brings the program back, unsaved.
+    <Fact>
+    Public Sub CompileAndDecompile()
+        Dim f As Editor.frmIDE = IDE()
+        Dim p As String = TempFile("O1 = I2" & vbCrLf)
+        f.smnuFileNew.PerformClick()
+        f.ssmnuFileRecent1.Text = "&1: " & p
+        f.ssmnuFileRecent1.PerformClick()
+        If Not f.splEditor.Panel2Collapsed Then f.smnuCompileResult.PerformClick()
+
+        f.Compile(False)
+        Assert.False(f.splEditor.Panel2Collapsed)
+        Assert.Equal(0, LorvoNia.clsCompiler.CompilerError)
+        Assert.NotEqual("", f.rtbCompiler.Text)
+        Assert.NotEqual("", f.rtbResources.Text)
+
+        f.smnuCompileDecompile.PerformClick()
+        Assert.Equal("UNTITLED.EQU", Editor.modPublic.EQUFileName)
+        Assert.Contains("I2", f.rtbEditor.Text)
+        Assert.True(f.rtbEditor.Modified)
+        f.rtbEditor.Modified = False
+
+        f.rtbEditor.Text = "O1 = I2" & vbLf & "O3 = I4"
+        f.rtbCompiler.Text = "Line(2) - Error: x"
+        f.rtbCompiler.Select(3, 0)
+        Handler(f, "rtbCompiler_DoubleClick", f.rtbCompiler)
+        Assert.Equal("O3 = I4", f.rtbEditor.SelectedText)
+    End Sub
+
+    ' E9: the show/hide menus toggle their panes and texts; Autocomplete toggles its setting.
+    <Fact>
+    Public Sub OptionsAndPanes()
+        Dim f As Editor.frmIDE = IDE()
+        Dim shown As Boolean = f.tabKeywords.Visible
+        f.smnuCompileKeyword.PerformClick()
+        Assert.NotEqual(shown, f.tabKeywords.Visible)
+        f.smnuCompileKeyword.PerformClick()
+        Assert.Equal(shown, f.tabKeywords.Visible)
+        Assert.Equal(Editor.modLanguage.LMsg(Editor.modPublic.LMsgNum.LMSG_HIDE_HINTS), f.smnuCompileKeyword.Text)
+
+        Dim defines As Boolean = f.lstDefine.Visible
+        f.tsbDefines.PerformClick()
+        Assert.NotEqual(defines, f.lstDefine.Visible)
+        f.tsbDefines.PerformClick()
+
+        Dim auto As Boolean = Editor.modPublic.UserAutoCenabled
+        f.smnuOptionsAutocomplete.PerformClick()
+        Assert.NotEqual(auto, Editor.modPublic.UserAutoCenabled)
+        Assert.Equal(Editor.modPublic.UserAutoCenabled, f.smnuOptionsAutocomplete.Checked)
+        f.smnuOptionsAutocomplete.PerformClick()
+
+        Editor.modPublic.UserFont.Size = 12
+        f.SetFont()
+        Assert.Equal(12.0F, f.rtbEditor.Font.Size)
+    End Sub
+
+    ' E11: Disable switches the driver off, the status bar and the saved setting follow it.
+    <Fact>
+    Public Sub CommunicationDisable()
+        Dim f As Editor.frmIDE = IDE()
+        DXPDriver.clsDriver.ComSettings = "COM1:115200,N,8,1"
+        f.smnuCommDisable.PerformClick()
+        Assert.Equal("", DXPDriver.clsDriver.ComSettings)
+        Assert.False(DXPDriver.clsDriver.RemoteIPEnabled)
+        Assert.Equal("", f.Settings)
+        Handler(f, "tmrStatus_Tick", Nothing)
+        Assert.Equal(Editor.modLanguage.LMsg(Editor.modPublic.LMsgNum.LMSG_CONNECTION_CLOSED), f.sbCom.Text)
+        Assert.Equal(Editor.modLanguage.LMsg(Editor.modPublic.LMsgNum.LMSG_INSERT), f.sbINS.Text)
+        DXPDriver.clsDriver.ComSettings = "COM1:115200,N,8,1"
+    End Sub
+
+    ' E2: printing runs over as many pages as the text needs.
+    <Fact>
+    Public Sub PrintPages()
+        Dim f As Editor.frmIDE = IDE()
+        Dim c As New Printing.PreviewPrintController
+        GetType(Editor.frmIDE).GetField("PrintOutput", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(f, String.Join(vbCrLf, Enumerable.Repeat("O1 = I2", 300)))
+        f.prnDocument.PrintController = c
+        f.prnDocument.Print()
+        Assert.True(c.GetPreviewPageInfo().Length > 1)
+    End Sub
+
+End Class
