@@ -79,6 +79,7 @@ Public Class EditorTests
         Editor.modPublic.UserPosition.Width = 640
         Editor.modPublic.UserRecentFile(2) = "x.EQU"
         Editor.modPublic.UserAutoCenabled = False
+        Dim com As String = DXPDriver.clsDriver.ComSettings
         DXPDriver.clsDriver.ComSettings = "COM7:9600,N,8,1"
         Editor.modFiles.SaveINIFile()
 
@@ -98,6 +99,7 @@ Public Class EditorTests
         Assert.Equal("COM7:9600,N,8,1", Editor.modPublic.UserCOMSettings)
         File.Delete(Path.Combine(Path.GetDirectoryName(GetType(Editor.frmIDE).Assembly.Location), "LorbeTro.ini"))
         Editor.modPublic.UserAutoCenabled = True
+        DXPDriver.clsDriver.ComSettings = com
     End Sub
 
     ' E3: Comment / Uncomment and TAB / UnTAB work on every line of the selection, and the text
@@ -107,17 +109,17 @@ Public Class EditorTests
         Dim f As Editor.frmIDE = IDE()
         f.smnuFileNew.PerformClick()
         f.rtbEditor.Text = "O1 = I2" & vbLf & "O3 = I4"
-        f.rtbEditor.SelectAll()
+        f.smnuEditSelectAll.PerformClick()
         f.smnuEditComment.PerformClick()
         Assert.Equal("//O1 = I2" & vbLf & "//O3 = I4", f.rtbEditor.Text)
-        f.rtbEditor.SelectAll()
+        f.smnuEditSelectAll.PerformClick()
         f.smnuEditUncomment.PerformClick()
         Assert.Equal("O1 = I2" & vbLf & "O3 = I4", f.rtbEditor.Text)
 
-        f.rtbEditor.SelectAll()
+        f.smnuEditSelectAll.PerformClick()
         Editor.modSyntaxColor.TABBlock(f.rtbEditor, f.rtbColor)
         Assert.Equal(vbTab & "O1 = I2" & vbLf & vbTab & "O3 = I4", f.rtbEditor.Text)
-        f.rtbEditor.SelectAll()
+        f.smnuEditSelectAll.PerformClick()
         Editor.modSyntaxColor.UnTABBlock(f.rtbEditor, f.rtbColor)
         Assert.Equal("O1 = I2" & vbLf & "O3 = I4", f.rtbEditor.Text)
 
@@ -141,6 +143,7 @@ Public Class EditorTests
         Dim r As Editor.frmReplace = Editor.My.MyProject.Forms.frmReplace
         r.txtFind.Text = "I2"
         r.txtReplace.Text = "I9"
+        r.Show()
         r.btnReplace.PerformClick()
         Assert.Equal("O1 = I9" & vbLf & "O3 = I2", f.rtbEditor.Text)
         Assert.Equal(13, f.rtbEditor.SelectionStart)
@@ -172,12 +175,26 @@ Public Class EditorTests
         Assert.StartsWith("LAMPO1 = I2", f.rtbEditor.Text)
     End Sub
 
+    ' E6: Convert from DEFINE adds, below the equation under the caret, the same equation with
+    ' the defines replaced by their addresses.
+    <Fact>
+    Public Sub ConvertFromDefine()
+        Dim f As Editor.frmIDE = IDE()
+        f.smnuFileNew.PerformClick()
+        f.rtbEditor.Text = "DEFINE LAMP O1.1" & vbLf & "DEFINE KEY I2.1" & vbLf & "LAMP = KEY" & vbLf
+        f.rtbEditor.Select(f.rtbEditor.GetFirstCharIndexFromLine(2) + 2, 0)
+        f.smnuPopupConvertFromDEFINE.PerformClick()
+        Assert.StartsWith("DEFINE LAMP O1.1" & vbLf & "DEFINE KEY I2.1" & vbLf & "LAMP = KEY" & vbLf, f.rtbEditor.Text)
+        Assert.Contains("O1.1 = I2.1", f.rtbEditor.Text)
+        f.rtbEditor.Modified = False
+    End Sub
+
     ' E7 / E8: Compile shows the result pane with the result and the resources; an error line
     ' double-clicked selects its line in the editor; Decompile brings the program back, unsaved.
     <Fact>
     Public Sub CompileAndDecompile()
         Dim f As Editor.frmIDE = IDE()
-        Dim p As String = TempFile("O1 = I2" & vbCrLf)
+        Dim p As String = TempFile("O1.1 = I2.1" & vbCrLf)
         f.smnuFileNew.PerformClick()
         f.ssmnuFileRecent1.Text = "&1: " & p
         f.ssmnuFileRecent1.PerformClick()
@@ -185,7 +202,7 @@ Public Class EditorTests
 
         f.Compile(False)
         Assert.False(f.splEditor.Panel2Collapsed)
-        Assert.Equal(0, LorvoNia.clsCompiler.CompilerError)
+        Assert.True(LorvoNia.clsCompiler.CompilerError = 0, f.rtbCompiler.Text)
         Assert.NotEqual("", f.rtbCompiler.Text)
         Assert.NotEqual("", f.rtbResources.Text)
 
@@ -233,7 +250,9 @@ Public Class EditorTests
     <Fact>
     Public Sub CommunicationDisable()
         Dim f As Editor.frmIDE = IDE()
-        DXPDriver.clsDriver.ComSettings = "COM1:115200,N,8,1"
+        Dim com As String = DXPDriver.clsDriver.ComSettings
+        DXPDriver.clsDriver.ComSettings = "COM2:9600,N,8,1"
+        DXPDriver.clsDriver.RemoteIPEnabled = True
         f.smnuCommDisable.PerformClick()
         Assert.Equal("", DXPDriver.clsDriver.ComSettings)
         Assert.False(DXPDriver.clsDriver.RemoteIPEnabled)
@@ -241,18 +260,53 @@ Public Class EditorTests
         Handler(f, "tmrStatus_Tick", Nothing)
         Assert.Equal(Editor.modLanguage.LMsg(Editor.modPublic.LMsgNum.LMSG_CONNECTION_CLOSED), f.sbCom.Text)
         Assert.Equal(Editor.modLanguage.LMsg(Editor.modPublic.LMsgNum.LMSG_INSERT), f.sbINS.Text)
-        DXPDriver.clsDriver.ComSettings = "COM1:115200,N,8,1"
+        DXPDriver.clsDriver.ComSettings = com
     End Sub
 
-    ' E2: printing runs over as many pages as the text needs.
+    ' E13: an unhandled error shows the Editor's error report (frmErrorHandler); Continue goes on.
+    <Fact>
+    Public Sub UnhandledErrorShowsReport()
+        Dim f As Editor.frmIDE = IDE()
+        Dim report As String = ""
+        Dim t As New Timer With {.Interval = 300}
+        AddHandler t.Tick, Sub()
+                               For Each frm As Form In Application.OpenForms
+                                   If TypeOf frm Is Editor.frmErrorHandler Then
+                                       report = CType(frm, Editor.frmErrorHandler).rtbError.Text
+                                       CType(frm, Editor.frmErrorHandler).btnContinue.PerformClick()
+                                       t.Stop()
+                                       Exit For
+                                   ElseIf frm.Modal Then
+                                       frm.Close()
+                                       t.Stop()
+                                       Exit For
+                                   End If
+                               Next
+                           End Sub
+        t.Start()
+        Application.OnThreadException(New InvalidOperationException("boom"))
+        t.Stop()
+        Assert.StartsWith("Unhandled Exception: boom", report)
+        Assert.True(f.Visible)
+    End Sub
+
+    ' E2: printing goes over as many pages as the text needs, and starts again for each print.
     <Fact>
     Public Sub PrintPages()
         Dim f As Editor.frmIDE = IDE()
-        Dim c As New Printing.PreviewPrintController
+        Dim pages As Integer
+        Dim bmp As New Bitmap(850, 1100)
+        Dim e As New Printing.PrintPageEventArgs(Graphics.FromImage(bmp), New Rectangle(50, 50, 750, 1000), New Rectangle(0, 0, 850, 1100), Nothing)
         GetType(Editor.frmIDE).GetField("PrintOutput", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(f, String.Join(vbCrLf, Enumerable.Repeat("O1 = I2", 300)))
-        f.prnDocument.PrintController = c
-        f.prnDocument.Print()
-        Assert.True(c.GetPreviewPageInfo().Length > 1)
+        For Each run As Integer In {1, 2}
+            GetType(Editor.frmIDE).GetMethod("prnDocument_BeginPrint", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, New Object() {f.prnDocument, New Printing.PrintEventArgs})
+            pages = 0
+            Do
+                pages += 1
+                GetType(Editor.frmIDE).GetMethod("prnDocument_PrintPage", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, New Object() {f.prnDocument, e})
+            Loop While e.HasMorePages And pages < 100
+            Assert.InRange(pages, 2, 99)
+        Next
     End Sub
 
 End Class

@@ -71,9 +71,12 @@ Public Class ProgramFormsTests
             RemoveHandler clsProgram.DecompileEqu, AddressOf OnDecompile
             clsProgram.frmRd.Hide()
         End Try
-        ' The read-back holds the whole sample bus; the module's declaration and its equations,
-        ' which follow its header, compile to the image that was programmed.
+        ' The read-back holds the whole sample bus and compiles as it stands; the module's
+        ' declaration and its equations, which follow its header, compile to the image that was
+        ' programmed.
         Assert.Contains("DF4RP = ( O73 )", Decompiled)
+        Compile(Decompiled)
+        Assert.Equal(0, clsCompiler.CompilerError())
         Dim equ As String = Decompiled.Substring(Decompiled.IndexOf("// Output module O73"))
         equ = equ.Substring(equ.IndexOf(vbCrLf, equ.IndexOf(vbCrLf) + 2) + 2)
         If equ.Contains("////") Then equ = equ.Substring(0, equ.IndexOf("////"))
@@ -155,14 +158,17 @@ Public Class ProgramFormsTests
 
     <Fact>
     Public Sub DFCTSchedulerEditsADayAndProgramsIt()
+        ' The DFCT form reads the module (the sample bus has one at 55); the scheduler then takes
+        ' the module address from the memory read, byte 0.
+        clsProgram.ShowDFCT(&H9F)
+        Ctl(Of TextBox)(clsProgram.frmCT, "txtAdd").Text = "55"
+        Ctl(Of Button)(clsProgram.frmCT, "btnRead").PerformClick()
+        clsProgram.frmCT.Hide()
         Dim f As Form = clsProgram.frmCTSch
         f.Show()
-        ' The scheduler takes the module address from DFCTEEPROM(0), which its Read keeps; the
-        ' DFCT of the sample bus answers at 55.
         Dim tue As ucDFCTDay = Ctl(Of ucDFCTDay)(f, "ucTueW")
         ' Tuesday winter, slot 5 (02:30): byte 88 + 12 + 1, bits 2-3.
         tue.Level(5) = 2
-        SetCommand(f, 55)
         Ctl(Of Button)(f, "btnProgram").PerformClick()
         Assert.Equal(Msg(2), Ctl(Of Label)(f, "lblStatus").Text)
         Assert.Equal(8, BusByte(&H60, 55, 101) And &HC)
@@ -170,13 +176,6 @@ Public Class ProgramFormsTests
         Ctl(Of Button)(f, "btnRead").PerformClick()
         Assert.Equal(CByte(2), tue.Level(5))
         f.Hide()
-    End Sub
-
-    ''' <summary>DFCTEEPROM(0) holds the address the scheduler talks to (set by frmDFCTCfg).</summary>
-    Private Shared Sub SetCommand(f As Form, a As Byte)
-        Dim m As Type = GetType(clsProgram).Assembly.GetType("Program.modPublic")
-        Dim ee As Byte() = CType(m.GetField("DFCTEEPROM").GetValue(Nothing), Byte())
-        ee(0) = a
     End Sub
 
     Private Defines As New List(Of String)

@@ -39,9 +39,65 @@ Public Class ProgramTests
         Return c.Text
     End Function
 
+    ' Runs one of the form's own event handlers, as its Handles clause would.
+    Private Shared Sub Handler(ByVal f As Object, ByVal name As String, ByVal ParamArray args() As Object)
+        f.GetType().GetMethod(name, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(f, args)
+    End Sub
+
+    ' Clicks the form's button, answers the message box it asks with the button named answer and
+    ' returns the message.
+    Private Shared Function ClickAnswering(ByVal f As Form, ByVal button As String, ByVal answer As String) As String
+        Dim msg As String = Nothing
+        Dim t As New Timer With {.Interval = 100}
+        AddHandler t.Tick, Sub()
+                               For Each m As Form In Application.OpenForms
+                                   If m.GetType().Name = "MessageBoxForm" Then
+                                       For Each b As Control In m.Controls
+                                           If TypeOf b Is Button AndAlso b.Text.Replace("&", "") = answer Then
+                                               t.Stop()
+                                               msg = CStr(m.GetType().GetField("msgbox_text", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(m))
+                                               CType(b, Button).PerformClick()
+                                               Return
+                                           End If
+                                       Next
+                                   End If
+                               Next
+                           End Sub
+        t.Start()
+        Click(f, button)
+        t.Dispose()
+        Return msg
+    End Function
+
+    ' Answers the form's next file dialog with path, from a timer that runs inside the dialog's
+    ' modal loop (the dialog of Mono's Windows Forms), then clicks the form's button.
+    Private Shared Sub ClickWithFile(ByVal f As Form, ByVal button As String, ByVal dialog As String, ByVal path As String)
+        Dim dlg As FileDialog = CType(f.GetType().GetProperty(dialog, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic).GetValue(f, Nothing), FileDialog)
+        Dim t As New Timer With {.Interval = 100}
+        AddHandler t.Tick, Sub()
+                               Dim fld As Form = CType(GetType(FileDialog).GetField("form", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(dlg), Form)
+                               If fld Is Nothing OrElse Not fld.Visible Then Return
+                               t.Stop()
+                               CType(GetType(FileDialog).GetField("fileNameComboBox", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(dlg), ComboBox).Text = path
+                               CType(GetType(FileDialog).GetField("openSaveButton", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(dlg), Button).PerformClick()
+                           End Sub
+        t.Start()
+        Click(f, button)
+        t.Dispose()
+    End Sub
+
+    Private Shared Function TempFile(ByVal ext As String) As String
+        Return IO.Path.Combine(IO.Path.GetTempPath(), "prog7-" & Guid.NewGuid().ToString("N") & ext)
+    End Function
+
     ' Reads the module at add, sets each field, programs, clears the fields, reads again and
     ' checks that every field came back.
     Private Shared Sub RoundTrip(ByVal f As Form, ByVal add As String, ByVal ParamArray fields() As String)
+        RoundTripTo(DONE, f, add, fields)
+    End Sub
+
+    ' The same, for forms that end programming with an empty status (done) text.
+    Private Shared Sub RoundTripTo(ByVal done As String, ByVal f As Form, ByVal add As String, ByVal ParamArray fields() As String)
         Ctl(f, "txtAdd").Text = add
         Click(f, "btnRead")
         Assert.Equal("", Status(f))
@@ -49,7 +105,7 @@ Public Class ProgramTests
             SetField(f, fields(i), fields(i + 1))
         Next
         Click(f, "btnProgram")
-        Assert.Equal(DONE, Status(f))
+        Assert.Equal(done, Status(f))
         For i As Integer = 0 To fields.Length - 1 Step 3
             SetField(f, fields(i), fields(i + 2))
         Next
@@ -125,12 +181,207 @@ Public Class ProgramTests
         Assert.Equal("Incompatible version at address 32", Status(f))
         f.Hide()
         clsProgram.ShowDFLS20()
-        RoundTrip(clsProgram.frmLS20, "33", "txtKi", "0.500", "", "chkOutput", "1", "0")
+        RoundTrip(clsProgram.frmLS20, "32", "txtKi", "0.500", "", "chkOutput", "1", "0")
         clsProgram.frmLS20.Hide()
     End Sub
 
     <Fact>
-    Public Sub WrongOrEmptyAddress_ShowsFormsOwnMessage()
+    Public Sub DFCCII_ReadChangeProgramReadBack_SaveLoadRoundTrip()
+        clsProgram.ShowDFCCII()
+        Dim f As Form = clsProgram.frmCC2
+        RoundTrip(f, "97", "txtTOff", "30", "", "txtTh1", "1500", "", "txtLoad2", "Oven", "")
+        Dim file As String = TempFile(".CC")
+        ClickWithFile(f, "btnSave", "dlgSave", file)
+        Assert.True(IO.File.Exists(file))
+        SetField(f, "txtTh1", "0")
+        SetField(f, "txtLoad2", "")
+        ClickWithFile(f, "btnLoad", "dlgOpen", file)
+        Assert.Equal("1500", GetField(f, "txtTh1"))
+        Assert.Equal("Oven", GetField(f, "txtLoad2"))
+        IO.File.Delete(file)
+        f.Hide()
+    End Sub
+
+    <Fact>
+    Public Sub DFTZ_GridEditIsClamped_ProgramDefaultReadBack()
+        clsProgram.ShowDFTZ()
+        Dim f As Form = clsProgram.frmTZ
+        Dim grid As DataGridView = CType(Ctl(f, "dgvSetpoint"), DataGridView)
+        Ctl(f, "txtAdd").Text = "60"
+        Click(f, "btnRead")
+        Assert.Equal("", Status(f))
+        ' A winter setpoint typed above 35.5 is stored as 35.5.
+        Handler(f, "dgvSetPoint_CellDoubleClick", grid, New DataGridViewCellEventArgs(0, 0))
+        Ctl(f, "txtValue").Text = "40"
+        Handler(f, "txtValue_KeyPress", Ctl(f, "txtValue"), New KeyPressEventArgs(ChrW(13)))
+        Assert.Equal("35.5", grid(0, 0).Value.ToString)
+        SetField(f, "txtHystHw", "0.8")
+        Click(f, "btnProgram")
+        Assert.Equal(DONE, Status(f))
+        Click(f, "btnDefault")
+        Assert.Equal("22.0", grid(0, 0).Value.ToString)
+        Click(f, "btnRead")
+        Assert.Equal("35.5", grid(0, 0).Value.ToString)
+        Assert.Equal("0.8", GetField(f, "txtHystHw"))
+        f.Hide()
+    End Sub
+
+    <Fact>
+    Public Sub DFCT_ReadChangeProgramReadBack_SaveLoadRoundTrip_Log()
+        clsProgram.ShowDFCT(159)
+        Dim f As Form = clsProgram.frmCT
+        RoundTrip(f, "55", "txtHystHw", "1.5", "", "txtDelta2w", "3.0", "")
+        Dim file As String = TempFile(".dck")
+        ClickWithFile(f, "btnSave", "dlgSave", file)
+        Click(f, "btnDefault")
+        Assert.NotEqual("1.5", GetField(f, "txtHystHw"))
+        ClickWithFile(f, "btnLoad", "dlgOpen", file)
+        Assert.Equal("1.5", GetField(f, "txtHystHw"))
+        Assert.Equal("3.0", GetField(f, "txtDelta2w"))
+        IO.File.Delete(file)
+        f.Hide()
+        ' The temperature log reads the same module (the scheduler opens it modally).
+        Dim lg As New frmDFCTLog
+        lg.SetTargetId = &H9F
+        lg.Show()
+        Click(lg, "btnRead")
+        Assert.Equal("", Status(lg))
+        lg.Hide()
+    End Sub
+
+    <Fact>
+    Public Sub DFCK3_EditDayProgramClearReadBack_SaveLoadRoundTrip()
+        clsProgram.ShowDFCK3()
+        Dim f As Form = clsProgram.frmCK3
+        Dim grid As DataGridView = CType(Ctl(f, "dgvDFCK"), DataGridView)
+        Ctl(f, "txtAdd").Text = "126"
+        Click(f, "btnRead")
+        Assert.Equal("", Status(f))
+        ' Monday's first period starts at 07:59 (minutes above 59 are cut to 59), and its stop
+        ' time is raised to the start.
+        Handler(f, "dgvDFCK_CellDoubleClick", grid, New DataGridViewCellEventArgs(0, 0))
+        Ctl(f, "txtValue").Text = "7"
+        Handler(f, "txtValue_KeyPress", Ctl(f, "txtValue"), New KeyPressEventArgs(ChrW(13)))
+        Ctl(f, "txtValue").Text = "75"
+        Handler(f, "txtValue_KeyPress", Ctl(f, "txtValue"), New KeyPressEventArgs(ChrW(13)))
+        Assert.Equal("07", grid(0, 0).Value)
+        Assert.Equal("59", grid(1, 0).Value)
+        Assert.Equal("07", grid(3, 0).Value)
+        CType(Ctl(f, "optMondayOn"), RadioButton).PerformClick()
+        Click(f, "btnProgram")
+        Assert.Equal(DONE, Status(f))
+        Click(f, "btnClear")
+        Assert.Equal("00", grid(0, 0).Value)
+        Assert.Equal("1", GetField(f, "optMondayAuto"))
+        Click(f, "btnRead")
+        Assert.Equal("07", grid(0, 0).Value)
+        Assert.Equal("1", GetField(f, "optMondayOn"))
+        Dim file As String = TempFile(".dck")
+        ClickWithFile(f, "btnSave", "dlgSave", file)
+        Click(f, "btnClear")
+        ClickWithFile(f, "btnLoad", "dlgOpen", file)
+        Assert.Equal("07", grid(0, 0).Value)
+        Assert.Equal("1", GetField(f, "optMondayOn"))
+        IO.File.Delete(file)
+        f.Hide()
+    End Sub
+
+    <Fact>
+    Public Sub DFMBC_ReadChangeProgramClearReadBack()
+        clsProgram.ShowDFMBC()
+        Dim f As Form = clsProgram.frmMBC
+        Dim grid As DataGridView = CType(Ctl(f, "dgvIV"), DataGridView)
+        Ctl(f, "txtAdd").Text = "68"
+        Click(f, "btnRead")
+        Assert.Equal("", Status(f))
+        SetField(f, "txtPoll", "500")
+        SetField(f, "txtRTUAddress", "12")
+        grid(0, 0).Value = "5"
+        grid(0, 1).Value = "!v12.4"
+        Click(f, "btnProgram")
+        Assert.Equal(DONE, Status(f))
+        Click(f, "btnClear")
+        Assert.Equal("200", GetField(f, "txtPoll"))
+        Assert.Equal("", grid(0, 1).Value)
+        Click(f, "btnRead")
+        Assert.Equal("500", GetField(f, "txtPoll"))
+        Assert.Equal("12", GetField(f, "txtRTUAddress"))
+        Assert.Equal("5", grid(0, 0).Value.ToString)
+        Assert.Equal("!V12.4", grid(0, 1).Value.ToString)
+        f.Hide()
+    End Sub
+
+    ' Empties the slots, puts list entry item into slot, programs, empties again and reads back.
+    Private Shared Function AssignSlot(ByVal f As Form, ByVal add As String, ByVal item As Integer, ByVal slot As Integer) As String
+        Ctl(f, "txtAdd").Text = add
+        Click(f, "btnDefault")
+        Dim lst As ListBox = CType(Ctl(f, "lstDefault"), ListBox)
+        lst.SelectedIndex = item
+        Click(f, "btnAdd" & slot)
+        Assert.Equal(CStr(lst.SelectedItem), GetField(f, "txtMemorize" & slot))
+        Click(f, "btnProgram")
+        Assert.Equal(DONE, Status(f))
+        Click(f, "btnDefault")
+        Assert.Equal("", GetField(f, "txtMemorize" & slot))
+        Click(f, "btnRead")
+        Return GetField(f, "txtMemorize" & slot)
+    End Function
+
+    <Fact>
+    Public Sub DFANA_DFANAM_AssignProgramReadBack_SaveLoadRoundTrip()
+        clsProgram.ShowDFANA()
+        Dim f As Form = clsProgram.frmANA
+        Assert.Equal("Frequency", AssignSlot(f, "107", 13, 3))
+        Dim file As String = TempFile(".ANA")
+        ClickWithFile(f, "btnSave", "dlgSave", file)
+        Click(f, "btnDefault")
+        ClickWithFile(f, "btnLoad", "dlgOpen", file)
+        Assert.Equal("Frequency", GetField(f, "txtMemorize3"))
+        IO.File.Delete(file)
+        f.Hide()
+        clsProgram.ShowDFANAM()
+        Dim lst As ListBox = CType(Ctl(clsProgram.frmANAM, "lstDefault"), ListBox)
+        Assert.Equal(CStr(lst.Items(5)), AssignSlot(clsProgram.frmANAM, "109", 5, 7))
+        clsProgram.frmANAM.Hide()
+    End Sub
+
+    <Fact>
+    Public Sub DALI_DALI64_ReadChangeProgramReadBack()
+        clsProgram.ShowDFDALI()
+        RoundTripTo("", clsProgram.frmDALI, "92", "chkAddress", "1", "0", "chkReg", "1", "0")
+        clsProgram.frmDALI.Hide()
+        clsProgram.ShowDFDALI64()
+        RoundTripTo("", clsProgram.frmDALI64, "93", "chkAddress", "1", "0", "chkAddress1", "1", "0", "chkReg", "1", "0")
+        clsProgram.frmDALI64.Hide()
+    End Sub
+
+    <Fact>
+    Public Sub DFWRX_ReadProgramAcquire_DeleteTransmitterReadBack()
+        ' Transmitter 2 of the DFWRX holds the code 04 03 02 01.
+        For i As Integer = 0 To 3
+            DXPDriver.clsDriver.Transmit(&H66, 43, CByte(20 + i), CByte(i + 1))
+            DXPDriver.clsDriver.Process()
+        Next
+        clsProgram.ShowDFWRX()
+        Dim f As Form = clsProgram.frmWRX
+        Dim grid As DataGridView = CType(Ctl(f, "dgvMemory"), DataGridView)
+        Ctl(f, "txtAdd").Text = "43"
+        Click(f, "btnRead")
+        Assert.Equal("67305985", grid(5, 1).Value)
+        Click(f, "btnProgram")
+        Assert.Equal(DONE, Status(f))
+        Click(f, "btnAcquire")
+        Assert.Equal("", Status(f))
+        Assert.Equal("This channel of the DFWRX will be cleared. Continue?", ClickAnswering(f, "btnDelete2", "Yes"))
+        Assert.Equal(DONE, Status(f))
+        grid(5, 1).Value = "x"
+        Click(f, "btnRead")
+        Assert.Equal("", grid(5, 1).Value)
+        f.Hide()
+    End Sub
+
+    <Fact>
+    Public Sub WrongAddressOrField_ShowsFormsOwnMessage()
         clsProgram.ShowDFIR()
         Dim f As Form = clsProgram.frmIR
         Ctl(f, "txtAdd").Text = "200"
@@ -141,10 +392,36 @@ Public Class ProgramTests
         Click(f, "btnProgram")
         Assert.Equal("Incompatible module at address 85", Status(f))
         f.Hide()
+        ' A recall input that is not I or V address.point is refused before anything is sent.
+        clsProgram.ShowDFTZ()
+        Ctl(clsProgram.frmTZ, "txtAdd").Text = "200"
+        SetField(clsProgram.frmTZ, "txtISP1", "X5.1")
+        Assert.Equal("Wrong value", ClickAnswering(clsProgram.frmTZ, "btnProgram", "OK"))
+        Assert.NotEqual("No answer from module 200", Status(clsProgram.frmTZ))
+        SetField(clsProgram.frmTZ, "txtISP1", "")
+        clsProgram.frmTZ.Hide()
     End Sub
 
     <Fact>
-    Public Sub Address_GivesModuleInLearnModeANewAddress()
+    Public Sub AddressBox_IsClampedAndNamesTheAddressesItCovers()
+        clsProgram.ShowDFANAM()
+        Dim f As Form = clsProgram.frmANAM
+        Dim txt As Control = Ctl(f, "txtAdd")
+        txt.Text = "300"
+        Handler(f, "txtAdd_LostFocus", txt, EventArgs.Empty)
+        Assert.Equal("255", txt.Text)
+        txt.Text = "251"
+        Handler(f, "txtAdd_LostFocus", txt, EventArgs.Empty)
+        Assert.Equal("Addresses 251 - 254", Ctl(f, "grpAddress0").Text)
+        Assert.Equal("Address 255", Ctl(f, "grpAddress1").Text)
+        Assert.Equal("Addresses over 255", Ctl(f, "grpAddress2").Text)
+        txt.Text = "1"
+        Handler(f, "txtAdd_LostFocus", txt, EventArgs.Empty)
+        f.Hide()
+    End Sub
+
+    <Fact>
+    Public Sub Address_GivesAModuleInLearnModeOrAtAnOldAddressANewAddress()
         Dim f As New frmAddress
         f.Show()
         SetField(f, "chkModify", "0")
@@ -157,6 +434,19 @@ Public Class ProgramTests
         DXPDriver.clsDriver.Transmit(&H6F, 140, &H33, &H33)
         DXPDriver.clsDriver.Process()
         Assert.Equal(&H42, CInt(DXPDriver.clsDriver.RxData(2)))
+        ' An input module moved from an old address to a new one answers at the new one.
+        f = New frmAddress
+        f.Show()
+        SetField(f, "chkModify", "1")
+        SetField(f, "optDFIN", "1")
+        Ctl(f, "txtOld").Text = "111"
+        Ctl(f, "txtNew").Text = "150"
+        Click(f, "btnProgram")
+        Assert.Equal(DONE, Status(f))
+        f.Close()
+        DXPDriver.clsDriver.Transmit(&H6E, 150, &H33, &H33)
+        DXPDriver.clsDriver.Process()
+        Assert.Equal(&H10, CInt(DXPDriver.clsDriver.RxData(2)))
     End Sub
 
 End Class

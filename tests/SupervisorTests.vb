@@ -46,6 +46,30 @@ Public Class SupervisorTests
     Return t.GetField(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).GetValue(target)
   End Function
 
+  ' Answers every message box (the operator's click) while it lives, counting them.
+  Private Class MsgBoxAnswer
+    Implements IDisposable
+    Public Count As Integer
+    Public Caption As String
+    Private ReadOnly tmr As New Timer With {.Interval = 50}
+    Public Sub New(ByVal answer As DialogResult)
+      AddHandler tmr.Tick, Sub()
+                             For Each f As Form In Application.OpenForms
+                               If f.Modal AndAlso f.GetType().Name.Contains("MessageBox") AndAlso f.DialogResult = DialogResult.None Then
+                                 Count += 1
+                                 Caption = f.Text
+                                 f.DialogResult = answer
+                                 Exit For
+                               End If
+                             Next
+                           End Sub
+      tmr.Start()
+    End Sub
+    Public Sub Dispose() Implements IDisposable.Dispose
+      tmr.Dispose()
+    End Sub
+  End Class
+
   Private Shared Sub Pump(Optional ByVal ms As Integer = 50)
     Dim t As Integer = Environment.TickCount
     Do
@@ -117,13 +141,21 @@ Public Class SupervisorTests
     Maps.SaveProject()
     Assert.Equal(file & vbCrLf & file & vbCrLf, IO.File.ReadAllText(prj))
 
+    ' Closing asks to save the changed group: Cancel keeps everything open, No closes unsaved.
     back.IsModified = True
-    clsSupervisor.Close()
+    Using asked As New MsgBoxAnswer(DialogResult.Cancel)
+      clsSupervisor.Close()
+      Assert.Equal(1, asked.Count)
+      Assert.Equal("BDTools", asked.Caption)
+    End Using
     Assert.True(Maps.Visible)
     Assert.Equal(2, Groups.Count)
-    back.IsModified = False
-    clsSupervisor.Close()
-    Pump()
+    Assert.True(back.IsModified)
+    Using asked As New MsgBoxAnswer(DialogResult.No)
+      clsSupervisor.Close()
+      Pump()
+      Assert.Equal(1, asked.Count)
+    End Using
     Assert.False(Maps.Visible)
     Assert.Equal(0, Groups.Count)
     IO.File.Delete(file) : IO.File.Delete(prj)
@@ -234,14 +266,16 @@ Public Class SupervisorTests
     Next
     Assert.True(dfck And df4r)
 
+    ' The scan closes the groups built before; each new, unsaved group asks to be saved (No).
+    Dim built As Integer = Groups.Count
     Dim decompiled As Boolean
     Dim h As clsSupervisor.DecompileEventHandler = Sub() decompiled = True
     AddHandler clsSupervisor.Decompile, h
-    Try
+    Using asked As New MsgBoxAnswer(DialogResult.No)
       Item("smnuToolsFromField").PerformClick()
-    Finally
-      RemoveHandler clsSupervisor.Decompile, h
-    End Try
+      Assert.Equal(built, asked.Count)
+    End Using
+    RemoveHandler clsSupervisor.Decompile, h
     Assert.True(decompiled)
     Assert.Equal(CByte(72), LorvoNia.clsCompiler.DFOUTMemory(72, 0))
     Assert.Equal(CByte(&H42), LorvoNia.clsCompiler.DFOUTMemory(72, 14))

@@ -421,9 +421,9 @@ Partial Module modDecompiler
                         i = CByte(i + 4)
                     Case &H8A
                         s += "DFMB-C = ( I" & Format(i + 0, "") & ", I" & Format(i + 1, "") & ", O" & Format(i + 0, "") & ", O" & Format(i + 1, "") & " )" & vbCrLf
-                        ' The scan resumes at i + 5, although only i and i + 1 appear in the
-                        ' declaration.
-                        i = CByte(i + 4)
+                        ' DFMB-C spans two addresses (as the compiler claims them), so the scan
+                        ' resumes at i + 2.
+                        i = CByte(i + 1)
                     Case &H6A
                         s += "DFIGLASS/CT = ( I" & Format(i + 0, "") & ", I" & Format(i + 1, "")
                         ' An output type of &H7A at i + 5 selects the long form: three more

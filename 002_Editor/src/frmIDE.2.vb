@@ -53,7 +53,7 @@ Partial Public Class frmIDE
             ' defList is the same object already bound, so it must be unbound and rebound to show
             ' the new entry.
             lstDefine.DataSource = Nothing
-            lstDefine.DataSource = defList
+            lstDefine.DataSource = defList.ToArray
         End If
     End Sub
 
@@ -91,7 +91,7 @@ Partial Public Class frmIDE
             ' Rebinding the same list instance does not refresh the ListBox, so DataSource is
             ' cleared first to force a reload of defList.
             lstDefine.DataSource = Nothing
-            lstDefine.DataSource = defList
+            lstDefine.DataSource = defList.ToArray
             ' &HB9 is EM_SETMODIFY. A wParam of 1 marks the editor as modified, so the read-back
             ' program counts as unsaved even though it was loaded, not typed.
             rtbEditor.Modified = True

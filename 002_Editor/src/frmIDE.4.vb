@@ -26,7 +26,7 @@ Partial Public Class frmIDE
             ' Setting DataSource to Nothing first forces the ListBox to rebind. Assigning the same
             ' list object again would not refresh the items.
             lstDefine.DataSource = Nothing
-            lstDefine.DataSource = defList
+            lstDefine.DataSource = defList.ToArray
             ' This is the same placeholder name that Save As assigns before saving.
             EQUFileName = "UNTITLED.EQU"
 
@@ -178,7 +178,7 @@ Partial Public Class frmIDE
     End Sub
 
     Private Sub smnuEditSelectAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles smnuEditSelectAll.Click
-        rtbEditor.SelectAll()
+        rtbEditor.Select(0, rtbEditor.TextLength)
     End Sub
 
     Private Sub smnuEditComment_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles smnuEditComment.Click, _
@@ -331,6 +331,8 @@ Partial Public Class frmIDE
 
     Private Sub smnuProgRead_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles smnuProgRead.Click, _
         tsbProgRead.Click
+        RemoveHandler clsProgram.DecompileEqu, AddressOf Decompile
+        AddHandler clsProgram.DecompileEqu, AddressOf Decompile
         clsProgram.ShowRead()
         BringToFront()
     End Sub

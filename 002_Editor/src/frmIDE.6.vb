@@ -327,7 +327,7 @@ Partial Public Class frmIDE
             If sKey <> "" And Not defList.Contains(sKey) Then defList.Add(sKey)
         Next
         lstDefine.DataSource = Nothing
-        lstDefine.DataSource = defList
+        lstDefine.DataSource = defList.ToArray
     End Sub
 
 #End Region

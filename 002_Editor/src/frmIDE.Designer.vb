@@ -344,6 +344,7 @@ Partial Class frmIDE
         'tbEditor
         '
         Me.tbEditor.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.tsbNew, Me.tsbOpen, Me.tsbSave, Me.toolStripSeparator6, Me.tsbCut, Me.tsbCopy, Me.tsbPaste, Me.toolStripSeparator7, Me.tsbUndo, Me.tsbRedo, Me.ToolStripSeparator10, Me.tsbFind, Me.ToolStripSeparator9, Me.tsbCompile, Me.tsbDecompile, Me.tsbResults, Me.tsbResources, Me.tsbKeywords, Me.tsbDefines, Me.ToolStripSeparator11, Me.tsbFont, Me.tsbColors, Me.tsbLanguage, Me.ToolStripSeparator5, Me.tsbCommEnable, Me.tsbCommDisable, Me.ToolStripSeparator12, Me.tsbProgAddress, Me.tsbProgProgram, Me.tsbProgRead, Me.ToolStripSeparator13, Me.tsbSpy, Me.tsbMemory, Me.tsbSend, Me.tsbLogger, Me.ToolStripSeparator15, Me.tsbApp, Me.tslUSB})
+        Me.tbEditor.LayoutStyle = System.Windows.Forms.ToolStripLayoutStyle.Flow
         Me.tbEditor.Location = New System.Drawing.Point(0, 24)
         Me.tbEditor.Name = "tbEditor"
         Me.tbEditor.Size = New System.Drawing.Size(1000, 25)

@@ -36,7 +36,7 @@ Module modEditor
         Dim r As Integer
         Dim h As New HandleRef(rtb, rtb.Handle)
 
-        r = Array.IndexOf(New String() {"Unknown", "Typing", "Delete", "DragDrop", "Cut", "Paste"}, rtb.UndoActionName)
+        r = Math.Max(0, Array.IndexOf(New String() {"Unknown", "Typing", "Delete", "DragDrop", "Cut", "Paste"}, rtb.UndoActionName))
         Select Case r
             Case 0
                 ' Result 0 means undo step by step until the 198 message turns nonzero or nothing
@@ -56,7 +56,7 @@ Module modEditor
         Dim r As Integer
         Dim h As New HandleRef(rtb, rtb.Handle)
 
-        r = Array.IndexOf(New String() {"Unknown", "Typing", "Delete", "DragDrop", "Cut", "Paste"}, rtb.RedoActionName)
+        r = Math.Max(0, Array.IndexOf(New String() {"Unknown", "Typing", "Delete", "DragDrop", "Cut", "Paste"}, rtb.RedoActionName))
         Select Case r
             Case 0
                 ' Mirrors Undo: result 0 redoes repeatedly as one group, 1 to 5 redo once.
@@ -105,7 +105,7 @@ Module modEditor
             sout = MidStr(rtb.Text, index, startin - index + 1)
             If ((InStr(sout, "\") <> 0 Or sout = "")) Then
                 index = startin + 1
-                startin = (InStr(startin + 1 + 1, i.Text, vbLf) - 1)
+                startin = (InStr(startin + 2, i.Text, vbLf) - 1)
             Else
                 Exit Do
             End If

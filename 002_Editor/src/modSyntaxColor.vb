@@ -879,9 +879,9 @@ NO_DEFINE:
             iSelStart = .SelectionStart
             ' Guards against starting the search at -1 when the selection is empty at position 0.
             If iSelStart + iSelLen - 1 < 0 Then
-                iPosNext = (InStr(0 + 1, .Text, vbLf) - 1)
+                iPosNext = (InStr(1, .Text, vbLf) - 1)
             Else
-                iPosNext = (InStr(iSelStart + iSelLen - 1 + 1, .Text, vbLf) - 1)
+                iPosNext = (InStr(iSelStart + iSelLen, .Text, vbLf) - 1)
             End If
             If iPosNext = -1 Then iPosNext = .TextLength
             If iPosNext > iSelStart And iSelStart <> 0 Then
@@ -1025,9 +1025,9 @@ NO_DEFINE:
             iSelLen += iSelStart - iPos
             iSelStart = .SelectionStart
             If iSelStart + iSelLen - 1 < 0 Then
-                iPosNext = (InStr(0 + 1, .Text, vbLf) - 1)
+                iPosNext = (InStr(1, .Text, vbLf) - 1)
             Else
-                iPosNext = (InStr(iSelStart + iSelLen - 1 + 1, .Text, vbLf) - 1)
+                iPosNext = (InStr(iSelStart + iSelLen, .Text, vbLf) - 1)
             End If
             If iPosNext = -1 Then iPosNext = .TextLength
             If iPosNext > iSelStart And iSelStart <> 0 Then

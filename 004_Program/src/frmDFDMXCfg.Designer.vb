@@ -545,6 +545,7 @@ Partial Class frmDFDMXCfg
         '
         'lblAdd
         '
+        Me.lblAdd.AutoSize = True
         Me.lblAdd.Location = New System.Drawing.Point(505, 8)
         Me.lblAdd.Name = "lblAdd"
         Me.lblAdd.Size = New System.Drawing.Size(50, 13)

@@ -242,6 +242,11 @@ Partial Public Class frmDFHCfg
         Me.Hide()
     End Sub
 
+    Private Sub frmDFHCfg_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        e.Cancel = True
+        Me.Hide()
+    End Sub
+
     Private Sub btnClearAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClear.Click
         Dim i As Integer
 

@@ -412,6 +412,21 @@ LError:
     Private Sub frmCoolCfg_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         Dim m As New Padding(0, 3, 0, 3)
 
+        'Create the data grid view rows. The columnd is created in the form design
+        Dim i As Integer
+
+        With dgvIV
+            .RowHeadersDefaultCellStyle.Padding = m             'Put some space before the strings
+            ' Row 0 is the device address, and rows 1 to 16 match the 16 byte pairs per unit.
+            .RowCount = 17
+            For i = 0 To .RowCount - 1                          'Create and fill cells
+                .Item(0, i).Value = ""
+                .Item(1, i).Value = ""
+                .Item(2, i).Value = ""
+                .Item(3, i).Value = ""
+            Next
+        End With
+
         'Fill the combo box
         cmbUnit.Items.Clear()
         cmbUnit.Items.Add("---")
@@ -435,21 +450,6 @@ LError:
         cmbBaud.Items.Add("57600")
         cmbBaud.Items.Add("115200")
         cmbBaud.SelectedIndex = 3
-
-        'Create the data grid view rows. The columnd is created in the form design
-        Dim i As Integer
-
-        With dgvIV
-            .RowHeadersDefaultCellStyle.Padding = m             'Put some space before the strings
-            ' Row 0 is the device address, and rows 1 to 16 match the 16 byte pairs per unit.
-            .RowCount = 17
-            For i = 0 To .RowCount - 1                          'Create and fill cells
-                .Item(0, i).Value = ""
-                .Item(1, i).Value = ""
-                .Item(2, i).Value = ""
-                .Item(3, i).Value = ""
-            Next
-        End With
 
         'Resize the datagridview
         With dgvIV

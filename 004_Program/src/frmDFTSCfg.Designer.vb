@@ -37,6 +37,7 @@ Partial Class frmDFTSCfg
         '
         'lblInputs
         '
+        Me.lblInputs.AutoSize = True
         Me.lblInputs.Location = New System.Drawing.Point(5, 5)
         Me.lblInputs.Name = "lblInputs"
         Me.lblInputs.Size = New System.Drawing.Size(120, 13)
@@ -54,6 +55,7 @@ Partial Class frmDFTSCfg
         '
         'lblOutputs
         '
+        Me.lblOutputs.AutoSize = True
         Me.lblOutputs.Location = New System.Drawing.Point(130, 5)
         Me.lblOutputs.Name = "lblOutputs"
         Me.lblOutputs.Size = New System.Drawing.Size(120, 13)

@@ -36,6 +36,7 @@ Partial Class frmReadDFAPP
         '
         'lblModules
         '
+        Me.lblModules.AutoSize = True
         Me.lblModules.Location = New System.Drawing.Point(5, 8)
         Me.lblModules.Name = "lblModules"
         Me.lblModules.Size = New System.Drawing.Size(90, 13)
@@ -61,6 +62,7 @@ Partial Class frmReadDFAPP
         '
         'lblEquations
         '
+        Me.lblEquations.AutoSize = True
         Me.lblEquations.Location = New System.Drawing.Point(5, 36)
         Me.lblEquations.Name = "lblEquations"
         Me.lblEquations.Size = New System.Drawing.Size(90, 13)

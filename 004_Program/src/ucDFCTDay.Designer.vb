@@ -27,6 +27,7 @@ Partial Class ucDFCTDay
         '
         'lblDay
         '
+        Me.lblDay.AutoSize = True
         Me.lblDay.Location = New System.Drawing.Point(44, 0)
         Me.lblDay.Name = "lblDay"
         Me.lblDay.Size = New System.Drawing.Size(200, 13)

@@ -238,9 +238,11 @@ Public Partial Class frmGroup
                 value = MidStr(tempStr, start, val1 - start + 1)
                 temp = ParseGrp(value, "[")
                 'Module ID
-                AddModule(ParseGrp(value, "Address="), GetModuleIDFromName(ParseGrp(value, "[")))
-                ' The new module's label and descriptions go into the last used slot, DFXXNum - 1.
-                If DFXXNum > 0 Then
+                val1 = DFXXNum
+                AddModule(ParseGrp(value, "Address="), GetModuleIDFromName(Replace(ParseGrp(value, "["), "]", "")))
+                ' The new module's label and descriptions go into the last used slot, DFXXNum - 1,
+                ' only when the module was added.
+                If DFXXNum > val1 Then
                     'Label (name) of module
                     DFXX(DFXXNum - 1).Label = ParseGrp(value, "Name=")
                     'Module descriptions
