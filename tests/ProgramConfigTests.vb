@@ -35,6 +35,25 @@ Public Class ProgramConfigTests
         Handler(f, "txtValue_KeyPress", Ctl(f, "txtValue"), New KeyPressEventArgs(ChrW(13)))
     End Sub
 
+    ' Answers the form's next file dialog with path from a timer running inside the dialog's modal
+    ' loop (Mono's FileDialog), then returns once the form's button has run.
+    Private Shared Sub ClickWithFile(ByVal f As Form, ByVal button As String, ByVal dialog As String, ByVal path As String)
+        Dim flags As Reflection.BindingFlags = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic
+        Dim pi As Reflection.PropertyInfo = f.GetType().GetProperty(dialog, flags)
+        Dim dlg As FileDialog = CType(If(pi IsNot Nothing, pi.GetValue(f, Nothing), f.GetType().GetField(dialog, flags).GetValue(f)), FileDialog)
+        Dim t As New Timer With {.Interval = 100}
+        AddHandler t.Tick, Sub()
+                               Dim dlgForm As Form = CType(GetType(FileDialog).GetField("form", flags).GetValue(dlg), Form)
+                               If dlgForm Is Nothing OrElse Not dlgForm.Visible Then Return
+                               t.Stop()
+                               CType(GetType(FileDialog).GetField("fileNameComboBox", flags).GetValue(dlg), ComboBox).Text = path
+                               CType(GetType(FileDialog).GetField("openSaveButton", flags).GetValue(dlg), Button).PerformClick()
+                           End Sub
+        t.Start()
+        Click(f, button)
+        t.Dispose()
+    End Sub
+
     <Fact>
     Public Sub DFH_PlaceModulesProgramClearReadBack_DFPWCountsUnits()
         clsProgram.ShowDFH(&HE0)
@@ -131,12 +150,74 @@ Public Class ProgramConfigTests
         RemoveHandler clsProgram.InsertEqu, h
         Assert.Contains("DFCC1.1 = (PUMP    ), V12.3, 0, 0, 255, P1" & vbCrLf, equ)
         Assert.Contains("DFCC1.W = 1500, ", equ)
-        IO.File.WriteAllText(IO.Path.Combine(New Microsoft.VisualBasic.ApplicationServices.ApplicationBase().Info.DirectoryPath, "BDTools.Tmp"), equ)
+        ' The Editor saves its text there before the form compiles it (My.Application.Info.DirectoryPath).
+        IO.File.WriteAllText(IO.Path.Combine(IO.Path.GetDirectoryName(GetType(clsProgram).Assembly.Location), "BDTools.Tmp"), equ)
         grid(1, 0).Value = ""
         Ctl(f, "txtDelayTh1").Text = "0"
         Click(f, "btnReadEqu")
         Assert.Equal("V12.3", grid(1, 0).Value)
         Assert.Equal("1500", Ctl(f, "txtDelayTh1").Text)
+        f.Hide()
+    End Sub
+
+    <Fact>
+    Public Sub DFANAM_ID_DFCC2PresetProgramsReadBack()
+        clsProgram.ShowDFANAM()
+        Dim f As Form = clsProgram.frmANAM
+        Dim lst As ListBox = CType(Ctl(f, "lstDefault"), ListBox)
+        Ctl(f, "txtAdd").Text = "109"
+        Click(f, "btnID")
+        Assert.Equal("DFANA-M - Ver.: 4.1", Status(f))
+        ' The DFCC2 preset fills slots 0-8 with the readings a DFCC2 takes (list entries 14 ... 42).
+        Click(f, "btnDFCC2")
+        Assert.Equal("Hz", Ctl(f, "txtMemorize0").Text)
+        Click(f, "btnProgram")
+        Assert.Equal("Programming done", Status(f))
+        Click(f, "btnDefault")
+        Click(f, "btnRead")
+        Assert.Equal(CStr(lst.Items(14)), Ctl(f, "txtMemorize0").Text)
+        Assert.Equal(CStr(lst.Items(4)), Ctl(f, "txtMemorize1").Text)
+        Assert.Equal(CStr(lst.Items(42)), Ctl(f, "txtMemorize8").Text)
+        Assert.Equal("", Ctl(f, "txtMemorize9").Text)
+        f.Hide()
+    End Sub
+
+    <Fact>
+    Public Sub DFART_MapCommandBuildAndFlash_SaveLoadRoundTrip()
+        clsProgram.ShowDFART()
+        Dim f As Form = clsProgram.frmART
+        Dim cmds As ListBox = CType(Ctl(f, "lstCommands"), ListBox)
+        ' Input 3.2 sends the controller's second command; the next free point is offered.
+        Ctl(f, "txtCmdAdd").Text = "3"
+        Ctl(f, "txtCmdPoint").Text = "2"
+        CType(Ctl(f, "lstCmdOn"), ListBox).SelectedIndex = 1
+        Handler(f, "lstCmdOn_DoubleClick", Ctl(f, "lstCmdOn"), EventArgs.Empty)
+        Dim n As Integer = cmds.Items.Count
+        Assert.StartsWith("   3.2  >> ", CStr(cmds.Items(n - 1)))
+        Assert.Equal("3", Ctl(f, "txtCmdAdd").Text)
+        Assert.NotEqual("2", Ctl(f, "txtCmdPoint").Text)
+        ' Program builds the image, puts the module in boot mode, writes the flash and waits for
+        ' the module to answer again.
+        Ctl(f, "txtAdd").Text = "70"
+        Click(f, "btnProgram")
+        Assert.Equal("Flash programmed and verified", Status(f))
+        ' An address whose zones pass 255 is refused before anything is sent.
+        Ctl(f, "txtAdd").Text = "255"
+        Click(f, "btnProgram")
+        Assert.StartsWith("Too many addresses: ", Status(f))
+        ' Save, add one more input, save that too, then load the first project back.
+        Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), "prog7b-" & Guid.NewGuid().ToString("N") & ".art")
+        ClickWithFile(f, "btnSave", "dlgSave", file)
+        Handler(f, "lstCmdOn_DoubleClick", Ctl(f, "lstCmdOn"), EventArgs.Empty)
+        Assert.True(cmds.Items.Count > n)
+        ClickWithFile(f, "btnSave", "dlgSave", file & "2")
+        ClickWithFile(f, "btnLoad", "dlgOpen", file)
+        Assert.Equal(n, cmds.Items.Count)
+        Assert.StartsWith("   3.2  >> ", CStr(cmds.Items(n - 1)))
+        ' Saved again, so closing the form asks nothing.
+        ClickWithFile(f, "btnSave", "dlgSave", file)
+        IO.File.Delete(file)
+        IO.File.Delete(file & "2")
         f.Hide()
     End Sub
 

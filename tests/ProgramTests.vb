@@ -377,7 +377,13 @@ Public Class ProgramTests
         grid(5, 1).Value = "x"
         Click(f, "btnRead")
         Assert.Equal("", grid(5, 1).Value)
-        f.Hide()
+        ' Closed with its button, the form stops polling at the next tick and hides.
+        Click(f, "btnClose")
+        Dim t As Integer = Environment.TickCount
+        Do While f.Visible And Environment.TickCount - t < 5000
+            Application.DoEvents()
+        Loop
+        Assert.False(f.Visible)
     End Sub
 
     <Fact>
@@ -447,6 +453,15 @@ Public Class ProgramTests
         DXPDriver.clsDriver.Transmit(&H6E, 150, &H33, &H33)
         DXPDriver.clsDriver.Process()
         Assert.Equal(&H10, CInt(DXPDriver.clsDriver.RxData(2)))
+        ' Back to its old address, as the sample bus has it for the other tests.
+        f = New frmAddress
+        f.Show()
+        SetField(f, "chkModify", "1")
+        SetField(f, "optDFIN", "1")
+        Ctl(f, "txtOld").Text = "150"
+        Ctl(f, "txtNew").Text = "111"
+        Click(f, "btnProgram")
+        f.Close()
     End Sub
 
 End Class

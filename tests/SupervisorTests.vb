@@ -7,6 +7,12 @@ Imports DXPDriver
 ' and the module controls, against the DXPDriver stand-in's sample bus (DXPDriver.bus).
 <Collection("WinForms")>
 Public Class SupervisorTests
+  Implements IDisposable
+
+  ' The maps poll the bus while shown: hidden after each test, they leave the bus to the other parts' tests.
+  Public Sub Dispose() Implements IDisposable.Dispose
+    Maps.Hide()
+  End Sub
 
   Private ReadOnly Property Maps As mdiMaps
     Get
@@ -428,6 +434,7 @@ Public Class SupervisorTests
     Assert.False(grp.LabelVisible)
     Assert.Equal(2, grp.DFXXNum)
     Assert.Equal(CByte(&H41), grp.DFXX(0).ID)
+    Assert.Equal("Entry", grp.DFXX(0).Label)
     Assert.Equal("Door", grp.DFXX(0).Description(1))
     Assert.Equal("Bell", grp.DFXX(0).Description(4))
     Assert.Equal(CByte(&H22), grp.DFXX(1).ID)
@@ -473,6 +480,9 @@ Public Class SupervisorTests
     reply(5, &HB0, 5, 0, 1)
     Assert.Equal(CUShort(0), modPublic.Map(5).Inp.Status)
 
+    ' The clock and meter values are kept even with no group open (the monitors read them).
+    grp.IsModified = False
+    grp.Close()
     modPublic.DFCK(2).ID = &HF
     reply(514, &HEA, &H43, &H10, &H20)
     reply(515, &HE8, &H43, &H23, &H28)
@@ -481,6 +491,5 @@ Public Class SupervisorTests
     modPublic.DFCC(9).ID = &H5F
     reply(528 + 8 * 7 + 2, &HB3, &HD3, &H1, &H2)
     Assert.Equal(&H102, modPublic.DFCC(9).QPower)
-    grp.IsModified = False
   End Sub
 End Class
