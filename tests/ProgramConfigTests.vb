@@ -1,9 +1,10 @@
 Imports Program
 
 ''' <summary>
-''' The Program menu's larger configuration forms (DFH/DFPW, DF-APP, DFCK III, DFCC, DFANA, DFANAM,
-''' DFART, DFDALI, DFDALI64, DFMBC) through clsProgram against the DXPDriver stand-in's sample bus:
-''' read a module, change it, program it, read it back, and the rules the forms rest on.
+''' The Program menu's configuration forms not covered by ProgramTests (DFH/DFPW, DF-APP, DFCC, DFART,
+''' the DFANA-M preset and the DFDALI64 equation) through clsProgram against the DXPDriver stand-in's
+''' sample bus and the project's compiler: read, change, program, read back, to and from the
+''' equation, and the rules the forms rest on.
 ''' </summary>
 Public Class ProgramConfigTests
 
@@ -54,6 +55,56 @@ Public Class ProgramConfigTests
         t.Dispose()
     End Sub
 
+    ' Clicks the form's button, answers the message box it shows with the button named answer
+    ' (from a timer inside the box's modal loop) and returns the message.
+    Private Shared Function ClickAnswering(ByVal f As Form, ByVal button As String, ByVal answer As String) As String
+        Dim msg As String = Nothing
+        Dim t As New Timer With {.Interval = 100}
+        AddHandler t.Tick, Sub()
+                               For Each m As Form In Application.OpenForms
+                                   If m.GetType().Name = "MessageBoxForm" Then
+                                       For Each b As Control In m.Controls
+                                           If TypeOf b Is Button AndAlso b.Text.Replace("&", "") = answer Then
+                                               t.Stop()
+                                               msg = CStr(m.GetType().GetField("msgbox_text", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(m))
+                                               CType(b, Button).PerformClick()
+                                               Return
+                                           End If
+                                       Next
+                                   End If
+                               Next
+                           End Sub
+        t.Start()
+        Click(f, button)
+        t.Dispose()
+        Return msg
+    End Function
+
+    ' The Editor's side of the Compile/Decompile events: its text is compiled into the project, and
+    ' the project is decompiled into its text.
+    Private Shared EditorText As String
+    Private Shared ReadOnly EditorFile As String = IO.Path.Combine(IO.Path.GetTempPath(), "prog7b-" & Guid.NewGuid().ToString("N") & ".equ")
+
+    Private Shared Sub EditorCompile(ByVal showResult As Boolean)
+        IO.File.WriteAllText(EditorFile, EditorText)
+        LorvoNia.clsCompiler.Compile(EditorFile, False)
+    End Sub
+
+    Private Shared Sub EditorDecompile()
+        EditorText = LorvoNia.clsCompiler.Decompile()
+    End Sub
+
+    Private Shared Sub EditorEvents(ByVal attach As Boolean)
+        If attach Then
+            AddHandler clsProgram.CompileEqu, AddressOf EditorCompile
+            AddHandler clsProgram.DecompileEqu, AddressOf EditorDecompile
+        Else
+            RemoveHandler clsProgram.CompileEqu, AddressOf EditorCompile
+            RemoveHandler clsProgram.DecompileEqu, AddressOf EditorDecompile
+            IO.File.Delete(EditorFile)
+        End If
+    End Sub
+
     <Fact>
     Public Sub DFH_PlaceModulesProgramClearReadBack_DFPWCountsUnits()
         clsProgram.ShowDFH(&HE0)
@@ -75,13 +126,32 @@ Public Class ProgramConfigTests
         ' A right click clears the cell.
         Handler(f, "dgvConf_CellMouseUp", grid, Mouse(MouseButtons.Right, 1, 4))
         Assert.Equal("-", grid(1, 4).Value)
-        ' DFPW 2: no memory access; the map and the counts give the power units (50 a unit).
+        ' The map from the project's declarations, and back into them.
+        EditorText = "DF4I = ( I1 )" & vbCrLf & "DF4R = ( O72 )" & vbCrLf
+        EditorEvents(True)
+        Try
+            Click(f, "btnFromEqu")
+            Assert.Equal(0, LorvoNia.clsCompiler.CompilerError())
+            Assert.Equal("DF4I", grid(0, 0).Value)
+            Assert.Equal("DF4R", grid(1, 71).Value)
+            Assert.Equal("-", grid(0, 4).Value)
+            Handler(f, "lblDFXXX_Click", Ctl(f, "lblDF2R"), EventArgs.Empty)
+            Handler(f, "dgvConf_CellMouseUp", grid, Mouse(MouseButtons.Left, 1, 70))
+            Click(f, "btnToEqu")
+            Assert.Contains("DF2R = ( O71 )", EditorText)
+            Assert.Contains("DF4R = ( O72 )", EditorText)
+        Finally
+            EditorEvents(False)
+        End Try
+        ' DFPW 2: no memory access; the map (three modules of weight 1) and the counts (20 a DF-APP)
+        ' give the power units, 50 a unit rounded up.
         clsProgram.ShowDFH(&HF1)
         Assert.False(Ctl(f, "btnProgram").Visible)
         Ctl(f, "txtDFAPP").Text = "2"
-        Assert.EndsWith("1 (41)", Status(f))
+        Assert.EndsWith("1 (43)", Status(f))
         Ctl(f, "txtDFAPP").Text = "3"
-        Assert.EndsWith("2 (61)", Status(f))
+        Assert.EndsWith("2 (63)", Status(f))
+        ' Closing only hides the shared form, so the menu can show it again.
         f.Close()
         clsProgram.ShowDFH(&HE0)
         Assert.True(Ctl(f, "btnProgram").Visible)
@@ -93,6 +163,9 @@ Public Class ProgramConfigTests
         clsProgram.ShowDFAPP()
         Dim f As Form = clsProgram.frmDFApp
         Dim ifc As String = DXPDriver.clsDriver.DFInterface
+        ' Only through the DF-APP interface with remote IP.
+        DXPDriver.clsDriver.DFInterface = "DFH"
+        Assert.Equal("Select the DF-APP interface with remote IP enabled first", ClickAnswering(f, "btnProgram", "OK"))
         DXPDriver.clsDriver.DFInterface = "DFAPP"
         DXPDriver.clsDriver.RemoteIPEnabled = True
         Try
@@ -142,6 +215,10 @@ Public Class ProgramConfigTests
         Assert.Equal("V12.3", grid(1, 0).Value)
         Assert.Equal("255", grid(4, 0).Value)
         Assert.Equal("1500", Ctl(f, "txtDelayTh1").Text)
+        ' A load that is not V or O address.point is refused with the row named.
+        grid(1, 2).Value = "X5.1"
+        Assert.Equal("Wrong load point (V or O, address 1-255, point 1-4) in row 3", ClickAnswering(f, "btnProgram", "OK"))
+        grid(1, 2).Value = ""
         ' To the equation and back through the compiler.
         Dim equ As String = ""
         Dim h As clsProgram.InsertEquEventHandler = Sub(s As String) equ &= s
@@ -196,6 +273,9 @@ Public Class ProgramConfigTests
         Assert.StartsWith("   3.2  >> ", CStr(cmds.Items(n - 1)))
         Assert.Equal("3", Ctl(f, "txtCmdAdd").Text)
         Assert.NotEqual("2", Ctl(f, "txtCmdPoint").Text)
+        Ctl(f, "txtAdd").Text = "70"
+        Click(f, "btnID")
+        Assert.Equal("DFART - Ver.: 4.1", Status(f))
         ' Program builds the image, puts the module in boot mode, writes the flash and waits for
         ' the module to answer again.
         Ctl(f, "txtAdd").Text = "70"
@@ -210,14 +290,60 @@ Public Class ProgramConfigTests
         ClickWithFile(f, "btnSave", "dlgSave", file)
         Handler(f, "lstCmdOn_DoubleClick", Ctl(f, "lstCmdOn"), EventArgs.Empty)
         Assert.True(cmds.Items.Count > n)
-        ClickWithFile(f, "btnSave", "dlgSave", file & "2")
+        ClickWithFile(f, "btnSave", "dlgSave", file & "2.art")
         ClickWithFile(f, "btnLoad", "dlgOpen", file)
         Assert.Equal(n, cmds.Items.Count)
         Assert.StartsWith("   3.2  >> ", CStr(cmds.Items(n - 1)))
-        ' Saved again, so closing the form asks nothing.
-        ClickWithFile(f, "btnSave", "dlgSave", file)
-        IO.File.Delete(file)
-        IO.File.Delete(file & "2")
+        ' Saved again, New asks only whether to start over.
+        ClickWithFile(f, "btnSave", "dlgSave", file & "3.art")
+        Assert.Equal("The current project will be lost. Start a new project?", ClickAnswering(f, "btnNew", "Yes"))
+        Assert.Equal(0, cmds.Items.Count)
+        For Each x As String In New String() {file, file & "2.art", file & "3.art"}
+            IO.File.Delete(x)
+        Next
+        f.Hide()
+    End Sub
+
+    <Fact>
+    Public Sub DFDALI64_ToEquationAndBack_WrongInputShowsMessage()
+        clsProgram.ShowDFDALI64()
+        Dim f As Form = clsProgram.frmDALI64
+        Dim iv As DataGridView = CType(Ctl(f, "dgvIV"), DataGridView)
+        ' The project declares the DFDALI64 at 93 and a DF4I at 5.
+        EditorText = "DF4I = ( I5 )" & vbCrLf & "DFDALI64 = ( O93 )" & vbCrLf
+        EditorEvents(True)
+        Try
+            EditorCompile(False)
+            Assert.Equal(0, LorvoNia.clsCompiler.CompilerError())
+            Ctl(f, "txtAdd").Text = "93"
+            Click(f, "btnRead")
+            Assert.Equal("", Status(f))
+            ' On the IV page, input 5.2 sets group 3 to level 50.
+            Dim page As TabPage = CType(Ctl(f, "tpgIV"), TabPage)
+            Dim tabs As TabControl = CType(page.Parent, TabControl)
+            Dim shown As Integer = tabs.SelectedIndex
+            tabs.SelectedTab = page
+            iv(0, 0).Value = "5.2" : iv(1, 0).Value = "M" : iv(2, 0).Value = "3" : iv(3, 0).Value = "50"
+            Click(f, "btnToEqu")
+            Assert.Contains("DALI93.3 = M(50)I5.2", EditorText)
+            iv(0, 0).Value = "" : iv(1, 0).Value = "" : iv(2, 0).Value = "" : iv(3, 0).Value = ""
+            Click(f, "btnFromEqu")
+            Assert.Equal(0, LorvoNia.clsCompiler.CompilerError())
+            Assert.Equal("5.2", iv(0, 0).Value)
+            Assert.Equal("M", iv(1, 0).Value)
+            Assert.Equal("3", iv(2, 0).Value)
+            Assert.Equal("50", iv(3, 0).Value)
+            ' An input without its point is refused with the form's message; the text is kept.
+            iv(0, 0).Value = "5"
+            EditorText = ""
+            Click(f, "btnToEqu")
+            Assert.Equal("", EditorText)
+            Assert.Equal("Missing point", Status(f))
+            iv(0, 0).Value = ""
+            tabs.SelectedIndex = shown
+        Finally
+            EditorEvents(False)
+        End Try
         f.Hide()
     End Sub
 

@@ -285,6 +285,7 @@ Public Class SupervisorTests
     Assert.True(decompiled)
     Assert.Equal(CByte(72), LorvoNia.clsCompiler.DFOUTMemory(72, 0))
     Assert.Equal(CByte(&H42), LorvoNia.clsCompiler.DFOUTMemory(72, 14))
+    Assert.Equal(CByte(0), modPublic.Map(15).Out.ID) ' the DFCKs' memory names no output
     Assert.False(modPublic.StopPolling)
   End Sub
 
@@ -443,6 +444,16 @@ Public Class SupervisorTests
     Assert.Equal("Main", grp.DFXX(1).Description(1))
     Assert.Equal("OUT2", grp.DFXX(1).Description(2))
     Assert.Contains("LabelVisible=0" & vbCrLf, grp.Description)
+    ' Sub-modules (a DF8RIT's 42, a DFANA-M's 245) are saved under names of their own and reopen as themselves.
+    grp.AddModule(114, 42)
+    grp.AddModule(110, 245)
+    Dim again As New frmGroup With {.MdiParent = Maps}
+    again.Show()
+    again.Build(grp.Description)
+    Assert.Equal(CByte(42), again.DFXX(2).ID)
+    Assert.Equal(CByte(245), again.DFXX(3).ID)
+    again.IsModified = False
+    again.Close()
     grp.IsModified = False
     grp.Close()
   End Sub

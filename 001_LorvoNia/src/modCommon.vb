@@ -21,9 +21,9 @@ Public Module modCommon
         {105, "DFTZ"}, {63, "DFCL"}, {232, "DFRHT"}, {191, "DFMETEO"}, {147, "DFDMX"}, {113, "DFCK3"}, _
         {185, "DFCC2"}, {185, "DFCC2/I"}, {73, "DFCC2/O"}, {163, "DFDALI"}, {179, "DFDALI64"}, _
         {121, "DFANA"}, {121, "DFANA/I"}, {137, "DFANA/O"}, {217, "DFIGLASS"}, {106, "DFIGLASS/CT"}, _
-        {122, "DFIGLASS/CT"}, {57, "DFCAP6"}, {57, "DFSUN"}, {10, "DF8RIT"}, {26, "DF8RIT"}, {42, "DF8RIT"}, _
-        {58, "DF8RIT"}, {181, "DF8IT"}, {197, "DF8IT"}, {213, "DF8IT"}, {74, "DF4RI"}, {90, "DF4RI"}, _
-        {15, "DFCK"}, {95, "DFCC"}, {152, "DFAM2"}, {138, "DFMB-C"}, {229, "DFANA-M"}, {143, "DFPRO"}}
+        {122, "DFIGLASS/CT"}, {57, "DFCAP6"}, {57, "DFSUN"}, {10, "DF8RIT"}, {26, "DF8RITS"}, {42, "DF8RITT"}, _
+        {58, "DF8RITA"}, {181, "DF8IT"}, {197, "DF8ITT"}, {213, "DF8ITA"}, {74, "DF4RI"}, {90, "DF4RIS"}, {195, "DFDALI64I"}, _
+        {15, "DFCK"}, {95, "DFCC"}, {152, "DFAM2"}, {138, "DFMB-C"}, {229, "DFANA-M"}, {245, "DFANA-M/I"}, {143, "DFPRO"}}
 
 #Region " Strings "
     ''' <summary>Mid that gives "" instead of an error for a start below 1, a length of 0 or

@@ -582,9 +582,13 @@ Partial Public Class frmIDE
 #Region "SUPERVISOR Menu"
 
     Private Sub smnuSupervisorMaps_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles smnuSupervisorSystemMaps.Click
-        ' These handlers are added on every click of this menu.
-        AddHandler clsSupervisor.Compile, AddressOf Compile
-        AddHandler clsSupervisor.Decompile, AddressOf Decompile
+        ' The handlers are added once: Compile's optional argument makes a new delegate each time, which RemoveHandler cannot match.
+        Static Hooked As Boolean
+        If Not Hooked Then
+            AddHandler clsSupervisor.Compile, AddressOf Compile
+            AddHandler clsSupervisor.Decompile, AddressOf Decompile
+            Hooked = True
+        End If
 
         ' Top and Height are set only when leaving the maximized state; a normal window keeps its
         ' own vertical position and height.

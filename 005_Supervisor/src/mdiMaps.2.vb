@@ -49,8 +49,8 @@ TX:
             Case &H42
                 ' Command &H42 packs the unit into the high nibble and bits 8 and up of the offset
                 ' into the low nibble, then sends the low byte separately. For example, a=1 and
-                ' i=300 give &H41 and &H2C, so offsets up to 320 can be reached.
-                clsDriver.Transmit(&H42, (((a + 3) And &HF) * 16) Or (i \ 256), (i And &HFF), &H33)
+                ' i=300 give &H31 and &H2C, so offsets up to 320 can be reached.
+                clsDriver.Transmit(&H42, (((a + 2) And &HF) * 16) Or (i \ 256), (i And &HFF), &H33)
             Case Else
                 Return False
         End Select

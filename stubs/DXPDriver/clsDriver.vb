@@ -183,8 +183,10 @@ Namespace DXPDriver
                     m.Version = CByte(ParseNumber(f(3)))
                     If f.Length > 4 Then m.Status = ParseNumber(f(4)) And &HFFFF
                     ' EEPROM conventions: offset 0 own address (DFCK: unit - 1, DFCC: offset 255), 14 type.
+                    ' A DFCK holds no program as the compiler writes it with no clock equations: the
+                    ' set points at 3-12 (byte 3 <> 0: twenty-entry layout) and no entries at 16-55.
                     Select Case m.Side
-                        Case "CK" : m.EE(0) = CByte((m.Address - 1) And &HFF)
+                        Case "CK" : m.EE(0) = CByte((m.Address - 1) And &HFF) : Array.Copy(New Byte() {48, 15, 0, 0, 3, 37, 2, 16, 37, 3}, 0, m.EE, 3, 10)
                         Case "CC" : m.EE(255) = CByte(m.Address)
                         Case Else : m.EE(0) = CByte(m.Address And &HFF)
                     End Select
