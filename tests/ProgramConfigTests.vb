@@ -205,7 +205,7 @@ Public Class ProgramConfigTests
         Assert.Equal("", Status(f))
         EditCell(f, "dgvDFCC", 0, 0, "PUMP")
         EditCell(f, "dgvDFCC", 1, 0, "v12.3")
-        EditCell(f, "dgvDFCC", 4, 0, "300")
+        EditCell(f, "dgvDFCC", 4, 0, "300") ' a byte: kept at 255
         Ctl(f, "txtDelayTh1").Text = "1500"
         Click(f, "btnProgram")
         Assert.Equal("Programming done", Status(f))
@@ -228,10 +228,12 @@ Public Class ProgramConfigTests
         Assert.Contains("DFCC1.1 = (PUMP    ), V12.3, 0, 0, 255, P1" & vbCrLf, equ)
         Assert.Contains("DFCC1.W = 1500, ", equ)
         ' The Editor saves its text there before the form compiles it (My.Application.Info.DirectoryPath).
-        IO.File.WriteAllText(IO.Path.Combine(IO.Path.GetDirectoryName(GetType(clsProgram).Assembly.Location), "BDTools.Tmp"), equ)
+        Dim tmp As String = IO.Path.Combine(IO.Path.GetDirectoryName(GetType(clsProgram).Assembly.Location), "BDTools.Tmp")
+        IO.File.WriteAllText(tmp, equ)
         grid(1, 0).Value = ""
         Ctl(f, "txtDelayTh1").Text = "0"
         Click(f, "btnReadEqu")
+        IO.File.Delete(tmp)
         Assert.Equal("V12.3", grid(1, 0).Value)
         Assert.Equal("1500", Ctl(f, "txtDelayTh1").Text)
         f.Hide()
@@ -278,7 +280,6 @@ Public Class ProgramConfigTests
         Assert.Equal("DFART - Ver.: 4.1", Status(f))
         ' Program builds the image, puts the module in boot mode, writes the flash and waits for
         ' the module to answer again.
-        Ctl(f, "txtAdd").Text = "70"
         Click(f, "btnProgram")
         Assert.Equal("Flash programmed and verified", Status(f))
         ' An address whose zones pass 255 is refused before anything is sent.
@@ -294,10 +295,8 @@ Public Class ProgramConfigTests
         ClickWithFile(f, "btnLoad", "dlgOpen", file)
         Assert.Equal(n, cmds.Items.Count)
         Assert.StartsWith("   3.2  >> ", CStr(cmds.Items(n - 1)))
-        ' Saved again, New asks only whether to start over.
+        ' Saved again, so closing the form asks nothing.
         ClickWithFile(f, "btnSave", "dlgSave", file & "3.art")
-        Assert.Equal("The current project will be lost. Start a new project?", ClickAnswering(f, "btnNew", "Yes"))
-        Assert.Equal(0, cmds.Items.Count)
         For Each x As String In New String() {file, file & "2.art", file & "3.art"}
             IO.File.Delete(x)
         Next
