@@ -1,4 +1,5 @@
 Imports Program
+Imports Tests.ProgramTests
 
 ''' <summary>
 ''' The Program menu's configuration forms not covered by ProgramTests (DFH/DFPW, DF-APP, DFCC, DFART,
@@ -7,23 +8,6 @@ Imports Program
 ''' equation, and the rules the forms rest on.
 ''' </summary>
 Public Class ProgramConfigTests
-
-    Private Shared Function Ctl(ByVal f As Form, ByVal name As String) As Control
-        Return f.Controls.Find(name, True)(0)
-    End Function
-
-    Private Shared Sub Click(ByVal f As Form, ByVal name As String)
-        CType(Ctl(f, name), Button).PerformClick()
-    End Sub
-
-    Private Shared Function Status(ByVal f As Form) As String
-        Return Ctl(f, "lblStatus").Text
-    End Function
-
-    ' Runs one of the form's own event handlers, as its Handles clause would.
-    Private Shared Sub Handler(ByVal f As Object, ByVal name As String, ByVal ParamArray args() As Object)
-        f.GetType().GetMethod(name, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public).Invoke(f, args)
-    End Sub
 
     Private Shared Function Mouse(ByVal b As MouseButtons, ByVal col As Integer, ByVal row As Integer) As DataGridViewCellMouseEventArgs
         Return New DataGridViewCellMouseEventArgs(col, row, 0, 0, New MouseEventArgs(b, 1, 0, 0, 0))
@@ -35,50 +19,6 @@ Public Class ProgramConfigTests
         Ctl(f, "txtValue").Text = value
         Handler(f, "txtValue_KeyPress", Ctl(f, "txtValue"), New KeyPressEventArgs(ChrW(13)))
     End Sub
-
-    ' Answers the form's next file dialog with path from a timer running inside the dialog's modal
-    ' loop (Mono's FileDialog), then returns once the form's button has run.
-    Private Shared Sub ClickWithFile(ByVal f As Form, ByVal button As String, ByVal dialog As String, ByVal path As String)
-        Dim flags As Reflection.BindingFlags = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic
-        Dim pi As Reflection.PropertyInfo = f.GetType().GetProperty(dialog, flags)
-        Dim dlg As FileDialog = CType(If(pi IsNot Nothing, pi.GetValue(f, Nothing), f.GetType().GetField(dialog, flags).GetValue(f)), FileDialog)
-        Dim t As New Timer With {.Interval = 100}
-        AddHandler t.Tick, Sub()
-                               Dim dlgForm As Form = CType(GetType(FileDialog).GetField("form", flags).GetValue(dlg), Form)
-                               If dlgForm Is Nothing OrElse Not dlgForm.Visible Then Return
-                               t.Stop()
-                               CType(GetType(FileDialog).GetField("fileNameComboBox", flags).GetValue(dlg), ComboBox).Text = path
-                               CType(GetType(FileDialog).GetField("openSaveButton", flags).GetValue(dlg), Button).PerformClick()
-                           End Sub
-        t.Start()
-        Click(f, button)
-        t.Dispose()
-    End Sub
-
-    ' Clicks the form's button, answers the message box it shows with the button named answer
-    ' (from a timer inside the box's modal loop) and returns the message.
-    Private Shared Function ClickAnswering(ByVal f As Form, ByVal button As String, ByVal answer As String) As String
-        Dim msg As String = Nothing
-        Dim t As New Timer With {.Interval = 100}
-        AddHandler t.Tick, Sub()
-                               For Each m As Form In Application.OpenForms
-                                   If m.GetType().Name = "MessageBoxForm" Then
-                                       For Each b As Control In m.Controls
-                                           If TypeOf b Is Button AndAlso b.Text.Replace("&", "") = answer Then
-                                               t.Stop()
-                                               msg = CStr(m.GetType().GetField("msgbox_text", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(m))
-                                               CType(b, Button).PerformClick()
-                                               Return
-                                           End If
-                                       Next
-                                   End If
-                               Next
-                           End Sub
-        t.Start()
-        Click(f, button)
-        t.Dispose()
-        Return msg
-    End Function
 
     ' The Editor's side of the Compile/Decompile events: its text is compiled into the project, and
     ' the project is decompiled into its text.

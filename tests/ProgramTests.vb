@@ -8,15 +8,15 @@ Public Class ProgramTests
 
     Private Const DONE As String = "Programming done"
 
-    Private Shared Function Ctl(ByVal f As Form, ByVal name As String) As Control
+    Friend Shared Function Ctl(ByVal f As Form, ByVal name As String) As Control
         Return f.Controls.Find(name, True)(0)
     End Function
 
-    Private Shared Sub Click(ByVal f As Form, ByVal name As String)
+    Friend Shared Sub Click(ByVal f As Form, ByVal name As String)
         CType(Ctl(f, name), Button).PerformClick()
     End Sub
 
-    Private Shared Function Status(ByVal f As Form) As String
+    Friend Shared Function Status(ByVal f As Form) As String
         Return Ctl(f, "lblStatus").Text
     End Function
 
@@ -40,13 +40,13 @@ Public Class ProgramTests
     End Function
 
     ' Runs one of the form's own event handlers, as its Handles clause would.
-    Private Shared Sub Handler(ByVal f As Object, ByVal name As String, ByVal ParamArray args() As Object)
-        f.GetType().GetMethod(name, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(f, args)
+    Friend Shared Sub Handler(ByVal f As Object, ByVal name As String, ByVal ParamArray args() As Object)
+        f.GetType().GetMethod(name, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public).Invoke(f, args)
     End Sub
 
     ' Clicks the form's button, answers the message box it asks with the button named answer and
     ' returns the message.
-    Private Shared Function ClickAnswering(ByVal f As Form, ByVal button As String, ByVal answer As String) As String
+    Friend Shared Function ClickAnswering(ByVal f As Form, ByVal button As String, ByVal answer As String) As String
         Dim msg As String = Nothing
         Dim t As New Timer With {.Interval = 100}
         AddHandler t.Tick, Sub()
@@ -71,8 +71,10 @@ Public Class ProgramTests
 
     ' Answers the form's next file dialog with path, from a timer that runs inside the dialog's
     ' modal loop (the dialog of Mono's Windows Forms), then clicks the form's button.
-    Private Shared Sub ClickWithFile(ByVal f As Form, ByVal button As String, ByVal dialog As String, ByVal path As String)
-        Dim dlg As FileDialog = CType(f.GetType().GetProperty(dialog, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic).GetValue(f, Nothing), FileDialog)
+    Friend Shared Sub ClickWithFile(ByVal f As Form, ByVal button As String, ByVal dialog As String, ByVal path As String)
+        Dim flags As Reflection.BindingFlags = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic
+        Dim pi As Reflection.PropertyInfo = f.GetType().GetProperty(dialog, flags)
+        Dim dlg As FileDialog = CType(If(pi IsNot Nothing, pi.GetValue(f, Nothing), f.GetType().GetField(dialog, flags).GetValue(f)), FileDialog)
         Dim t As New Timer With {.Interval = 100}
         AddHandler t.Tick, Sub()
                                Dim fld As Form = CType(GetType(FileDialog).GetField("form", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(dlg), Form)
