@@ -190,11 +190,12 @@ Public Class EditorTests
     End Sub
 
     ' E7 / E8: Compile shows the result pane with the result and the resources; an error line
-    ' double-clicked selects its line in the editor; Decompile brings the program back, unsaved.
+    ' double-clicked selects its line in the editor; Decompile brings the program back coloured
+    ' (blank lines and the line after a comment too), unsaved.
     <Fact>
     Public Sub CompileAndDecompile()
         Dim f As Editor.frmIDE = IDE()
-        Dim p As String = TempFile("O1.1 = I2.1" & vbCrLf)
+        Dim p As String = TempFile("DF4I = ( I1 )" & vbCrLf & "DF4RP = ( O73 )" & vbCrLf & "O73.1 = I1.1 | I1.2" & vbCrLf & "O73.2 = I1.3 & !I1.4" & vbCrLf)
         f.smnuFileNew.PerformClick()
         f.ssmnuFileRecent1.Text = "&1: " & p
         f.ssmnuFileRecent1.PerformClick()
@@ -208,7 +209,9 @@ Public Class EditorTests
 
         f.smnuCompileDecompile.PerformClick()
         Assert.Equal("UNTITLED.EQU", Editor.modPublic.EQUFileName)
-        Assert.Contains("I2", f.rtbEditor.Text)
+        Assert.Contains("O73.2 = I1.3 & !I1.4" & vbLf & vbLf & "O73.1", f.rtbEditor.Text)
+        f.rtbEditor.Select(f.rtbEditor.Text.IndexOf("O73.2"), 1)
+        Assert.Equal(Editor.modPublic.UserColor.O.ToArgb, f.rtbEditor.SelectionColor.ToArgb)
         Assert.True(f.rtbEditor.Modified)
         f.rtbEditor.Modified = False
 

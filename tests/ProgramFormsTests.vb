@@ -203,12 +203,22 @@ Public Class ProgramFormsTests
             "<dict><key>equation</key><string>LAMP = I1.1</string></dict>" &
             "</array></plist>")
 
-        clsProgram.ShowImportDFAPP()
+        ' The import window is modal: the user's clicks run from a timer inside its loop.
         Dim f As Form = clsProgram.frmRdDFAPP
         Dim interfaceBefore As String = clsDriver.DFInterface
         clsDriver.DFInterface = "DFRS"
-        Ctl(Of Button)(f, "btnImport").PerformClick()
-        Assert.Equal(Msg(193), Ctl(Of Label)(f, "lblStatus").Text)
+        Dim status As String = Nothing
+        Dim t As New Timer With {.Interval = 50}
+        AddHandler t.Tick, Sub()
+                               t.Stop()
+                               Ctl(Of Button)(f, "btnImport").PerformClick()
+                               status = Ctl(Of Label)(f, "lblStatus").Text
+                               Ctl(Of Button)(f, "btnClose").PerformClick()
+                           End Sub
+        t.Start()
+        clsProgram.ShowImportDFAPP()
+        t.Dispose()
+        Assert.Equal(Msg(193), status)
         clsDriver.DFInterface = interfaceBefore
 
         Decompiled = Nothing : Inserted = "" : Defines.Clear() : Compiled = 0

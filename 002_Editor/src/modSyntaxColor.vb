@@ -718,11 +718,12 @@ NO_DEFINE:
                 iPos = InStr(iPos + 1, sSourceU, vbLf)
                 ' A final comment with no LF is coloured to the end of the text. The next search
                 ' from the last position cannot match a two-character "//", so the loop ends.
-                If iPos = 0 Then iPos = iEndLine
+                If iPos = 0 Then iPos = iEndLine + 1
                 .SelectionStart = iCurrentPos - 1
-                ' The span runs from "//" through the closing LF inclusive. In "a //x" followed by
-                ' LF, "//" is at 3 and LF at 6, giving start 2 and length 4.
-                .SelectionLength = iPos - iCurrentPos + 1
+                ' The span runs from "//" up to the closing LF: Mono colours the first character
+                ' of the next line too when the span takes the LF in. In "a //x" followed by LF,
+                ' "//" is at 3 and LF at 6, giving start 2 and length 3.
+                .SelectionLength = iPos - iCurrentPos
                 .SelectionColor = UserColor.Comment
             Loop
 
@@ -1087,12 +1088,15 @@ NO_DEFINE:
         For iPos = 0 To Len(sText) - 1
             If sText.Chars(iPos) = vbCr Then Continue For
             rtbColor.Select(iPos, 1)
-            If iLen > 0 And rtbColor.SelectionColor <> cRun Then
+            ' A run ends before each LF and takes none in: Mono fails to colour a run that is only
+            ' the LF of an empty line.
+            If iLen > 0 And (rtbColor.SelectionColor <> cRun Or sText.Chars(iPos) = vbLf) Then
                 rtb.Select(iRun, iLen)
                 rtb.SelectionColor = cRun
                 iRun += iLen
                 iLen = 0
             End If
+            If sText.Chars(iPos) = vbLf Then iRun += 1 : Continue For
             cRun = rtbColor.SelectionColor
             iLen += 1
         Next
@@ -1101,6 +1105,9 @@ NO_DEFINE:
             rtb.SelectionColor = cRun
         End If
         rtb.Select(iRun + iLen, 0)
+        ' Mono repaints only the first line of each coloured run; the lines moved by an insert are
+        ' drawn again.
+        rtb.Invalidate()
     End Sub
 
 End Module

@@ -216,7 +216,7 @@ Public Class clsProgram
     End Sub
     Public Shared Sub ShowImportDFAPP()
         DXPDriver.clsDriver.Locked = frmRdDFAPP.Handle
-        ShowForm(frmRdDFAPP, "Program")
+        ShowDialogForm(frmRdDFAPP, "Program")
         DXPDriver.clsDriver.Locked = Nothing
     End Sub
     ''' <summary>
