@@ -23,23 +23,30 @@ Public Class clsDiagnostic
         Language = l
     End Sub
 
+    ' The Editor brings itself to the front after opening a tool: owned by the window that opened it,
+    ' the tool stays above that window.
+    Private Shared Sub Show(ByVal frm As Form)
+        If Form.ActiveForm IsNot frm And frm.Owner Is Nothing Then frm.Owner = Form.ActiveForm
+        ShowForm(frm, "Diagnostic")
+    End Sub
+
     Public Shared Sub ShowSpy()
         If frmSpi Is Nothing OrElse frmSpi.IsDisposed Then frmSpi = New frmSpy
-        ShowForm(frmSpi, "Diagnostic")
+        Show(frmSpi)
     End Sub
 
     Public Shared Sub ShowMessage()
         If frmMsg Is Nothing OrElse frmMsg.IsDisposed Then frmMsg = New frmMessage
-        ShowForm(frmMsg, "Diagnostic")
+        Show(frmMsg)
     End Sub
 
     Public Shared Sub ShowMemory()
         If frmMem Is Nothing OrElse frmMem.IsDisposed Then frmMem = New frmMemory
-        ShowForm(frmMem, "Diagnostic")
+        Show(frmMem)
     End Sub
 
     Public Shared Sub ShowDiscovery()
         If frmDisc Is Nothing OrElse frmDisc.IsDisposed Then frmDisc = New frmDiscovery
-        ShowForm(frmDisc, "Diagnostic")
+        Show(frmDisc)
     End Sub
 End Class
