@@ -9,6 +9,13 @@ Imports Tests.ProgramTests
 ''' </summary>
 Public Class ProgramConfigTests
 
+    ' Each test starts from the forms as the program first shows them: the shared instances keep what
+    ' another test left in them.
+    Public Sub New()
+        clsProgram.frmANAM = New frmDFANAMCfg
+        clsProgram.frmDALI64 = New frmDFDALI64Cfg
+    End Sub
+
     Private Shared Function Mouse(ByVal b As MouseButtons, ByVal col As Integer, ByVal row As Integer) As DataGridViewCellMouseEventArgs
         Return New DataGridViewCellMouseEventArgs(col, row, 0, 0, New MouseEventArgs(b, 1, 0, 0, 0))
     End Function

@@ -53,7 +53,8 @@ Public Class ProgramFormsTests
 
     <Fact>
     Public Sub ProgramWritesEachModuleAndReadBringsTheProgramBack()
-        Compile(Source)
+        ' The CLOCK equation lands in O72's image; the DFCK line in the clock module's memory.
+        Compile(Source & "DF4R = ( O72 )" & vbCrLf & "O72.4 = CLOCK( MON:08:00, FRI:17:30 )" & vbCrLf & "DFCK1.1 = (WORKDAYS) , (WEEKENDS) , O72.3" & vbCrLf)
         Assert.Equal(0, clsCompiler.CompilerError())
         Dim before As Byte() = Image(73)
         clsProgram.AutoProgram()
@@ -75,6 +76,8 @@ Public Class ProgramFormsTests
         ' declaration and its equations, which follow its header, compile to the image that was
         ' programmed.
         Assert.Contains("DF4RP = ( O73 )", Decompiled)
+        Assert.Contains("O72.4 = CLOCK(", Decompiled)
+        Assert.Contains("DFCK1.1 = (WORKDAYS) , (WEEKENDS) , O72.3", Decompiled)
         Compile(Decompiled)
         Assert.Equal(0, clsCompiler.CompilerError())
         Dim equ As String = Decompiled.Substring(Decompiled.IndexOf("// Output module O73"))

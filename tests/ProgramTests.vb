@@ -6,6 +6,15 @@ Imports Program
 ''' </summary>
 Public Class ProgramTests
 
+    ' Each test starts from the forms as the program first shows them: the shared instances keep what
+    ' another test left in them.
+    Public Sub New()
+        clsProgram.frmCT = New frmDFCTCfg
+        clsProgram.frmANA = New frmDFANACfg
+        clsProgram.frmANAM = New frmDFANAMCfg
+        clsProgram.frmDALI64 = New frmDFDALI64Cfg
+    End Sub
+
     Private Const DONE As String = "Programming done"
 
     Friend Shared Function Ctl(ByVal f As Form, ByVal name As String) As Control

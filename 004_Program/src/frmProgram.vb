@@ -25,7 +25,7 @@ Public Class frmProgram
 
     ''' <summary>
     ''' Programs every output module the compiler filled (byte 0 holds its own address), then every
-    ''' DFCC with a compiled image. ErrorCounter counts the modules that failed.
+    ''' DFCC and DFCK with a compiled image. ErrorCounter counts the modules that failed.
     ''' </summary>
     Public Sub ProgramAll()
         Dim a, n As Integer
@@ -55,6 +55,16 @@ Public Class frmProgram
             If HasImage(a) Then
                 n += 1
                 If Not ProgramDFCC(a) Then ErrorCounter += 1
+                If UserAbort Then GoTo Stopped
+            End If
+        Next
+
+        ' DFCK n has an image to write when one of its twenty entries names an output. DFCL, DFCT
+        ' and DFTZ images are never filled by a compile.
+        For a = 1 To 8
+            If HasDFCKImage(a) Then
+                n += 1
+                If Not ProgramDFCK(a) Then ErrorCounter += 1
                 If UserAbort Then GoTo Stopped
             End If
         Next
@@ -156,6 +166,81 @@ Done:
         Log(LMsg(LMsgNum.LMSG_SUCCESS))
         lblStatus.Text = ""
         Return True
+    End Function
+
+    ''' <summary>True when an entry of DFCK n names an output (address byte at 16 + 2*i).</summary>
+    Private Function HasDFCKImage(ByVal n As Integer) As Boolean
+        For i As Integer = 0 To 19
+            If clsCompiler.DFCKMemory(n, 16 + 2 * i) <> 0 Then Return True
+        Next
+        Return False
+    End Function
+
+    ''' <summary>
+    ''' Writes the image of DFCK n: its type byte 14 (&amp;HF) is checked first, as a DFCK answers no
+    ''' ID request; the memory is disabled, written (byte 0, the unit's own address, and the type
+    ''' byte are the module's own), the twenty 16-byte entry names go to the extended memory, and
+    ''' byte 15 = &amp;HA5 last reloads the unit.
+    ''' </summary>
+    Private Function ProgramDFCK(ByVal n As Integer) As Boolean
+        Dim i As Integer
+        Dim add As Byte = ((n - 1) << 4) + &H33
+
+        Log(LMsg(LMsgNum.LMSG_DFCK) & " " & Format(n))
+        Log(LMsg(LMsgNum.LMSG_READID))
+        If Not SendDFCK(&H62, add, 14, &H33) Then Return Failed()
+        If clsDriver.RxData(3) <> &HF Then
+            lblStatus.Text = LMsg(LMsgNum.LMSG_INCOMPATIBLEMODULE) & Format(n)
+            Return Failed()
+        End If
+
+        Log(LMsg(LMsgNum.LMSG_CLEARINGMEMORY))
+        If Not SendDFCK(&H65, add, 15, 0) Then Return Failed()
+
+        Log(LMsg(LMsgNum.LMSG_PROGRAMMINGMODULE) & Format(n))
+        For i = 1 To 255
+            If i <> 14 And i <> 15 Then
+                If Not SendDFCK(&H65, add, i, clsCompiler.DFCKMemory(n, i)) Then Return Failed()
+            End If
+            If i Mod 16 = 0 Then Application.DoEvents()
+            If UserAbort Then Return Failed()
+        Next
+        For i = 0 To 16 * 20 - 1
+            If Not SendDFCK(&H45, add - 3 + (i \ 256), i Mod 256, clsCompiler.DFCKXMemory(n, i)) Then Return Failed()
+            If i Mod 16 = 0 Then Application.DoEvents()
+            If UserAbort Then Return Failed()
+        Next
+
+        Log(LMsg(LMsgNum.LMSG_ENABLINGMEMORY))
+        If Not SendDFCK(&H65, add, 15, &HA5) Then Return Failed()
+
+        Log(LMsg(LMsgNum.LMSG_SUCCESS))
+        lblStatus.Text = ""
+        Return True
+    End Function
+
+    ''' <summary>One DFCK frame with the retries of ProgramDFCCEEPROM; a silent unit fails at once.</summary>
+    Private Function SendDFCK(ByVal c As Byte, ByVal add As Byte, ByVal i As Byte, ByVal d As Byte) As Boolean
+        Retry = 0
+        Do
+            clsDriver.Transmit(c, add, i, d)
+            If clsDriver.DataAvailable Then
+                clsDriver.Process()
+                If clsDriver.Ack() Then
+                    If clsDriver.RxData(0) <> 0 Then Return True
+                    lblStatus.Text = LMsg(LMsgNum.LMSG_NOACKFROMODULE) & Format((add >> 4) - 2)
+                    Return False
+                End If
+                Retry += 1
+                If Retry < MaxRetry Then Continue Do
+                lblStatus.Text = clsDriver.AckErrorDescription
+            Else
+                Retry += 1
+                If Retry < MaxRetry Then Continue Do
+                lblStatus.Text = LMsg(LMsgNum.LMSG_NOACKFROMINTERFACE)
+            End If
+            Return False
+        Loop
     End Function
 
     ''' <summary>Logs the reason the status label holds, then the failure.</summary>

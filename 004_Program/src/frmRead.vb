@@ -25,12 +25,13 @@ Public Class frmRead
 
     ''' <summary>
     ''' Asks address a for its identity with &amp;H6E (input side) or &amp;H6F (output side). True
-    ''' when a module answered; its type is then in RxData(2) and its version in RxData(3).
+    ''' when a module answered; its type is then in RxData(2) and its version in RxData(3). With a
+    ''' DFCK memory read (&amp;H62, &amp;H42) dh is the offset and RxData(3) the byte.
     ''' </summary>
-    Private Function ScanID(ByVal c As Byte, ByVal a As Byte) As Boolean
+    Private Function ScanID(ByVal c As Byte, ByVal a As Byte, Optional ByVal dh As Byte = &H33) As Boolean
         Retry = 0
         Do
-            clsDriver.Transmit(c, a, &H33, &H33)
+            clsDriver.Transmit(c, a, dh, &H33)
             If clsDriver.DataAvailable Then
                 clsDriver.Process()
                 If clsDriver.Ack() Then Return clsDriver.RxData(0) <> 0
@@ -135,6 +136,26 @@ Public Class frmRead
                 End If
             End If
             pbRead.Value = (pbRead.Maximum * (255 + a)) \ 510
+            If UserAbort Then GoTo Stopped
+        Next
+
+        ' DFCK units, as the Supervisor's map from field reads them: the main memory, then the
+        ' twenty 16-byte entry names of the extended memory.
+        For a = 1 To 8
+            d = ((a - 1) << 4) + &H33
+            If ScanID(&H62, d) Then
+                Log(LMsg(LMsgNum.LMSG_READINGMODULE) & LMsg(LMsgNum.LMSG_DFCK) & " " & Format(a))
+                For j = 0 To 255
+                    If Not ScanID(&H62, d, j) Then Exit For
+                    clsCompiler.DFCKMemory(a, j) = clsDriver.RxData(3)
+                Next
+                If clsCompiler.DFCKMemory(a, 3) <> 0 And clsCompiler.DFCKMemory(a, 14) <> &H71 Then
+                    For j = 0 To 16 * 20 - 1
+                        If Not ScanID(&H42, d - 3 + (j \ 256), j Mod 256) Then Exit For
+                        clsCompiler.DFCKXMemory(a, j) = clsDriver.RxData(3)
+                    Next
+                End If
+            End If
             If UserAbort Then GoTo Stopped
         Next
 
