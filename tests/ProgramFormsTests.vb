@@ -80,6 +80,8 @@ Public Class ProgramFormsTests
         Assert.Contains("DFCK1.1 = (WORKDAYS) , (WEEKENDS) , O72.3", Decompiled)
         Compile(Decompiled)
         Assert.Equal(0, clsCompiler.CompilerError())
+        ' The clock's image keeps its type byte (15) at 14: its states start at 16.
+        Assert.Equal(15, CInt(clsCompiler.DFCKMemory(1, 14)))
         Dim equ As String = Decompiled.Substring(Decompiled.IndexOf("// Output module O73"))
         equ = equ.Substring(equ.IndexOf(vbCrLf, equ.IndexOf(vbCrLf) + 2) + 2)
         If equ.Contains("////") Then equ = equ.Substring(0, equ.IndexOf("////"))

@@ -249,7 +249,7 @@ ErrHandler:
                 DFCKEEPROM(Index, 14) = (15) 'State Parameters: Run Temp Maint Aux RAM on Power on
                 DFCKEEPROM(Index, 15) = (0)
 
-                For Index2 = LBound(DFCKInfo, 2) To UBound(DFCKInfo, 2)
+                For Index2 = 1 To UBound(DFCKInfo, 2)
                     ' Out/Pun pairs for state n sit at 16+2*(n-1).
                     DFCKEEPROM(Index, 16 + 2 * (Index2 - 1)) = (DFCKInfo(Index, Index2).Out)
                     DFCKEEPROM(Index, 16 + 2 * (Index2 - 1) + 1) = (DFCKInfo(Index, Index2).Pun)
