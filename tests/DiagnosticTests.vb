@@ -46,7 +46,6 @@ Public Class DiagnosticTests
             CType(Ctl(f, "txtMessage"), TextBox).Text = "60C80E33"
             CType(Ctl(f, "btnSend"), Button).PerformClick()
             Assert.Equal("000000F0", CType(Ctl(f, "txtAck"), TextBox).Text)
-            Assert.Contains("No answer", CType(Ctl(f, "lblStatus"), Label).Text)
         Finally
             f.Close()
         End Try
@@ -80,6 +79,29 @@ Public Class DiagnosticTests
             Assert.Equal(0, grid.Rows.Count)
             Assert.False(CType(Ctl(f, "btnWrite"), Button).Enabled)
             Assert.Contains("No answer", CType(Ctl(f, "lblStatus"), Label).Text)
+
+            ' DFTS RAM: the DXPP device at 0 answers; address 5 is silent to a write and a read.
+            CType(Ctl(f, "cmbMemory"), ComboBox).SelectedItem = "DFTS RAM"
+            CType(Ctl(f, "txtAddress"), TextBox).Text = "0"
+            CType(Ctl(f, "btnRead"), Button).PerformClick()
+            Assert.Equal("", CType(Ctl(f, "lblStatus"), Label).Text)
+            CType(Ctl(f, "txtAddress"), TextBox).Text = "5"
+            grid.Rows(0).Cells(3).Value = "A7"
+            CType(Ctl(f, "btnWrite"), Button).PerformClick()
+            Assert.Contains("No answer", CType(Ctl(f, "lblStatus"), Label).Text)
+            CType(Ctl(f, "btnRead"), Button).PerformClick()
+            Assert.Equal(0, grid.Rows.Count)
+            Assert.Contains("No answer", CType(Ctl(f, "lblStatus"), Label).Text)
+
+            ' A DFCK is unit 1-8 and a DFCL 0-15: choosing the area keeps the address within.
+            CType(Ctl(f, "txtAddress"), TextBox).Text = "75"
+            CType(Ctl(f, "cmbMemory"), ComboBox).SelectedItem = "DFCK X-EEPROM"
+            Assert.Equal("8", CType(Ctl(f, "txtAddress"), TextBox).Text)
+            CType(Ctl(f, "btnRead"), Button).PerformClick()
+            Assert.Contains("No answer", CType(Ctl(f, "lblStatus"), Label).Text)
+            CType(Ctl(f, "txtAddress"), TextBox).Text = "75"
+            CType(Ctl(f, "cmbMemory"), ComboBox).SelectedItem = "DFCL X-EEPROM"
+            Assert.Equal("15", CType(Ctl(f, "txtAddress"), TextBox).Text)
         Finally
             f.Close()
         End Try

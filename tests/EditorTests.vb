@@ -102,8 +102,8 @@ Public Class EditorTests
         DXPDriver.clsDriver.ComSettings = com
     End Sub
 
-    ' E3: Comment / Uncomment and TAB / UnTAB work on every line of the selection, and the text
-    ' is coloured (inputs in the input colour).
+    ' E3: Comment / Uncomment and TAB / UnTAB work on every line of the selection and no other, and
+    ' the text is coloured (inputs in the input colour); Undo and Redo go one step per click.
     <Fact>
     Public Sub EditingBlocksAndColour()
         Dim f As Editor.frmIDE = IDE()
@@ -126,6 +126,33 @@ Public Class EditorTests
         f.rtbEditor.Select(5, 2)
         Assert.Equal("I2", f.rtbEditor.SelectedText)
         Assert.Equal(Editor.modPublic.UserColor.I.ToArgb, f.rtbEditor.SelectionColor.ToArgb)
+
+        ' Comment and TAB on two lines leave the third line as it was, Uncomment and UnTAB on three
+        ' lines the fourth.
+        For Each m As String In {"//", vbTab}
+            f.rtbEditor.Text = "O1" & vbLf & "O3" & vbLf & "O5" & vbLf & "O7"
+            f.rtbEditor.Select(3, 5)
+            ' Enter recolours the caret line first and must leave the selection as it was.
+            Editor.modSyntaxColor.ColorizeCurrentLine(f.rtbEditor, f.rtbColor)
+            Assert.Equal("O3" & vbLf & "O5", f.rtbEditor.SelectedText)
+            If m = vbTab Then Editor.modSyntaxColor.TABBlock(f.rtbEditor, f.rtbColor) Else f.smnuEditComment.PerformClick()
+            Assert.Equal("O1" & vbLf & m & "O3" & vbLf & m & "O5" & vbLf & "O7", f.rtbEditor.Text)
+            f.rtbEditor.Text = m & "O1" & vbLf & m & "O3" & vbLf & m & "O5" & vbLf & m & "O7" & vbLf & m & "O9"
+            f.rtbEditor.Select(Len(m) + 3, 3 * Len(m) + 8)
+            If m = vbTab Then Editor.modSyntaxColor.UnTABBlock(f.rtbEditor, f.rtbColor) Else f.smnuEditUncomment.PerformClick()
+            Assert.Equal(m & "O1" & vbLf & "O3" & vbLf & "O5" & vbLf & "O7" & vbLf & m & "O9", f.rtbEditor.Text)
+        Next
+
+        ' One Undo after typing a line and pasting takes back only the paste; one Redo puts it back.
+        f.rtbEditor.Modified = False
+        f.smnuFileNew.PerformClick()
+        f.rtbEditor.SelectedText = "O1 = I2" & vbLf
+        Clipboard.SetText("O3 = I4")
+        f.smnuEditPaste.PerformClick()
+        f.smnuEditUndo.PerformClick()
+        Assert.Equal("O1 = I2" & vbLf, f.rtbEditor.Text)
+        f.smnuEditRedo.PerformClick()
+        Assert.Equal("O1 = I2" & vbLf & "O3 = I4", f.rtbEditor.Text)
     End Sub
 
     ' E4: Find next selects the next match; Replace replaces the match and moves to the next.
@@ -247,6 +274,25 @@ Public Class EditorTests
         Editor.modPublic.UserFont.Size = 12
         f.SetFont()
         Assert.Equal(12.0F, f.rtbEditor.Font.Size)
+    End Sub
+
+    ' E9: with Autocomplete on, the Editor hands its menu the equation keywords (all but DALI, not in
+    ' the Keyword table); TIM and Tab on the menu's first entry insert TIMERPR, which
+    ' acmIDE_Selected colours as a keyword.
+    <Fact>
+    Public Sub AutocompleteKeyword()
+        Dim f As Editor.frmIDE = IDE()
+        If Not f.smnuOptionsAutocomplete.Checked Then f.smnuOptionsAutocomplete.PerformClick()
+        Assert.Equal({"DALI"}, f.lstEquations.Items.Cast(Of String).Except(Editor.modPublic.AutoCompleteList))
+        f.smnuFileNew.PerformClick()
+        f.rtbEditor.Text = "O1 = TIM"
+        f.rtbEditor.Select(8, 0)
+        Dim key = Sub(name As String, k As Keys) GetType(Control).GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f.rtbEditor, New Object() {New KeyEventArgs(k)})
+        key("OnKeyUp", Keys.M)
+        key("OnKeyDown", Keys.Tab)
+        Assert.Equal("O1 = TIMERPR", f.rtbEditor.Text)
+        f.rtbEditor.Select(5, 7)
+        Assert.Equal(Editor.modPublic.UserColor.Keyword.ToArgb, f.rtbEditor.SelectionColor.ToArgb)
     End Sub
 
     ' E11: Disable switches the driver off, the status bar and the saved setting follow it.

@@ -181,6 +181,19 @@ Public Class ProgramFormsTests
         Ctl(Of Button)(f, "btnRead").PerformClick()
         Assert.Equal(CByte(2), tue.Level(5))
         f.Hide()
+        ' The DFCT form's Scheduler button shows a new scheduler modally; its title-bar X only hides
+        ' it, and the DFCT form must be usable again.
+        clsProgram.frmCT.Show()
+        Dim t As New Timer With {.Interval = 50}
+        AddHandler t.Tick, Sub()
+                               t.Stop()
+                               Application.OpenForms.OfType(Of frmDFCTScheduler)().First(Function(o) o.Visible).Close()
+                           End Sub
+        t.Start()
+        Ctl(Of Button)(clsProgram.frmCT, "btnScheduler").PerformClick()
+        t.Dispose()
+        Assert.True(clsProgram.frmCT.Enabled)
+        clsProgram.frmCT.Hide()
     End Sub
 
     Private Defines As New List(Of String)
@@ -208,7 +221,10 @@ Public Class ProgramFormsTests
             "<dict><key>equation</key><string>LAMP = I1.1</string></dict>" &
             "</array></plist>")
 
-        ' The import window is modal: the user's clicks run from a timer inside its loop.
+        ' The import window is modal: the user's clicks run from a timer inside its loop. Its Close
+        ' button only hides it, and the window under it (the Editor here) must be usable again.
+        Dim editor As New Form
+        editor.Show()
         Dim f As Form = clsProgram.frmRdDFAPP
         Dim interfaceBefore As String = clsDriver.DFInterface
         clsDriver.DFInterface = "DFRS"
@@ -223,6 +239,8 @@ Public Class ProgramFormsTests
         t.Start()
         clsProgram.ShowImportDFAPP()
         t.Dispose()
+        Assert.True(editor.Enabled)
+        editor.Dispose()
         Assert.Equal(Msg(193), status)
         clsDriver.DFInterface = interfaceBefore
 

@@ -182,7 +182,19 @@ Public Module modCommon
     ''' <summary>Sets the texts of the section's table on the form, then shows it modally.</summary>
     Public Function ShowDialogForm(ByVal frm As Form, ByVal section As String) As DialogResult
         If section <> "" Then SetLanguage(section, frm, Nothing, Nothing, Nothing, Nothing, Nothing)
-        Return frm.ShowDialog()
+        ' Mono enables the forms ShowDialog disabled only when the form really closes, so a form that
+        ' hides itself on closing would leave them disabled: they are enabled again as it hides,
+        ' before ShowDialog hands the focus back to its owner.
+        Dim enabled As New List(Of Form)
+        For Each f As Form In Application.OpenForms
+            If f.Enabled Then enabled.Add(f)
+        Next
+        Dim hidden As EventHandler = Sub()
+                                         If Not frm.Visible Then enabled.ForEach(Sub(f) f.Enabled = True)
+                                     End Sub
+        AddHandler frm.VisibleChanged, hidden
+        ShowDialogForm = frm.ShowDialog()
+        RemoveHandler frm.VisibleChanged, hidden
     End Function
 #End Region
 

@@ -77,8 +77,8 @@ Partial Public Class frmIDE
 #Region "Decompile"
 
     Public Sub Decompile()
-        ' The HandleRef keeps rtbEditor from being collected while SendMessage uses its native
-        ' handle.
+        ' The HandleRef is no longer passed on: the modified state below is set through
+        ' rtbEditor.Modified.
         Dim mh As New System.Runtime.InteropServices.HandleRef(rtbEditor, rtbEditor.Handle)
         If AskForSaving(rtbEditor, EQUFileName) Then
             ' The read-back program gets a new name, so it is no longer tied to the file that was
@@ -92,7 +92,7 @@ Partial Public Class frmIDE
             ' cleared first to force a reload of defList.
             lstDefine.DataSource = Nothing
             lstDefine.DataSource = defList.ToArray
-            ' &HB9 is EM_SETMODIFY. A wParam of 1 marks the editor as modified, so the read-back
+            ' Modified = True marks the editor as modified, so the read-back
             ' program counts as unsaved even though it was loaded, not typed.
             rtbEditor.Modified = True
         End If

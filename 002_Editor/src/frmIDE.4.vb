@@ -760,8 +760,8 @@ Partial Public Class frmIDE
 
             'Carica il nome del file
             EQUFileName = Path
-            ' The message is sent to the editor's native handle after the notes are loaded. The
-            ' HandleRef keeps rtbEditor alive for the duration of the call.
+            ' The editor is marked unmodified through rtbEditor.Modified after the notes are
+            ' loaded.
             rtbEditor.Modified = False
 
             'Disabilita la modifica del testo

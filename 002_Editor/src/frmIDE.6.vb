@@ -151,7 +151,6 @@ Partial Public Class frmIDE
         Else
             sbUSB.Text = "USB " & LMsg(LMsgNum.LMSG_DISABLED)
         End If
-        Text = "BDTools - " & EQUFileName
     End Sub
 
 #End Region

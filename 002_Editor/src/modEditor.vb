@@ -39,12 +39,12 @@ Module modEditor
         r = Math.Max(0, Array.IndexOf(New String() {"Unknown", "Typing", "Delete", "DragDrop", "Cut", "Paste"}, rtb.UndoActionName))
         Select Case r
             Case 0
-                ' Result 0 means undo step by step until the 198 message turns nonzero or nothing
+                ' Result 0 means undo step by step until CanUndo turns True or nothing
                 ' is left, then once more, so a group of edits goes back together. Any result
                 ' other than 0 to 5 does nothing.
                 Do While r = 0 And rtb.CanUndo
                     rtb.Undo()
-                    r = CInt(rtb.CanUndo) 'EM_CANUNDO = 198
+                    r = CInt(rtb.CanUndo)
                 Loop
                 If rtb.CanUndo = True Then rtb.Undo()
             Case 1, 2, 3, 4, 5

@@ -8,7 +8,7 @@ Module modFiles
         Dim Ret As Long
         Dim msgresp As MsgBoxResult
 
-        ' A nonzero EM_GETMODIFY means the editor has changes since the last load or save.
+        ' A nonzero Ret (Modified is True) means the editor has changes since the last load or save.
         Ret = CLng(rtb.Modified)
 
         If Ret <> 0 Then

@@ -743,7 +743,7 @@ NO_DEFINE:
 
         With rtbSource
 
-            iPos = .GetFirstCharIndexFromLine(.GetLineFromCharIndex(.SelectionStart))
+            iPos = .GetFirstCharIndexOfCurrentLine
             iPosNew = (InStr(iPos + 1, .Text, vbLf) - 1)
             ' With no line end found after the caret line, the range runs to the end of the text.
             If iPosNew < 0 Or iPosNew < iPos Then iPosNew = .TextLength
@@ -756,11 +756,11 @@ NO_DEFINE:
 
             sTemp = rtbColor.SelectedText
 
-            ' Repainting is locked while the line is replaced. Every path must reach
-            ' LockWindowUpdate(0), or the control stays frozen.
+            ' Layout is suspended while the line is replaced. Every path must reach
+            ' ResumeLayout, or the control's layout stays suspended.
             .SuspendLayout()
             iSelStart = .SelectionStart
-            iSelLen = .SelectionLength
+            iSelLen = Len(.SelectedText)
             .Select(iPos, iPosNew - iPos)
             PutColored(rtbSource, rtbColor)
 
@@ -792,7 +792,9 @@ NO_DEFINE:
         With rtbSource
             .SuspendLayout()
             iSelStart = .SelectionStart
-            iSelLen = .SelectionLength
+            ' Mono's SelectionLength counts each line break of the selection twice; the text
+            ' selected gives the true length.
+            iSelLen = Len(.SelectedText)
 
             iPos = .GetFirstCharIndexFromLine(.GetLineFromCharIndex(.SelectionStart))
             .SelectionStart = iPos
@@ -807,16 +809,16 @@ NO_DEFINE:
 
                 ' Extends the selection back to the start of its first line while keeping its end
                 ' where it was.
-                .SelectionLength += iSelStart - iPos
+                .SelectionLength = iSelLen + iSelStart - iPos
                 ' A selection ending in LF is shortened by one, so the line after the last
                 ' selected line does not receive a marker.
-                If MidStr(.SelectedText, .SelectionLength, 1) <> vbLf Then
+                If MidStr(.SelectedText, Len(.SelectedText), 1) <> vbLf Then
                     iCurrentPos = (InStr(iSelStart + iSelLen + 1, .Text, vbLf) - 1)
                     If iCurrentPos > iSelStart And iSelStart <> 0 Then
                         .SelectionLength = iCurrentPos - iPos
                     End If
                 Else
-                    .SelectionLength -= 1
+                    .SelectionLength = Len(.SelectedText) - 1
                 End If
 
             End If
@@ -870,7 +872,7 @@ NO_DEFINE:
         With rtbSource
             .SuspendLayout()
             iSelStart = .SelectionStart
-            iSelLen = .SelectionLength
+            iSelLen = Len(.SelectedText)
             iPos = .GetFirstCharIndexFromLine(.GetLineFromCharIndex(.SelectionStart))
             ' Moves the start back to the line start and grows the length by the same amount,
             ' keeping the end fixed. A caret at 10 with line start 6 and length 3 becomes start 6,
@@ -927,11 +929,17 @@ NO_DEFINE:
     ''' </summary>
     Public Sub PasteClipboard(ByRef rtbSource As System.Windows.Forms.RichTextBox, ByRef rtbColor As System.Windows.Forms.RichTextBox)
 
+        Dim iStart As Integer = rtbSource.SelectionStart
+
         With rtbColor
             .Text = My.Computer.Clipboard.GetText()
             Colorize(rtbColor)
             .SelectionStart = 0
             .SelectionLength = .TextLength
+            ' Mono makes one undo step only of its own Paste, so the text goes in by Paste and the
+            ' pasted range is then replaced by its coloured copy.
+            rtbSource.Paste(DataFormats.GetFormat(DataFormats.UnicodeText))
+            rtbSource.Select(iStart, rtbSource.SelectionStart - iStart)
             PutColored(rtbSource, rtbColor)
         End With
 
@@ -954,7 +962,7 @@ NO_DEFINE:
         With rtbSource
             .SuspendLayout()
             iSelStart = .SelectionStart
-            iSelLen = .SelectionLength
+            iSelLen = Len(.SelectedText)
 
             iPos = .GetFirstCharIndexFromLine(.GetLineFromCharIndex(.SelectionStart))
             .SelectionStart = iPos
@@ -966,14 +974,14 @@ NO_DEFINE:
 
             Else
 
-                .SelectionLength += iSelStart - iPos
-                If MidStr(.SelectedText, .SelectionLength, 1) <> vbLf Then
+                .SelectionLength = iSelLen + iSelStart - iPos
+                If MidStr(.SelectedText, Len(.SelectedText), 1) <> vbLf Then
                     iCurrentPos = (InStr(iSelStart + iSelLen + 1, .Text, vbLf) - 1)
                     If iCurrentPos > iSelStart And iSelStart <> 0 Then
                         .SelectionLength = iCurrentPos - iPos
                     End If
                 Else
-                    .SelectionLength -= 1
+                    .SelectionLength = Len(.SelectedText) - 1
                 End If
 
             End If
@@ -1020,7 +1028,7 @@ NO_DEFINE:
         With rtbSource
             .SuspendLayout()
             iSelStart = .SelectionStart
-            iSelLen = .SelectionLength
+            iSelLen = Len(.SelectedText)
             iPos = .GetFirstCharIndexFromLine(.GetLineFromCharIndex(.SelectionStart))
             .SelectionStart -= iSelStart - iPos
             iSelLen += iSelStart - iPos

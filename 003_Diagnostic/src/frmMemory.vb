@@ -35,7 +35,7 @@ Public Class frmMemory
             Case "DFTS RAM" : ok = ReadDFTSRAM(a, i, lblStatus)
             Case "DFH RAM" : ok = ReadDFHRAM(i, 1, lblStatus)
         End Select
-        If ok = False Then Return False
+        If ok = False OrElse Silent() Then Return False
 
         Select Case Family()
             Case "DFTS"
@@ -43,13 +43,15 @@ Public Class frmMemory
             Case "DFH"
                 d = DXPDriver.clsDriver.RxData(1)
             Case Else
-                ' A module answers command Or &H80; a silent address answers 00 .. .. F0.
-                If DXPDriver.clsDriver.RxData(0) = 0 Then
-                    lblStatus.Text = LMsg(LMsgNum.LMSG_NOMESSAGE)
-                    Return False
-                End If
                 d = DXPDriver.clsDriver.RxData(3)
         End Select
+        Return True
+    End Function
+
+    ' A module answers command Or &H80, a DFTS its data, a DFH the count; a silent address answers 00 .. .. F0.
+    Private Function Silent() As Boolean
+        If DXPDriver.clsDriver.RxData(0) <> 0 Or (Family() = "DFTS" And DXPDriver.clsDriver.RxData(3) <> &HF0) Then Return False
+        lblStatus.Text = LMsg(LMsgNum.LMSG_NOMESSAGE)
         Return True
     End Function
 
@@ -130,6 +132,18 @@ Public Class frmMemory
         dgvMemory.Rows.Clear()
     End Sub
 
+    ' A DFCK is unit 1-8, a DFCL 0-15 and a DFCC 1-9, as in the configuration forms; modPublic's CByte overflows beyond.
+    Private Sub txtAddress_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtAddress.LostFocus, cmbMemory.SelectedIndexChanged
+        Dim lo As Integer = 0, hi As Integer = 255
+        Select Case Family()
+            Case "DFCK" : lo = 1 : hi = 8
+            Case "DFCL" : hi = 15
+            Case "DFCC" : lo = 1 : hi = 9
+        End Select
+        If Val(txtAddress.Text) < lo Then txtAddress.Text = CStr(lo)
+        If Val(txtAddress.Text) > hi Then txtAddress.Text = CStr(hi)
+    End Sub
+
     Private Sub btnRead_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRead.Click
         Dim n As Integer
         Dim ok As Boolean = True
@@ -161,7 +175,7 @@ Public Class frmMemory
         For k As Integer = 0 To UBound(Data)
             d = CByte(CInt(Val("&H" & dgvMemory.Rows(k \ 16).Cells(k Mod 16).Value)) And &HFF)
             If d <> Data(k) Then
-                ok = WriteByte(ModuleAddress(), Start + k, d)
+                ok = WriteByte(ModuleAddress(), Start + k, d) AndAlso Not Silent()
                 If ok = False Then Exit For
                 Data(k) = d
             End If

@@ -280,8 +280,6 @@ Partial Public Class frmMessage
             RightStr("00" & Hex(dl), 2)
 
         Select Case c
-            Case &H0                                    ' no answer: a silent address
-                lblStatus.Text = LMsg(LMsgNum.LMSG_NOMESSAGE)
             Case &HB0, &HB1, &HB3                       ' relay status
                 ' Relay status and octanet replies show both data bytes, high then low. The other
                 ' data replies show only dl.

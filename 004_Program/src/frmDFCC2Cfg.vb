@@ -149,11 +149,11 @@ Public Class frmDFCC2Cfg
         ' Only bytes 0-19 and 128 onward are read; bytes 20-127 keep their current values.
         For I = 0 To 19
             If Not ReadDFINEEPROM(ADD, CByte(I), Me.lblStatus) Then GoTo Done
-            DFCC2EEPROM(I) = clsDriver.RxData(3)
+            DFCC2EEPROM(I) = clsDriver.get_RxData(3)
         Next I
         For I = 128 To UBound(DFCC2EEPROM)
             If Not ReadDFINEEPROM(ADD, CByte(I), Me.lblStatus) Then GoTo Done
-            DFCC2EEPROM(I) = clsDriver.RxData(3)
+            DFCC2EEPROM(I) = clsDriver.get_RxData(3)
         Next I
 
         Me.lblStatus.Text = ""
@@ -234,7 +234,7 @@ Done:
         If ReadID(Me.txtAdd.Text, CByte(110), CByte(185), Me.lblStatus) Then
             ' High nibble is shown in decimal and low nibble in hex: a reply byte of &H1A shows
             ' "1.A".
-            Me.lblStatus.Text = "DFCC2 - Ver.: " & Format(clsDriver.RxData(3) \ 16) & "." & Hex(clsDriver.RxData(3) Mod 16)
+            Me.lblStatus.Text = "DFCC2 - Ver.: " & Format(clsDriver.get_RxData(3) \ 16) & "." & Hex(clsDriver.get_RxData(3) Mod 16)
         End If
 
         clsDriver.Locked = SaveLocked

@@ -412,6 +412,29 @@ LError:
     Private Sub frmCoolCfg_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         Dim m As New Padding(0, 3, 0, 3)
 
+        'Fill the combo box
+        cmbUnit.Items.Clear()
+        cmbUnit.Items.Add("---")
+        cmbUnit.Items.Add("Realtime RTD-RA")
+        cmbUnit.Items.Add("Realtime RTD-NET")
+        cmbUnit.Items.Add("Intesisbox ME-AC-MBS-1")
+        cmbUnit.Items.Add("Intesisbox DK-AC-MBS-1")
+        cmbUnit.Items.Add("Intesisbox PA-AC-MBS-1")
+        cmbUnit.Items.Add("Samsung MIM-B19N")
+        cmbUnit.Items.Add("Mitsubishi PROCON A1M")
+
+        'Baudrate
+        cmbBaud.Items.Clear()
+        cmbBaud.Items.Add("1200")
+        cmbBaud.Items.Add("2400")
+        cmbBaud.Items.Add("4800")
+        cmbBaud.Items.Add("9600")
+        cmbBaud.Items.Add("19200")
+        cmbBaud.Items.Add("38400")
+        cmbBaud.Items.Add("57600")
+        cmbBaud.Items.Add("115200")
+        cmbBaud.SelectedIndex = 3
+
         'Create the data grid view rows. The columnd is created in the form design
         Dim i As Integer
 
@@ -427,29 +450,7 @@ LError:
             Next
         End With
 
-        'Fill the combo box
-        cmbUnit.Items.Clear()
-        cmbUnit.Items.Add("---")
-        cmbUnit.Items.Add("Realtime RTD-RA")
-        cmbUnit.Items.Add("Realtime RTD-NET")
-        cmbUnit.Items.Add("Intesisbox ME-AC-MBS-1")
-        cmbUnit.Items.Add("Intesisbox DK-AC-MBS-1")
-        cmbUnit.Items.Add("Intesisbox PA-AC-MBS-1")
-        cmbUnit.Items.Add("Samsung MIM-B19N")
-        cmbUnit.Items.Add("Mitsubishi PROCON A1M")
         cmbUnit.SelectedIndex = 0
-
-        'Baudrate
-        cmbBaud.Items.Clear()
-        cmbBaud.Items.Add("1200")
-        cmbBaud.Items.Add("2400")
-        cmbBaud.Items.Add("4800")
-        cmbBaud.Items.Add("9600")
-        cmbBaud.Items.Add("19200")
-        cmbBaud.Items.Add("38400")
-        cmbBaud.Items.Add("57600")
-        cmbBaud.Items.Add("115200")
-        cmbBaud.SelectedIndex = 3
 
         'Resize the datagridview
         With dgvIV

@@ -5,20 +5,6 @@ Imports System.ComponentModel
 
 Namespace AutocompleteMenuNS
 
-    Public Class SelectedEventArgs
-        Inherits EventArgs
-
-        Public Sub New(item As String, control As Control)
-            Me.Item = item
-            Me.Control = control
-        End Sub
-
-        ''' <summary>The text inserted.</summary>
-        Public ReadOnly Property Item As String
-        ''' <summary>The text box it was inserted into.</summary>
-        Public ReadOnly Property Control As Control
-    End Class
-
     Public Class AutocompleteMenu
         Inherits Component
 
@@ -31,30 +17,13 @@ Namespace AutocompleteMenuNS
         Private mStart As Integer    ' where the word being completed starts
         Private mInserting As Boolean
 
-        ''' <summary>The fewest letters typed before the list shows.</summary>
-        Public Property MinFragmentLength As Integer = 2
+        ' The fewest letters typed before the list shows.
+        Private Const MinFragmentLength As Integer = 2
 
-        Public Event Selected As EventHandler(Of SelectedEventArgs)
-
-        Public Sub New()
-        End Sub
-
-        Public Sub New(container As IContainer)
-            container.Add(Me)
-        End Sub
-
-        ''' <summary>The words offered.</summary>
-        Public Property Items As String()
-            Get
-                Return mItems
-            End Get
-            Set(value As String())
-                mItems = If(value, New String() {})
-            End Set
-        End Property
+        Public Event Selected As EventHandler
 
         Public Sub SetAutocompleteItems(items As IEnumerable(Of String))
-            Me.Items = If(items Is Nothing, Nothing, items.ToArray())
+            mItems = If(items Is Nothing, New String() {}, items.ToArray())
         End Sub
 
         ''' <summary>Attaches menu to control, or detaches the control's menu when menu is Nothing.</summary>
@@ -202,7 +171,7 @@ Namespace AutocompleteMenuNS
             Finally
                 mInserting = False
             End Try
-            RaiseEvent Selected(Me, New SelectedEventArgs(item, tb))
+            RaiseEvent Selected(Me, EventArgs.Empty)
         End Sub
 
         Private Shared Function WordEnd(text As String, start As Integer) As Integer
