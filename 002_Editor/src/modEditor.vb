@@ -50,6 +50,8 @@ Module modEditor
             Case 1, 2, 3, 4, 5
                 rtb.Undo()
         End Select
+        ' Mono's RichTextBox does not repaint after Undo.
+        rtb.Invalidate()
     End Sub
 
     Public Sub Redo(ByRef rtb As RichTextBox)
@@ -68,6 +70,8 @@ Module modEditor
             Case 1, 2, 3, 4, 5
                 rtb.Redo()
         End Select
+        ' Mono's RichTextBox does not repaint after Redo.
+        rtb.Invalidate()
     End Sub
 
     Public Function GetEquationFromEdit(ByRef rtb As RichTextBox) As String
