@@ -143,16 +143,28 @@ Public Class EditorTests
             Assert.Equal(m & "O1" & vbLf & "O3" & vbLf & "O5" & vbLf & "O7" & vbLf & m & "O9", f.rtbEditor.Text)
         Next
 
-        ' One Undo after typing a line and pasting takes back only the paste; one Redo puts it back.
+        ' One Undo after a paste inside the text, and one after a block Comment, gives back the text
+        ' before it; Redo gives the changed text again.
         f.rtbEditor.Modified = False
         f.smnuFileNew.PerformClick()
-        f.rtbEditor.SelectedText = "O1 = I2" & vbLf
-        Clipboard.SetText("O3 = I4")
+        f.rtbEditor.SelectedText = "O1 = I2" & vbLf & "O5 = I6"
+        f.rtbEditor.Select(8, 0)
+        Clipboard.SetText("O3 = I4" & vbLf)
         f.smnuEditPaste.PerformClick()
+        Dim sPasted As String = "O1 = I2" & vbLf & "O3 = I4" & vbLf & "O5 = I6"
+        f.rtbEditor.Select(8, 9)
+        f.smnuEditComment.PerformClick()
+        Assert.Equal("O1 = I2" & vbLf & "//O3 = I4" & vbLf & "//O5 = I6", f.rtbEditor.Text)
         f.smnuEditUndo.PerformClick()
-        Assert.Equal("O1 = I2" & vbLf, f.rtbEditor.Text)
+        Assert.Equal(sPasted, f.rtbEditor.Text)
+        f.smnuEditUndo.PerformClick()
+        Assert.Equal("O1 = I2" & vbLf & "O5 = I6", f.rtbEditor.Text)
         f.smnuEditRedo.PerformClick()
-        Assert.Equal("O1 = I2" & vbLf & "O3 = I4", f.rtbEditor.Text)
+        Assert.Equal(sPasted, f.rtbEditor.Text)
+        f.rtbEditor.Select(5, 2)
+        Assert.Equal(Editor.modPublic.UserColor.I.ToArgb, f.rtbEditor.SelectionColor.ToArgb)
+        f.smnuEditRedo.PerformClick()
+        Assert.Equal("O1 = I2" & vbLf & "//O3 = I4" & vbLf & "//O5 = I6", f.rtbEditor.Text)
     End Sub
 
     ' E4: Find next selects the next match; Replace replaces the match and moves to the next.

@@ -87,6 +87,7 @@ Partial Public Class frmIDE
             rtbColor.Text = clsCompiler.Decompile()
             Colorize(rtbColor)
             PutColored(rtbEditor, rtbColor, True)
+            KeepUndo(rtbEditor, True)
             defList.Clear()
             ' Rebinding the same list instance does not refresh the ListBox, so DataSource is
             ' cleared first to force a reload of defList.

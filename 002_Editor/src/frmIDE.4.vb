@@ -18,6 +18,7 @@ Partial Public Class frmIDE
         If AskForSaving(rtbEditor, EQUFileName) Then
             rtbEditor.ReadOnly = False
             rtbEditor.Clear()
+            KeepUndo(rtbEditor, True)
             rtbCompiler.Clear()
             rtbResources.Clear()
 

@@ -32,46 +32,46 @@ Module modEditor
         Return r
     End Function
 
-    Public Sub Undo(ByRef rtb As RichTextBox)
-        Dim r As Integer
-        Dim h As New HandleRef(rtb, rtb.Handle)
+    ' The Editor's own undo list: Mono's RichTextBox undo loses text for any change that is not at
+    ' the end of the text. Each entry is a text and caret that PutColored met or left in the editor.
+    Private UndoList As New List(Of Tuple(Of String, Integer))
+    Private UndoIndex As Integer = -1
 
-        r = Math.Max(0, Array.IndexOf(New String() {"Unknown", "Typing", "Delete", "DragDrop", "Cut", "Paste"}, rtb.UndoActionName))
-        Select Case r
-            Case 0
-                ' Result 0 means undo step by step until CanUndo turns True or nothing
-                ' is left, then once more, so a group of edits goes back together. Any result
-                ' other than 0 to 5 does nothing.
-                Do While r = 0 And rtb.CanUndo
-                    rtb.Undo()
-                    r = CInt(rtb.CanUndo)
-                Loop
-                If rtb.CanUndo = True Then rtb.Undo()
-            Case 1, 2, 3, 4, 5
-                rtb.Undo()
-        End Select
-        ' Mono's RichTextBox does not repaint after Undo.
-        rtb.Invalidate()
+    ''' <summary>
+    ''' Keeps the editor's text and caret after the current entry, unless it is that entry's text.
+    ''' NewList starts the list again (New, Open, a read-back program).
+    ''' </summary>
+    Public Sub KeepUndo(ByVal rtb As RichTextBox, Optional ByVal NewList As Boolean = False)
+        If NewList Then UndoList.Clear() : UndoIndex = -1
+        If UndoIndex >= 0 AndAlso UndoList(UndoIndex).Item1 = rtb.Text Then Return
+        UndoIndex += 1
+        UndoList.RemoveRange(UndoIndex, UndoList.Count - UndoIndex)
+        UndoList.Add(Tuple.Create(rtb.Text, rtb.SelectionStart))
+    End Sub
+
+    Public Sub Undo(ByRef rtb As RichTextBox)
+        ' Typing not yet kept is kept first, so that Redo can give it back.
+        KeepUndo(rtb)
+        If UndoIndex <= 0 Then Return
+        UndoIndex -= 1
+        PutUndo(rtb)
     End Sub
 
     Public Sub Redo(ByRef rtb As RichTextBox)
-        Dim r As Integer
-        Dim h As New HandleRef(rtb, rtb.Handle)
+        KeepUndo(rtb)
+        If UndoIndex + 1 >= UndoList.Count Then Return
+        UndoIndex += 1
+        PutUndo(rtb)
+    End Sub
 
-        r = Math.Max(0, Array.IndexOf(New String() {"Unknown", "Typing", "Delete", "DragDrop", "Cut", "Paste"}, rtb.RedoActionName))
-        Select Case r
-            Case 0
-                ' Mirrors Undo: result 0 redoes repeatedly as one group, 1 to 5 redo once.
-                Do While r = 0 And rtb.CanRedo
-                    rtb.Redo()
-                    r = CInt(rtb.CanRedo)
-                Loop
-                If rtb.CanRedo = True Then rtb.Redo()
-            Case 1, 2, 3, 4, 5
-                rtb.Redo()
-        End Select
-        ' Mono's RichTextBox does not repaint after Redo.
-        rtb.Invalidate()
+    ''' <summary>
+    ''' Puts the current entry's text back, coloured as loading a file colours it, and its caret.
+    ''' </summary>
+    Private Sub PutUndo(ByVal rtb As RichTextBox)
+        frmIDE.rtbColor.Text = UndoList(UndoIndex).Item1
+        Colorize(frmIDE.rtbColor)
+        PutColored(rtb, frmIDE.rtbColor, True)
+        rtb.Select(UndoList(UndoIndex).Item2, 0)
     End Sub
 
     Public Function GetEquationFromEdit(ByRef rtb As RichTextBox) As String

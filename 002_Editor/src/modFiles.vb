@@ -64,6 +64,7 @@ Module modFiles
         frmIDE.CreateDefineList(rtbColor.Text)
         Colorize(rtbColor)
         PutColored(rtb, rtbColor, True)
+        KeepUndo(rtb, True)
 
         ' EQUFileName must be set before UpdateFileList, which files it into the recent list.
         EQUFileName = filename
@@ -468,6 +469,7 @@ Module modFiles
             frmIDE.CreateDefineList(rtbColor.Text)
             Colorize(rtbColor)
             PutColored(rtb, rtbColor, True)
+            KeepUndo(rtb, True)
             EQUFileName = filename
             Dim iDummy As Long
             rtb.Modified = False

@@ -797,19 +797,18 @@ NO_DEFINE:
             iSelLen = Len(.SelectedText)
 
             iPos = .GetFirstCharIndexFromLine(.GetLineFromCharIndex(.SelectionStart))
-            .SelectionStart = iPos
             ' With no selection, the range is the whole current line.
             If iSelLen = 0 Then
 
                 iPosNext = (InStr(iPos + 1, .Text, vbLf) - 1)
                 If iPosNext < 0 Or iPosNext < iPos Then iPosNext = .TextLength
-                .SelectionLength = iPosNext - iPos
+                .Select(iPos, iPosNext - iPos)
 
             Else
 
                 ' Extends the selection back to the start of its first line while keeping its end
                 ' where it was.
-                .SelectionLength = iSelLen + iSelStart - iPos
+                .Select(iPos, iSelLen + iSelStart - iPos)
                 ' A selection ending in LF is shortened by one, so the line after the last
                 ' selected line does not receive a marker.
                 If MidStr(.SelectedText, Len(.SelectedText), 1) <> vbLf Then
@@ -929,17 +928,11 @@ NO_DEFINE:
     ''' </summary>
     Public Sub PasteClipboard(ByRef rtbSource As System.Windows.Forms.RichTextBox, ByRef rtbColor As System.Windows.Forms.RichTextBox)
 
-        Dim iStart As Integer = rtbSource.SelectionStart
-
         With rtbColor
             .Text = My.Computer.Clipboard.GetText()
             Colorize(rtbColor)
             .SelectionStart = 0
             .SelectionLength = .TextLength
-            ' Mono makes one undo step only of its own Paste, so the text goes in by Paste and the
-            ' pasted range is then replaced by its coloured copy.
-            rtbSource.Paste(DataFormats.GetFormat(DataFormats.UnicodeText))
-            rtbSource.Select(iStart, rtbSource.SelectionStart - iStart)
             PutColored(rtbSource, rtbColor)
         End With
 
@@ -965,16 +958,15 @@ NO_DEFINE:
             iSelLen = Len(.SelectedText)
 
             iPos = .GetFirstCharIndexFromLine(.GetLineFromCharIndex(.SelectionStart))
-            .SelectionStart = iPos
             If iSelLen = 0 Then
 
                 iPosNext = (InStr(iPos + 1, .Text, vbLf) - 1)
                 If iPosNext < 0 Or iPosNext < iPos Then iPosNext = .TextLength
-                .SelectionLength = iPosNext - iPos
+                .Select(iPos, iPosNext - iPos)
 
             Else
 
-                .SelectionLength = iSelLen + iSelStart - iPos
+                .Select(iPos, iSelLen + iSelStart - iPos)
                 If MidStr(.SelectedText, Len(.SelectedText), 1) <> vbLf Then
                     iCurrentPos = (InStr(iSelStart + iSelLen + 1, .Text, vbLf) - 1)
                     If iCurrentPos > iSelStart And iSelStart <> 0 Then
@@ -1088,6 +1080,8 @@ NO_DEFINE:
             rtb.Text = Replace(sText, vbCr, "")
             rtb.Modified = bModified
         Else
+            ' The text before the change is kept for Undo, and the text after it at the end.
+            KeepUndo(rtb)
             iStart = rtb.SelectionStart
             rtb.SelectedText = Replace(sText, vbCr, "")
         End If
@@ -1113,6 +1107,7 @@ NO_DEFINE:
             rtb.SelectionColor = cRun
         End If
         rtb.Select(iRun + iLen, 0)
+        KeepUndo(rtb)
         ' Mono repaints only the first line of each coloured run; the lines moved by an insert are
         ' drawn again.
         rtb.Invalidate()
