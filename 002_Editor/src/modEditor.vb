@@ -42,11 +42,14 @@ Module modEditor
     ''' NewList starts the list again (New, Open, a read-back program).
     ''' </summary>
     Public Sub KeepUndo(ByVal rtb As RichTextBox, Optional ByVal NewList As Boolean = False)
+        ' Mono builds the Text string anew on each read; it runs at every recolouring, so once.
+        Dim sText As String = rtb.Text
+
         If NewList Then UndoList.Clear() : UndoIndex = -1
-        If UndoIndex >= 0 AndAlso UndoList(UndoIndex).Item1 = rtb.Text Then Return
+        If UndoIndex >= 0 AndAlso UndoList(UndoIndex).Item1 = sText Then Return
         UndoIndex += 1
         UndoList.RemoveRange(UndoIndex, UndoList.Count - UndoIndex)
-        UndoList.Add(Tuple.Create(rtb.Text, rtb.SelectionStart))
+        UndoList.Add(Tuple.Create(sText, rtb.SelectionStart))
     End Sub
 
     Public Sub Undo(ByRef rtb As RichTextBox)
