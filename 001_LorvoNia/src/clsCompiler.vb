@@ -237,7 +237,7 @@ Public Class clsCompiler
         SetLanguage("LorvoNia", Nothing, Nothing, Nothing, Nothing, Nothing, Nothing)
     End Sub
     Public Shared Function Compile(ByVal EQUFileName As String, Optional ByVal FilterDFCP As Boolean = False) As String
-        Return CompileFile(EQUFileName, True)
+        Return CompileFile(EQUFileName, FilterDFCP)
     End Function
     Public Shared Function CompileEquation(ByVal Equation As String, ByVal filename As String) As String
         Return CompileEqu(Equation, filename)
