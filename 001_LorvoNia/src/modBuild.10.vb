@@ -148,6 +148,7 @@ Partial Module modBuild
         i = InStr(j + 1, t, ",")
         If i = 0 Then i = Len(t)
         t = MidStr(t, j, i - j)
+        j = 1
         i = InStr(t, ".")
         If i <> 0 Then
             Mid(t, i, 1) = MidStr(t, i + 1, 1)
