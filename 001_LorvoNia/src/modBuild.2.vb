@@ -85,6 +85,8 @@ Partial Module modBuild
                         Else
                             GoTo Bad
                         End If
+                    ElseIf p <> 12 And p <> 14 Then
+                        GoTo Bad
                     End If
                 End If
                 'if ID code isn't the same write it
