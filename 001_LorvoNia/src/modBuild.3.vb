@@ -9,7 +9,7 @@ Partial Module modBuild
     ''' </summary>
     Function FillEEPROMRIT(ByVal i As Integer) As Boolean
         Dim DEPInUse(255) As Boolean
-        Dim ADEPIAdd(16) As Byte
+        Dim ADEPIAdd(8) As Byte
         Dim DEPLenAdd(16) As Byte
         Dim CTOutAdd(8) As Byte
         Dim IInput As Integer
@@ -19,7 +19,7 @@ Partial Module modBuild
         Dim NumDEP As Integer
         Dim OutIndex As Integer
 
-        On Error Resume Next
+        On Error GoTo ErrHandler
 
         EESize = 255
 
