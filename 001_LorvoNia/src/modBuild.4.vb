@@ -448,7 +448,8 @@ GenErr:
 
         EESize = &H100 ' Set EEPROM size
 
-        ' Ptr holds whatever value the previous build left.
+        ' The oscillator equation is written from offset 0.
+        Ptr = 0
         If Ptr + 8 >= EESize Then GoTo TooBig
 
         'Remove Output definition
