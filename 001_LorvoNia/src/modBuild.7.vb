@@ -290,7 +290,7 @@ Partial Module modBuild
                     Next
                     Do
                         I = CInt(Fix(Val_(MidStr(Equ, K + 1, 4))))
-                        If (I < I1 Or I > I1 + 32) Then GoTo ErrorAddrOutOfRange
+                        If (I < I1 Or I > I1 + 31) Then GoTo ErrorAddrOutOfRange
                         K = InStr(K + 1, Equ, ",") + 1
                     Loop Until K <= 1
                     ' Up to 32 inputs, with no O or V parameters.
@@ -330,7 +330,7 @@ Partial Module modBuild
 
                     ' At most three inputs.
                     If n > 3 Then GoTo ParError
-                    If (n = 1 And IO <> 0) Or (DFINType(I + 1) = nb1 And IO <> 5) Then GoTo ParError
+                    If (n = 1 And IO <> 0) Or (DFINType(I1 + 1) = nb1 And IO <> 5) Then GoTo ParError
                     If nV <> 0 Then GoTo ParError
                     Exit Function
 
