@@ -35,7 +35,7 @@ Partial Module modBuild
             BuildDALI64 = False
             Exit Function
         ElseIf UsedOut(OAdd, OPun) Then
-            WriteError(Errors(17) & Format(OAdd, "") & "." & Format(1, ""), True)
+            WriteError(Errors(17) & Format(OAdd, "") & "." & Format(OPun, ""), True)
             BuildDALI64 = False
             Exit Function
         End If
