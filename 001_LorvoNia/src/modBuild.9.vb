@@ -467,8 +467,10 @@ l1:     WriteError(Errors(22), True)
             Next
         Next
         For i = LBound(VInfo, 1) To UBound(VInfo, 1)
-            ' Only point 1 of each module is checked.
-            If (VInfo(i, 1) And DFINType(i) = 0) Then WriteWarning(Warnings(9) & "V" & Format(i), False)
+            ' Every point of each module is checked, with at most one warning per module.
+            For j = LBound(VInfo, 2) To UBound(VInfo, 2)
+                If (VInfo(i, j) And DFINType(i) = 0) Then WriteWarning(Warnings(9) & "V" & Format(i), False) : Exit For
+            Next
         Next
     End Sub
 End Module
