@@ -150,20 +150,24 @@ Partial Module modBuild
                             BuildEEPROM = False
                             Exit Function
                         End If
-                    ElseIf BT + 1 < 256 Then
+                    Else
                         ' For other outputs, input BT + 1 of the group may be set in VInfo only if
                         ' its DFINType is &H7F or &H4A. Error 65 names the output and the input.
-                        If Not (DFINType(BT + 1) = &H7F Or DFINType(BT + 1) = &H4A) And VInfo(BT + 1, J) Then
-                            WriteError(Errors(65) & "O" & Format(I) & " - V" & Format(BT + 1), True)
-                            BuildEEPROM = False
-                            Exit Function
+                        If BT + 1 < 256 Then
+                            If Not (DFINType(BT + 1) = &H7F Or DFINType(BT + 1) = &H4A) And VInfo(BT + 1, J) Then
+                                WriteError(Errors(65) & "O" & Format(I) & " - V" & Format(BT + 1), True)
+                                BuildEEPROM = False
+                                Exit Function
+                            End If
                         End If
-                    ElseIf BT + 2 < 256 Then
-                        If Not (DFINType(BT + 2) = &H7F Or DFINType(BT + 2) = &H4A) And VInfo(BT + 2, J) Then
-                            WriteError(Errors(65) & "O" & Format(I) & " - V" & Format(BT + 2), True)
-                            BuildEEPROM = False
-                            Exit Function
-                        ElseIf BT + 3 < 256 Then
+                        If BT + 2 < 256 Then
+                            If Not (DFINType(BT + 2) = &H7F Or DFINType(BT + 2) = &H4A) And VInfo(BT + 2, J) Then
+                                WriteError(Errors(65) & "O" & Format(I) & " - V" & Format(BT + 2), True)
+                                BuildEEPROM = False
+                                Exit Function
+                            End If
+                        End If
+                        If BT + 3 < 256 Then
                             If Not (DFINType(BT + 3) = &H7F Or DFINType(BT + 3) = &H4A) And VInfo(BT + 3, J) Then
                                 WriteError(Errors(65) & "O" & Format(I) & " - V" & Format(BT + 3), True)
                                 BuildEEPROM = False
