@@ -458,7 +458,7 @@ Partial Module modDecompiler
                                 s += ", I" & Format(j, "")
                             ElseIf (DFINType(i + 5) = &H2A) And (DFINType(j) = &H3A) Then
                                 s += ", I" & Format(j, "")
-                            ElseIf (DFINType(j) = &HA) Then
+                            ElseIf (DFINType(j) = &HA) And (j < (i + 5)) Then
                                 j = i + 4
                             End If
                         Next
@@ -473,7 +473,7 @@ Partial Module modDecompiler
                                 s += ", O" & Format(j, "")
                             ElseIf (DFOUTType(i + 5) = &H2A) And (DFOUTType(j) = &H3A) Then
                                 s += ", O" & Format(j, "")
-                            ElseIf (DFINType(j) = &HA) Then
+                            ElseIf (DFOUTType(j) = &HA) And (j < (i + 5)) Then
                                 j = i + 4
                             End If
                         Next
