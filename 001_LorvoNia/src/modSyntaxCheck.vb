@@ -791,14 +791,15 @@ End Select
 
 ' The next three comma-separated values must each be no more than 255.
 pointer = InStr(pointer + 1, Equ, ",")
-If Val_(MidStr(Equ, pointer, 4)) > 255 Then GoTo Alert3
+If Val_(MidStr(Equ, pointer + 1, 4)) > 255 Then GoTo Alert3
 pointer = InStr(pointer + 1, Equ, ",")
-If Val_(MidStr(Equ, pointer, 4)) > 255 Then GoTo Alert3
+If Val_(MidStr(Equ, pointer + 1, 4)) > 255 Then GoTo Alert3
 pointer = InStr(pointer + 1, Equ, ",")
-If Val_(MidStr(Equ, pointer, 4)) > 255 Then GoTo Alert3
+If Val_(MidStr(Equ, pointer + 1, 4)) > 255 Then GoTo Alert3
 
 pointer = InStr(pointer + 1, Equ, ",")
-
+If pointer <> 0 Then pointer = InStr(pointer + 1, Equ, ",")
+pointer = pointer + 1
 CurChar = MidStr(Equ, pointer, 1)
 Select Case CurChar
 Case "I"
@@ -1565,6 +1566,8 @@ Case Else
     ' All other types allow channel 1 or 2.
     If ChkO(Equ, i, 1, 2) = False Then Return False
 End Select
+Else
+If ChkO(Equ, i, 1, 2) = False Then Return False
 End If
 End If
 
@@ -2223,7 +2226,7 @@ Else
     Else
         If num < 1 Or num > 4 Then GoTo Alert4
     End If
-    If num < 1 Or num > 4 Then GoTo Alert4
+    If VPublicMode <> 16 And (num < 1 Or num > 4) Then GoTo Alert4
     If num > 4 Then
         If a = x Then GoTo Alert4
         ExtendedNotation(a, p) = True
