@@ -603,7 +603,7 @@ COLOR_V:            .SelectionStart = iCurrentPos - 1
                     End If
 
 COLOR_DALI:         .SelectionStart = iCurrentPos - 4
-                    .SelectionLength = iPos - iCurrentPos + 4
+                    .SelectionLength = iPos - iCurrentPos + 3
                     ' DALI references take the output colour, not the keyword colour.
                     .SelectionColor = UserColor.O
                     If MidStr(sSourceU, iPos, 4) = "DALI" Then
@@ -886,7 +886,7 @@ NO_DEFINE:
                 iPosNext = (InStr(iSelStart + iSelLen, .Text, vbLf) - 1)
             End If
             If iPosNext = -1 Then iPosNext = .TextLength
-            If iPosNext > iSelStart And iSelStart <> 0 Then
+            If iPosNext > iSelStart Then
                 .SelectionLength = iPosNext - iSelStart
             End If
             rtbColor.Text = .SelectedText
@@ -1031,7 +1031,7 @@ NO_DEFINE:
                 iPosNext = (InStr(iSelStart + iSelLen, .Text, vbLf) - 1)
             End If
             If iPosNext = -1 Then iPosNext = .TextLength
-            If iPosNext > iSelStart And iSelStart <> 0 Then
+            If iPosNext > iSelStart Then
                 .SelectionLength = iPosNext - iSelStart
             End If
             rtbColor.Text = .SelectedText
