@@ -33,14 +33,20 @@ Public Class frmSpy
             End If
         Loop
 
-        ' lLen holds the last length read in the loop, so only bytes counted before the stop are
-        ' copied.
+        ' lLen is read again after the stop, so bytes that arrived since the last loop read are
+        ' copied too.
+        lLen = DXPDriver.clsDriver.RxLength
         Array.Copy(DXPDriver.clsDriver.RxMessage, 0, SpyBuffer, 0, lLen)   'read the bytes
         Index = lLen
     End Sub
 
     Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click
         Close()
+    End Sub
+
+    Private Sub frmSpy_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        ' The window stays open while a capture runs, as the Close button does.
+        If SpyOn Then e.Cancel = True
     End Sub
 
     Private Sub btnRefresh_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRefresh.Click
