@@ -204,7 +204,7 @@ Partial Public Class DaliConfigForm
 
     MaxRetry = clsDriver.SetRetry
 
-    ModuleAddress = CByte(txtAdd.Text)
+    ModuleAddress = CByte(Val(txtAdd.Text))
 
     ' Prova a leggere ID del modulo prima di cominciare
     If ReadID(ModuleAddress, &H6F, &HA3, lblStatus) = False Then GoTo CmdError
@@ -351,8 +351,7 @@ CmdError:
     dlgSave.Filter = LMsg(89)
     dlgSave.FilterIndex = 1
     dlgSave.DefaultExt = ".DALI"
-    dlgSave.ShowDialog()
-    If dlgSave.FileName <> "" Then
+    If dlgSave.ShowDialog() = DialogResult.OK AndAlso dlgSave.FileName <> "" Then
       Try
         ' Salva il tutto nella matrice
         For n = 0 To NROWSCMD
@@ -367,6 +366,7 @@ CmdError:
         Next n
         File.WriteAllBytes(dlgSave.FileName, LMem)
       Catch ex As Exception
+        MessageBox.Show(ex.Message)
       End Try
     End If
   End Sub
