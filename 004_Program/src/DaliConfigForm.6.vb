@@ -26,7 +26,7 @@ Partial Public Class DaliConfigForm
         DXPDriver.clsDriver.Locked = Me.Handle
         MaxRetry = DXPDriver.clsDriver.SetRetry()
 
-        ModuleAddress = txtAdd.Text
+        ModuleAddress = CByte(Val(txtAdd.Text))
         If Not ReadID(ModuleAddress, 111, 163, lblStatus) Then
             ' The lock is restored here because this exit comes before the Unlock label and before
             ' the cursor is changed.
@@ -34,7 +34,7 @@ Partial Public Class DaliConfigForm
             Exit Sub
         End If
         Me.Cursor = Cursors.WaitCursor
-        dgvGroup.UseWaitCursor = False
+        dgvGroup.UseWaitCursor = True
         lblStatus.Text = LMsg(182)
         Select Case CInt(CType(sender, Button).Tag)
             Case 0 'New physical address
@@ -424,9 +424,9 @@ Partial Public Class DaliConfigForm
                 If Not ProgramDFOUTEEPROM(ModuleAddress, NROWSCMD, 165, lblStatus) Then
                     GoTo Error12
                 End If
-                ' A failed reset jumps to Unlock and skips Fine. The cursor then stays on
-                ' WaitCursor and the status label keeps its last text.
-                If Not ResetDFOUT(ModuleAddress, lblStatus) Then GoTo Unlock
+                ' A failed reset shows the scene error and then falls back through Fine and
+                ' Unlock.
+                If Not ResetDFOUT(ModuleAddress, lblStatus) Then GoTo Error12
                 lblStatus.Text = LMsg(2)
             Case 7 'Read EEPROM Data - Scenes
                 ' This reads the same 192 to 255 range as the scene send.
@@ -454,19 +454,19 @@ Unlock:
         Exit Sub
 ' Each error label shows its message and then falls back through Fine and Unlock.
 Error3:
-        MsgBox(LMsg(86), MsgBoxStyle.Critical Or MsgBoxStyle.Question Or MsgBoxStyle.SystemModal, Me.Text)
+        MsgBox(LMsg(86), MsgBoxStyle.Critical Or MsgBoxStyle.SystemModal, Me.Text)
         GoTo Fine
 Error5:
-        MsgBox(LMsg(87), MsgBoxStyle.Critical Or MsgBoxStyle.Question Or MsgBoxStyle.SystemModal, Me.Text)
+        MsgBox(LMsg(87), MsgBoxStyle.Critical Or MsgBoxStyle.SystemModal, Me.Text)
         GoTo Fine
 Error11:
-        MsgBox(LMsg(91), MsgBoxStyle.Critical Or MsgBoxStyle.Question Or MsgBoxStyle.SystemModal, Me.Text)
+        MsgBox(LMsg(91), MsgBoxStyle.Critical Or MsgBoxStyle.SystemModal, Me.Text)
         GoTo Fine
 Error12:
-        MsgBox(LMsg(117), MsgBoxStyle.Critical Or MsgBoxStyle.Question Or MsgBoxStyle.SystemModal, Me.Text)
+        MsgBox(LMsg(117), MsgBoxStyle.Critical Or MsgBoxStyle.SystemModal, Me.Text)
         GoTo Fine
 Error4:
-        MsgBox("Ballast " & DupAdd & LMsg(192), MsgBoxStyle.Critical Or MsgBoxStyle.Question Or MsgBoxStyle.SystemModal, Me.Text)
+        MsgBox("Ballast " & DupAdd & LMsg(192), MsgBoxStyle.Critical Or MsgBoxStyle.SystemModal, Me.Text)
         GoTo Fine
     End Sub
 
