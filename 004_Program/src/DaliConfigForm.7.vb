@@ -17,9 +17,10 @@ Partial Public Class DaliConfigForm
 		dlgSave.ShowDialog()
 		If (dlgSave.FileName <> "") Then
 			Try
-				' Any write error is swallowed, and the user gets no message.
+				' Any write error is reported to the user.
 				File.WriteAllBytes(dlgSave.FileName, StatusMemory)
 			Catch ex As Exception
+				MsgBox(ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.SystemModal, Me.Text)
 
 			End Try
 		End If
@@ -52,6 +53,7 @@ Partial Public Class DaliConfigForm
 		
 		' If no option is checked, Destination and ByteH keep whatever they held from the previous
 		' command.
+		Try
 		If (optBroadcast.Checked = True) Then
 			Destination = 0
 			ByteH = BROADCAST
@@ -67,6 +69,12 @@ Partial Public Class DaliConfigForm
 			' is n itself. CByte throws above 255.
 			ByteH = 2 * CInt(txtSingle.Text) - 1
 		End If
+		Catch ex As Exception
+			Cursor = System.Windows.Forms.Cursors.Default
+			lblStatus.Text = ""
+			MsgBox(ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.SystemModal, Me.Text)
+			Exit Sub
+		End Try
 		
 		' With the box checked, command 137 goes straight to Destination in one frame, txtMin is
 		' ignored, and the value-and-store sequence below is skipped.
@@ -116,7 +124,7 @@ ReturnPoint:
 
 ' Shows the error, then jumps back so the cursor and status label are always restored.
 ErrHandler:
-		MsgBox(LMsg(88), MsgBoxStyle.Critical + MsgBoxStyle.Question + MsgBoxStyle.SystemModal, Me.Text) 'IT Driver Command Error. You may try re-sending the command.
+		MsgBox(LMsg(88), MsgBoxStyle.Critical + MsgBoxStyle.SystemModal, Me.Text) 'IT Driver Command Error. You may try re-sending the command.
 		GoTo ReturnPoint
 	End Sub
 	
@@ -142,6 +150,7 @@ ErrHandler:
 		lblStatus.Text = LMsg(182) 'Sending command...
 		WaitFor(250)
 		
+		Try
 		If (optBroadcast.Checked = True) Then
 			Destination = 0
 			ByteH = BROADCAST
@@ -152,6 +161,12 @@ ErrHandler:
 			Destination = CByte(CInt(txtSingle.Text) - 1 + 1)
 			ByteH = 2 * CInt(txtSingle.Text) - 1
 		End If
+		Catch ex As Exception
+			Cursor = System.Windows.Forms.Cursors.Default
+			lblStatus.Text = ""
+			MsgBox(ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.SystemModal, Me.Text)
+			Exit Sub
+		End Try
 		
 		If (chkMax.Checked) Then
 			If Not SetDFOUT(&H10, ModuleAddress, Destination, 138) Then
@@ -193,7 +208,7 @@ ReturnPoint:
 		Exit Sub
 
 ErrHandler:
-		MsgBox(LMsg(88), MsgBoxStyle.Critical + MsgBoxStyle.Question + MsgBoxStyle.SystemModal, Me.Text) 'IT Driver Command Error. You may try re-sending the command.
+		MsgBox(LMsg(88), MsgBoxStyle.Critical + MsgBoxStyle.SystemModal, Me.Text) 'IT Driver Command Error. You may try re-sending the command.
 		GoTo ReturnPoint
 	End Sub
 	
@@ -218,6 +233,7 @@ ErrHandler:
 		lblStatus.Text = LMsg(182) 'Sending command...
 		WaitFor(250)
 		
+		Try
 		If (optBroadcast.Checked = True) Then
 			Destination = 0
 			ByteH = BROADCAST
@@ -228,6 +244,12 @@ ErrHandler:
 			Destination = CByte(CInt(txtSingle.Text) - 1 + 1)
 			ByteH = 2 * CInt(txtSingle.Text) - 1
 		End If
+		Catch ex As Exception
+			Cursor = System.Windows.Forms.Cursors.Default
+			lblStatus.Text = ""
+			MsgBox(ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.SystemModal, Me.Text)
+			Exit Sub
+		End Try
 		
 		If Not SetDFOUT(&H10, ModuleAddress, CMD_GENERICH, &HA3) Then
 			GoTo ErrHandler
@@ -264,7 +286,7 @@ ReturnPoint:
 		Exit Sub
 
 ErrHandler:
-		MsgBox(LMsg(88), MsgBoxStyle.Critical + MsgBoxStyle.Question + MsgBoxStyle.SystemModal, Me.Text) 'IT Driver Command Error. You may try re-sending the command.
+		MsgBox(LMsg(88), MsgBoxStyle.Critical + MsgBoxStyle.SystemModal, Me.Text) 'IT Driver Command Error. You may try re-sending the command.
 		GoTo ReturnPoint
 	End Sub
 	
@@ -292,6 +314,7 @@ ErrHandler:
 		lblStatus.Text = LMsg(182) 'Sending command...
 		WaitFor(250)
 		
+		Try
 		If (optBroadcast.Checked = True) Then
 			Destination = 0
 			ByteH = BROADCAST
@@ -302,6 +325,12 @@ ErrHandler:
 			Destination = CByte(CInt(txtSingle.Text) - 1 + 1)
 			ByteH = 2 * CInt(txtSingle.Text) - 1
 		End If
+		Catch ex As Exception
+			Cursor = System.Windows.Forms.Cursors.Default
+			lblStatus.Text = ""
+			MsgBox(ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.SystemModal, Me.Text)
+			Exit Sub
+		End Try
 		
 		If Not SetDFOUT(&H10, ModuleAddress, CMD_GENERICH, &HA3) Then
 			GoTo ErrHandler
@@ -329,7 +358,7 @@ ReturnPoint:
 		Exit Sub
 
 ErrHandler:
-		MsgBox(LMsg(88), MsgBoxStyle.Critical + MsgBoxStyle.Question + MsgBoxStyle.SystemModal, Me.Text) 'IT Driver Command Error. You may try re-sending the command.
+		MsgBox(LMsg(88), MsgBoxStyle.Critical + MsgBoxStyle.SystemModal, Me.Text) 'IT Driver Command Error. You may try re-sending the command.
 		GoTo ReturnPoint
 	End Sub
 	
@@ -354,6 +383,7 @@ ErrHandler:
 		lblStatus.Text = LMsg(182) 'Sending command...
 		WaitFor(250)
 		
+		Try
 		If (optBroadcast.Checked = True) Then
 			Destination = 0
 			ByteH = BROADCAST
@@ -364,6 +394,12 @@ ErrHandler:
 			Destination = CByte(CInt(txtSingle.Text) - 1 + 1)
 			ByteH = 2 * CInt(txtSingle.Text) - 1
 		End If
+		Catch ex As Exception
+			Cursor = System.Windows.Forms.Cursors.Default
+			lblStatus.Text = ""
+			MsgBox(ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.SystemModal, Me.Text)
+			Exit Sub
+		End Try
 		
 		If Not SetDFOUT(&H10, ModuleAddress, CMD_GENERICH, &HA3) Then
 			GoTo ErrHandler
@@ -400,7 +436,7 @@ ReturnPoint:
 		Exit Sub
 
 ErrHandler:
-		MsgBox(LMsg(88), MsgBoxStyle.Critical + MsgBoxStyle.Question + MsgBoxStyle.SystemModal, Me.Text) 'IT Driver Command Error. You may try re-sending the command.
+		MsgBox(LMsg(88), MsgBoxStyle.Critical + MsgBoxStyle.SystemModal, Me.Text) 'IT Driver Command Error. You may try re-sending the command.
 		GoTo ReturnPoint
 	End Sub
 	
@@ -426,6 +462,7 @@ ErrHandler:
 		lblStatus.Text = LMsg(182) 'Sending command...
 		WaitFor(250)
 		
+		Try
 		If (optBroadcast.Checked = True) Then
 			Destination = 0
 			ByteH = BROADCAST
@@ -436,6 +473,12 @@ ErrHandler:
 			Destination = CByte(CInt(txtSingle.Text) - 1 + 1)
 			ByteH = 2 * CInt(txtSingle.Text) - 1
 		End If
+		Catch ex As Exception
+			Cursor = System.Windows.Forms.Cursors.Default
+			lblStatus.Text = ""
+			MsgBox(ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.SystemModal, Me.Text)
+			Exit Sub
+		End Try
 		
 		If Not SetDFOUT(&H10, ModuleAddress, CMD_GENERICH, &HA3) Then
 			GoTo ErrHandler
@@ -511,7 +554,7 @@ ReturnPoint:
 		Exit Sub
 
 ErrHandler:
-		MsgBox(LMsg(88), MsgBoxStyle.Critical + MsgBoxStyle.Question + MsgBoxStyle.SystemModal, Me.Text) 'IT Driver Command Error. You may try re-sending the command.
+		MsgBox(LMsg(88), MsgBoxStyle.Critical + MsgBoxStyle.SystemModal, Me.Text) 'IT Driver Command Error. You may try re-sending the command.
 		GoTo ReturnPoint
 	End Sub
 
@@ -555,6 +598,7 @@ ErrHandler:
 			End If
 
 			FileOpen(FileNum, dlgOpen.FileName, OpenMode.Binary, OpenAccess.Read)
+			Try
 
 			' Reads one element after another in index order, so the file must hold DFDALIEEPROM's
 			' elements in the same type and count.
@@ -563,7 +607,9 @@ ErrHandler:
 			Next 
 			
 			UpdateTable(True)
+			Finally
 			FileClose(FileNum)
+			End Try
 			lblStatus.Text = dlgOpen.FileName
 		End If
 	End Sub
