@@ -19,6 +19,7 @@ Partial Public Class DaliConfigForm
         If dlgOpen.ShowDialog = DialogResult.OK Then
             If dlgOpen.FileName = "" Then Exit Sub
             FileOpen(FNum, dlgOpen.FileName, OpenMode.Binary, OpenAccess.Read)
+            Try
             Dim LB As Integer = LBound(DFDALIEEPROM)
             Dim UB As Integer = UBound(DFDALIEEPROM)
             Dim I As Integer
@@ -32,7 +33,9 @@ Partial Public Class DaliConfigForm
             ' UpdateTable runs only after the whole array has been read, so the tables never show
             ' a partly loaded register set.
             UpdateTable(False)
-            FileClose(FNum)
+            Finally
+                FileClose(FNum)
+            End Try
             lblStatus.Text = dlgOpen.FileName
         End If
     End Sub
@@ -45,8 +48,7 @@ Partial Public Class DaliConfigForm
         dlgSave.Filter = LMsg(CMD_SAVE1)
         dlgSave.FilterIndex = 1
         dlgSave.DefaultExt = ".REG"
-        dlgSave.ShowDialog()
-        If dlgSave.FileName <> "" Then
+        If dlgSave.ShowDialog() = DialogResult.OK AndAlso dlgSave.FileName <> "" Then
             FileOpen(FNum, dlgSave.FileName, OpenMode.Binary, OpenAccess.ReadWrite)
             ' Nothing is written when FillEEPROM returns False, but the file has already been
             ' opened and is still closed below.
@@ -209,8 +211,10 @@ Partial Public Class DaliConfigForm
     Private Sub frmDALICfg_FormClosing(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' Closing only hides the form, so the same instance is reused when it is shown again, with
         ' its grid contents and ModuleAddress intact.
-        eventArgs.Cancel = True
-        Me.Hide()
+        If eventArgs.CloseReason = System.Windows.Forms.CloseReason.UserClosing Then
+            eventArgs.Cancel = True
+            Me.Hide()
+        End If
     End Sub
     Private Sub frmDALICfg_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         ' Testing shows the extra mapping row (index 32), ToggleCheckBox33, the 64 buttons and
@@ -348,7 +352,7 @@ Partial Public Class DaliConfigForm
             .RowHeadersDefaultCellStyle.Font = New Font("Courier New", 7.5, FontStyle.Bold)
             ' Rows 0 to 6 are the numbered rows. Row 7 is the broadcast row labelled B and is
             ' written inside the same column loop.
-            For I = 0 To .ColumnCount - 2
+            For I = 0 To .ColumnCount - 1
                 For J = 0 To .RowCount - 2
                     .Rows(J).HeaderCell.Value = CStr(J + 1)
                     .Rows(J).Height = 20
