@@ -414,11 +414,16 @@ Err2:
 
         MaxRetry = clsDriver.SetRetry()
 
-        ' txtAdd must hold a whole number from 0 to 255, because the implicit conversion to Byte
-        ' throws otherwise.
-        ModuleAddress = txtAdd.Text
+        ' txtAdd must hold a number up to 255, because the conversion to Byte throws otherwise.
+        ModuleAddress = CByte(Val(txtAdd.Text))
 
-        If Not ReadDFOUT18RAM(ModuleAddress, CMD_GROUP1, lblStatus) Then Exit Sub
+        If Not ReadDFOUT18RAM(ModuleAddress, CMD_GROUP1, lblStatus) Then
+            dgvStatus.Cursor = Cursors.Default
+            Cursor.Current = Cursors.Default
+            clsDriver.Locked = LockReturn
+            If tabDALI.SelectedTab Is tpgStatus Then tmrPoll.Enabled = True
+            Exit Sub
+        End If
 
         ' When bit 2 of the reply is set, the header turns red and the lamp read is skipped, so
         ' the grid keeps its previous values.
