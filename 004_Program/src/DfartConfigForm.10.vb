@@ -374,10 +374,12 @@ Partial Public Class DfartConfigForm
     End Sub
 
     Private Sub frmDFARTCfg_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        ' Closing only hides the form. The instance and the data it has loaded stay in place for
+        ' A close by the user only hides the form. The instance and the data it has loaded stay in place for
         ' the next Show.
-        e.Cancel = True
-        Me.Hide()
+        If e.CloseReason = System.Windows.Forms.CloseReason.UserClosing Then
+            e.Cancel = True
+            Me.Hide()
+        End If
     End Sub
 
 #End Region
