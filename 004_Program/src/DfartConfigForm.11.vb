@@ -150,13 +150,14 @@ CLOSE_PAD:
         ' attende ultima trasmissione in corso
         clsDriver.WaitPendingRx()
 
+        ID = CByte(Val(txtAdd.Text))
+
         ' Starts transmission
         clsDriver.Locked = Handle
 
         MaxRetry = clsDriver.SetRetry
 
         ' Checks software number
-        ID = CByte(Val(txtAdd.Text))
         If ReadID(ID, &H6F, &H83, lblStatus) Then
             lblStatus.Text = "DFART - Ver.: " & Format(clsDriver.RxData(3) \ &H10, "") & "." & Hex(clsDriver.RxData(3) And 15)
         End If
@@ -262,7 +263,7 @@ CLOSE_PAD:
         If cmbController.SelectedIndex <> LastIndex Then
             If lstCommands.Items.Count <> 0 Or lstMacro.Items.Count <> 0 Then
                 cmbController.SelectedIndex = LastIndex
-                MsgBox(LMsg(103), MsgBoxStyle.Question Or MsgBoxStyle.Critical Or MsgBoxStyle.SystemModal, "BDTools")
+                MsgBox(LMsg(103), MsgBoxStyle.Critical Or MsgBoxStyle.SystemModal, "BDTools")
                 Exit Sub
             End If
             InitVariables()
