@@ -66,6 +66,7 @@ Partial Public Class DfartConfigForm
         Commands(0, 12).StrON = "*Z02OFF" & Chr(13)
         Commands(0, 13).CmdON = "ZONA 2 PWR-TOGGLE"
         Commands(0, 13).StrON = "*Z02ONOFF" & Chr(13)
+        Commands(0, 13).Macrable = False
         Commands(0, 14).CmdON = "ZONA 2 INPUT 1"
         Commands(0, 14).StrON = "*Z02SRC1" & Chr(13)
         Commands(0, 15).CmdON = "ZONA 2 INPUT 2"
