@@ -36,7 +36,7 @@ Partial Public Class DfartConfigForm
 		' off, input, level and mute on/off entries are not touched here.
 		Commands(0, 4).Macrable = False
 		Commands(0, 5).CmdON = "ZONA 1 INPUT 1"
-		Commands(0, 5).StrON = "*Z01SRC1" & vbCrLf
+		Commands(0, 5).StrON = "*Z1SRC1" & vbCrLf
 		Commands(0, 6).CmdON = "ZONA 1 INPUT 2"
 		Commands(0, 6).StrON = "*Z1SRC2" & vbCrLf
 		Commands(0, 7).CmdON = "ZONA 1 INPUT 3"
