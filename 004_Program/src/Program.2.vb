@@ -107,7 +107,7 @@ Partial Public Class frmDFHCfg
                         ' Only slots 1, 5, 9 and so on (rows 0, 4, 8) can start this four-slot
                         ' input/output block.
                         If (DPos - 1) Mod 4 = 0 Then
-                            If (ConfOut(DPos + 1) = 0 And ConfOut(DPos + 2) = 0 And ConfOut(DPos + 3) = 0) Then
+                            If (ConfInp(DPos + 1) = 0 And ConfInp(DPos + 2) = 0 And ConfInp(DPos + 3) = 0 And ConfOut(DPos + 0) = 0 And ConfOut(DPos + 1) = 0 And ConfOut(DPos + 2) = 0 And ConfOut(DPos + 3) = 0) Then
                                 ConfInp(DPos) = DFSelected
                                 ConfInp(DPos + 1) = DFSelected
                                 ConfInp(DPos + 2) = DFSelected
@@ -308,7 +308,9 @@ Partial Public Class frmDFHCfg
 
         End If
 
-        SetCellBackground(r, c, DFSelected)
+        If DFSelected = 0 OrElse (c = 0 AndAlso ConfInp(DPos) = DFSelected) OrElse (c <> 0 AndAlso ConfOut(DPos) = DFSelected) Then
+            SetCellBackground(r, c, DFSelected)
+        End If
 
         ' The recount runs only for this target; the count text boxes trigger it for any target.
         If TargetId = 241 Then UpdateModuleCount()
