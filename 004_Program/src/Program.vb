@@ -121,7 +121,6 @@ Partial Public Class DfartConfigForm
                             If p > 8191 Then GoTo FlashFull
                             Flash(c) = 2 * Commands(j, k).PtrOFF
                             Doc(c - 6400) = "TOUCH    - " & Commands(j, k).CmdOFF
-                            Commands(j, k).PtrOffset = c - 6400
                             c = c - 1
                             If c < 6401 Then GoTo ControlFull
                         End If
@@ -188,7 +187,6 @@ Partial Public Class DfartConfigForm
                     '	of the buffer and assign documentation entry.
                     Flash(w) = 2 * Commands(y, x).PtrOFF
                     Doc(w - 6400) = "FIELD    - " & Commands(y, x).CmdOFF
-                    Commands(y, x).PtrOffset = w - 6400
                     w = w + 1
                     If w > c Then GoTo ControlFull
                     '	This is the end of "high level activation" part of switch.
@@ -481,16 +479,21 @@ FlashFull:
             Call InitController()
             Call UpdateLists()
             Call UpdateMacro()
+            ' A newly loaded configuration is marked not compiled and not saved.
+            Compiled = False
+            Saved = False
         End If
-        ' This is also reached when the dialog is cancelled, so the current configuration is then
-        ' marked not compiled and not saved as well.
-        Compiled = False
-        Saved = False
         Exit Sub
 ImportErr:
         FileClose(i)
-        ' Question (32) plus Critical (16) add up to 48, the exclamation icon value.
-        MsgBox(LMsg(99) & vbNewLine & dlgOpen.FileName & vbNewLine & Err.Description, MsgBoxStyle.Question + MsgBoxStyle.Critical + MsgBoxStyle.SystemModal + MsgBoxStyle.OkOnly, "BDTools")
+        MsgBox(LMsg(99) & vbNewLine & dlgOpen.FileName & vbNewLine & Err.Description, MsgBoxStyle.Critical + MsgBoxStyle.SystemModal + MsgBoxStyle.OkOnly, "BDTools")
+        IgnoreEvent = False
+        Call InitVariables()
+        Call InitController()
+        Call UpdateLists()
+        Call UpdateMacro()
+        Compiled = False
+        Saved = False
     End Sub
     ''' <summary>
     ''' Writes Mappa and then Macro in the fixed field order that btnLoad_Click reads back.
@@ -537,7 +540,7 @@ ImportErr:
         Exit Sub
 ExportErr:
         FileClose(i)
-        MsgBox(LMsg(100) & vbNewLine & dlgSave.FileName & vbNewLine & Err.Description, MsgBoxStyle.Question + MsgBoxStyle.Critical + MsgBoxStyle.SystemModal + MsgBoxStyle.OkOnly, "BDTools")
+        MsgBox(LMsg(100) & vbNewLine & dlgSave.FileName & vbNewLine & Err.Description, MsgBoxStyle.Critical + MsgBoxStyle.SystemModal + MsgBoxStyle.OkOnly, "BDTools")
     End Sub
     ''' <summary>
     ''' Asks for confirmation, offers to save unsaved work, then resets to the defaults.
