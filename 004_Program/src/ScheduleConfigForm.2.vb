@@ -238,14 +238,14 @@ Partial Public Class ScheduleConfigForm
             If Not PortOpen Then Exit Sub
         End If
 
+        ' txtAdd holds the device address, which must convert to a Byte (0 to 255). This local
+        ' Block shadows the form's Block field.
+        Block = txtAdd.Text
+
         Call WaitPendingRx()
         ' From here until Locked = 0 the driver serves only this window.
         Locked = Handle                         'Lock device driver to this instance.
         MaxRetry = SetRetry()
-
-        ' txtAdd holds the device address, which must convert to a Byte (0 to 255). This local
-        ' Block shadows the form's Block field.
-        Block = txtAdd.Text
 
         If ReadID(Block, 110, 113, lblStatus) Then
             ' The high nibble of the version byte is the major number and the low nibble is shown
@@ -265,12 +265,12 @@ Partial Public Class ScheduleConfigForm
             If Not PortOpen Then Exit Sub
         End If
 
+        Block = txtAdd.Text
+
         Call EnableButton(False)
         Call WaitPendingRx()
         Locked = Handle                         'Lock device driver to this instance.
         MaxRetry = SetRetry()
-
-        Block = txtAdd.Text
 
         ' Each failed step jumps to Cleanup, so the buttons are re-enabled and the lock released.
         ' The screen is not refreshed, and lblStatus keeps the driver's message.
@@ -324,12 +324,12 @@ Cleanup:
             If Not PortOpen Then Exit Sub
         End If
 
+        Block = txtAdd.Text
+
         Call EnableButton(False)
         Call WaitPendingRx()
         Locked = Handle                         'Lock device driver to this instance.
         MaxRetry = SetRetry()
-
-        Block = txtAdd.Text
 
         ' The ID is read first, so nothing is written when the device does not answer at this
         ' address.
@@ -501,9 +501,11 @@ Cleanup:
     End Sub
 
     Private Sub frmDFCK3Cfg_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        e.Cancel = True 'Do not allow user to close form.  Form instance variable must not be set to 
-                        'nothing.
-        Me.Hide()
+        If e.CloseReason = System.Windows.Forms.CloseReason.UserClosing Then
+            e.Cancel = True 'Do not allow user to close form.  Form instance variable must not be set to 
+                            'nothing.
+            Me.Hide()
+        End If
     End Sub
 
     Private Sub frmDFCK3Cfg_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
