@@ -36,7 +36,8 @@ Partial Public Class ScheduleConfigForm
             ' off minute is raised to the on minute.
             If Val(dgvDFCK(3, EditRow).Value) < Val(dgvDFCK(0, EditRow).Value) Then
                 dgvDFCK(3, EditRow).Value = dgvDFCK(0, EditRow).Value
-            ElseIf Val(dgvDFCK(3, EditRow).Value) = Val(dgvDFCK(0, EditRow).Value) Then
+            End If
+            If Val(dgvDFCK(3, EditRow).Value) = Val(dgvDFCK(0, EditRow).Value) Then
                 If Val(dgvDFCK(4, EditRow).Value) <= Val(dgvDFCK(1, EditRow).Value) Then
                     dgvDFCK(4, EditRow).Value = dgvDFCK(1, EditRow).Value
                 End If
