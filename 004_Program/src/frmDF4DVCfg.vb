@@ -172,6 +172,7 @@ EndRD:
                 GoTo EndPGM
             End If
         End If
+        Try
         'Ramp
         If Not ProgramDFOUTEEPROM(CByte(IDCode + I), 20, CByte(txtRamp1.Text), lblStatus) Then GoTo EndPGM
         If Not ProgramDFOUTEEPROM(CByte(IDCode + I), 21, CByte(txtRamp2.Text), lblStatus) Then GoTo EndPGM
@@ -199,9 +200,12 @@ EndRD:
         If chkInput.Checked Then Data2 = Data2 Or &H80
         If Not ProgramDFOUTEEPROM(CByte(IDCode + I), 13, Data2, lblStatus) Then GoTo EndPGM
         'reset
-        If Not ResetDFOUT(CByte(IDCode + I), lblStatus) Then Exit Sub
+        If Not ResetDFOUT(CByte(IDCode + I), lblStatus) Then GoTo EndPGM
         I = I + 1
         lblStatus.Text = LMsg(2)
+        Catch ex As InvalidCastException
+            lblStatus.Text = ex.Message
+        End Try
 EndPGM:
         DXPDriver.clsDriver.Locked = LockValue
     End Sub
@@ -210,8 +214,10 @@ EndPGM:
     Private Sub frmDFDMCfg_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' Every close, including the Close button and the window's close box, becomes a hide, so
         ' the form is never disposed here.
-        e.Cancel = True
-        Me.Hide()
+        If e.CloseReason = System.Windows.Forms.CloseReason.UserClosing Then
+            e.Cancel = True
+            Me.Hide()
+        End If
     End Sub
     '*******************************************************************************************************************
     '*******************************************************************************************************************
