@@ -356,8 +356,10 @@ L0:
     Private Sub frmDF8RITCfg_FormClosing(ByVal sender As System.Object, _
                        ByVal e As System.Windows.Forms.FormClosingEventArgs) _
                        Handles Me.FormClosing
-        e.Cancel = True
-        Me.Hide()
+        If e.CloseReason = System.Windows.Forms.CloseReason.UserClosing Then
+            e.Cancel = True
+            Me.Hide()
+        End If
     End Sub
 
     Public WriteOnly Property SetTargetId() As Byte
@@ -503,7 +505,7 @@ L0:
             Case "txtTimeoutM1", "txtTimeoutM2", "txtTimeoutM3", "txtTimeoutM4"
                 If Val(txt.Text) > 254 Then txt.Text = "254"
 
-            Case "txtStepM1", "txtStepM2", "txtStepM3", "txtStepM14"
+            Case "txtStepM1", "txtStepM2", "txtStepM3", "txtStepM4"
                 If Val(txt.Text) > 2550 Then txt.Text = "2550"
             Case Else
                 ' 127.5 is the largest timing that still fits a byte once doubled.
