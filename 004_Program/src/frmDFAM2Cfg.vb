@@ -226,7 +226,7 @@ Public Class frmDFAM2Cfg
             ' and the full scale at 10 V, because the stored zero refers to 0 V. Example: zero 0
             ' at 1 V with full scale 10000 gives 0 - 10000 / 9 * 1 = -1111.1, stored as -1111.
             ' With the combo at 0 the zero is stored unchanged.
-            Val4 = Val1 - (Val2 - Val1) / (10 - Val3) * Val3
+            Val4 = Math.Min(32767.0, Math.Max(-32768.0, Val1 - (CInt(Val2) - Val1) / (10 - Val3) * Val3))
             ' The word is stored high byte first, and negative values go in as 16-bit two's
             ' complement. Example: -500 is &HFE0C, so the bytes are 254 and 12.
             Memory(DFAM2ADDCH1ZERO) = (Val4 And &HFF00) \ 256 And 255
@@ -242,7 +242,7 @@ Public Class frmDFAM2Cfg
             Val3 = Val(cmbCH1AZero0.SelectedItem)
             ' Same calculation for current, with full scale at 20 mA and the zero point at 0 or 4
             ' mA. Example: zero 0 at 4 mA with full scale 2000 gives 0 - 2000 / 16 * 4 = -500.
-            Val4 = Val1 - (Val2 - Val1) / (20 - Val3) * Val3
+            Val4 = Math.Min(32767.0, Math.Max(-32768.0, Val1 - (CInt(Val2) - Val1) / (20 - Val3) * Val3))
             Memory(DFAM2ADDCH1ZERO) = (Val4 And &HFF00) \ 256 And 255
             Memory(DFAM2ADDCH1ZERO + 1) = Val4 And 255
             Memory(DFAM2ADDCH1FS) = ((CInt(Val(txtCH1AFS4.Text)) And &HFF00) \ 256) And 255
@@ -275,7 +275,7 @@ Public Class frmDFAM2Cfg
             Val1 = Val(txtCH2VZero1.Text) ' zero
             Val2 = Val(txtCH2VFS1.Text)
             Val3 = Val(cmbCH2VZero0.SelectedItem)
-            Val4 = Val1 - (Val2 - Val1) / (10 - Val3) * Val3
+            Val4 = Math.Min(32767.0, Math.Max(-32768.0, Val1 - (CInt(Val2) - Val1) / (10 - Val3) * Val3))
             Memory(DFAM2ADDCH2ZERO) = (Val4 And &HFF00) \ 256 And 255
             Memory(DFAM2ADDCH2ZERO + 1) = Val4 And 255
             Memory(DFAM2ADDCH2FS) = ((CInt(Val(txtCH2VFS1.Text)) And &HFF00) \ 256) And 255
@@ -285,7 +285,7 @@ Public Class frmDFAM2Cfg
             Val1 = Val(txtCH2AZero4.Text) ' zero
             Val2 = Val(txtCH2AFS4.Text)
             Val3 = Val(cmbCH2AZero0.SelectedItem)
-            Val4 = Val1 - (Val2 - Val1) / (20 - Val3) * Val3
+            Val4 = Math.Min(32767.0, Math.Max(-32768.0, Val1 - (CInt(Val2) - Val1) / (20 - Val3) * Val3))
             Memory(DFAM2ADDCH2ZERO) = (Val4 And &HFF00) \ 256 And 255
             Memory(DFAM2ADDCH2ZERO + 1) = Val4 And 255
             Memory(DFAM2ADDCH2FS) = ((CInt(Val(txtCH2AFS4.Text)) And &HFF00) \ 256) And 255
@@ -457,8 +457,10 @@ Public Class frmDFAM2Cfg
     Private Sub frmDFAM2Cfg_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' Closing only hides the form, so the instance, Memory and the entered values stay until
         ' it is shown again.
-        e.Cancel = True
-        Me.Hide()
+        If e.CloseReason = System.Windows.Forms.CloseReason.UserClosing Then
+            e.Cancel = True
+            Me.Hide()
+        End If
     End Sub
 
     Private Sub frmDFAM2Cfg_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
