@@ -584,9 +584,9 @@ Unlock:
 
         Dim nMod As Byte = CType(txtAdd.Text, Byte)
 
-        If Not ReadID(nMod, &H6E, &H79, lblStatus) Then Exit Sub
+        If Not ReadID(nMod, &H6E, &H79, lblStatus) Then GoTo Unlock
 
-        If Not ReadDFINEEPROM(nMod, &H2, lblStatus) Then Exit Sub            ' legge eeprom
+        If Not ReadDFINEEPROM(nMod, &H2, lblStatus) Then GoTo Unlock            ' legge eeprom
 
         Memory(&H2) = clsDriver.RxData(3)
 
@@ -598,13 +598,14 @@ Unlock:
         End If
 
         For p As Integer = &H10 To &HFF
-            If Not ReadDFINEEPROM(nMod, CType(p, Byte), lblStatus) Then Exit Sub
+            If Not ReadDFINEEPROM(nMod, CType(p, Byte), lblStatus) Then GoTo Unlock
             Memory(p) = clsDriver.RxData(3)
         Next
 
         UpdateForm()
         lblStatus.Text = ""
 
+Unlock:
         clsDriver.Locked = Nothing
 
     End Sub
@@ -617,12 +618,19 @@ Unlock:
 
         If dlgOpen.ShowDialog = Windows.Forms.DialogResult.OK Then
             If dlgOpen.FileName = "" Then Exit Sub
-            Dim fs As New FileStream(dlgOpen.FileName, FileMode.Open)
+            Dim fs As New FileStream(dlgOpen.FileName, FileMode.Open, FileAccess.Read)
             Dim br As New BinaryReader(fs)
-            ' Memory takes the file's length. Later code indexes up to 255, so the file is
-            ' expected to hold the 256 bytes btnSave writes.
+            ' Memory takes the file's length. Later code indexes up to 255, so a shorter file is
+            ' padded with 0xFF up to the 256 bytes btnSave writes.
             Memory = br.ReadBytes(CInt(fs.Length))
             br.Close()
+            If Memory.Length < 256 Then
+                Dim n As Integer = Memory.Length
+                ReDim Preserve Memory(255)
+                For i As Integer = n To 255
+                    Memory(i) = &HFF
+                Next
+            End If
             UpdateForm()
             lblStatus.Text = dlgOpen.FileName
             ' Recomputes Memory(1) from the displayed slots, replacing the count read from the
@@ -643,6 +651,7 @@ Unlock:
         Try
             Call File.WriteAllBytes(dlgSave.FileName, Memory)
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
 
     End Sub
@@ -677,8 +686,10 @@ Unlock:
     Private Sub frmDFANACfg_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         ' Hiding instead of closing keeps this instance, so Memory and the slot texts survive
         ' between openings.
-        e.Cancel = True
-        Me.Hide()
+        If e.CloseReason = System.Windows.Forms.CloseReason.UserClosing Then
+            e.Cancel = True
+            Me.Hide()
+        End If
     End Sub
 
     Private Sub frmDFANACfg_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
