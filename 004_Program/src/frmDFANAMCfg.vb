@@ -531,11 +531,16 @@ Public Class frmDFANAMCfg
             Dim sr As BinaryReader
 
             ' When the file is found and opened successfully, read it
-            fs = New FileStream(dlgOpen.FileName, FileMode.Open)
+            fs = New FileStream(dlgOpen.FileName, FileMode.Open, FileAccess.Read)
             sr = New BinaryReader(fs)
-            ' The file length sets the new array size. It must be at least 64 bytes, since indices
-            ' up to 63 are read afterwards.
-            Memory = sr.ReadBytes(fs.Length)
+            ' The file length sets the new array size, but never below 256 bytes; bytes the file
+            ' does not hold are set to &HFF.
+            Dim Loaded As Byte() = sr.ReadBytes(fs.Length)
+            Memory = New Byte(Math.Max(Loaded.Length, 256) - 1) {}
+            For Ind As Integer = 0 To Memory.Length - 1
+                Memory(Ind) = &HFF
+            Next
+            Array.Copy(Loaded, Memory, Loaded.Length)
 
             ' Close the file and update the display
             sr.Close()
@@ -560,6 +565,7 @@ Public Class frmDFANAMCfg
         Try
             File.WriteAllBytes(dlgSave.FileName, Memory)
         Catch ex As Exception
+            lblStatus.Text = ex.Message
         End Try
     End Sub
 
@@ -584,8 +590,10 @@ Public Class frmDFANAMCfg
     Private Sub frmDFANACfg_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' Closing only hides the form, so Memory, the module address and the list survive until it
         ' is shown again.
-        e.Cancel = True
-        Me.Hide()
+        If e.CloseReason = System.Windows.Forms.CloseReason.UserClosing Then
+            e.Cancel = True
+            Me.Hide()
+        End If
     End Sub
 
     Private Sub frmDFANACfg_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
