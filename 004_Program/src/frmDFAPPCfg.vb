@@ -23,6 +23,7 @@ Public Class frmDFAPPCfg
         End If
 
         clsDriver.WaitPendingRx()
+        PrevForm = clsDriver.Locked
         clsDriver.Locked = Me.Handle
         MaxRetry = clsDriver.SetRetry()
         lblStatus.Text = ""
@@ -56,8 +57,10 @@ ExitProgram:
         Dim UnloadMode As System.Windows.Forms.CloseReason = eventArgs.CloseReason
         ' Closing is cancelled and the form is hidden instead, so the same instance keeps the
         ' entered values.
-        Cancel_ = True
-        Me.Hide()
+        If UnloadMode = System.Windows.Forms.CloseReason.UserClosing Then
+            Cancel_ = True
+            Me.Hide()
+        End If
         eventArgs.Cancel = Cancel_
     End Sub
 
