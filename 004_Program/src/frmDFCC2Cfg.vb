@@ -248,12 +248,18 @@ Done:
         dlgOpen.FileName = ""
         If dlgOpen.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
             If dlgOpen.FileName = "" Then Exit Sub
-            Dim fs As New System.IO.FileStream(dlgOpen.FileName, System.IO.FileMode.Open)
+            Dim fs As New System.IO.FileStream(dlgOpen.FileName, System.IO.FileMode.Open, System.IO.FileAccess.Read)
             Dim r As New System.IO.BinaryReader(fs)
-            ' The array takes the file's length, so the Read and Program loops run to the end of
-            ' whatever was loaded.
-            DFCC2EEPROM = r.ReadBytes(fs.Length)
+            ' The array takes the file's length when the file is at least as long as the array, so
+            ' the Read and Program loops run to the end of whatever was loaded. A shorter file only
+            ' replaces the leading bytes and the array keeps its size.
+            Dim data() As Byte = r.ReadBytes(fs.Length)
             r.Close()
+            If data.Length < DFCC2EEPROM.Length Then
+                Array.Copy(data, DFCC2EEPROM, data.Length)
+            Else
+                DFCC2EEPROM = data
+            End If
             UpdateForm()
         End If
 
@@ -264,14 +270,14 @@ Done:
         dlgSave.Filter = LMsg(184)
         dlgSave.FilterIndex = 1
         dlgSave.DefaultExt = ".CC"
-        dlgSave.ShowDialog()
-        If dlgSave.FileName <> "" Then
+        If dlgSave.ShowDialog() = System.Windows.Forms.DialogResult.OK AndAlso dlgSave.FileName <> "" Then
             Try
                 ' The array is refreshed from the boxes before writing, so the file matches the
-                ' form. Write errors are discarded.
+                ' form. Write errors are shown to the user.
                 UpdateEEPROM()
                 System.IO.File.WriteAllBytes(dlgSave.FileName, DFCC2EEPROM)
             Catch ex As Exception
+                MsgBox(ex.Message, MsgBoxStyle.Exclamation)
             End Try
         End If
     End Sub
@@ -286,8 +292,10 @@ Done:
     Private Sub frmDFCC2Cfg_FormClosing(ByVal eventSender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         ' Closing only hides the form, so the instance and its values stay for the next time it is
         ' shown. Unlike Close, this path does not copy the boxes into the array.
-        e.Cancel = True
-        Me.Hide()
+        If e.CloseReason = System.Windows.Forms.CloseReason.UserClosing Then
+            e.Cancel = True
+            Me.Hide()
+        End If
     End Sub
 
     Private Sub txtBoxes_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtAdd.Enter, txtLoad1.Enter, txtLoad2.Enter, txtLoad3.Enter, txtLoad4.Enter, txtLoad5.Enter, txtLoad6.Enter, txtLoad7.Enter, txtLoad8.Enter, txtTOff.Enter, txtTOffMin.Enter, txtTh1.Enter, txtTh2.Enter
