@@ -116,6 +116,7 @@ Public Class frmDFCCCfg
                 V = 0
             End If
             DFCCEEPROM(16 * i + 22) = k
+            If UCase(LeftStr(dgvDFCC(5, i).Value.ToString, 1)) = "V" Then V = V Or &H80
             DFCCEEPROM(16 * i + 23) = V
 
             DFCCEEPROM(16 * i + 21) = CByte(dgvDFCC(7, i).Value.ToString)
@@ -139,6 +140,7 @@ Public Class frmDFCCCfg
             V = 0
         End If
         DFCCEEPROM(11) = CByte(k)
+        If UCase(LeftStr(txtSequenceSelect.Text, 1)) = "V" Then V = V Or &H80
         DFCCEEPROM(12) = CByte(V)
 
         ' The value is split high byte first. For example 1500 gives 5 and 220.
@@ -279,7 +281,9 @@ L01:
         MaxRetry = clsDriver.SetRetry()
 
         k = txtAdd.Text
-        If Not UpdateEEPROM() Then GoTo L01
+        Dim ok As Boolean = False
+        ok = UpdateEEPROM()
+        If Not ok Then GoTo L01
 
         For i = LBound(DFCCEEPROM) To UBound(DFCCEEPROM)
             If Not ProgramDFCCEEPROM(k, CByte(i), DFCCEEPROM(i), lblStatus) Then GoTo L01
@@ -355,8 +359,10 @@ L01:
 
     Private Sub frmDFCCCfg_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' Hiding instead of closing keeps the form and its grid for the next opening.
-        e.Cancel = True
-        Me.Hide()
+        If e.CloseReason = System.Windows.Forms.CloseReason.UserClosing Then
+            e.Cancel = True
+            Me.Hide()
+        End If
     End Sub
 
     Private Sub frmDFCCCfg_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
