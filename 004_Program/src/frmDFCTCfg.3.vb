@@ -41,9 +41,9 @@ Partial Public Class frmDFCTCfg
         Dim lValue As Long
         Dim sTemp As String = ""
 
-        ' A failed conversion skips only its own statement and leaves the previous byte in the
-        ' buffer. Only the input-mapping checks below report an error to the user.
-        On Error Resume Next
+        ' A failed conversion stops the update and reports an error to the user, like the
+        ' input-mapping checks below.
+        On Error GoTo SetError
 
         DFCTEEPROM(0) = txtAdd.Text
 
@@ -459,14 +459,20 @@ PEnd:
 
         If dlgOpen.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub
         sFileName = dlgOpen.FileName
+        Dim bBackup As Array = DFCTEEPROM.Clone()
         FileOpen(i, sFileName, OpenMode.Binary, OpenAccess.Read)
         ' One byte per buffer element is read in order from the start of the file. The device is
         ' only written when Program is pressed.
-        For j = LBound(DFCTEEPROM) To UBound(DFCTEEPROM)
-            FileGet(i, DFCTEEPROM(j))
-        Next j
-
-        FileClose(i)
+        Try
+            For j = LBound(DFCTEEPROM) To UBound(DFCTEEPROM)
+                FileGet(i, DFCTEEPROM(j))
+            Next j
+        Catch
+            Array.Copy(bBackup, DFCTEEPROM, bBackup.Length)
+            Throw
+        Finally
+            FileClose(i)
+        End Try
         UpdateForm()
 
     End Sub
