@@ -165,7 +165,14 @@ Partial Public Class frmDFCTCfg
                 Case "txtIV3"
                     txtIVOff.Focus()
                 Case "txtIVOff"
-                    txtIBacklight.Focus()
+                    If txtIBacklight.Visible Then
+                        txtIBacklight.Focus()
+                    Else
+                        EditRow = 0
+                        EditCol = 0
+                        EditGrid = 1
+                        ShowEditTextBox(dgvSampling, grpSampling.Left + dgvSampling.Left, grpSampling.Top + dgvSampling.Top)
+                    End If
                 ' The input chain ends here and carries on into the first sampling cell.
                 Case "txtIBacklight"
                     EditRow = 0
@@ -326,8 +333,10 @@ Partial Public Class frmDFCTCfg
     Private Sub frmDFCTCfg_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' The close is cancelled and the form is hidden, so the same instance and its field values
         ' survive and can be shown again.
-        e.Cancel = True
-        Me.Hide()
+        If e.CloseReason = CloseReason.UserClosing Then
+            e.Cancel = True
+            Me.Hide()
+        End If
     End Sub
     Private Sub frmDFCTCfg_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim Margin As New Padding(0, 3, 0, 3)
