@@ -87,6 +87,7 @@ Public Class frmDFCTScheduler
         clsDriver.Locked = Me.Handle
         MaxRetry = clsDriver.SetRetry
         Command = DFCTEEPROM(0)
+        Dim Saved As Array = DirectCast(DFCTEEPROM.Clone(), Array)
 
         If TargetId = 159 Then
             ' Any failed read jumps to Finish, so the table on screen is only refreshed after a
@@ -122,6 +123,7 @@ Public Class frmDFCTScheduler
         ' The loop wrote the unit's byte into element 0. Putting Command back keeps the command
         ' byte that later Read and Program calls take from DFCTEEPROM(0).
         DFCTEEPROM(0) = Command
+        Saved = Nothing
 
         UpdateTable()
         lblStatus.Text = ""
@@ -129,6 +131,7 @@ Public Class frmDFCTScheduler
 ' Every path after EnableButton(False) passes here, so the buttons come back and the driver lock
 ' is always released.
 Finish:
+        If Saved IsNot Nothing Then Array.Copy(Saved, DFCTEEPROM, Saved.Length)
         EnableButton(True)
         clsDriver.Locked = Nothing
     End Sub
@@ -279,8 +282,10 @@ Finish:
 
     Private Sub frmDFCTScheduler_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         ' Closing only hides the form, so this instance and its table can be shown again.
-        e.Cancel = True
-        Me.Hide()
+        If e.CloseReason = CloseReason.UserClosing Then
+            e.Cancel = True
+            Me.Hide()
+        End If
     End Sub
 
     Private Sub frmDFCTScheduler_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
