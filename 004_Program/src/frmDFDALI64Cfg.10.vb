@@ -35,16 +35,20 @@ Partial Public Class frmDFDALI64Cfg
         Me.Cursor = Cursors.WaitCursor
         lblStatus.Text = LMsg(182)
         WaitFor(250)
-        If optBroadcast.Checked Then
-            Destination = 0
-            ByteH = BROADCAST
-        ElseIf optGroup.Checked Then
-            Destination = (CInt((txtGroup.Text)) - 1) + CMD_GROUP1
-            ByteH = CMD_NOP + 2 * CInt((txtGroup.Text)) - 1
-        ElseIf optSingle.Checked Then
-            Destination = (CInt(txtSingle.Text) - 1) + 1
-            ByteH = 2 * CInt(txtSingle.Text) - 1
-        End If
+        Try
+            If optBroadcast.Checked Then
+                Destination = 0
+                ByteH = BROADCAST
+            ElseIf optGroup.Checked Then
+                Destination = (CInt((txtGroup.Text)) - 1) + CMD_GROUP1
+                ByteH = CMD_NOP + 2 * CInt((txtGroup.Text)) - 1
+            ElseIf optSingle.Checked Then
+                Destination = (CInt(txtSingle.Text) - 1) + 1
+                ByteH = 2 * CInt(txtSingle.Text) - 1
+            End If
+        Catch ex As Exception
+            GoTo Err
+        End Try
         If chkMin.Checked Then
             If Not SetDFOUT(16, ModuleAddress, Destination, 137) Then GoTo Err
         Else
@@ -68,7 +72,7 @@ ExitSub:
         Me.Cursor = Cursors.Default
         lblStatus.Text = ""
         Exit Sub
-Err:    MsgBox(LMsg(88), MsgBoxStyle.SystemModal + MsgBoxStyle.Critical + MsgBoxStyle.Question, Me.Text)
+Err:    MsgBox(LMsg(88), MsgBoxStyle.SystemModal + MsgBoxStyle.Critical, Me.Text)
         GoTo ExitSub
     End Sub
 
@@ -91,16 +95,20 @@ Err:    MsgBox(LMsg(88), MsgBoxStyle.SystemModal + MsgBoxStyle.Critical + MsgBox
         Me.Cursor = Cursors.WaitCursor
         lblStatus.Text = LMsg(182)
         WaitFor(250)
-        If optBroadcast.Checked Then
-            Destination = 0
-            ByteH = BROADCAST
-        ElseIf optGroup.Checked Then
-            Destination = (CInt((txtGroup.Text)) - 1) + CMD_GROUP1
-            ByteH = CMD_NOP + 2 * CInt((txtGroup.Text)) - 1
-        ElseIf optSingle.Checked Then
-            Destination = (CInt(txtSingle.Text) - 1) + 1
-            ByteH = 2 * CInt(txtSingle.Text) - 1
-        End If
+        Try
+            If optBroadcast.Checked Then
+                Destination = 0
+                ByteH = BROADCAST
+            ElseIf optGroup.Checked Then
+                Destination = (CInt((txtGroup.Text)) - 1) + CMD_GROUP1
+                ByteH = CMD_NOP + 2 * CInt((txtGroup.Text)) - 1
+            ElseIf optSingle.Checked Then
+                Destination = (CInt(txtSingle.Text) - 1) + 1
+                ByteH = 2 * CInt(txtSingle.Text) - 1
+            End If
+        Catch ex As Exception
+            GoTo Err
+        End Try
         If chkMax.Checked Then
             If Not SetDFOUT(16, ModuleAddress, Destination, 138) Then GoTo Err
         Else
@@ -123,7 +131,7 @@ ExitSub:
         Me.Cursor = Cursors.Default
         lblStatus.Text = ""
         Exit Sub
-Err:    MsgBox(LMsg(88), MsgBoxStyle.SystemModal + MsgBoxStyle.Critical + MsgBoxStyle.Question, Me.Text)
+Err:    MsgBox(LMsg(88), MsgBoxStyle.SystemModal + MsgBoxStyle.Critical, Me.Text)
         GoTo ExitSub
     End Sub
 
@@ -146,16 +154,20 @@ Err:    MsgBox(LMsg(88), MsgBoxStyle.SystemModal + MsgBoxStyle.Critical + MsgBox
         Me.Cursor = Cursors.WaitCursor
         lblStatus.Text = LMsg(182)
         WaitFor(250)
-        If optBroadcast.Checked Then
-            Destination = 0
-            ByteH = BROADCAST
-        ElseIf optGroup.Checked Then
-            Destination = (CInt((txtGroup.Text)) - 1) + CMD_GROUP1
-            ByteH = CMD_NOP + 2 * CInt((txtGroup.Text)) - 1
-        ElseIf optSingle.Checked Then
-            Destination = (CInt(txtSingle.Text) - 1) + 1
-            ByteH = 2 * CInt(txtSingle.Text) - 1
-        End If
+        Try
+            If optBroadcast.Checked Then
+                Destination = 0
+                ByteH = BROADCAST
+            ElseIf optGroup.Checked Then
+                Destination = (CInt((txtGroup.Text)) - 1) + CMD_GROUP1
+                ByteH = CMD_NOP + 2 * CInt((txtGroup.Text)) - 1
+            ElseIf optSingle.Checked Then
+                Destination = (CInt(txtSingle.Text) - 1) + 1
+                ByteH = 2 * CInt(txtSingle.Text) - 1
+            End If
+        Catch ex As Exception
+            GoTo Err
+        End Try
         If Not SetDFOUT(16, ModuleAddress, CMD_GENERICH, 163) Then GoTo Err
         WaitFor(250)
         If Val(txtBusF.Text) = 0 Then
@@ -176,7 +188,7 @@ ExitSub:
         Me.Cursor = Cursors.Default
         lblStatus.Text = ""
         Exit Sub
-Err:    MsgBox(LMsg(88), MsgBoxStyle.SystemModal + MsgBoxStyle.Critical + MsgBoxStyle.Question, Me.Text)
+Err:    MsgBox(LMsg(88), MsgBoxStyle.SystemModal + MsgBoxStyle.Critical, Me.Text)
         GoTo ExitSub
     End Sub
 
@@ -200,16 +212,20 @@ Err:    MsgBox(LMsg(88), MsgBoxStyle.SystemModal + MsgBoxStyle.Critical + MsgBox
         Me.Cursor = Cursors.WaitCursor
         lblStatus.Text = LMsg(182)
         WaitFor(250)
-        If optBroadcast.Checked Then
-            Destination = 0
-            ByteH = BROADCAST
-        ElseIf optGroup.Checked Then
-            Destination = (CInt((txtGroup.Text)) - 1) + CMD_GROUP1
-            ByteH = CMD_NOP + 2 * CInt((txtGroup.Text)) - 1
-        ElseIf optSingle.Checked Then
-            Destination = (CInt(txtSingle.Text) - 1) + 1
-            ByteH = 2 * CInt(txtSingle.Text) - 1
-        End If
+        Try
+            If optBroadcast.Checked Then
+                Destination = 0
+                ByteH = BROADCAST
+            ElseIf optGroup.Checked Then
+                Destination = (CInt((txtGroup.Text)) - 1) + CMD_GROUP1
+                ByteH = CMD_NOP + 2 * CInt((txtGroup.Text)) - 1
+            ElseIf optSingle.Checked Then
+                Destination = (CInt(txtSingle.Text) - 1) + 1
+                ByteH = 2 * CInt(txtSingle.Text) - 1
+            End If
+        Catch ex As Exception
+            GoTo Err
+        End Try
         If Not SetDFOUT(16, ModuleAddress, CMD_GENERICH, 163) Then GoTo Err
         WaitFor(250)
         ByteL = FadeTime(cmbRamp.SelectedIndex)
@@ -224,7 +240,7 @@ ExitSub:
         Me.Cursor = Cursors.Default
         lblStatus.Text = ""
         Exit Sub
-Err:    MsgBox(LMsg(88), MsgBoxStyle.SystemModal + MsgBoxStyle.Critical + MsgBoxStyle.Question, Me.Text)
+Err:    MsgBox(LMsg(88), MsgBoxStyle.SystemModal + MsgBoxStyle.Critical, Me.Text)
         GoTo ExitSub
     End Sub
 
@@ -247,16 +263,20 @@ Err:    MsgBox(LMsg(88), MsgBoxStyle.SystemModal + MsgBoxStyle.Critical + MsgBox
         Me.Cursor = Cursors.WaitCursor
         lblStatus.Text = LMsg(182)
         WaitFor(250)
-        If optBroadcast.Checked Then
-            Destination = 0
-            ByteH = BROADCAST
-        ElseIf optGroup.Checked Then
-            Destination = (CInt((txtGroup.Text)) - 1) + CMD_GROUP1
-            ByteH = CMD_NOP + 2 * CInt((txtGroup.Text)) - 1
-        ElseIf optSingle.Checked Then
-            Destination = (CInt(txtSingle.Text) - 1) + 1
-            ByteH = 2 * CInt(txtSingle.Text) - 1
-        End If
+        Try
+            If optBroadcast.Checked Then
+                Destination = 0
+                ByteH = BROADCAST
+            ElseIf optGroup.Checked Then
+                Destination = (CInt((txtGroup.Text)) - 1) + CMD_GROUP1
+                ByteH = CMD_NOP + 2 * CInt((txtGroup.Text)) - 1
+            ElseIf optSingle.Checked Then
+                Destination = (CInt(txtSingle.Text) - 1) + 1
+                ByteH = 2 * CInt(txtSingle.Text) - 1
+            End If
+        Catch ex As Exception
+            GoTo Err
+        End Try
         If Not SetDFOUT(16, ModuleAddress, CMD_GENERICH, 163) Then GoTo Err
         WaitFor(250)
         If Val(txtPowerOn.Text) = 0 Then
@@ -277,7 +297,7 @@ ExitSub:
         Me.Cursor = Cursors.Default
         lblStatus.Text = ""
         Exit Sub
-Err:    MsgBox(LMsg(88), MsgBoxStyle.SystemModal + MsgBoxStyle.Critical + MsgBoxStyle.Question, Me.Text)
+Err:    MsgBox(LMsg(88), MsgBoxStyle.SystemModal + MsgBoxStyle.Critical, Me.Text)
         GoTo ExitSub
     End Sub
 
@@ -303,16 +323,20 @@ Err:    MsgBox(LMsg(88), MsgBoxStyle.SystemModal + MsgBoxStyle.Critical + MsgBox
         Me.Cursor = Cursors.WaitCursor
         lblStatus.Text = LMsg(182)
         WaitFor(250)
-        If optBroadcast.Checked Then
-            Destination = 0
-            ByteH = BROADCAST
-        ElseIf optGroup.Checked Then
-            Destination = (CInt((txtGroup.Text)) - 1) + CMD_GROUP1
-            ByteH = CMD_NOP + 2 * CInt((txtGroup.Text)) - 1
-        ElseIf optSingle.Checked Then
-            Destination = (CInt(txtSingle.Text) - 1) + 1
-            ByteH = 2 * CInt(txtSingle.Text) - 1
-        End If
+        Try
+            If optBroadcast.Checked Then
+                Destination = 0
+                ByteH = BROADCAST
+            ElseIf optGroup.Checked Then
+                Destination = (CInt((txtGroup.Text)) - 1) + CMD_GROUP1
+                ByteH = CMD_NOP + 2 * CInt((txtGroup.Text)) - 1
+            ElseIf optSingle.Checked Then
+                Destination = (CInt(txtSingle.Text) - 1) + 1
+                ByteH = 2 * CInt(txtSingle.Text) - 1
+            End If
+        Catch ex As Exception
+            GoTo Err
+        End Try
         If Not SetDFOUT(16, ModuleAddress, CMD_GENERICH, 163) Then GoTo Err
         WaitFor(250)
         Dim txtMemory As TextBox = Nothing
@@ -368,7 +392,7 @@ ExitSub:
         Me.Cursor = Cursors.Default
         lblStatus.Text = ""
         Exit Sub
-Err:    MsgBox(LMsg(88), MsgBoxStyle.SystemModal + MsgBoxStyle.Critical + MsgBoxStyle.Question, Me.Text)
+Err:    MsgBox(LMsg(88), MsgBoxStyle.SystemModal + MsgBoxStyle.Critical, Me.Text)
         GoTo ExitSub
     End Sub
 
@@ -409,11 +433,14 @@ Err:    MsgBox(LMsg(88), MsgBoxStyle.SystemModal + MsgBoxStyle.Critical + MsgBox
         If dlgOpen.ShowDialog = Windows.Forms.DialogResult.OK Then
             If dlgOpen.FileName = "" Then Exit Sub
             FileOpen(ArF, dlgOpen.FileName, OpenMode.Binary, OpenAccess.Read)
-            For LX = LBound(modPublic.DFDALI64EEPROM) To UBound(modPublic.DFDALI64EEPROM)
-                FileGet(ArF, modPublic.DFDALI64EEPROM(LX))
-            Next LX
-            UpdateTable(True)
-            FileClose(ArF)
+            Try
+                For LX = LBound(modPublic.DFDALI64EEPROM) To UBound(modPublic.DFDALI64EEPROM)
+                    FileGet(ArF, modPublic.DFDALI64EEPROM(LX))
+                Next LX
+                UpdateTable(True)
+            Finally
+                FileClose(ArF)
+            End Try
             lblStatus.Text = dlgOpen.FileName
         End If
     End Sub
@@ -434,7 +461,7 @@ Err:    MsgBox(LMsg(88), MsgBoxStyle.SystemModal + MsgBoxStyle.Critical + MsgBox
                 FilePut(ArF, modPublic.DFDALI64EEPROM, , False)
                 FileClose(ArF)
             Else
-                MsgBox(LMsg(87), MsgBoxStyle.SystemModal + MsgBoxStyle.Critical + MsgBoxStyle.Question, Me.Text)
+                MsgBox(LMsg(87), MsgBoxStyle.SystemModal + MsgBoxStyle.Critical, Me.Text)
             End If
         End If
     End Sub
