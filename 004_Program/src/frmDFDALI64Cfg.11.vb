@@ -24,7 +24,7 @@ Partial Public Class frmDFDALI64Cfg
                 If Not ReadID(ModuleAddress, 111, 179, lblStatus) Then Exit Sub
 
                 Cursor = Cursors.WaitCursor
-                dgvGroup.UseWaitCursor = False
+                dgvGroup.UseWaitCursor = True
 
                 lblStatus.Text = LMsg(182)
                 ' When FillXEEPROM returns False, nothing is written and control falls through to
@@ -66,7 +66,7 @@ EndMemorize:
                 lblStatus.Text = ""
                 Exit Sub
 ErrorMemorize:
-                MsgBox(LMsg(87), MsgBoxStyle.Critical + MsgBoxStyle.SystemModal + MsgBoxStyle.Question, Text)
+                MsgBox(LMsg(87), MsgBoxStyle.Critical + MsgBoxStyle.SystemModal, Text)
                 GoTo EndMemorize
             Case Else
         End Select
@@ -85,7 +85,7 @@ ErrorMemorize:
                 ' The reset is sent only when ReadID confirms the module at ModuleAddress.
                 If ReadID(ModuleAddress, 111, 179, lblStatus) Then
                     Cursor = Cursors.WaitCursor
-                    If Not ResetDFOUT(ModuleAddress, lblStatus) Then Return
+                    If Not ResetDFOUT(ModuleAddress, lblStatus) Then MsgBox(LMsg(87), MsgBoxStyle.Critical + MsgBoxStyle.SystemModal, Text)
                     Cursor = Cursors.Default
                     lblStatus.Text = ""
                 End If
@@ -282,8 +282,10 @@ ErrorMemorize:
     Private Sub frmDALI64Cfg_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' Closing is cancelled and the form hidden, so the same instance and its grid contents are
         ' kept for the next show.
-        e.Cancel = True
-        Me.Hide()
+        If e.CloseReason = CloseReason.UserClosing Then
+            e.Cancel = True
+            Me.Hide()
+        End If
     End Sub
 
     Private Sub frmDALI64Cfg_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
