@@ -357,7 +357,7 @@ Partial Public Class frmDFDALI64Cfg
 
             lblStatus.Text = ""
             value = Val(txtValue.Text)
-            If value > 100 Then txtValue.Text = "100"
+            If value > 100 Then value = 100 : txtValue.Text = "100"
 
             ' The command byte is CMD_NOP + EditRow + 1, plus 16 when (EditCol \ 2) is odd. For
             ' example, row 2 in column 3 gives CMD_NOP + 19, and row 2 in column 1 gives CMD_NOP +
