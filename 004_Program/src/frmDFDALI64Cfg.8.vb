@@ -96,9 +96,9 @@ Partial Class frmDFDALI64Cfg
 		DXPDriver.clsDriver.WaitPendingRx()
 		' Every exit after this line passes through Error_Renamed, so the lock is always set back.
 		' oldLocked is never assigned, so Locked returns to IntPtr.Zero.
+		ModuleAddress = CByte(txtAdd.Text)
 		DXPDriver.clsDriver.Locked = Me.Handle
 		MaxRetry = DXPDriver.clsDriver.SetRetry()
-		ModuleAddress = CByte(txtAdd.Text)
 		If Not ReadID(ModuleAddress, 111, 179, lblStatus) Then
 			GoTo Error_Renamed
 		End If
@@ -135,9 +135,9 @@ Error_Renamed:
 			End If
 		End If
 		DXPDriver.clsDriver.WaitPendingRx()
+		ModuleAddress = CByte(txtAdd.Text)
 		DXPDriver.clsDriver.Locked = Me.Handle
 		MaxRetry = DXPDriver.clsDriver.SetRetry()
-		ModuleAddress = CByte(txtAdd.Text)
 		If Not ReadID(ModuleAddress, 111, 179, lblStatus) Then
 			GoTo Error_Renamed
 		End If
@@ -201,7 +201,7 @@ Error_Renamed:
 				For i = 0 To NROWSCMD
 					For j = 0 To 63
 						' One byte per grid cell is written, either 1 or 0.
-						If Not dgvGroup.Item(j, i).Value Is "" Then
+						If Convert.ToString(dgvGroup.Item(j, i).Value) <> "" Then
 							Strg(i * STORE_DTR_SCENE + j) = 1
 						Else
 							Strg(i * STORE_DTR_SCENE + j) = 0
@@ -210,6 +210,7 @@ Error_Renamed:
 				Next 
 				System.IO.File.WriteAllBytes(dlgSave.FileName, Strg)
 			Catch ex As Exception
+				MsgBox(ex.Message)
 			End Try
 		End If
 	End Sub
