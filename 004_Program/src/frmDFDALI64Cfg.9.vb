@@ -29,7 +29,7 @@ Partial Public Class frmDFDALI64Cfg
         If Not ReadID(ModuleAddress, 111, 179, lblStatus) Then GoTo Ko4
 
         Me.Cursor = Cursors.WaitCursor
-        dgvGroup.UseWaitCursor = False
+        dgvGroup.UseWaitCursor = True
         lblStatus.Text = LMsg(182)
 
         ' The button Tag selects the action: 0 addressing, 1 address mapping, 2/3 write/read
@@ -114,15 +114,16 @@ Partial Public Class frmDFDALI64Cfg
                                         If TypeOf objt Is TextBox Then
                                             If LeftStr(CType(objt, TextBox).Name, 9) = "txtNewAdd" Then
                                                 If CInt(CType(objt, TextBox).Tag) = idx Then
-                                                    ' Val turns blank or non-numeric text into 0. CByte
-                                                    ' throws OverflowException for values outside
-                                                    ' 0..255, and nothing here catches it.
+                                                    ' Val turns blank or non-numeric text into 0. Values
+                                                    ' that CByte cannot hold (outside 0..255) go to Ko3.
+                                                    If Math.Round(Val(CType(objt, TextBox).Text)) < 0 Or Math.Round(Val(CType(objt, TextBox).Text)) > 255 Then GoTo Ko3
                                                     NewAdd(Ballast64) = CByte(Val(CType(objt, TextBox).Text))
                                                     Ballast64 += 1
                                                 End If
                                             End If
                                             If LeftStr(CType(objt, TextBox).Name, 9) = "txtOldAdd" Then
                                                 If CInt(CType(objt, TextBox).Tag) = idx Then
+                                                    If Math.Round(Val(CType(objt, TextBox).Text)) < 0 Or Math.Round(Val(CType(objt, TextBox).Text)) > 255 Then GoTo Ko3
                                                     OldAdd(Ballast) = CByte(Val(CType(objt, TextBox).Text))
                                                     Ballast += 1
                                                 End If
@@ -669,7 +670,7 @@ Partial Public Class frmDFDALI64Cfg
 
                     ' Save settings
                     If Not ProgramDFOUTEEPROM(ModuleAddress, NROWSCMD, &HA5, lblStatus) Then GoTo Ko0
-                    If Not ResetDFOUT(ModuleAddress, lblStatus) Then Exit Sub
+                    If Not ResetDFOUT(ModuleAddress, lblStatus) Then GoTo Ko0
                     lblStatus.Text = LMsg(2)
                 End If
 
@@ -706,26 +707,28 @@ Ko4:
 Ko:
         Call SetDFOUT(16, ModuleAddress, 0, CMD_POLLON)
         WaitFor(250)
-        MsgBox(LMsg(87), MsgBoxStyle.SystemModal + MsgBoxStyle.Critical + MsgBoxStyle.Question, Me.Text)
+        MsgBox(LMsg(87), MsgBoxStyle.SystemModal + MsgBoxStyle.Critical, Me.Text)
         GoTo Ko2
 
 Ko1:
         Call SetDFOUT(16, ModuleAddress, 0, CMD_POLLON)
         WaitFor(250)
-        MsgBox(LMsg(91), MsgBoxStyle.SystemModal + MsgBoxStyle.Critical + MsgBoxStyle.Question, Me.Text)
+        MsgBox(LMsg(91), MsgBoxStyle.SystemModal + MsgBoxStyle.Critical, Me.Text)
         GoTo Ko2
 
 Ko0:
-        MsgBox(LMsg(117), MsgBoxStyle.SystemModal + MsgBoxStyle.Critical + MsgBoxStyle.Question, Me.Text)
+        Call SetDFOUT(16, ModuleAddress, 0, CMD_POLLON)
+        WaitFor(250)
+        MsgBox(LMsg(117), MsgBoxStyle.SystemModal + MsgBoxStyle.Critical, Me.Text)
         GoTo Ko2
 
 ' The message shows the duplicated new address held in Ballast.
 Ko1a:
-        MsgBox("Ballast " & CStr(Ballast) & LMsg(192), MsgBoxStyle.SystemModal + MsgBoxStyle.Critical + MsgBoxStyle.Question, Me.Text)
+        MsgBox("Ballast " & CStr(Ballast) & LMsg(192), MsgBoxStyle.SystemModal + MsgBoxStyle.Critical, Me.Text)
         GoTo Ko2
 
 Ko3:
-        MsgBox(LMsg(206), MsgBoxStyle.SystemModal + MsgBoxStyle.Critical + MsgBoxStyle.Question, Me.Text)
+        MsgBox(LMsg(206), MsgBoxStyle.SystemModal + MsgBoxStyle.Critical, Me.Text)
         GoTo Ko2
     End Sub
 
