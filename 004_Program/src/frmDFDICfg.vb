@@ -22,6 +22,7 @@ Public Class frmDFDICfg
     ' Pending receive is waited out before the form takes the driver lock. Every later exit passes
     ' through the end label, which hands the lock back.
     clsDriver.WaitPendingRx()
+    OldLock = clsDriver.Locked
     clsDriver.Locked = Me.Handle
 
     MaxRetry = clsDriver.SetRetry()
@@ -59,6 +60,7 @@ Public Class frmDFDICfg
     txtOneTouch.Text = ""
 
     clsDriver.WaitPendingRx()
+    OldLock = clsDriver.Locked
     clsDriver.Locked = Me.Handle
 
     MaxRetry = clsDriver.SetRetry()
@@ -153,8 +155,10 @@ ReadEnd:
       If clsDriver.PortOpen = False Then Exit Sub
     End If
 
+    If txtRamp.Text = "" Or txtMin.Text = "" Or txtMax.Text = "" Or txtOneTouch.Text = "" Then Exit Sub
     n = 0
     clsDriver.WaitPendingRx()
+    OldLock = clsDriver.Locked
     clsDriver.Locked = Me.Handle
 
     MaxRetry = clsDriver.SetRetry()
@@ -213,8 +217,10 @@ ProgramEnd:
   '#####################################################################################
   Private Sub frmDFDICfg_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
     ' Closing only hides the form, so the same instance and its values are kept.
-    e.Cancel = True
-    Me.Hide()
+    If e.CloseReason = CloseReason.UserClosing Then
+      e.Cancel = True
+      Me.Hide()
+    End If
   End Sub
 
   '#####################################################################################
