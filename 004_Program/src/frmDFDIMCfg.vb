@@ -117,6 +117,7 @@ Out:    clsDriver.Locked = Owner 'Reset Driver
             clsDriver.ShowDriver()
             If Not clsDriver.PortOpen Then Exit Sub
         End If
+        If txtRamp.Text = "" Or txtMin.Text = "" Or txtMax.Text = "" Or txtOneTouch.Text = "" Then Exit Sub
         B = 0 : clsDriver.WaitPendingRx() 'Wait for all pending receptions
         clsDriver.Locked = Me.Handle : MaxRetry = clsDriver.SetRetry()    'Take the retry number
         RxID = txtAdd.Text
@@ -155,7 +156,7 @@ Out:    clsDriver.Locked = Owner 'Reset Driver
                 BB = 0
             End If
             If Not ProgramDFOUTEEPROM(RxID + B, 8, BB, lblStatus) Then GoTo Out
-            If Not ResetDFOUT(RxID + B, lblStatus) Then Exit Sub
+            If Not ResetDFOUT(RxID + B, lblStatus) Then GoTo Out
             ' With multi programming off, only the module at txtAdd is written, whatever txtNum
             ' says.
             If Not chkMulti.Checked Then Exit Do     'No Multi programming Only 1 module required
@@ -168,7 +169,9 @@ Out:    clsDriver.Locked = Owner 'Reset Driver
     Private Sub frmDFDIMCfg_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' Closing is cancelled and the form hidden, so the same instance keeps its values for the
         ' next opening.
-        e.Cancel = True : Me.Hide()
+        If e.CloseReason = CloseReason.UserClosing Then
+            e.Cancel = True : Me.Hide()
+        End If
     End Sub
 
     ''' <summary>
