@@ -161,6 +161,7 @@ Done:
         End If
 
         Index = 0
+        If txtRamp.Text = "" Or txtMin.Text = "" Or txtMax.Text = "" Or txtOneTouch.Text = "" Then Exit Sub
 
         DXPDriver.clsDriver.WaitPendingRx()
         DXPDriver.clsDriver.Locked = Me.Handle
@@ -217,7 +218,7 @@ Done:
             If ProgramDFOUTEEPROM(Add + Index, 4, Cfg, Me.lblStatus) = False Then GoTo Done
 
             ' The module is reset only after every EEPROM write for this address has succeeded.
-            If ResetDFOUT(Add + Index, Me.lblStatus) = False Then Exit Sub
+            If ResetDFOUT(Add + Index, Me.lblStatus) = False Then GoTo Done
             ' Without multi programming, only the first address is programmed, whatever txtNum
             ' holds.
             If chkMulti.Checked = False Then Exit Do
@@ -234,8 +235,10 @@ Done:
     Private Sub frmDFDMCfg_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' The close is cancelled and the form hidden, so the instance and its field values survive
         ' for the next time it is shown.
-        e.Cancel = True
-        Me.Hide()
+        If e.CloseReason = CloseReason.UserClosing Then
+            e.Cancel = True
+            Me.Hide()
+        End If
     End Sub
 
     Private Sub txtBoxes_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtNum.Enter, txtAdd.Enter, txtRamp.Enter, txtMin.Enter, txtMax.Enter, txtOneTouch.Enter
