@@ -243,8 +243,10 @@ Partial Public Class frmDFHCfg
     End Sub
 
     Private Sub frmDFHCfg_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        e.Cancel = True
-        Me.Hide()
+        If e.CloseReason = CloseReason.UserClosing Then
+            e.Cancel = True
+            Me.Hide()
+        End If
     End Sub
 
     Private Sub btnClearAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClear.Click
@@ -400,6 +402,7 @@ Weiter:
             End If
         End If
         clsDriver.WaitPendingRx()
+        lParent = clsDriver.Locked
         clsDriver.Locked = Me.Handle
         MaxRetry = clsDriver.SetRetry()
 
