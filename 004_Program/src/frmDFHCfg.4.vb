@@ -34,7 +34,7 @@ Partial Public Class frmDFHCfg
                         ' A 179 at the next location is cleared only when its own output is not
                         ' also 179.
                         If ConfOut(i) = 179 Then
-                            If (i + 1) < 255 Then
+                            If i < 255 Then
                                 If ConfInp(i + 1) = 179 Then
                                     If ConfOut(i + 1) <> 179 Then
                                         ConfInp(i + 1) = 0
@@ -55,6 +55,10 @@ Partial Public Class frmDFHCfg
                         ConfInp(i + 1) = 0
                         ConfInp(i + 2) = 0 ' remove all blocks
                         ConfInp(i + 3) = 0
+                        If ConfOut(i) = 232 Then
+                            ConfOut(i) = 0
+                            ConfOut(i + 1) = 0
+                        End If
                     Case 89
                         ConfInp(i) = 0
                         ConfInp(i + 1) = 0
@@ -335,7 +339,8 @@ Partial Public Class frmDFHCfg
                 Case 191
                     If i < 253 Then
                         If ConfInp(i + 1) = 0 And _
-                           ConfInp(i + 2) = 0 Then Return True
+                           ConfInp(i + 2) = 0 And _
+                           ConfInp(i + 3) = 0 Then Return True
                     End If
                 Case 68, 117, 127, 130, 217
                     If ConfOut(i) = 0 And ConfInp(i) = 0 Then Return True
