@@ -459,30 +459,32 @@ Timeout:
     ''' </summary>
     Private Sub txtThreshold_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtThreshold1.LostFocus, txtThreshold2.LostFocus
         Dim Box As TextBox = CType(sender, TextBox)
-        If Val(Box.Text) < 0 Then
+        If Val(CPoint(Box.Text)) < 0 Then
             Box.Text = "0"
         End If
-        If Val(Box.Text) > 40 Then
+        If Val(CPoint(Box.Text)) > 40 Then
             Box.Text = "40,0"
         End If
-        Box.Text = Format(Val(Box.Text), "0.0")
+        Box.Text = Format(Val(CPoint(Box.Text)), "0.0")
     End Sub
 
     Private Sub txtHysteresis_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtHysteresis1.LostFocus, txtHysteresis2.LostFocus
         Dim Box As TextBox = CType(sender, TextBox)
-        If Val(Box.Text) < 0 Then
+        If Val(CPoint(Box.Text)) < 0 Then
             Box.Text = "0"
         End If
-        If Val(Box.Text) > 25.5 Then
+        If Val(CPoint(Box.Text)) > 25.5 Then
             Box.Text = "25,5"
         End If
-        Box.Text = Format(Val(Box.Text), "0.0")
+        Box.Text = Format(Val(CPoint(Box.Text)), "0.0")
     End Sub
 
     Private Sub frmDFIGLASSCfg_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' Closing only hides the form, so the same instance and its values are reused next time.
-        e.Cancel = True
-        Me.Hide()
+        If e.CloseReason = CloseReason.UserClosing Then
+            e.Cancel = True
+            Me.Hide()
+        End If
     End Sub
 
     Private Sub frmDFIGLASSCfg_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
