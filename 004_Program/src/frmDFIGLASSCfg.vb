@@ -67,9 +67,9 @@ Public Class frmDFIGLASSCfg
 
             'reset module
             If (ResetDFIN(ModAdd, lblStatus) = False) Then GoTo EndSub
+            'Sent the OK message
+            lblStatus.Text = LMsg(2)
         End If
-        'Sent the OK message
-        lblStatus.Text = LMsg(2)
 EndSub:
         ' Every failure path jumps here, so the bus lock is released.
         clsDriver.Locked = Nothing
@@ -338,8 +338,10 @@ EndSub:
     Handles Me.FormClosing
         ' The form is hidden rather than closed, so the same instance and its values survive
         ' between uses.
-        e.Cancel = True
-        Me.Hide()
+        If e.CloseReason = CloseReason.UserClosing Then
+            e.Cancel = True
+            Me.Hide()
+        End If
     End Sub
 
     Private Sub frmDFIGLASSCfg_Load(ByVal sender As Object, ByVal e As System.EventArgs) _
