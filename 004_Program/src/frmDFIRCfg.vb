@@ -15,13 +15,13 @@ Public Class frmDFIRCfg
             End If
         End If
 
+        m_Add = CByte(txtAdd.Text)
+
         WaitPendingRx()
         ' Locked holds this form's handle for the whole exchange and is cleared to 0 once it ends.
         Locked = Me.Handle
 
         MaxRetry = SetRetry()
-
-        m_Add = CByte(txtAdd.Text)
 
         If ReadID(m_Add, &H6E, &H15, lblStatus) Then
             ' The version byte holds major in its high nibble and minor in its low nibble, so &H23
@@ -47,12 +47,12 @@ Public Class frmDFIRCfg
         txtNum.Text = ""
         txtCode.Text = ""
 
+        m_Add = CByte(txtAdd.Text)
+
         WaitPendingRx()
         Locked = Me.Handle
 
         MaxRetry = SetRetry()
-
-        m_Add = CByte(txtAdd.Text)
 
         If ReadID(m_Add, &H6E, &H15, lblStatus) Then
             If ReadDFINEEPROM(m_Add, 1, lblStatus) Then
@@ -84,6 +84,7 @@ Public Class frmDFIRCfg
 
         WaitPendingRx()
         Locked = Me.Handle
+        Try
 
         MaxRetry = SetRetry()
 
@@ -102,13 +103,17 @@ Public Class frmDFIRCfg
             End If
         End If
 
-        Locked = 0
+        Finally
+            Locked = 0
+        End Try
     End Sub
 
     Private Sub frmDFIRCfg_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' Closing only hides the form, so the same instance and its entered values are reused.
-        e.Cancel = True
-        Me.Hide()
+        If e.CloseReason = CloseReason.UserClosing Then
+            e.Cancel = True
+            Me.Hide()
+        End If
     End Sub
 
     Private Sub txtBoxes_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtAdd.Enter, txtCode.Enter, txtNum.Enter
