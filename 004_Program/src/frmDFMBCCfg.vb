@@ -250,6 +250,7 @@ Public Class frmDFMBCCfg
                         s = RightStr(s, Len(s) - 1)
                     End If
                     If InStr(s, ".") = 0 Then GoTo LMapError
+                    b = 0 : t = -1
                     b = CInt(LeftStr(s, InStr(s, ".") - 1))
                     If b < 1 Or b > 255 Then GoTo LMapError              'Check limits
                     ' Index 1 to 16 is stored as 0 to 15 in the low nibble.
@@ -405,8 +406,10 @@ LError:
     ''' The instance is hidden instead of closed, so its contents are kept for the next show.
     ''' </summary>
     Private Sub frmCoolCfg_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        e.Cancel = True
-        Me.Hide()
+        If e.CloseReason = CloseReason.UserClosing Then
+            e.Cancel = True
+            Me.Hide()
+        End If
     End Sub
 
     Private Sub frmCoolCfg_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
@@ -538,7 +541,7 @@ LError:
 
         i = Val(t.Text)
         If i < 20 Then t.Text = "20"                 'Min
-        If i > 2550 Then t.Text = "2560"               'Max
+        If i > 2550 Then i = 2560 : t.Text = "2560"               'Max
         If ((i \ 10) And 1) Then
             i = (i \ 10 + 1) * 10
             t.Text = Format(i, "")
