@@ -167,9 +167,14 @@ ExitSub:
         wr(5) = 0
 
         ' CByte throws on blank or out-of-range text, so these rely on the LostFocus clamps.
-        wr(2) = CByte(txtTemperatureTime.Text)
-        wr(3) = CByte(txtBrightnessTime.Text)
-        wr(4) = CByte(txtWindSpeedTime.Text)
+        Try
+            wr(2) = CByte(txtTemperatureTime.Text)
+            wr(3) = CByte(txtBrightnessTime.Text)
+            wr(4) = CByte(txtWindSpeedTime.Text)
+        Catch ex As InvalidCastException
+            Locked = hTemp
+            Exit Sub
+        End Try
         ' Inverse of the decode in btnRead. Example: 25.0 gives 2980, so byte 6 is 11 and byte 7
         ' is 164.
         wr(6) = (CPoint(txtTemperatureSet.Text) * 10 + 2730 And &HFF00) \ 256
@@ -196,7 +201,7 @@ ExitSub:
 
         ' The reset comes only after all 11 bytes are written.
         If Not ResetDFIN(Add, lblStatus) Then
-            Exit Sub
+            GoTo ErrHandler
         End If
 
         lblStatus.Text = LMsg(2)
@@ -228,8 +233,10 @@ ExitSub:
     Private Sub frmDFMETEOCfg_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
         ' Closing is cancelled and the form is hidden, so the same instance is reused.
-        e.Cancel = True
-        Me.Hide()
+        If e.CloseReason = CloseReason.UserClosing Then
+            e.Cancel = True
+            Me.Hide()
+        End If
 
     End Sub
 
