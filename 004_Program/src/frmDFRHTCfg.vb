@@ -143,8 +143,10 @@ Saida:
     Private Sub frmDFRHTCfg_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' Closing is cancelled and the form is only hidden, so the same instance and its field
         ' values are kept.
-        e.Cancel = True
-        Me.Hide()
+        If e.CloseReason = CloseReason.UserClosing Then
+            e.Cancel = True
+            Me.Hide()
+        End If
     End Sub
     '------------------------------------------------------------------------------------
     ' TEXT BOXES GOTFOCUS/MOUSEDOWN SELECTS THE CONTENT OF THE TEXT BOXES
@@ -210,9 +212,9 @@ Saida:
     Private Sub txtThreshold_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtThreshold1.LostFocus, txtThreshold2.LostFocus
         Dim obj As TextBox
         obj = sender
-        If Val(obj.Text) < 0 Then obj.Text = "0"
-        If Val(obj.Text) > 40.0 Then obj.Text = "40,0"
-        obj.Text = Format(Val(obj.Text), "0.0")
+        If CPoint(obj.Text) < 0 Then obj.Text = "0"
+        If CPoint(obj.Text) > 40.0 Then obj.Text = "40,0"
+        obj.Text = Format(CPoint(obj.Text), "0.0")
         Exit Sub
     End Sub
     Private Sub txtCorrection_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtCorrection.LostFocus
@@ -221,15 +223,15 @@ Saida:
         ' These limits keep the offset in tenths within one signed byte, from -128 to 127.
         If CPoint(obj.Text) < -12.8 Then obj.Text = "-12,8"
         If CPoint(obj.Text) > 12.7 Then obj.Text = "12,7"
-        obj.Text = Format(Val(obj.Text), "0.0")
+        obj.Text = Format(CPoint(obj.Text), "0.0")
         Exit Sub
     End Sub
     Private Sub txtHysteresis_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtHysteresis1.LostFocus, txtHysteresis2.LostFocus
         Dim obj As TextBox
         obj = sender
-        If Val(obj.Text) < 0 Then obj.Text = "0"
-        If Val(obj.Text) > 25.5 Then obj.Text = "25,5"
-        obj.Text = Format(Val(obj.Text), "0.0")
+        If CPoint(obj.Text) < 0 Then obj.Text = "0"
+        If CPoint(obj.Text) > 25.5 Then obj.Text = "25,5"
+        obj.Text = Format(CPoint(obj.Text), "0.0")
         Exit Sub
     End Sub
     Private Sub chkOutput_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles chkOutput.KeyPress
