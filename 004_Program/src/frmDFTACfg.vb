@@ -22,7 +22,7 @@ Public Class frmDFTACfg
         clsDriver.Locked = Me.Handle
         MaxRetry = clsDriver.SetRetry
 
-        Add = txtAdd.Text
+        Add = Val(txtAdd.Text)
 
         ' The type codes are tried in order and the first module that answers wins. The last two
         ' codes both show as DFCT.
@@ -60,7 +60,7 @@ Public Class frmDFTACfg
         clsDriver.Locked = Me.Handle
         MaxRetry = clsDriver.SetRetry
 
-        Add = txtAdd.Text
+        Add = Val(txtAdd.Text)
 
         If Not ReadID(Add, 110, 24, Me.lblStatus) Then
             If Not ReadID(Add, 110, 40, Me.lblStatus) Then
@@ -103,7 +103,7 @@ Public Class frmDFTACfg
         clsDriver.Locked = Me.Handle
         MaxRetry = clsDriver.SetRetry
 
-        Add = txtAdd.Text
+        Add = Val(txtAdd.Text)
 
         If Not ReadID(Add, 110, 24, Me.lblStatus) Then
             If Not ReadID(Add, 110, 40, Me.lblStatus) Then
@@ -144,8 +144,10 @@ Public Class frmDFTACfg
 
     Private Sub frmDFTACfg_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' Closing only hides the form, so the same instance and its entered values are reused.
-        e.Cancel = True
-        Me.Hide()
+        If e.CloseReason = CloseReason.UserClosing Then
+            e.Cancel = True
+            Me.Hide()
+        End If
     End Sub
 
     Private Sub txtBoxes_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtAdd.Enter, txtOffset.Enter
