@@ -313,6 +313,7 @@ Public Class frmDFTZCfg
                     sTemp = RightStr(sTemp, Len(sTemp) - 1)
                 End If
                 If InStr(sTemp, ".") = 0 Then GoTo VaLoRrAnGiNg
+                nAdd = 0 : nCfg = -1
                 nAdd = LeftStr(sTemp, InStr(sTemp, ".") - 1)
                 If nAdd < 1 Or nAdd > 255 Then GoTo VaLoRrAnGiNg
                 nCfg = CInt(RightStr(sTemp, Len(sTemp) - InStr(sTemp, "."))) - 1
@@ -652,8 +653,10 @@ PrOgRrAmReXiT:
     ''' Closing is turned into hiding so the form instance and its values survive between openings.
     ''' </summary>
     Private Sub frmDFTZCfg_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        e.Cancel = True
-        Me.Hide()
+        If e.CloseReason = CloseReason.UserClosing Then
+            e.Cancel = True
+            Me.Hide()
+        End If
     End Sub
 
     Private Sub frmDFTZCfg_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -700,7 +703,7 @@ PrOgRrAmReXiT:
         EditRow = e.RowIndex
         EditCol = e.ColumnIndex
         ' Column 2 holds only the °C unit text and cannot be edited.
-        If EditCol = 1 And EditRow = 5 Then Exit Sub
+        If EditCol = 1 And EditRow = 2 Then Exit Sub
         If EditCol = 2 Then Exit Sub
         EditGrid = DGV_SETPOINT
         ShowEditTextBox(dgvSetpoint, grpSetpoint.Left + dgvSetpoint.Left, grpSetpoint.Top + dgvSetpoint.Top)
