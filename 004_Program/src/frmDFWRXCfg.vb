@@ -322,9 +322,13 @@ Public Class frmDFWRXCfg
     End Sub
 
     Private Sub btnClose_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnClose.Click
-        ' Hiding is done by the next timer tick. The timer is disabled in the designer and is only
-        ' enabled by the button handlers.
+        ' Hiding is done by the next timer tick when the timer runs, otherwise here. The timer is
+        ' disabled in the designer and is only enabled by the button handlers.
         Unloading = True
+        If Not tmrPoll.Enabled Then
+            Unloading = False
+            Hide()
+        End If
     End Sub
 
     Private Sub btnID_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnID.Click
@@ -382,6 +386,7 @@ Pend:
 
     Private Sub btnProgram_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnProgram.Click
         Dim idx As Integer
+        Dim oldcursor As IntPtr
         Dim ww As Byte
 
         If PortOpen = False Then ShowDriver()
@@ -411,6 +416,7 @@ Pend:
 Pend:
         tmrPoll.Enabled = True
         EnableButton(True)
+        Locked = oldcursor
     End Sub
 
     Private Sub btnDelete_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnDelete4.Click, btnDelete3.Click, btnDelete2.Click, btnDelete1.Click
@@ -617,8 +623,10 @@ Pend:
     Private Sub frmDFWRXCfg_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' Closing is always cancelled so this instance and the data it has read survive to the
         ' next Show.
-        e.Cancel = True
-        Hide()
+        If e.CloseReason = CloseReason.UserClosing Then
+            e.Cancel = True
+            Hide()
+        End If
     End Sub
 
     Private Sub frmDFWRXCfg_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -744,7 +752,7 @@ Pend:
 
                 'if module answers to poll, shows its status of inputs,
                 'otherwise shows its status of inputs as unknown:
-                If PollDFIN(CByte(ww + DFWRXAddress)) Then
+                If ww + DFWRXAddress <= 255 AndAlso PollDFIN(CByte(ww + DFWRXAddress)) Then
                     'gets answer:
                     CMDB = RxData(0)
                     ACKB = RxData(1)
