@@ -440,11 +440,10 @@ Module modPublic
 
     Function ReadDFINEEPROM(ByVal a As Byte, ByVal i As Byte, ByRef lblStatus As Label) As Boolean
 
-        ' With On Error Resume Next, an exception from the label or the driver skips only the
-        ' failing statement and the loop continues. A Nothing lblStatus therefore does not stop
-        ' the exchange.
-        On Error Resume Next
-        lblStatus.Text = LMsg(LMsgNum.LMSG_READINGMODULE) & Format(a) & " - " & Format(i)
+        ' An exception from the label or the driver ends the exchange with False. A Nothing
+        ' lblStatus does not stop the exchange, because the first status text is then skipped.
+        On Error GoTo ExchangeFailed
+        If lblStatus IsNot Nothing Then lblStatus.Text = LMsg(LMsgNum.LMSG_READINGMODULE) & Format(a) & " - " & Format(i)
         Retry = 0
         Do
             clsDriver.Transmit(&H60, a, i, &H33)
@@ -467,6 +466,8 @@ Module modPublic
             End If
             Exit Do
         Loop
+        Return False
+ExchangeFailed:
         Return False
     End Function
 
@@ -1048,9 +1049,9 @@ Module modPublic
                 If clsDriver.Ack Then
                     ' An acknowledged reply with bytes 0..2 all zero carries an error code in byte
                     ' 3: &HF0 means the module did not answer and &HFF means a transmission error.
-                    ' An echo of pointer 0 with a data high byte of 0 has the same shape, so it is
-                    ' handled the same way.
-                    If (clsDriver.RxData(0) Or clsDriver.RxData(1) Or clsDriver.RxData(2)) = 0 Then
+                    ' An echo of pointer 0 with a data high byte of 0 has the same shape, so a
+                    ' reply that matches that echo is checked as an echo instead.
+                    If (clsDriver.RxData(0) Or clsDriver.RxData(1) Or clsDriver.RxData(2)) = 0 And Not ((pointer And &HFFFF) = 0 And (data And &HFF00) = 0 And clsDriver.RxData(3) = (data And &HFFS)) Then
                         Retry += 1
                         If Retry < MaxRetry Then
                             Continue Do
@@ -1245,7 +1246,7 @@ Module modPublic
             enc = System.Text.Encoding.Unicode
             ' In UTF-16 a terminator is a 00 00 pair starting at an even offset. A zero high byte
             ' of a single character does not end the text.
-            For i = 0 To UBound(a) - 1 Step 2
+            For i = 0 To UBound(a) - 2 Step 2
                 If a(i) = 0 And a(i + 1) = 0 Then Exit For
             Next
         Else
