@@ -139,7 +139,7 @@ Public Class ucSlider
             ' and a value of 128, the scale is 255 / 32 = 7.97, so 128 / 7.97 = 16 and Top = 52 -
             ' 16 = 36. This line is only reached when MaxValue and MinValue differ, so the scale
             ' is never zero.
-            lblValue.Top = MAXPOS - CInt(value / ((MyMax - MyMin) / 32))
+            lblValue.Top = MAXPOS - CInt((value - MyMin) / ((MyMax - MyMin) / 32))
         End If
 
         '// Fija el valor final formateado
