@@ -37,11 +37,11 @@ Partial Public Class frmGroup
                     If Map(Add).Out.ID = 229 Then clsSupervisor.RemoveModuleFromPolling(Add, 1)
                 Case 58
                     ' A 58 leaves polling only when the address just below it holds no 42 on
-                    ' either its input or output side. At address 0 or 1 nothing is removed.
-                    If Add > 1 Then If (Map(Add - 1).Inp.ID <> 42) And (Map(Add - 1).Out.ID <> 42) Then clsSupervisor.RemoveModuleFromPolling(Add, 0)
+                    ' either its input or output side. At address 0 nothing is removed.
+                    If Add > 0 Then If (Map(Add - 1).Inp.ID <> 42) And (Map(Add - 1).Out.ID <> 42) Then clsSupervisor.RemoveModuleFromPolling(Add, 0)
                 Case 213
                     ' Same rule as 58, with 213 paired against a 197 at the address below.
-                    If Add > 1 Then If (Map(Add - 1).Inp.ID <> 197) And (Map(Add - 1).Out.ID <> 197) Then clsSupervisor.RemoveModuleFromPolling(Add, 0)
+                    If Add > 0 Then If (Map(Add - 1).Inp.ID <> 197) And (Map(Add - 1).Out.ID <> 197) Then clsSupervisor.RemoveModuleFromPolling(Add, 0)
                 Case 136, 145, 152
                     clsSupervisor.RemoveModuleFromPolling(Add, 0)
                     clsSupervisor.RemoveModuleFromPolling(CByte(Add + 1), 0)
