@@ -102,7 +102,7 @@ Partial Public Class frmGroup
                     If clsCompiler.UserDefine(a, u, 0) <> "" Then
                         NewDFXX.Description(u) = clsCompiler.UserDefine(a, u, 0)
                     End If
-                    If clsCompiler.UserDefine(a, u + 6, 1) <> "" Then
+                    If clsCompiler.UserDefine(a, u, 1) <> "" Then
                         NewDFXX.Description(u + 6) = clsCompiler.UserDefine(a, u, 1)
                     End If
                 Next
@@ -457,12 +457,12 @@ Partial Public Class frmGroup
                     NewDFXX.Description(17) = clsCompiler.UserDefine(a + 1, 1, 0)
                 End If
 
-                If clsCompiler.UserDefine(a + 4, 1, 0) <> "" Then
+                If clsCompiler.UserDefine(a + 3, 1, 0) <> "" Then
                     NewDFXX.Description(20) = clsCompiler.UserDefine(a + 3, 1, 0)
                 End If
 
                 If clsCompiler.UserDefine(a + 4, 1, 0) <> "" Then
-                    NewDFXX.Description(21) = clsCompiler.UserDefine(a + 3, 1, 0)
+                    NewDFXX.Description(21) = clsCompiler.UserDefine(a + 4, 1, 0)
                 End If
 
                 For u = 1 To 6
@@ -526,7 +526,7 @@ Partial Public Class frmGroup
                 End If
 
                 If clsCompiler.UserDefine(a, 3, 1) <> "" Then
-                    NewDFXX.Description(3) = clsCompiler.UserDefine(a, 2, 1)
+                    NewDFXX.Description(3) = clsCompiler.UserDefine(a, 3, 1)
                 End If
 
                 ' TEXT COMMAND
