@@ -99,20 +99,20 @@ Partial Public Class frmGroup
             If TypeOf ctrl Is Label Then
                 ' Control.Scale changes size and location but not the font, so each font is
                 ' rebuilt at z times its size. Any bold or italic style becomes regular.
-                Dim fnt As New Font(New FontFamily(CType(ctrl, Label).Font.Name), z * CType(ctrl, Label).Font.Size, FontStyle.Regular, GraphicsUnit.Point)
-                CType(ctrl, Label).Font = fnt
+                Dim old As Font = CType(ctrl, Label).Font
+                CType(ctrl, Label).Font = New Font(old.Name, z * old.Size, FontStyle.Regular, GraphicsUnit.Point)
             End If
             If TypeOf ctrl Is TextBox Then
-                Dim fnt As New Font(New FontFamily(CType(ctrl, TextBox).Font.Name), z * CType(ctrl, TextBox).Font.Size, FontStyle.Regular, GraphicsUnit.Point)
-                CType(ctrl, TextBox).Font = fnt
+                Dim old As Font = CType(ctrl, TextBox).Font
+                CType(ctrl, TextBox).Font = New Font(old.Name, z * old.Size, FontStyle.Regular, GraphicsUnit.Point)
             End If
             If TypeOf ctrl Is CheckBox Then
-                Dim fnt As New Font(New FontFamily(CType(ctrl, CheckBox).Font.Name), z * CType(ctrl, CheckBox).Font.Size, FontStyle.Regular, GraphicsUnit.Point)
-                CType(ctrl, CheckBox).Font = fnt
+                Dim old As Font = CType(ctrl, CheckBox).Font
+                CType(ctrl, CheckBox).Font = New Font(old.Name, z * old.Size, FontStyle.Regular, GraphicsUnit.Point)
             End If
             If TypeOf ctrl Is ComboBox Then
-                Dim fnt As New Font(New FontFamily(CType(ctrl, ComboBox).Font.Name), z * CType(ctrl, ComboBox).Font.Size, FontStyle.Regular, GraphicsUnit.Point)
-                CType(ctrl, ComboBox).Font = fnt
+                Dim old As Font = CType(ctrl, ComboBox).Font
+                CType(ctrl, ComboBox).Font = New Font(old.Name, z * old.Size, FontStyle.Regular, GraphicsUnit.Point)
             End If
         Next
     End Sub
