@@ -192,7 +192,7 @@ Public Partial Class frmGroup
             ' False compares as 0, so this catches the case where InStr found no carriage return
             ' after the token.
             If p2 = False Then
-                p2 = Len(s)
+                p2 = Len(s) + 1
             End If
             ' The length leaves out the token and stops before the carriage return. For "Left=10"
             ' & vbCrLf with token "Left=", p1 = 1 and p2 = 8, giving 8 - 1 - 5 = 2 characters.
