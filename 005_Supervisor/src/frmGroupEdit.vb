@@ -386,8 +386,8 @@ Public Class frmGroupEdit
         ModuleIndex = cmbMODxx.SelectedIndex
 
         ModuleId = GetModuleIDFromName(UCase(Format(cmbMODxx.SelectedItem, "")))
-        ModuleOptI = txtOptI.Text
-        ModuleOptO = txtOptO.Text
+        ModuleOptI = Val(txtOptI.Text)
+        ModuleOptO = Val(txtOptO.Text)
 
         ' Every optional control is switched off first, so each module enables only its own set.
         ' An id that is in neither list below leaves the address boxes as they were.
