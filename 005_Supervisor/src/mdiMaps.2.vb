@@ -399,9 +399,9 @@ intReadEEPROM:
                             clsCompiler.DFOUTInfoVersion(msgbyte + 2, j) = v
                             clsCompiler.DFOUTInfoVersion(msgbyte + 3, j) = v
                         Next j
-                        ' Together with Next, the scan resumes at msgbyte + 5. For example, 10
-                        ' continues at 15.
-                        msgbyte = msgbyte + 4
+                        ' Together with Next, the scan resumes at msgbyte + 4. For example, 10
+                        ' continues at 14.
+                        msgbyte = msgbyte + 3
                     End If
                     m0.pbModule.Visible = False
                 End If
