@@ -151,14 +151,18 @@ Partial Public Class mdiMaps
             If Not f.Exists Then Exit Sub
             ProjectTitle = dlgOpen.FileName
             rd = New IO.StreamReader(ProjectTitle)
+            Try
             Do
                 file_name = rd.ReadLine
                 If file_name IsNot Nothing Then
                     Dim ft As New IO.FileInfo(file_name)
                     If ft.Exists Then
                         ts = New IO.StreamReader(file_name)
-                        buffer = ts.ReadToEnd
-                        ts.Close()
+                        Try
+                            buffer = ts.ReadToEnd
+                        Finally
+                            ts.Close()
+                        End Try
                         Dim group As New frmGroup()
 
                         group.MdiParent = Me
@@ -175,7 +179,9 @@ Partial Public Class mdiMaps
                     End If
                 End If
             Loop Until file_name Is Nothing
-            rd.Close()
+            Finally
+                rd.Close()
+            End Try
         End If
     End Sub
     ''' <summary>
@@ -199,9 +205,11 @@ Partial Public Class mdiMaps
 
         buffer = ""
         For Each s As Form In Me.MdiChildren
-            frm = s
-            ' CR+LF ends each title, so ReadLine in OpenProject yields one path per line.
-            buffer = buffer & frm.Title & vbCr & vbLf
+            If TypeOf s Is frmGroup Then
+                frm = s
+                ' CR+LF ends each title, so ReadLine in OpenProject yields one path per line.
+                buffer = buffer & frm.Title & vbCr & vbLf
+            End If
         Next
 
         ' StreamWriter replaces any existing file with this name.
@@ -294,9 +302,9 @@ Partial Public Class mdiMaps
     End Sub
     Private Sub smnuVisioNewProject_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles smnuVisioNewProject.Click
         Dim rc As MsgBoxResult
-        ' UBound > 0 means at least two children. With a single window open there is no prompt and
-        ' nothing is closed, but the project path is still cleared.
-        If UBound(Me.MdiChildren) > 0 Then
+        ' UBound >= 0 means at least one child. Open groups are closed after a prompt, before the
+        ' project path is cleared.
+        If UBound(Me.MdiChildren) >= 0 Then
             rc = MsgBox(LMsg(6), MsgBoxStyle.OkCancel + MsgBoxStyle.Exclamation + MsgBoxStyle.SystemModal, "BDTools")
             If rc = MsgBoxResult.Cancel Then Exit Sub
             For Each f As Form In Me.MdiChildren
@@ -309,7 +317,7 @@ Partial Public Class mdiMaps
     End Sub
     Private Sub smnuVisioOpenProject_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles smnuVisioOpenProject.Click, tsbOpenProject.Click
         Dim rc As MsgBoxResult
-        If UBound(Me.MdiChildren) > 0 Then
+        If UBound(Me.MdiChildren) >= 0 Then
             rc = MsgBox(LMsg(6), MsgBoxStyle.OkCancel + MsgBoxStyle.Exclamation + MsgBoxStyle.SystemModal, "BDTools")
             If rc = MsgBoxResult.Cancel Then Exit Sub
             For Each f As Form In Me.MdiChildren
@@ -474,7 +482,7 @@ Partial Public Class mdiMaps
 
         ' All children are closed before the maps are cleared and rebuilt from the scan.
         For Each c As Form In Me.MdiChildren
-            CType(c, frmGroup).Close()
+            If TypeOf c Is frmGroup Then CType(c, frmGroup).Close()
         Next
 
         Call ClearMaps()
@@ -492,7 +500,7 @@ Partial Public Class mdiMaps
         End If
 
         For Each c As Form In Me.MdiChildren
-            CType(c, frmGroup).Close()
+            If TypeOf c Is frmGroup Then CType(c, frmGroup).Close()
         Next
 
         Call ClearMaps()
