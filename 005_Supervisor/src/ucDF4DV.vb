@@ -526,7 +526,7 @@ Public Class ucDF4DV
         If clsDriver.DataAvailable = True Then
             clsDriver.Process()
             If clsDriver.Ack(False) = True Then
-                clsSupervisor.PollAddress = a Or &HFFS
+                clsSupervisor.PollAddress = a + &HFFS
             End If
         End If
         clsDriver.Locked = Prevd
@@ -744,10 +744,10 @@ Public Class ucDF4DV
             shpModule6.Visible = False
             shpModule7.Visible = False
             shpModule8.Visible = False
-            Map(DFXXAddress).Inp.ID = 0
-            Map(DFXXAddress + 1).Inp.ID = 0
-            Map(DFXXAddress + 2).Inp.ID = 0
-            Map(DFXXAddress + 3).Inp.ID = 0
+            If Map(DFXXAddress).Inp.ID = Me.ID Then Map(DFXXAddress).Inp.ID = 0
+            If Map(DFXXAddress + 1).Inp.ID = Me.ID Then Map(DFXXAddress + 1).Inp.ID = 0
+            If Map(DFXXAddress + 2).Inp.ID = Me.ID Then Map(DFXXAddress + 2).Inp.ID = 0
+            If Map(DFXXAddress + 3).Inp.ID = Me.ID Then Map(DFXXAddress + 3).Inp.ID = 0
         End If
         ' Fail counts are reset whichever way the box changed. The calls below then repaint the
         ' input panels green, since 0 is below the fault threshold of 3.
