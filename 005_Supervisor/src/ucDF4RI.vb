@@ -434,7 +434,7 @@ Public Class ucDF4RI
             lblDesc4.Visible = True
             shpModule1.Visible = True
             ' Checking claims this address's input entry in Map with ID; unchecking sets it back
-            ' to 0.
+            ' to 0 unless another module type holds it.
             Map(DFXXAddress).Inp.id = Me.ID
         Else
             shpIN1.Visible = False
@@ -446,6 +446,7 @@ Public Class ucDF4RI
             lblDesc3.Visible = False
             lblDesc4.Visible = False
             shpModule1.Visible = False
+            If Map(DFXXAddress).Inp.id <> 0 And Map(DFXXAddress).Inp.id <> Me.ID Then Exit Sub
             Map(DFXXAddress).Inp.id = 0
         End If
         ' Fail is reset either way, so SetDiagnostic then paints the left half green.
