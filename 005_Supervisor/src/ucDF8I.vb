@@ -169,7 +169,7 @@ Public Class ucDF8I
     ''' </summary>
     Public Sub UpdateStatus(ByVal s As UShort, ByVal a As Byte, ByVal t As Integer)
         ' Only offsets 0 and 1 from Address change anything, and any other offset is ignored.
-        Select Case CByte(a - DFXXAddress)
+        Select Case CInt(a) - CInt(DFXXAddress)
             Case 0
                 If (s And 1) <> 0 Then
                     shpIN1.FillGradientColor = Color.Red
@@ -231,7 +231,7 @@ Public Class ucDF8I
     ''' green colours set in the designer.
     ''' </summary>
     Public Sub SetDiagnostic(ByVal d As Byte, ByVal a As Byte, ByVal t As Integer)
-        Select Case CByte(a - DFXXAddress)
+        Select Case CInt(a) - CInt(DFXXAddress)
             Case 0
                 If d >= 3 Then
                     shpModule1.BackColor = Color.Red
