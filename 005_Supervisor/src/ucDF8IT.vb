@@ -94,9 +94,9 @@ Public Class ucDF8IT
         ' Width doubles per zoom step: zoom 1 gives 120, zoom 2 gives 240, zoom 3 gives 480.
         shpFrame.Width = 2 ^ (DFXXZoom - 1) * 120
         shpModule1.Width = 2 ^ (DFXXZoom - 1) * 120
-        ' Both labels use lblAdd.Left as the margin. At zoom 1 this gives 2 * 120 - 2 * 4 = 232.
-        lblAdd.Width = 2 * shpModule1.Width - 2 * lblAdd.Left
-        lblName.Width = 2 * shpModule1.Width - 2 * lblAdd.Left
+        ' Both labels use lblAdd.Left as the margin. At zoom 1 this gives 120 - 2 * 4 = 112.
+        lblAdd.Width = shpModule1.Width - 2 * lblAdd.Left
+        lblName.Width = shpModule1.Width - 2 * lblAdd.Left
         For Each o In Me.Controls
             If TypeOf o Is Label Then
                 ' Only labels whose names start with "lblDesc" are toggled, so the address and
@@ -112,8 +112,8 @@ Public Class ucDF8IT
         ' The collapsed tile is a third as wide: zoom 1 gives 40, zoom 2 gives 80.
         shpFrame.Width = 2 ^ (DFXXZoom - 1) * 40
         shpModule1.Width = 2 ^ (DFXXZoom - 1) * 40
-        lblAdd.Width = 2 * shpModule1.Width - 2 * lblAdd.Left
-        lblName.Width = 2 * shpModule1.Width - 2 * lblAdd.Left
+        lblAdd.Width = shpModule1.Width - 2 * lblAdd.Left
+        lblName.Width = shpModule1.Width - 2 * lblAdd.Left
         For Each o In Me.Controls
             If TypeOf o Is Label Then
                 If modCommon.LeftStr(CType(o, Label).Name, 7) = "lblDesc" Then
