@@ -436,7 +436,7 @@ Public Class ucDF8ITT
     End Sub
 
     Private Sub SetOut(ByVal c As Byte, ByVal a As Byte, ByVal dh As Byte, ByVal dl As Byte)
-        Dim prev_lock As IntPtr
+        Dim prev_lock As IntPtr = clsDriver.Locked
         ' The driver stays locked to this tile's handle for the whole send and reply.
         clsDriver.Locked = Me.Handle
         clsDriver.Transmit(c, a, dh, dl)
@@ -565,6 +565,8 @@ Public Class ucDF8ITT
                 ' byte. For example, 21.5 gives 215 + 2730 = 2945, which is sent as 11 and 129.
                 ' UpdateStatus reverses this for the output labels.
                 j = modCommon.CPoint(txtOut.Text) * 10 + OFF_SET
+                If j > &HFFFF Then j = &HFFFF
+                If j < 0 Then j = 0
                 ' AccessibleDescription holds the output number 1 to 4 copied from the clicked
                 ' label. The write therefore goes to base+1 to base+4, the same addresses
                 ' UpdateStatus shows in lblOut1 to lblOut4.
