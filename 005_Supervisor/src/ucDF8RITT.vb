@@ -670,10 +670,13 @@ Public Class ucDF8RITT
                 Me.txtOut.Visible = False
             ElseIf Asc(e.KeyChar) = Keys.Enter Then
                 If Int(CPoint(Me.txtOut.Text)) > 65535 Then Me.txtOut.Text = 65535
+                If Int(CPoint(Me.txtOut.Text)) < -65535 Then Me.txtOut.Text = -65535
                 ' This is the inverse of the display conversion. For example, 21.5 gives 215 +
                 ' 2730 = 2945, sent with command &H10 to base + setpoint number as dh = 11 and dl
                 ' = 129 (11 * 256 + 129).
                 i = CInt(10 * CPoint(Me.txtOut.Text)) + OFF_SET
+                If i > 65535 Then i = 65535
+                If i < 0 Then i = 0
                 SetOut(&H10, Me.DFXXAddress + Val(Me.txtOut.AccessibleDescription), i \ &H100, i And &HFF)
                 Me.txtOut.Visible = False
             End If
