@@ -172,7 +172,7 @@ Public Class ucDFAI
             End If
         Next
         lblIN2.Left = shpModule2.Width + lblIn1.Left
-        shpScale2.Left = shpModule1.Width + shpIN1.Left
+        shpScale2.Left = shpModule1.Width + shpScale1.Left
         shpIN2.Left = shpModule1.Width + shpIN1.Left
 
         Me.Width = 2 ^ (DFXXZoom - 1) * 2 * 120
@@ -200,7 +200,7 @@ Public Class ucDFAI
             End If
         Next
         lblIN2.Left = shpModule2.Width + lblIn1.Left
-        shpScale2.Left = shpModule1.Width + shpIN1.Left
+        shpScale2.Left = shpModule1.Width + shpScale1.Left
         shpIN2.Left = shpModule1.Width + shpIN1.Left
         Me.Width = 2 ^ (DFXXZoom - 1) * 2 * 40
     End Sub
