@@ -145,7 +145,7 @@ Public Class ucDFAM2
         Dim pos As Integer = s And &H7FFF
         ' Only offset 0 (first channel) or 1 (second channel) from Address updates a reading; any
         ' other address leaves the tile unchanged.
-        Select Case CType(a - DFXXAddress, Byte)
+        Select Case CInt(a) - CInt(DFXXAddress)
             Case 0
                 ' Readings are 16-bit two's complement. At or above &H8000 the value is negated by
                 ' inverting and adding one, e.g. &HFFFE becomes 2 and shows "-2", and &H8000 shows
@@ -157,7 +157,7 @@ Public Class ucDFAM2
     End Sub
 
     Public Sub SetDiagnostic(ByVal d As Byte, ByVal a As Byte, ByVal t As Integer)
-        Select Case CType(a - DFXXAddress, Byte)
+        Select Case CInt(a) - CInt(DFXXAddress)
             Case 0
                 ' Diagnostic codes of 3 and above show the channel in red; anything lower restores
                 ' green.
