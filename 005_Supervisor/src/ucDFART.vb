@@ -155,7 +155,7 @@ Public Class ucDFART
     Public Sub HideLabels(ByVal DFXXZoom As Integer)
         Dim ctl As Object
         LabelVisible = False
-        shpFrame.Width = 2 ^ (DFXXZoom - 1) * 4 * 40
+        shpFrame.Width = 2 ^ (DFXXZoom - 1) * 2 * 40
         shpModule1.Width = 2 ^ (DFXXZoom - 1) * 1 * 40
         shpModule2.Left = shpModule1.Width
         lblOut1.Left = shpModule2.Left + lblAdd1.Left
@@ -254,8 +254,9 @@ Public Class ucDFART
         Dim ActivePth As IntPtr
 
         ' Our own handle is set as the lock while the command is sent, so the echo of this message
-        ' is ignored. Afterwards Locked goes back to ActivePth, which is never assigned and so
-        ' holds IntPtr.Zero.
+        ' is ignored. Afterwards Locked goes back to ActivePth, the holder saved before the lock
+        ' was taken.
+        ActivePth = clsDriver.Locked
         clsDriver.Locked = Me.Handle 'To ignore the poly message sent to ourself
 
         clsDriver.Transmit(Cmd.set_dac, a, dh, dl)
