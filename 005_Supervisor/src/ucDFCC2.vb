@@ -619,6 +619,7 @@ Public Class ucDFCC2
             shpModule2.Visible = False
             shpModule3.Visible = False
 
+            If Map(DFXXAddress).Out.ID <> 0 And Map(DFXXAddress).Out.ID <> &H49 Then Exit Sub
             Map(DFXXAddress).Out.ID = 0
         End If
         ' Fail is reset in both branches, so the output shapes are repainted green (0 is below the
