@@ -249,9 +249,9 @@ Public Class ucDFCK
         cmbOut.Items.Add(LMsg(15))
         cmbOut.Top = lblDW.Top
         cmbOut.Left = lblDW.Left
-        txtOut.Font = lblDW.Font
+        cmbOut.Font = lblDW.Font
         cmbOut.Visible = True
-        txtOut.Focus()
+        cmbOut.Focus()
     End Sub
     Private Sub lblDesc_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblAdd.MouseEnter, lblName.MouseEnter
         Dim p As mdiMaps = ParentForm.ParentForm
@@ -267,7 +267,7 @@ Public Class ucDFCK
             ElseIf Asc(e.KeyChar) = 13 Then
                 ' Val of non-numeric text is 0, so every field is clamped into its range before it
                 ' is sent.
-                If Int(Val(txtOut.Text)) < 0 Then txtOut.Text = 0
+                If Not IsNumeric(txtOut.Text) OrElse Int(Val(txtOut.Text)) < 0 Then txtOut.Text = 0
                 Select Case EditLbl
                     Case 1
                         If Int(Val(txtOut.Text)) > 23 Then txtOut.Text = 23
