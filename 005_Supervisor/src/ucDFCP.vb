@@ -127,6 +127,7 @@ Public Class ucDFCP
                 End If
             End If
         Next
+        chkType_CheckedChanged(chkType, System.EventArgs.Empty)
         lblName.Width = shpModule.Width - 2 * lblName.Left
 
         ' The right column starts half a tile in plus the left margin. At zoom 1 that is 120 + 12
@@ -205,9 +206,9 @@ Public Class ucDFCP
     ''' acknowledged, sets the supervisor's poll address from this module.
     ''' </summary>
     Private Sub SetOut(ByVal c As Byte, ByVal dh As Byte, ByVal dl As Byte)
-        Dim oldhand As IntPtr
+        Dim oldhand As IntPtr = clsDriver.Locked
         ' The driver is locked to this control for the whole exchange. Afterwards it is set back
-        ' to oldhand, which is never assigned and so holds a zero handle.
+        ' to oldhand, the holder saved before.
         clsDriver.Locked = Handle
         clsDriver.Transmit(c, DFXXAddress, CByte(dh), CByte(dl))
         If clsDriver.DataAvailable Then
