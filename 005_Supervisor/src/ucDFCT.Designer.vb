@@ -10,6 +10,7 @@ Partial Class ucDFCT
                 components.Dispose()
             End If
         Finally
+            MyBase.Dispose(disposing)
         End Try
     End Sub
 
