@@ -22,7 +22,7 @@ Public Class ucDFCT
     ''' c and a are sent as given. Callers split the value into high byte dh and low byte dl.
     ''' </summary>
     Private Sub SetOut(ByVal c As Byte, ByVal a As Byte, ByVal dh As Byte, ByVal dl As Byte)
-        Dim oldHandle As IntPtr
+        Dim oldHandle As IntPtr = DXPDriver.clsDriver.Locked
         ' Locked holds this control's handle only across one transmit and reply exchange, then is
         ' assigned oldHandle.
         DXPDriver.clsDriver.Locked = Me.Handle
@@ -193,6 +193,8 @@ Public Class ucDFCT
                 ' This reverses the display conversion: 21.5 becomes 215 + 2730 = 2945, sent as
                 ' high byte 11 and low byte 129.
                 v = CInt(10 * CPoint(txtOut.Text)) + OFF_SET
+                If v > 65535 Then v = 65535
+                If v < 0 Then v = 0
 
                 ' AccessibleDescription carries the setpoint number 1..4, so SP1..SPm are written
                 ' at Address+1..Address+4.
