@@ -15,6 +15,8 @@ Public Class ucDFDALI
 
 	Dim VAdd(0 To 8) As Integer
 
+	Dim InRefused As Boolean = False
+
 	Public Property Address() As Byte
 
 		Get
@@ -453,13 +455,16 @@ Public Class ucDFDALI
 	Private Sub chkIn_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkIn.CheckedChanged
 		Dim frmGroup As frmGroup
 
+		If InRefused Then Exit Sub
 		frmGroup = Me.ParentForm
 
 		If chkIn.Checked Then
 			' The input slot at this address is taken only when it is free (0) or already held by
 			' this module type.
 			If Map(DFXXAddress).Inp.ID <> 0 And Map(DFXXAddress).Inp.ID <> ID Then
+				InRefused = True
 				chkIn.Checked = False
+				InRefused = False
 				Exit Sub
 			Else
 				lblIn1.Visible = True
