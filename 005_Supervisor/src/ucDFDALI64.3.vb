@@ -130,7 +130,7 @@ Partial Public Class ucDFDALI64
         End If
     End Sub
 
-    Private Sub lblDesc_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDesc17.MouseEnter, lblDesc7.MouseEnter, lblDesc15.MouseEnter, lblDesc16.MouseEnter, lblAdd1.MouseEnter, lblName.MouseEnter, lblDesc1.MouseEnter, lblDesc2.MouseEnter, lblDesc3.MouseEnter, lblDesc4.MouseEnter, lblDesc5.MouseEnter, lblDesc6.MouseEnter, lblDesc18.MouseEnter, lblDesc19.MouseEnter, lblDesc20.MouseEnter, lblDesc21.MouseEnter, lblDesc22.MouseEnter, lblDesc23.MouseEnter, lblDesc24.MouseEnter, lblDesc25.MouseEnter, lblDesc26.MouseEnter, lblDesc27.MouseEnter, lblDesc28.MouseEnter, lblDesc29.MouseEnter, lblDesc31.MouseEnter, lblDesc32.MouseEnter
+    Private Sub lblDesc_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDesc17.MouseEnter, lblDesc7.MouseEnter, lblDesc15.MouseEnter, lblDesc16.MouseEnter, lblAdd1.MouseEnter, lblName.MouseEnter, lblDesc1.MouseEnter, lblDesc2.MouseEnter, lblDesc3.MouseEnter, lblDesc4.MouseEnter, lblDesc5.MouseEnter, lblDesc6.MouseEnter, lblDesc18.MouseEnter, lblDesc19.MouseEnter, lblDesc20.MouseEnter, lblDesc21.MouseEnter, lblDesc22.MouseEnter, lblDesc23.MouseEnter, lblDesc24.MouseEnter, lblDesc25.MouseEnter, lblDesc26.MouseEnter, lblDesc27.MouseEnter, lblDesc28.MouseEnter, lblDesc29.MouseEnter, lblDesc30.MouseEnter, lblDesc31.MouseEnter, lblDesc32.MouseEnter
         Dim m As mdiMaps
 
         ' The panel sits on a frmGroup whose parent is the mdiMaps form that owns the shared
@@ -303,7 +303,7 @@ Partial Public Class ucDFDALI64
             ' release test compare against this value.
             Map(DFXXAddress + 1).Inp.ID = 195
         Else
-            If Map(DFXXAddress + 1).Inp.ID <> 195 Then Exit Sub
+            If Map(DFXXAddress + 1).Inp.ID <> 195 Or Map(DFXXAddress).Inp.ID <> Me.ID Then Exit Sub
             shpIN17.Visible = False
             shpIN18.Visible = False
             shpIN19.Visible = False
