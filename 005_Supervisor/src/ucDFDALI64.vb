@@ -12,6 +12,7 @@ Partial Public Class ucDFDALI64
                 components.Dispose()
             End If
         Finally
+            MyBase.Dispose(disposing)
         End Try
     End Sub
 
