@@ -221,9 +221,9 @@ Public Class ucDFDI
 
     Private Const MODDFDI As Byte = &H10 'set output
     Private Sub SetOut(ByVal dh As Byte, ByVal dl As Byte)
-        Dim lastHandle As IntPtr
-        ' Locked holds this handle only while the transmit is in progress. lastHandle is never
-        ' assigned, so it restores IntPtr.Zero.
+        Dim lastHandle As IntPtr = DXPDriver.clsDriver.Locked
+        ' Locked holds this handle only while the transmit is in progress. lastHandle restores
+        ' the holder saved before.
         DXPDriver.clsDriver.Locked = Me.Handle
         DXPDriver.clsDriver.Transmit(MODDFDI, DFXXAddress, dh, dl)
         If DXPDriver.clsDriver.DataAvailable Then
@@ -376,6 +376,7 @@ Public Class ucDFDI
             lblDesc4.Visible = False
             lblDesc5.Visible = False
             shpModule1.Visible = False
+            If Map(DFXXAddress).Inp.ID <> 0 And Map(DFXXAddress).Inp.ID <> ID Then Exit Sub
             Map(DFXXAddress).Inp.ID = 0
         End If
         ' The fail count is cleared, and the input half is painted green again.
