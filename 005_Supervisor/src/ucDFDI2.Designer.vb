@@ -14,6 +14,7 @@ Partial Class ucDFDI2
 				components.Dispose()
 			End If
 		End If
+		MyBase.Dispose(Disposing)
 	End Sub
 	'Required by the Component Designer
 	Private components As System.ComponentModel.IContainer
