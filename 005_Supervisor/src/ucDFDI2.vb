@@ -229,10 +229,10 @@ Public Class ucDFDI2
 
 #Region "Private Sub and Function"
     Private Sub SetOut(ByVal dh As Byte, ByVal dl As Byte)
-        Dim lock As IntPtr
+        Dim lock As IntPtr = DXPDriver.clsDriver.Locked
 
         ' The driver stays locked to this control for the whole transmit and reply. The lock is
-        ' then set back to an unassigned IntPtr, which is zero.
+        ' then set back to the holder saved before.
         DXPDriver.clsDriver.Locked = Me.Handle
 
         Call Transmit(16, DFXXAddress, dh, dl)
@@ -373,6 +373,7 @@ Public Class ucDFDI2
             lblDesc4.Visible = False
             lblDesc5.Visible = False
             shpModule1.Visible = False
+            If Map(DFXXAddress).Inp.ID <> 0 And Map(DFXXAddress).Inp.ID <> ID Then Exit Sub
             Map(DFXXAddress).Inp.ID = 0
         End If
         ' The fail count is cleared and redrawn. Zero is below 3, so the input half shows green.
