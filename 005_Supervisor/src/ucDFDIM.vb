@@ -444,6 +444,7 @@ Public Class ucDFDIM
             lblIn1.Visible = False
             lblDesc2.Visible = False
             shpModule1.Visible = False
+            If (Map(DFXXAddress).Inp.ID <> 0) And (Map(DFXXAddress).Inp.ID <> ID) Then Exit Sub
             Map(DFXXAddress).Inp.ID = 0
         End If
         ' Each accepted change clears Fail, so the input half is repainted green (0 is below 3).
