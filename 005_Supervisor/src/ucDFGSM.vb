@@ -285,7 +285,7 @@ Public Class ucDFGSM
     Public Sub UpdateStatus(ByVal s As UShort, ByVal a As Byte, ByVal t As Integer)
 
         ' a selects the module by offset from the base; offsets above 3 change nothing.
-        Select Case a - DFXXAddress
+        Select Case CInt(a) - DFXXAddress
             Case 0
                 If s And 1 Then shpIN1.FillGradientColor = Color.Red Else shpIN1.FillGradientColor = Color.Lime
                 If s And 2 Then shpIN2.FillGradientColor = Color.Red Else shpIN2.FillGradientColor = Color.Lime
@@ -320,7 +320,7 @@ Public Class ucDFGSM
     ''' </summary>
     Public Sub SetDiagnostic(ByVal d As Byte, ByVal a As Byte, ByVal t As Integer)
 
-        Select Case a - DFXXAddress
+        Select Case CInt(a) - DFXXAddress
             Case 0
                 If d >= 3 Then
                     shpModule1.BackColor = Color.Red
