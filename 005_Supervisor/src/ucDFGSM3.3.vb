@@ -177,7 +177,7 @@ Partial Class ucDFGSM3
         shpModule4.Left = 3 * shpModule1.Width
         ' Each address label fills its module minus a margin on both sides. Widths are set before
         ' the Left chain below.
-        lblAdd1.Width = shpModule1.Width - 2 * lblName.Left
+        lblAdd1.Width = shpModule1.Width - 2 * lblAdd1.Left
         lblAdd2.Width = shpModule1.Width - 2 * lblAdd1.Left
         lblAdd3.Width = shpModule1.Width - 2 * lblAdd1.Left
         lblAdd4.Width = shpModule1.Width - 2 * lblAdd1.Left
