@@ -73,6 +73,7 @@ Partial Public Class ucDFGSM3
                 components.Dispose()
             End If
         Finally
+            MyBase.Dispose(disposing)
         End Try
     End Sub
 
