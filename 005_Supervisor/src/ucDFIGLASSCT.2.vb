@@ -114,6 +114,8 @@ Partial Public Class ucDFIGLASSCT
                 Case 19 : Me.lblDesc19.Text = value
                 Case 20 : Me.lblDesc20.Text = value
                 Case 21 : Me.lblDesc21.Text = value
+                Case 22 : Me.lblDesc22.Text = value
+                Case 23 : Me.lblDesc23.Text = value
                 Case 24 : Me.lblDesc24.Text = value
                 Case 25 : Me.lblDesc25.Text = value
                 Case 26 : Me.lblDesc26.Text = value
