@@ -10,6 +10,7 @@ Partial Class ucDFIR
                 components.Dispose()
             End If
         Finally
+            MyBase.Dispose(disposing)
         End Try
     End Sub
     'Requerido por el Diseñador de Windows Forms
