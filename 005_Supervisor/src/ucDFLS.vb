@@ -506,8 +506,7 @@ Public Class ucDFLS
             ElseIf Asc(e.KeyChar) = 13 Then
                 Dim Value As Integer
                 ' Sends data to the module
-                If Int(CPoint(txtOut.Text)) > 65535 Then txtOut.Text = 65535
-                Value = txtOut.Text
+                Value = Math.Max(0, Math.Min(65535, Int(Val(CPoint(txtOut.Text)))))
                 ' The value is sent high byte first: 1000 goes out as dh = 3, dl = 232. The offset
                 ' held in AccessibleDescription, 1 or 2, targets base + 1 or base + 2.
                 SetOut(16, DFXXAddress + Val(txtOut.AccessibleDescription), Value \ 256, Value And &HFF)
@@ -529,7 +528,7 @@ Public Class ucDFLS
     Private Sub chkOut_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkOut.CheckedChanged
         Dim frmG As frmGroup = ParentForm
         If chkOut.Checked = True Then
-            If Map(CInt(DFXXAddress)).Out.ID <> 0 And Map(DFXXAddress + 1).Out.ID <> 0 And Map(DFXXAddress + 2).Out.ID <> 0 And Map(CInt(DFXXAddress)).Out.ID <> ID And Map(DFXXAddress + 1).Out.ID <> 41 And Map(DFXXAddress + 2).Out.ID <> 41 Then
+            If (Map(CInt(DFXXAddress)).Out.ID <> 0 And Map(CInt(DFXXAddress)).Out.ID <> ID) Or (Map(DFXXAddress + 1).Out.ID <> 0 And Map(DFXXAddress + 1).Out.ID <> 41) Or (Map(DFXXAddress + 2).Out.ID <> 0 And Map(DFXXAddress + 2).Out.ID <> 41) Then
                 ' Setting Checked here fires this handler again. The nested call runs the
                 ' unchecked branch and stops at the ownership test below, so Map slots held by
                 ' another module are left alone.
