@@ -196,17 +196,16 @@ Public Class ucDFLUX
     End Sub
     Public Sub UpdateStatus(ByVal s As UInt16, ByVal a As Byte, t As Integer)
 
-        ' Zero and full scale are reset on every call, so each update scales from the same base.
-        ZVal = 0
-        FSVal = LUX_MAX
+        ' Zero and full scale come from ZInfo, FSInfo or the range buttons.
+        Dim HighBit As Boolean = (s And 32768) <> 0
 
         ' Only the low 15 bits count as a reading, so 0..32767.
         s = (s And 32767)
 
         Dim sLux As String
         Dim LuxVal As Single
-        ' This is a linear map from raw 0..65535 onto ZVal..FSVal. With the values just set,
-        ' LuxVal equals the masked raw value, so 16384 shows as 16384.
+        ' This is a linear map from raw 0..65535 onto ZVal..FSVal. With the default zero and
+        ' full scale, LuxVal equals the masked raw value, so 16384 shows as 16384.
         LuxVal = ZVal + s * (FSVal - ZVal) / LUX_MAX
         sLux = LeftStr(Format$(LuxVal, "0"), 6)
 
@@ -230,7 +229,7 @@ Public Class ucDFLUX
         shpIN1.Top = shpScale1.Top + (shpScale1.Height - shpIN1.Height) \ 2
         shpIN1.Left = shpScale1.Left + (shpScale1.Width - shpIN1.Width) \ 2
 
-        If (s And 32768) <> 0 Then
+        If HighBit Then
             lblAdd.BackColor = Color.Lime
         Else
             lblAdd.BackColor = Color.White
