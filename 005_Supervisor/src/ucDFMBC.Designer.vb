@@ -10,6 +10,7 @@ Partial Class ucDFMBC
                 components.Dispose()
             End If
         Finally
+            MyBase.Dispose(disposing)
         End Try
     End Sub
 
