@@ -535,6 +535,8 @@ Public Class ucDFMBC
             ElseIf Asc(e.KeyChar) = 13 Then
                 If Int(CPoint(txtOut.Text)) > 65535 Then txtOut.Text = &HFFFF
                 st = 10.0R * CPoint(txtOut.Text) + OFF_SET
+                If st > 65535 Then st = 65535
+                If st < 0 Then st = 0
                 SetOut(16, DFXXAddress + Val(txtOut.AccessibleDescription), st \ &H100, st And &HFF)
                 txtOut.Visible = False
             End If
