@@ -396,8 +396,10 @@ Public Class ucDFOX16
             ElseIf Asc(e.KeyChar) = System.Windows.Forms.Keys.Enter Then
                 ' Entries above 65535 are clamped before being split into bytes. For 1000, dh = 3
                 ' and dl = 232. This always uses command &H10, whatever chkType says.
-                If Int(Val(txtOut.Text)) > 65535 Then txtOut.Text = 65535
-                SetOut(&H10, CType(Val(txtOut.Text) \ 256, Byte), CType(Val(txtOut.Text) And 255, Byte))
+                Dim r As Long = CLng((Val(txtOut.Text) - ZVal) * 65535 / (FSVal - ZVal))
+                If r > 65535 Then r = 65535
+                If r < 0 Then r = 0
+                SetOut(&H10, CType(r \ 256, Byte), CType(r And 255, Byte))
                 txtOut.Visible = False
             End If
             e.Handled = True
