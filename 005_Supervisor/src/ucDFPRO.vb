@@ -98,15 +98,15 @@ Public Class ucDFPRO
             ' Bus voltage is clamped to 10–30 V, so the angle runs from +57° at 10 V, through 0°
             ' at 20 V, to −57° at 30 V. For example, 25000 mV gives (20 − 25) × 5.7 = −28.5°.
             kAngle = (20 - mv / 1000) * 5.7
-            ' With shpModule 240 wide, the factor is CInt(240 / 120 / 2) = 1. CInt rounds, so the
-            ' factor only changes in whole steps: 180 wide gives 1, 360 wide gives 2.
-            linNeedle.X2 = CInt(Me.shpModule.Width / 120 / 2) * 50
-            linNeedle.Y2 = CInt(Me.shpModule.Width / 120 / 2) * 55
+            ' With shpModule 240 wide, the factor is 240 / 120 / 2 = 1. The factor is not rounded,
+            ' so it follows the width: 180 wide gives 0.75, 360 wide gives 1.5.
+            linNeedle.X2 = CInt(Me.shpModule.Width / 120 / 2 * 50)
+            linNeedle.Y2 = CInt(Me.shpModule.Width / 120 / 2 * 55)
 
             ' The pivot is at (50, 55), below the 51-pixel-high meter panel. At 20 V the tip is at
             ' (50, 3); at 57° it is at (8, 27).
-            linNeedle.X1 = CInt(Me.shpModule.Width / 120 / 2) * CInt(50 - 50 * Math.Sin(kAngle / 180 * Math.PI))
-            linNeedle.Y1 = CInt(Me.shpModule.Width / 120 / 2) * CInt(55 - 52 * Math.Cos(kAngle / 180 * Math.PI))
+            linNeedle.X1 = CInt(Me.shpModule.Width / 120 / 2 * (50 - 50 * Math.Sin(kAngle / 180 * Math.PI)))
+            linNeedle.Y1 = CInt(Me.shpModule.Width / 120 / 2 * (55 - 52 * Math.Cos(kAngle / 180 * Math.PI)))
 
         End Set
     End Property
