@@ -10,6 +10,7 @@ Partial Class ucDFRHT
                 components.Dispose()
             End If
         Finally
+            MyBase.Dispose(disposing)
         End Try
     End Sub
 
