@@ -647,6 +647,7 @@ Public Class ucDFRHT
             ' AccessibleDescription, copied from the clicked output label, tells which output (1
             ' or 2) is being edited.
             v = Val(txtOut.AccessibleDescription)
+            Try
             If v = 1 Then
                 ' The entry is encoded as tenths above 0 K and split into high and low byte: 25.5
                 ' gives 2985, sent as 11 and 169. CByte raises OverflowException when i is
@@ -657,6 +658,9 @@ Public Class ucDFRHT
                 i = CPoint(txtOut.Text) * 10 + OFF_SET
                 SetOut(DFXXAddress + 1, CByte(i \ 256), CByte(i And &HFF))
             End If
+            Catch ex As OverflowException
+                ' Valore fuori dal campo rappresentabile: non viene inviato
+            End Try
             txtOut.Visible = False
         End If
         ' Every other key, including Escape and Return, is swallowed here so it never reaches the
@@ -676,9 +680,8 @@ Public Class ucDFRHT
         f = CType(Me.ParentForm, frmGroup)
 
         If chkOut.Checked Then
-            ' The claim is refused only when both output slots are held and neither is held by
-            ' this module.
-            If Map(DFXXAddress).Out.ID <> 0 And Map(DFXXAddress + 1).Out.ID <> 0 And Map(DFXXAddress).Out.ID <> ID And Map(DFXXAddress + 1).Out.ID <> ID Then
+            ' The claim is refused when either output slot is held by another module.
+            If (Map(DFXXAddress).Out.ID <> 0 And Map(DFXXAddress).Out.ID <> ID) Or (Map(DFXXAddress + 1).Out.ID <> 0 And Map(DFXXAddress + 1).Out.ID <> ID) Then
                 ' Clearing the box re-enters this handler, which stops at the ownership check
                 ' below, so the other module's claim is left alone.
                 chkOut.Checked = False : Exit Sub
