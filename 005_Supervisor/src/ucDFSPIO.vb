@@ -444,6 +444,8 @@ Public Class ucDFSPIO
             S = Map(DFXXAddress).Out.Status Or CInt(2 ^ bn)
         ElseIf e.Button = Windows.Forms.MouseButtons.Right Then
             S = Map(DFXXAddress).Out.Status And Not CInt(2 ^ bn)
+        Else
+            Exit Sub
         End If
         ' Splits the word into high and low bytes. S = 256 gives dh = 1 and dl = 0, and 65535
         ' gives 255 and 255, so CByte never overflows.
