@@ -644,7 +644,8 @@ Public Class ucDFTZ
       ElseIf (Asc(e.KeyChar) = Keys.Escape) Then
         txtOut.Visible = False
       ElseIf (Asc(e.KeyChar) = Keys.Return) Then
-        If Int(CPoint(txtOut.Text)) > 65535 Then txtOut.Text = 65535
+        If CPoint(txtOut.Text) * 10 + OFF_SET > 65535 Then txtOut.Text = 6280
+        If CPoint(txtOut.Text) * 10 + OFF_SET < 0 Then txtOut.Text = -273
         ' 21.5 becomes 215 + 2730 = 2945, sent as high byte 11 and low byte 129.
         pv = CInt(CPoint(txtOut.Text) * 10) + OFF_SET
         SetOut(16, DFXXAddress + Val(txtOut.AccessibleDescription), pv \ 256, pv And 255)
