@@ -10,6 +10,7 @@ Partial Class ucHScroll
                 components.Dispose()
             End If
         Finally
+            MyBase.Dispose(disposing)
         End Try
     End Sub
 
