@@ -26,7 +26,7 @@ Public Class ucHScroll
             ' The divisor is at least 1 because Maximum is never below Minimum. With RangeStart
             ' 15, RangeEnd 183 and range 0 to 99, Value 50 puts the thumb at 15 + 168 * 50 \ 100 =
             ' 99.
-            pctCursor.Left = RangeStart + RangeWidth * MyValue \ (MyMax - MyMin + 1)
+            pctCursor.Left = RangeStart + RangeWidth * (MyValue - MyMin) \ (MyMax - MyMin + 1)
         End Set
     End Property
 
@@ -42,7 +42,7 @@ Public Class ucHScroll
             RangeStart = pctLeft.Left + pctLeft.Width + 1
             RangeEnd = pctRight.Left - 1
             RangeWidth = RangeEnd - RangeStart
-            pctCursor.Left = RangeStart + RangeWidth * MyValue \ (MyMax - MyMin + 1)
+            pctCursor.Left = RangeStart + RangeWidth * (MyValue - MyMin) \ (MyMax - MyMin + 1)
         End Set
     End Property
 
@@ -57,7 +57,7 @@ Public Class ucHScroll
             RangeStart = pctLeft.Left + pctLeft.Width + 1
             RangeEnd = pctRight.Left - 1
             RangeWidth = RangeEnd - RangeStart
-            pctCursor.Left = RangeStart + RangeWidth * MyValue \ (MyMax - MyMin + 1)
+            pctCursor.Left = RangeStart + RangeWidth * (MyValue - MyMin) \ (MyMax - MyMin + 1)
         End Set
     End Property
 
@@ -178,7 +178,7 @@ Public Class ucHScroll
                 End If
                 ' Reverse of the Value mapping. With RangeStart 15, RangeWidth 168 and range 0 to
                 ' 99, a thumb at Left 99 gives 84 * 100 \ 168 = 50.
-                Dim o As Integer = ((pctCursor.Left - RangeStart) * (MyMax - MyMin + 1)) \ RangeWidth
+                Dim o As Integer = ((pctCursor.Left - RangeStart) * (MyMax - MyMin + 1)) \ RangeWidth + MyMin
                 If o <> MyValue Then
                     ' Assigned to the field, not to Value, so the thumb is not snapped back while
                     ' it is being dragged.
