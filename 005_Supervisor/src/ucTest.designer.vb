@@ -10,6 +10,7 @@ Partial Class ucTest
                 components.Dispose()
             End If
         Finally
+            MyBase.Dispose(disposing)
         End Try
     End Sub
 
