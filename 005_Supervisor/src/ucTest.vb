@@ -1297,11 +1297,10 @@ UnlockEngine:
                 ' The only sign that ProgramEquation succeeded is its final status text. Both the
                 ' "Nessuna equazione." exit and any failed write leave a different text, which
                 ' skips the key-count write.
-                If lblAdd.Text = "Programmazione memoria eseguita." Then
+                If lblAdd.Text = "Programmazione memoria eseguita." AndAlso RequestID(&H6E) Then
                     ' Program rockers number
-                    RequestID(&H6E)
                     ' The firmware byte from the ID reply decides which extended cell holds the
-                    ' key count. RequestID's result is not checked before RxData(3) is read.
+                    ' key count. RxData(3) is read only after RequestID returned an acked reply.
                     If clsDriver.RxData(3) >= &H30 Then i = 256 Else i = 282
                     If opt2Keys.Checked Then
                         ProgramXEEPROM(i, 2)
@@ -1693,7 +1692,7 @@ UnlockEngine:
                 ElseIf r <= 623 Then
                     r = CSng(r) / 9 - 3.77
                 ElseIf r <= 736 Then
-                    r = CSng(r) / 6.9 - -26.2
+                    r = CSng(r) / 6.9 - 26.2
                 Else
                     r = CSng(r) / 4.8 - 75
                 End If
@@ -1760,6 +1759,7 @@ UnlockEngine:
                     If EEAdd = 4 Then
                         If Not ProgramEEPROM(&H66, &HF, &HA5) Then
                             lblAdd.Text = "Errore calibrazione"
+                            tmrPoll.Enabled = False
                             Exit Sub
                         End If
                     End If
@@ -1793,7 +1793,7 @@ UnlockEngine:
                     SampleCounter += 1
                     lblAdd.Text = "Lettura campione " + Format(SampleCounter, "")
                     ' Read value
-                    If Not SendMessage(48, 2, 51, 51) Then lblAdd.Text = "Errore calibrazione"
+                    If Not SendMessage(48, 2, 51, 51) Then lblAdd.Text = "Errore calibrazione" : tmrPoll.Enabled = False : Exit Sub
                     Samples(SampleCounter) = CInt(clsDriver.RxData(2) * 256US + clsDriver.RxData(3))
                 Else
                     ' A zero sample would divide by zero below, so this path writes nothing.
