@@ -155,7 +155,7 @@ Partial Public Class frmIDE
             ' wait cursor is not left on screen.
             If FindNext(rtbEditor, frmFind.txtFind.Text, frmFind.chkCase.Checked) = -1 Then
                 Cursor.Current = Cursors.Default
-                MsgBox(LMsg(24), MsgBoxStyle.Question Or MsgBoxStyle.Critical Or MsgBoxStyle.SystemModal, LMsg(25))
+                MsgBox(LMsg(24), MsgBoxStyle.Critical Or MsgBoxStyle.SystemModal, LMsg(25))
             End If
             Cursor.Current = Cursors.Default
         End If

@@ -14,7 +14,7 @@ Public Class frmReplace
 
         If modEditor.FindNext(RTB, txtFind.Text, chkCase.Checked) = -1 Then
             Me.Hide()
-            MsgBox(LMsg(24), MsgBoxStyle.Critical Or MsgBoxStyle.Question Or MsgBoxStyle.SystemModal, LMsg(25))
+            MsgBox(LMsg(24), MsgBoxStyle.Critical Or MsgBoxStyle.SystemModal, LMsg(25))
             Me.Show()
         End If
     End Sub
