@@ -142,8 +142,10 @@ Public Class DflsConfigForm
 
         ' Closing is cancelled and the form is hidden, so the same instance and its entered values
         ' are reused.
-        e.Cancel = True
-        Me.Hide()
+        If e.CloseReason = CloseReason.UserClosing Then
+            e.Cancel = True
+            Me.Hide()
+        End If
 
     End Sub
 

@@ -89,8 +89,10 @@ Clean:
 
     Private Sub frmDFAICfg_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' Closing only hides the form, as the Close button does, so the instance is reused.
-        e.Cancel = True
-        Me.Hide()
+        If e.CloseReason = CloseReason.UserClosing Then
+            e.Cancel = True
+            Me.Hide()
+        End If
     End Sub
 
     Private Sub txtBoxes_Enter(ByVal sender As Object, ByVal e As System.EventArgs) _

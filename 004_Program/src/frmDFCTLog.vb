@@ -275,8 +275,10 @@ ReleasePort:
     Private Sub frmDFCTLog_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing
         ' Hiding keeps the created shapes and the read data for the next showing. btnClose also
         ' ends up here.
-        e.Cancel = True
-        Me.Hide()
+        If e.CloseReason = CloseReason.UserClosing Then
+            e.Cancel = True
+            Me.Hide()
+        End If
     End Sub
 
     Private Sub frmDFCTLog_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load

@@ -166,8 +166,10 @@ Public Class frmDFLS20Cfg
     Private Sub frmLCCfg_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' Closing is cancelled and the form hidden, so the instance and its field values survive
         ' until it is shown again.
-        e.Cancel = True
-        Me.Hide()
+        If e.CloseReason = CloseReason.UserClosing Then
+            e.Cancel = True
+            Me.Hide()
+        End If
     End Sub
 
     Private Sub txtAdd_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtAdd.Enter

@@ -206,8 +206,10 @@ Endsub:
 
     Private Sub frmDFTPCfg_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         'DFTP Configuration boxing
-        e.Cancel = True
-        Hide()
+        If e.CloseReason = CloseReason.UserClosing Then
+            e.Cancel = True
+            Hide()
+        End If
     End Sub
 
     Private Sub txtBoxes_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtAdd.Enter, txtOpenM1.Enter, txtCloseM1.Enter, txtTimeoutM1.Enter, txtOpenM2.Enter, txtCloseM2.Enter, txtTimeoutM2.Enter

@@ -178,8 +178,10 @@ L01:
 
     Private Sub frmDFTSCfg_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' Hiding instead of closing keeps the form for the next opening.
-        e.Cancel = True
-        Me.Hide()
+        If e.CloseReason = CloseReason.UserClosing Then
+            e.Cancel = True
+            Me.Hide()
+        End If
     End Sub
 
     Private Sub frmDFTSCfg_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load

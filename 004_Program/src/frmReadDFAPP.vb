@@ -145,8 +145,10 @@ Public Class frmReadDFAPP
 
     Private Sub frmReadDFAPP_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' Hiding instead of closing keeps the shared instance for the next opening.
-        e.Cancel = True
-        Me.Hide()
+        If e.CloseReason = CloseReason.UserClosing Then
+            e.Cancel = True
+            Me.Hide()
+        End If
     End Sub
 
 End Class
