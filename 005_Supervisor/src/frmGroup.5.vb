@@ -695,11 +695,11 @@ Partial Public Class frmGroup
 					End If
 					NewDFXX.Description(20) = modLanguage.LMsg(61)
 					NewDFXX.Description(21) = modLanguage.LMsg(62)
-					If LorvoNia.clsCompiler.UserDefine(a + 4, 1, 0) <> "" Then
+					If LorvoNia.clsCompiler.UserDefine(a + 3, 1, 0) <> "" Then
 						NewDFXX.Description(20) = LorvoNia.clsCompiler.UserDefine(a + 3, 1, 0)
 					End If
 					If LorvoNia.clsCompiler.UserDefine(a + 4, 1, 0) <> "" Then
-						NewDFXX.Description(21) = LorvoNia.clsCompiler.UserDefine(a + 3, 1, 0)
+						NewDFXX.Description(21) = LorvoNia.clsCompiler.UserDefine(a + 4, 1, 0)
 					End If
 					NewDFXX.Description(22) = modLanguage.LMsg(43)
 					NewDFXX.Description(23) = modLanguage.LMsg(44)
@@ -770,7 +770,7 @@ Partial Public Class frmGroup
 					NewDFXX.Description(2) = LorvoNia.clsCompiler.UserDefine(a, 1, 1)
 				End If
 				If LorvoNia.clsCompiler.UserDefine(a, 3, 1) <> "" Then
-					NewDFXX.Description(3) = LorvoNia.clsCompiler.UserDefine(a, 2, 1)
+					NewDFXX.Description(3) = LorvoNia.clsCompiler.UserDefine(a, 3, 1)
 				End If
 			Case 131 'Input read only matrix
 				'limitato al numero di elementi trovati nella table matrix

@@ -342,10 +342,10 @@ Public Class ucBRIDGE88
     End Sub
     Private Const CMD_SENDDATA As Byte = &H10 'set output
     Private Sub SetOut(ByVal a As Byte, ByVal dh As Byte, ByVal dl As Byte)
-        Dim wReturn As IntPtr
+        Dim wReturn As IntPtr = clsDriver.Locked
 
         ' Locked holds this control's handle for the whole send-and-reply exchange. Afterwards it
-        ' is reset to the default IntPtr held in wReturn.
+        ' is reset to the holder saved in wReturn.
         clsDriver.Locked = Handle
         clsDriver.Transmit(CMD_SENDDATA, a, dh, dl)
 

@@ -341,9 +341,9 @@ Public Class ucDF8IL
         Me.Hide()
     End Sub
     Private Sub SetOut(ByVal a As Byte, ByVal dh As Byte, ByVal dl As Byte)
-        Dim currHandle As IntPtr
+        Dim currHandle As IntPtr = clsDriver.Locked
         ' Locked holds this control's handle while the command is sent and the reply is read.
-        ' Afterwards it is set to the value of currHandle, which nothing assigns.
+        ' Afterwards it is set back to currHandle, the holder saved before.
         clsDriver.Locked = Me.Handle
         clsDriver.Transmit(16, a, dh, dl)
         If clsDriver.DataAvailable Then

@@ -174,7 +174,7 @@ Public Class ucDF8RITS
     Private Const ModOUT As Byte = &H10 'set output
     Private Const MaxDevicePerModule As Integer = 255 'poll index of the outputs
     Private Sub SetOut(ByVal dh As Byte, ByVal dl As Byte)
-        Dim OldHandle As IntPtr
+        Dim OldHandle As IntPtr = clsDriver.Locked
 
         ' The driver holds this control's handle while the send and the reply are handled.
         clsDriver.Locked = Me.Handle

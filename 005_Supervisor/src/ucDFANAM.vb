@@ -168,9 +168,9 @@ Public Class ucDFANAM
 
 #Region "Form Handlers"
     Private Sub SetOut(ByVal c As Byte, ByVal a As Byte, ByVal dh As Byte, ByVal dl As Byte)
-        Dim p As IntPtr
-        ' The driver is held for this tile during the exchange. p is never assigned, so the lock
-        ' is released by writing IntPtr.Zero.
+        Dim p As IntPtr = clsDriver.Locked
+        ' The driver is held for this tile during the exchange. Afterwards the lock goes back to
+        ' p, the holder saved before.
         clsDriver.Locked = Me.Handle
         clsDriver.Transmit(c, a, dh, dl)
         If clsDriver.DataAvailable Then

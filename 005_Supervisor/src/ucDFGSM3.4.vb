@@ -17,9 +17,9 @@ Partial Public Class ucDFGSM3
         Me.shpModule2.Left = Me.shpModule1.Width
         Me.shpModule3.Left = 2 * Me.shpModule1.Width
         Me.shpModule4.Left = 3 * Me.shpModule1.Width
-        ' Each address label keeps an equal margin on both sides of its module. lblAdd1 takes its
-        ' margin from lblName.Left, and the other three take theirs from lblAdd1.Left.
-        Me.lblAdd1.Width = Me.shpModule1.Width - (2 * Me.lblName.Left)
+        ' Each address label keeps an equal margin on both sides of its module, taken from
+        ' lblAdd1.Left.
+        Me.lblAdd1.Width = Me.shpModule1.Width - (2 * Me.lblAdd1.Left)
         Me.lblAdd2.Width = Me.shpModule1.Width - (2 * Me.lblAdd1.Left)
         Me.lblAdd3.Width = Me.shpModule1.Width - (2 * Me.lblAdd1.Left)
         Me.lblAdd4.Width = Me.shpModule1.Width - (2 * Me.lblAdd1.Left)

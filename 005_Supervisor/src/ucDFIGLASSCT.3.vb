@@ -651,9 +651,11 @@ Partial Public Class ucDFIGLASSCT
 
             'scala gradi centigradi: /10
             ih = (CInt(10 * CPoint(txtOut.Text))) + OFF_SET
+            If ih > 65535 Then ih = 65535
+            If ih < 0 Then ih = 0
             ' The target address is DFXXAddress plus the AccessibleDescription copied from the
             ' edited label. CByte needs ih between 0 and 65535, which means an entry from -273.0
-            ' to 6280.5. Outside that range the conversion throws before anything is sent.
+            ' to 6280.5; ih is held inside that range.
             SetOut(16, CByte(DFXXAddress + Val(txtOut.AccessibleDescription)), CByte(ih \ 256), CByte(ih And &HFF))
             txtOut.Visible = False
         End If

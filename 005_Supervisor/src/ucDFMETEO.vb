@@ -610,8 +610,8 @@ Public Class ucDFMETEO
     Private Const xxOUT1_ADD_L As Byte = 0 'first output is the module address
     Private Const xxNUM_XXXX As Integer = 255 'poll index of the outputs
     Private Sub SetOut(ByVal a As Byte, ByVal dh As Byte, ByVal dl As Byte)
-        ' CurrentOwner is never assigned, so the line lock is set back to IntPtr.Zero.
-        Dim CurrentOwner As IntPtr
+        ' CurrentOwner saves the line lock, which is set back to it afterwards.
+        Dim CurrentOwner As IntPtr = clsDriver.Locked
         ' notificato se diventa disponibile un messaggio 
         ' non chiesto. Nota, forzare l'handle diventa owner
         ' Riservare la linea
@@ -755,6 +755,9 @@ Public Class ucDFMETEO
             Map(DFXXAddress + 1).Out.ID = ID
             Map(DFXXAddress + 2).Out.ID = ID
         Else
+            If (Map(DFXXAddress).Out.ID <> 0 And Map(DFXXAddress).Out.ID <> ID) Or _
+               (Map(DFXXAddress + 1).Out.ID <> 0 And Map(DFXXAddress + 1).Out.ID <> ID) Or _
+               (Map(DFXXAddress + 2).Out.ID <> 0 And Map(DFXXAddress + 2).Out.ID <> ID) Then Exit Sub
             'Elimino l'animazione (spegni led e blocco scale)
             lblOut1.Visible = False
             lblOut2.Visible = False
@@ -828,6 +831,7 @@ Public Class ucDFMETEO
                     ' Reverse of the input conversion. For example, 20.0 °C becomes 200 + 2730 =
                     ' 2930, which is sent as high byte 11 and low byte 114.
                     outVal = CInt(10 * CPoint(txtOut.Text)) + OFF_SET
+                    If outVal > 65535 Then outVal = 65535
                     ' Invio il messaggio
                     SetOut(DFXXAddress + 0, CInt(outVal \ 256), CInt(outVal And 255))
                 ElseIf myOut = 2 Then
@@ -839,6 +843,7 @@ Public Class ucDFMETEO
                 ElseIf myOut = 3 Then
                     ' Wind speed is sent in tenths, so 5.5 m/s is sent as 55.
                     outVal = 10 * CPoint(txtOut.Text)
+                    If outVal > 65535 Then outVal = 65535
                     ' Invio il messaggio
                     SetOut(DFXXAddress + 2, CInt(outVal \ 256), CInt(outVal And 255))
                 End If
