@@ -141,6 +141,11 @@ Public Class EditorTests
             f.rtbEditor.Select(Len(m) + 3, 3 * Len(m) + 8)
             If m = vbTab Then Editor.modSyntaxColor.UnTABBlock(f.rtbEditor, f.rtbColor) Else f.smnuEditUncomment.PerformClick()
             Assert.Equal(m & "O1" & vbLf & "O3" & vbLf & "O5" & vbLf & "O7" & vbLf & m & "O9", f.rtbEditor.Text)
+            ' With the caret on the first line and nothing selected, Uncomment and UnTAB take that line.
+            f.rtbEditor.Text = m & "O1" & vbLf & m & "O3"
+            f.rtbEditor.Select(0, 0)
+            If m = vbTab Then Editor.modSyntaxColor.UnTABBlock(f.rtbEditor, f.rtbColor) Else f.smnuEditUncomment.PerformClick()
+            Assert.Equal("O1" & vbLf & m & "O3", f.rtbEditor.Text)
         Next
 
         ' One Undo after a paste inside the text, and one after a block Comment, gives back the text

@@ -1,4 +1,5 @@
 Imports System.IO
+Imports System.Threading.Tasks
 Imports LorvoNia
 
 ' Jobs of 001_LorvoNia through clsCompiler, as the Editor calls it. The compiler keeps global
@@ -62,6 +63,13 @@ Public Class LorvoNiaTests
     End Sub
 
     <Fact>
+    Public Sub RelayOutputPastEightIsAnError()
+        ' A DF8RIT image holds outputs 1 to 8 only.
+        clsCompiler.Compile(WriteSource("DF4I = ( I20 )" & vbCrLf & "DF8RIT = ( I1, O1 )" & vbCrLf & "O1.1 = I20.1" & vbCrLf & "O1.9 = I20.2" & vbCrLf), False)
+        Assert.Equal(1, clsCompiler.CompilerError())
+    End Sub
+
+    <Fact>
     Public Sub DecompiledImagesCompileToTheSameImages()
         clsCompiler.Compile(WriteSource(Source), False)
         Dim used As New List(Of Integer)
@@ -95,6 +103,16 @@ Public Class LorvoNiaTests
                 Assert.True(img(a, i) = clsCompiler.DFOUTMemory(a, i), "O" & a & " byte " & i)
             Next
         Next
+    End Sub
+
+    <Fact>
+    Public Sub DecompileDeclaresRelayModulesCloseTogether()
+        ' DF8RITs six and nine addresses apart are each declared, and the scans end.
+        clsCompiler.Compile(WriteSource("DF4I = ( I20 )" & vbCrLf & "DF8RIT = ( I1, O1 )" & vbCrLf & "DF8RIT = ( I7, O7 )" & vbCrLf & "DF8RIT = ( I16, O16 )" & vbCrLf & "O1.1 = I20.1" & vbCrLf), False)
+        Assert.Equal(0, clsCompiler.CompilerError())
+        Dim t As Task(Of String) = Task.Run(Function() clsCompiler.Decompile())
+        Assert.True(t.Wait(10000), "Decompile does not finish")
+        Assert.Contains("DF8RIT = ( I1, O1 )" & vbCrLf & "DF8RIT = ( I7, O7 )" & vbCrLf & "DF8RIT = ( I16, O16 )" & vbCrLf, t.Result)
     End Sub
 
     <Fact>

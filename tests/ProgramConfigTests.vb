@@ -153,6 +153,7 @@ Public Class ProgramConfigTests
         EditCell(f, "dgvDFCC", 0, 0, "PUMP")
         EditCell(f, "dgvDFCC", 1, 0, "v12.3")
         EditCell(f, "dgvDFCC", 4, 0, "300") ' a byte: kept at 255
+        EditCell(f, "dgvDFCC", 5, 0, "V7.2") ' a V command keeps bit 7 in the module
         Ctl(f, "txtDelayTh1").Text = "1500"
         Click(f, "btnProgram")
         Assert.Equal("Programming done", Status(f))
@@ -162,6 +163,8 @@ Public Class ProgramConfigTests
         Assert.Equal("V12.3", grid(1, 0).Value)
         Assert.Equal("255", grid(4, 0).Value)
         Assert.Equal("1500", Ctl(f, "txtDelayTh1").Text)
+        Assert.Equal("V7.2", grid(5, 0).Value)
+        grid(5, 0).Value = ""
         ' A load that is not V or O address.point is refused with the row named.
         grid(1, 2).Value = "X5.1"
         Assert.Equal("Wrong load point (V or O, address 1-255, point 1-4) in row 3", ClickAnswering(f, "btnProgram", "OK"))

@@ -250,6 +250,12 @@ Public Class ProgramTests
         Assert.Equal("1.5", GetField(f, "txtHystHw"))
         Assert.Equal("3.0", GetField(f, "txtDelta2w"))
         IO.File.Delete(file)
+        ' An input with no address before the dot is refused, not programmed with the address of
+        ' the input before it.
+        SetField(f, "txtIAuto", "I5.2")
+        SetField(f, "txtIManual", "I.3")
+        Assert.Equal("Wrong value", ClickAnswering(f, "btnProgram", "OK"))
+        Assert.NotEqual(DONE, Status(f))
         f.Hide()
         ' The temperature log reads the same module (the scheduler opens it modally).
         Dim lg As New frmDFCTLog
@@ -319,6 +325,13 @@ Public Class ProgramTests
         Assert.Equal("12", GetField(f, "txtRTUAddress"))
         Assert.Equal("5", grid(0, 0).Value.ToString)
         Assert.Equal("!V12.4", grid(0, 1).Value.ToString)
+        ' A poll time past the top is held at 2560 and programmed as the top step.
+        SetField(f, "txtPoll", "3010")
+        Handler(f, "txtPoll_LostFocus", Ctl(f, "txtPoll"), EventArgs.Empty)
+        Assert.Equal("2560", GetField(f, "txtPoll"))
+        Click(f, "btnProgram")
+        Click(f, "btnRead")
+        Assert.Equal("2560", GetField(f, "txtPoll"))
         f.Hide()
     End Sub
 

@@ -112,6 +112,37 @@ Public Class SupervisorTests
     Return Nothing
   End Function
 
+  ' S0: a DFTZ setpoint out of the word's range is sent clamped (6280 and -273 degrees) instead of
+  ' throwing; a DFLS refuses its outputs while another module holds one of their addresses.
+  <Fact>
+  Public Sub ModuleOutputs_SetpointClampedAndSlotsKept()
+    Fresh()
+    Maps.NewGroup("New Group")
+    Dim grp As frmGroup = Groups(0)
+    grp.AddModule(60, 89)
+    grp.AddModule(32, 25)
+    Dim tz As Object = grp.DFXX(0), ls As Object = grp.DFXX(1)
+    Raise(tz, "lblOut_DoubleClick", Field(tz, "lblOut1"), EventArgs.Empty)
+    Dim box As TextBox = Field(tz, "txtOut")
+    DXPDriver.clsDriver.FlushRxBuffer()
+    DXPDriver.clsDriver.QueueSpy(True)
+    box.Text = "7000"
+    Raise(tz, "txtOut_KeyPress", box, New KeyPressEventArgs(ChrW(13)))
+    box.Text = "-300"
+    Raise(tz, "txtOut_KeyPress", box, New KeyPressEventArgs(ChrW(13)))
+    DXPDriver.clsDriver.QueueSpy(False)
+    Dim sent As String = BitConverter.ToString(DXPDriver.clsDriver.RxMessage)
+    Assert.Contains("10-3D-FF-FA", sent)
+    Assert.Contains("10-3D-00-00", sent)
+
+    modPublic.Map(33).Out.ID = &H42
+    CType(Field(ls, "chkOut"), CheckBox).Checked = True
+    Assert.False(CType(Field(ls, "chkOut"), CheckBox).Checked)
+    Assert.Equal(CByte(&H42), modPublic.Map(33).Out.ID)
+    Assert.Equal(CByte(0), modPublic.Map(32).Out.ID)
+    grp.IsModified = False
+  End Sub
+
   ' S1: a new group is saved to its file and read back by Build; the maps refuse to close while a
   ' group is changed, and close (hide) once it is not; a project lists its groups' files.
   <Fact>
@@ -287,6 +318,8 @@ Public Class SupervisorTests
     Assert.Equal(CByte(&H42), LorvoNia.clsCompiler.DFOUTMemory(72, 14))
     Assert.Equal(CByte(0), modPublic.Map(15).Out.ID) ' the DFCKs' memory names no output
     Assert.False(modPublic.StopPolling)
+    ' The DFDM output at 85 right after the four-address DF4DV (81-84) is read too.
+    Assert.Equal(CByte(&H13), LorvoNia.clsCompiler.OUTType(85))
   End Sub
 
   Private Sub PollUntil(ByVal done As Func(Of Boolean))
@@ -330,6 +363,51 @@ Public Class SupervisorTests
     PollUntil(Function() (modPublic.DFCK(1).MinuteOfTheWeek Mod 1440) \ 60 = 7)
     Assert.Equal(7, (modPublic.DFCK(1).MinuteOfTheWeek Mod 1440) \ 60)
     Assert.Equal("07", hh.Text)
+    grp.IsModified = False
+  End Sub
+
+  ' A DFCT setpoint typed above the range (7000 degrees) is sent as the top raw value, and the
+  ' write gives the driver back to the screen that held it before.
+  <Fact>
+  Public Sub Setpoint_AboveRange_SendsTheLimit_KeepsTheDriverLock()
+    Fresh()
+    Maps.NewGroup("New Group")
+    Dim grp As frmGroup = Groups(0)
+    grp.AddModule(55, &H9F)
+    Dim ct As Object = grp.DFXX(0)
+    Raise(ct, "lblOut_DoubleClick", Field(ct, "lblOut1"), EventArgs.Empty)
+    Dim box As TextBox = Field(ct, "txtOut")
+    box.Text = "7000"
+    clsDriver.Locked = Maps.Handle
+    Try
+      Raise(ct, "txtOut_KeyPress", box, New KeyPressEventArgs(ChrW(13)))
+      Assert.Equal(Maps.Handle, clsDriver.Locked)
+    Finally
+      clsDriver.Locked = IntPtr.Zero
+    End Try
+    clsDriver.Transmit(&H31, 56, &H33, &H33)
+    clsDriver.Process()
+    Assert.Equal(CByte(&HFF), clsDriver.RxData(2))
+    Assert.Equal(CByte(&HFF), clsDriver.RxData(3))
+    clsDriver.Transmit(&H10, 56, 0, 0) : clsDriver.Process()
+    grp.IsModified = False
+  End Sub
+
+  ' Ticking a DFCC2's output while a DF4R holds that output slot is refused and leaves the DF4R's
+  ' claim and fail count in the map.
+  <Fact>
+  Public Sub OutputTick_SlotOfAnotherModule_KeepsItsClaim()
+    Fresh()
+    Maps.NewGroup("New Group")
+    Dim grp As frmGroup = Groups(0)
+    grp.AddModule(200, &H42)
+    grp.AddModule(200, 185)
+    Dim cc As Object = grp.DFXX(1)
+    modPublic.Map(200).Out.Fail = 2
+    cc.Checked(1) = True
+    Assert.False(cc.Checked(1))
+    Assert.Equal(CByte(&H42), modPublic.Map(200).Out.ID)
+    Assert.Equal(CByte(2), modPublic.Map(200).Out.Fail)
     grp.IsModified = False
   End Sub
 
@@ -456,6 +534,13 @@ Public Class SupervisorTests
     again.Close()
     grp.IsModified = False
     grp.Close()
+    ' A last line with no line break keeps its last character.
+    Dim last As New frmGroup With {.MdiParent = Maps}
+    last.Show()
+    last.Build("[DF4I]" & vbCrLf & "Address=1" & vbCrLf & "LabelNumber=1" & vbCrLf & "Label1=Door")
+    Assert.Equal("Door", last.DFXX(0).Description(1))
+    last.IsModified = False
+    last.Close()
   End Sub
 
   ' Poll replies: B0/B1 store the status (high, low) and refresh the control; an unanswered poll
