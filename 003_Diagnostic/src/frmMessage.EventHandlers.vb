@@ -5,7 +5,7 @@ Partial Public Class frmMessage
     ''' The handlers below do not test Checked, so each also runs when its button is unchecked, not
     ''' only when it is selected.
     ''' </summary>
-    Private Sub opt50_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioOption50.CheckedChanged
+    Private Sub opt50_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles opt50.CheckedChanged
         ShowPanels(True, False, False, False) ' no parameters
         EnableMemory(True, False, 0)
         ' The code is taken from the button's own name, the two characters after "opt" read as
@@ -13,47 +13,47 @@ Partial Public Class frmMessage
         ' code it sends.
         BuildMessage(Val("&H" & MidStr(CType(sender, RadioButton).Name, 4, 2)))
     End Sub
-    Private Sub opt51_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioOption51.CheckedChanged
+    Private Sub opt51_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles opt51.CheckedChanged
         ShowPanels(True, False, False, False) ' no parameters
         EnableMemory(True, False, 0)
         BuildMessage(Val("&H" & MidStr(CType(sender, RadioButton).Name, 4, 2)))
     End Sub
-    Private Sub opt52_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioOption52.CheckedChanged
+    Private Sub opt52_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles opt52.CheckedChanged
         ShowPanels(True, False, False, False) ' no parameters
         EnableMemory(True, False, 0)
         BuildMessage(Val("&H" & MidStr(CType(sender, RadioButton).Name, 4, 2)))
     End Sub
-    Private Sub opt53_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioOption53.CheckedChanged
+    Private Sub opt53_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles opt53.CheckedChanged
         ShowPanels(True, False, False, False) ' no parameters
         EnableMemory(True, False, 0)
         BuildMessage(Val("&H" & MidStr(CType(sender, RadioButton).Name, 4, 2)))
     End Sub
-    Private Sub opt54_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioOption54.CheckedChanged
+    Private Sub opt54_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles opt54.CheckedChanged
         ShowPanels(True, False, False, False) ' no parameters
         EnableMemory(True, True, 2)
         BuildMessage(Val("&H" & MidStr(CType(sender, RadioButton).Name, 4, 2)))
     End Sub
-    Private Sub opt55_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioOption55.CheckedChanged
+    Private Sub opt55_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles opt55.CheckedChanged
         ShowPanels(True, False, False, False) ' no parameters
         EnableMemory(True, True, 2)
         BuildMessage(Val("&H" & MidStr(CType(sender, RadioButton).Name, 4, 2)))
     End Sub
-    Private Sub opt56_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioOption56.CheckedChanged
+    Private Sub opt56_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles opt56.CheckedChanged
         ShowPanels(True, False, False, False) ' no parameters
         EnableMemory(True, True, 2)
         BuildMessage(Val("&H" & MidStr(CType(sender, RadioButton).Name, 4, 2)))
     End Sub
-    Private Sub opt57_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioOption57.CheckedChanged
+    Private Sub opt57_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles opt57.CheckedChanged
         ShowPanels(True, False, False, False) ' no parameters
         EnableMemory(True, True, 2)
         BuildMessage(Val("&H" & MidStr(CType(sender, RadioButton).Name, 4, 2)))
     End Sub
-    Private Sub opt58_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioOption58.CheckedChanged
+    Private Sub opt58_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles opt58.CheckedChanged
         ShowPanels(True, False, False, False) ' no parameters
         EnableMemory(True, True, 2)
         BuildMessage(Val("&H" & MidStr(CType(sender, RadioButton).Name, 4, 2)))
     End Sub
-    Private Sub opt59_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioOption59.CheckedChanged
+    Private Sub opt59_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles opt59.CheckedChanged
         ShowPanels(True, False, False, False) ' no parameters
         EnableMemory(True, True, 2)
         BuildMessage(Val("&H" & MidStr(CType(sender, RadioButton).Name, 4, 2)))
@@ -88,27 +88,27 @@ Partial Public Class frmMessage
         EnableMemory(True, True, 2)
         BuildMessage(Val("&H" & MidStr(CType(sender, RadioButton).Name, 4, 2)))
     End Sub
-    Private Sub opt60_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioOption60.CheckedChanged
+    Private Sub opt60_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles opt60.CheckedChanged
         ShowPanels(True, False, False, False) ' no parameters
         EnableMemory(True, False, 0)
         BuildMessage(Val("&H" & MidStr(CType(sender, RadioButton).Name, 4, 2)))
     End Sub
-    Private Sub opt61_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioOption61.CheckedChanged
+    Private Sub opt61_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles opt61.CheckedChanged
         ShowPanels(True, False, False, False) ' no parameters
         EnableMemory(True, False, 0)
         BuildMessage(Val("&H" & MidStr(CType(sender, RadioButton).Name, 4, 2)))
     End Sub
-    Private Sub opt62_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioOption62.CheckedChanged
+    Private Sub opt62_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles opt62.CheckedChanged
         ShowPanels(True, False, False, False) ' no parameters
         EnableMemory(True, False, 0)
         BuildMessage(Val("&H" & MidStr(CType(sender, RadioButton).Name, 4, 2)))
     End Sub
-    Private Sub opt63_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioOption63.CheckedChanged
+    Private Sub opt63_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles opt63.CheckedChanged
         ShowPanels(True, False, False, False) ' no parameters
         EnableMemory(True, False, 0)
         BuildMessage(Val("&H" & MidStr(CType(sender, RadioButton).Name, 4, 2)))
     End Sub
-    Private Sub opt64_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioOption64.CheckedChanged
+    Private Sub opt64_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles opt64.CheckedChanged
         ShowPanels(True, False, False, False) ' no parameters
         EnableMemory(True, True, 2)
         BuildMessage(Val("&H" & MidStr(CType(sender, RadioButton).Name, 4, 2)))
@@ -118,22 +118,22 @@ Partial Public Class frmMessage
         EnableMemory(True, True, 2)
         BuildMessage(Val("&H" & MidStr(CType(sender, RadioButton).Name, 4, 2)))
     End Sub
-    Private Sub opt66_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioOption66.CheckedChanged
+    Private Sub opt66_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles opt66.CheckedChanged
         ShowPanels(True, False, False, False) ' no parameters
         EnableMemory(True, True, 2)
         BuildMessage(Val("&H" & MidStr(CType(sender, RadioButton).Name, 4, 2)))
     End Sub
-    Private Sub opt67_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioOption67.CheckedChanged
+    Private Sub opt67_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles opt67.CheckedChanged
         ShowPanels(True, False, False, False) ' no parameters
         EnableMemory(True, True, 2)
         BuildMessage(Val("&H" & MidStr(CType(sender, RadioButton).Name, 4, 2)))
     End Sub
-    Private Sub opt68_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioOption68.CheckedChanged
+    Private Sub opt68_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles opt68.CheckedChanged
         ShowPanels(True, False, True, False) ' address, input
         EnableMemory(False, False, 0)
         BuildMessage(Val("&H" & MidStr(CType(sender, RadioButton).Name, 4, 2)))
     End Sub
-    Private Sub opt69_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioOption69.CheckedChanged
+    Private Sub opt69_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles opt69.CheckedChanged
         ShowPanels(True, False, True, False) ' address, input
         EnableMemory(False, False, 0)
         BuildMessage(Val("&H" & MidStr(CType(sender, RadioButton).Name, 4, 2)))

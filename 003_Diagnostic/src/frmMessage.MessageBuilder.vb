@@ -337,7 +337,7 @@ Partial Public Class frmMessage
     ''' chosen.
     ''' </summary>
     Private Sub opt00_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) _
-            Handles RadioOption00.CheckedChanged
+            Handles opt00.CheckedChanged
         MsgCode = &H82
         optDXP82.Checked = True
         ShowPanels(False, False, False, True)
@@ -348,7 +348,7 @@ Partial Public Class frmMessage
     End Sub
 
     Private Sub opt10_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) _
-            Handles RadioOption10.CheckedChanged
+            Handles opt10.CheckedChanged
         ShowPanels(True, False, False, False)
         ' Four data characters match the four-digit data field of codes &H10, &H12 and &H13.
         EnableMemory(False, True, 4)
@@ -356,28 +356,28 @@ Partial Public Class frmMessage
     End Sub
 
     Private Sub opt12_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) _
-            Handles RadioOption12.CheckedChanged
+            Handles opt12.CheckedChanged
         ShowPanels(True, False, False, False)
         EnableMemory(False, True, 4)
         BuildMessage(CInt(Val("&H" & MidStr(CType(sender, RadioButton).Name, 4, 2))))
     End Sub
 
     Private Sub opt13_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) _
-            Handles RadioOption13.CheckedChanged
+            Handles opt13.CheckedChanged
         ShowPanels(True, False, False, False)
         EnableMemory(False, True, 4)
         BuildMessage(CInt(Val("&H" & MidStr(CType(sender, RadioButton).Name, 4, 2))))
     End Sub
 
     Private Sub opt20_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) _
-            Handles RadioOption20.CheckedChanged
+            Handles opt20.CheckedChanged
         ShowPanels(True, False, False, False)
         EnableMemory(False, False)
         BuildMessage(CInt(Val("&H" & MidStr(CType(sender, RadioButton).Name, 4, 2))))
     End Sub
 
     Private Sub opt23_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) _
-            Handles RadioOption23.CheckedChanged
+            Handles opt23.CheckedChanged
         ShowPanels(True, True, False, False)
         EnableMemory(False, False)
         BuildMessage(CInt(Val("&H" & MidStr(CType(sender, RadioButton).Name, 4, 2))))
@@ -399,28 +399,28 @@ Partial Public Class frmMessage
     End Sub
 
     Private Sub opt30_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) _
-            Handles RadioOption30.CheckedChanged
+            Handles opt30.CheckedChanged
         ShowPanels(True, False, False, False)
         EnableMemory(False, False)
         BuildMessage(CInt(Val("&H" & MidStr(CType(sender, RadioButton).Name, 4, 2))))
     End Sub
 
     Private Sub opt31_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) _
-            Handles RadioOption31.CheckedChanged
+            Handles opt31.CheckedChanged
         ShowPanels(True, False, False, False)
         EnableMemory(False, False)
         BuildMessage(CInt(Val("&H" & MidStr(CType(sender, RadioButton).Name, 4, 2))))
     End Sub
 
     Private Sub opt33_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) _
-            Handles RadioOption33.CheckedChanged
+            Handles opt33.CheckedChanged
         ShowPanels(True, False, False, False)
         EnableMemory(False, False)
         BuildMessage(CInt(Val("&H" & MidStr(CType(sender, RadioButton).Name, 4, 2))))
     End Sub
 
     Private Sub opt42_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) _
-            Handles RadioOption42.CheckedChanged
+            Handles opt42.CheckedChanged
         ShowPanels(True, False, False, False)
         ' Only the memory address is used by this code, so the data box is disabled.
         EnableMemory(True, False)
@@ -428,7 +428,7 @@ Partial Public Class frmMessage
     End Sub
 
     Private Sub opt45_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) _
-            Handles RadioOption45.CheckedChanged
+            Handles opt45.CheckedChanged
         ShowPanels(True, False, False, False)
         ' Two data characters match the two-digit data field that BuildMessage uses for this code.
         EnableMemory(True, True, 2)
@@ -436,28 +436,28 @@ Partial Public Class frmMessage
     End Sub
 
     Private Sub opt46_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) _
-            Handles RadioOption46.CheckedChanged
+            Handles opt46.CheckedChanged
         ShowPanels(True, False, False, False)
         EnableMemory(True, False)
         BuildMessage(CInt(Val("&H" & MidStr(CType(sender, RadioButton).Name, 4, 2))))
     End Sub
 
     Private Sub opt47_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) _
-            Handles RadioOption47.CheckedChanged
+            Handles opt47.CheckedChanged
         ShowPanels(True, False, False, False)
         EnableMemory(True, True, 2)
         BuildMessage(CInt(Val("&H" & MidStr(CType(sender, RadioButton).Name, 4, 2))))
     End Sub
 
     Private Sub opt48_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) _
-            Handles RadioOption48.CheckedChanged
+            Handles opt48.CheckedChanged
         ShowPanels(True, False, False, False)
         EnableMemory(True, False)
         BuildMessage(CInt(Val("&H" & MidStr(CType(sender, RadioButton).Name, 4, 2))))
     End Sub
 
     Private Sub opt49_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) _
-            Handles RadioOption49.CheckedChanged
+            Handles opt49.CheckedChanged
         ShowPanels(True, False, False, False)
         EnableMemory(True, True, 2)
         BuildMessage(CInt(Val("&H" & MidStr(CType(sender, RadioButton).Name, 4, 2))))

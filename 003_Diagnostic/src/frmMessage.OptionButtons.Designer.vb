@@ -1,54 +1,54 @@
 Partial Class frmMessage
     Inherits System.Windows.Forms.Form
 
-    Friend WithEvents RadioOption00 As System.Windows.Forms.RadioButton
-    Friend WithEvents RadioOption10 As System.Windows.Forms.RadioButton
-    Friend WithEvents RadioOption12 As System.Windows.Forms.RadioButton
-    Friend WithEvents RadioOption13 As System.Windows.Forms.RadioButton
-    Friend WithEvents RadioOption20 As System.Windows.Forms.RadioButton
+    Friend WithEvents opt00 As System.Windows.Forms.RadioButton
+    Friend WithEvents opt10 As System.Windows.Forms.RadioButton
+    Friend WithEvents opt12 As System.Windows.Forms.RadioButton
+    Friend WithEvents opt13 As System.Windows.Forms.RadioButton
+    Friend WithEvents opt20 As System.Windows.Forms.RadioButton
     Friend WithEvents opt2E As System.Windows.Forms.RadioButton
-    Friend WithEvents RadioOption23 As System.Windows.Forms.RadioButton
+    Friend WithEvents opt23 As System.Windows.Forms.RadioButton
     Friend WithEvents opt2F As System.Windows.Forms.RadioButton
-    Friend WithEvents RadioOption33 As System.Windows.Forms.RadioButton
-    Friend WithEvents RadioOption30 As System.Windows.Forms.RadioButton
-    Friend WithEvents RadioOption31 As System.Windows.Forms.RadioButton
-    Friend WithEvents RadioOption47 As System.Windows.Forms.RadioButton
-    Friend WithEvents RadioOption45 As System.Windows.Forms.RadioButton
-    Friend WithEvents RadioOption46 As System.Windows.Forms.RadioButton
+    Friend WithEvents opt33 As System.Windows.Forms.RadioButton
+    Friend WithEvents opt30 As System.Windows.Forms.RadioButton
+    Friend WithEvents opt31 As System.Windows.Forms.RadioButton
+    Friend WithEvents opt47 As System.Windows.Forms.RadioButton
+    Friend WithEvents opt45 As System.Windows.Forms.RadioButton
+    Friend WithEvents opt46 As System.Windows.Forms.RadioButton
     Friend WithEvents opt4C As System.Windows.Forms.RadioButton
-    Friend WithEvents RadioOption48 As System.Windows.Forms.RadioButton
-    Friend WithEvents RadioOption49 As System.Windows.Forms.RadioButton
-    Friend WithEvents RadioOption42 As System.Windows.Forms.RadioButton
+    Friend WithEvents opt48 As System.Windows.Forms.RadioButton
+    Friend WithEvents opt49 As System.Windows.Forms.RadioButton
+    Friend WithEvents opt42 As System.Windows.Forms.RadioButton
     Friend WithEvents opt4D As System.Windows.Forms.RadioButton
-    Friend WithEvents RadioOption50 As System.Windows.Forms.RadioButton
-    Friend WithEvents RadioOption52 As System.Windows.Forms.RadioButton
-    Friend WithEvents RadioOption56 As System.Windows.Forms.RadioButton
-    Friend WithEvents RadioOption58 As System.Windows.Forms.RadioButton
-    Friend WithEvents RadioOption59 As System.Windows.Forms.RadioButton
+    Friend WithEvents opt50 As System.Windows.Forms.RadioButton
+    Friend WithEvents opt52 As System.Windows.Forms.RadioButton
+    Friend WithEvents opt56 As System.Windows.Forms.RadioButton
+    Friend WithEvents opt58 As System.Windows.Forms.RadioButton
+    Friend WithEvents opt59 As System.Windows.Forms.RadioButton
     Friend WithEvents opt5D As System.Windows.Forms.RadioButton
     Friend WithEvents opt5B As System.Windows.Forms.RadioButton
     Friend WithEvents opt5C As System.Windows.Forms.RadioButton
-    Friend WithEvents RadioOption57 As System.Windows.Forms.RadioButton
+    Friend WithEvents opt57 As System.Windows.Forms.RadioButton
     Friend WithEvents opt5F As System.Windows.Forms.RadioButton
-    Friend WithEvents RadioOption53 As System.Windows.Forms.RadioButton
-    Friend WithEvents RadioOption54 As System.Windows.Forms.RadioButton
-    Friend WithEvents RadioOption51 As System.Windows.Forms.RadioButton
+    Friend WithEvents opt53 As System.Windows.Forms.RadioButton
+    Friend WithEvents opt54 As System.Windows.Forms.RadioButton
+    Friend WithEvents opt51 As System.Windows.Forms.RadioButton
     Friend WithEvents opt5A As System.Windows.Forms.RadioButton
     Friend WithEvents opt5E As System.Windows.Forms.RadioButton
-    Friend WithEvents RadioOption55 As System.Windows.Forms.RadioButton
-    Friend WithEvents RadioOption60 As System.Windows.Forms.RadioButton
-    Friend WithEvents RadioOption61 As System.Windows.Forms.RadioButton
-    Friend WithEvents RadioOption62 As System.Windows.Forms.RadioButton
-    Friend WithEvents RadioOption66 As System.Windows.Forms.RadioButton
-    Friend WithEvents RadioOption68 As System.Windows.Forms.RadioButton
-    Friend WithEvents RadioOption69 As System.Windows.Forms.RadioButton
+    Friend WithEvents opt55 As System.Windows.Forms.RadioButton
+    Friend WithEvents opt60 As System.Windows.Forms.RadioButton
+    Friend WithEvents opt61 As System.Windows.Forms.RadioButton
+    Friend WithEvents opt62 As System.Windows.Forms.RadioButton
+    Friend WithEvents opt66 As System.Windows.Forms.RadioButton
+    Friend WithEvents opt68 As System.Windows.Forms.RadioButton
+    Friend WithEvents opt69 As System.Windows.Forms.RadioButton
     Friend WithEvents opt6A As System.Windows.Forms.RadioButton
     Friend WithEvents opt6D As System.Windows.Forms.RadioButton
     Friend WithEvents opt6E As System.Windows.Forms.RadioButton
     Friend WithEvents opt6B As System.Windows.Forms.RadioButton
     Friend WithEvents opt6C As System.Windows.Forms.RadioButton
-    Friend WithEvents RadioOption67 As System.Windows.Forms.RadioButton
+    Friend WithEvents opt67 As System.Windows.Forms.RadioButton
     Friend WithEvents opt6F As System.Windows.Forms.RadioButton
-    Friend WithEvents RadioOption63 As System.Windows.Forms.RadioButton
-    Friend WithEvents RadioOption64 As System.Windows.Forms.RadioButton
+    Friend WithEvents opt63 As System.Windows.Forms.RadioButton
+    Friend WithEvents opt64 As System.Windows.Forms.RadioButton
 End Class

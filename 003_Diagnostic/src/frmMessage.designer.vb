@@ -23,56 +23,56 @@ Partial Class frmMessage
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container
-        Me.RadioOption00 = New System.Windows.Forms.RadioButton
-        Me.RadioOption10 = New System.Windows.Forms.RadioButton
-        Me.RadioOption12 = New System.Windows.Forms.RadioButton
-        Me.RadioOption13 = New System.Windows.Forms.RadioButton
-        Me.RadioOption20 = New System.Windows.Forms.RadioButton
+        Me.opt00 = New System.Windows.Forms.RadioButton
+        Me.opt10 = New System.Windows.Forms.RadioButton
+        Me.opt12 = New System.Windows.Forms.RadioButton
+        Me.opt13 = New System.Windows.Forms.RadioButton
+        Me.opt20 = New System.Windows.Forms.RadioButton
         Me.opt2E = New System.Windows.Forms.RadioButton
-        Me.RadioOption23 = New System.Windows.Forms.RadioButton
+        Me.opt23 = New System.Windows.Forms.RadioButton
         Me.opt2F = New System.Windows.Forms.RadioButton
-        Me.RadioOption33 = New System.Windows.Forms.RadioButton
-        Me.RadioOption30 = New System.Windows.Forms.RadioButton
-        Me.RadioOption31 = New System.Windows.Forms.RadioButton
-        Me.RadioOption47 = New System.Windows.Forms.RadioButton
-        Me.RadioOption45 = New System.Windows.Forms.RadioButton
-        Me.RadioOption46 = New System.Windows.Forms.RadioButton
+        Me.opt33 = New System.Windows.Forms.RadioButton
+        Me.opt30 = New System.Windows.Forms.RadioButton
+        Me.opt31 = New System.Windows.Forms.RadioButton
+        Me.opt47 = New System.Windows.Forms.RadioButton
+        Me.opt45 = New System.Windows.Forms.RadioButton
+        Me.opt46 = New System.Windows.Forms.RadioButton
         Me.opt4C = New System.Windows.Forms.RadioButton
-        Me.RadioOption48 = New System.Windows.Forms.RadioButton
-        Me.RadioOption49 = New System.Windows.Forms.RadioButton
-        Me.RadioOption42 = New System.Windows.Forms.RadioButton
+        Me.opt48 = New System.Windows.Forms.RadioButton
+        Me.opt49 = New System.Windows.Forms.RadioButton
+        Me.opt42 = New System.Windows.Forms.RadioButton
         Me.opt4D = New System.Windows.Forms.RadioButton
-        Me.RadioOption50 = New System.Windows.Forms.RadioButton
-        Me.RadioOption52 = New System.Windows.Forms.RadioButton
-        Me.RadioOption56 = New System.Windows.Forms.RadioButton
-        Me.RadioOption58 = New System.Windows.Forms.RadioButton
-        Me.RadioOption59 = New System.Windows.Forms.RadioButton
+        Me.opt50 = New System.Windows.Forms.RadioButton
+        Me.opt52 = New System.Windows.Forms.RadioButton
+        Me.opt56 = New System.Windows.Forms.RadioButton
+        Me.opt58 = New System.Windows.Forms.RadioButton
+        Me.opt59 = New System.Windows.Forms.RadioButton
         Me.opt5D = New System.Windows.Forms.RadioButton
         Me.opt5B = New System.Windows.Forms.RadioButton
         Me.opt5C = New System.Windows.Forms.RadioButton
-        Me.RadioOption57 = New System.Windows.Forms.RadioButton
+        Me.opt57 = New System.Windows.Forms.RadioButton
         Me.opt5F = New System.Windows.Forms.RadioButton
-        Me.RadioOption53 = New System.Windows.Forms.RadioButton
-        Me.RadioOption54 = New System.Windows.Forms.RadioButton
-        Me.RadioOption51 = New System.Windows.Forms.RadioButton
+        Me.opt53 = New System.Windows.Forms.RadioButton
+        Me.opt54 = New System.Windows.Forms.RadioButton
+        Me.opt51 = New System.Windows.Forms.RadioButton
         Me.opt5A = New System.Windows.Forms.RadioButton
         Me.opt5E = New System.Windows.Forms.RadioButton
-        Me.RadioOption55 = New System.Windows.Forms.RadioButton
-        Me.RadioOption60 = New System.Windows.Forms.RadioButton
-        Me.RadioOption61 = New System.Windows.Forms.RadioButton
-        Me.RadioOption62 = New System.Windows.Forms.RadioButton
-        Me.RadioOption66 = New System.Windows.Forms.RadioButton
-        Me.RadioOption68 = New System.Windows.Forms.RadioButton
-        Me.RadioOption69 = New System.Windows.Forms.RadioButton
+        Me.opt55 = New System.Windows.Forms.RadioButton
+        Me.opt60 = New System.Windows.Forms.RadioButton
+        Me.opt61 = New System.Windows.Forms.RadioButton
+        Me.opt62 = New System.Windows.Forms.RadioButton
+        Me.opt66 = New System.Windows.Forms.RadioButton
+        Me.opt68 = New System.Windows.Forms.RadioButton
+        Me.opt69 = New System.Windows.Forms.RadioButton
         Me.opt6A = New System.Windows.Forms.RadioButton
         Me.opt6D = New System.Windows.Forms.RadioButton
         Me.opt6E = New System.Windows.Forms.RadioButton
         Me.opt6B = New System.Windows.Forms.RadioButton
         Me.opt6C = New System.Windows.Forms.RadioButton
-        Me.RadioOption67 = New System.Windows.Forms.RadioButton
+        Me.opt67 = New System.Windows.Forms.RadioButton
         Me.opt6F = New System.Windows.Forms.RadioButton
-        Me.RadioOption63 = New System.Windows.Forms.RadioButton
-        Me.RadioOption64 = New System.Windows.Forms.RadioButton
+        Me.opt63 = New System.Windows.Forms.RadioButton
+        Me.opt64 = New System.Windows.Forms.RadioButton
         Me.opt65 = New System.Windows.Forms.RadioButton
         Me.opt70 = New System.Windows.Forms.RadioButton
         Me.opt71 = New System.Windows.Forms.RadioButton
@@ -130,60 +130,60 @@ Partial Class frmMessage
         Me.pnlCode.SuspendLayout()
         Me.SuspendLayout()
         '
-        'RadioOption00
+        'opt00
         '
-        Me.RadioOption00.AutoSize = True
-        Me.RadioOption00.Location = New System.Drawing.Point(8, 12)
-        Me.RadioOption00.Name = "opt00"
-        Me.RadioOption00.Size = New System.Drawing.Size(37, 17)
-        Me.RadioOption00.TabIndex = 1
-        Me.RadioOption00.TabStop = True
-        Me.RadioOption00.Text = "00"
-        Me.RadioOption00.UseVisualStyleBackColor = True
+        Me.opt00.AutoSize = True
+        Me.opt00.Location = New System.Drawing.Point(8, 12)
+        Me.opt00.Name = "opt00"
+        Me.opt00.Size = New System.Drawing.Size(37, 17)
+        Me.opt00.TabIndex = 1
+        Me.opt00.TabStop = True
+        Me.opt00.Text = "00"
+        Me.opt00.UseVisualStyleBackColor = True
         '
-        'RadioOption10
+        'opt10
         '
-        Me.RadioOption10.AutoSize = True
-        Me.RadioOption10.Location = New System.Drawing.Point(8, 44)
-        Me.RadioOption10.Name = "opt10"
-        Me.RadioOption10.Size = New System.Drawing.Size(37, 17)
-        Me.RadioOption10.TabIndex = 2
-        Me.RadioOption10.TabStop = True
-        Me.RadioOption10.Text = "10"
-        Me.RadioOption10.UseVisualStyleBackColor = True
+        Me.opt10.AutoSize = True
+        Me.opt10.Location = New System.Drawing.Point(8, 44)
+        Me.opt10.Name = "opt10"
+        Me.opt10.Size = New System.Drawing.Size(37, 17)
+        Me.opt10.TabIndex = 2
+        Me.opt10.TabStop = True
+        Me.opt10.Text = "10"
+        Me.opt10.UseVisualStyleBackColor = True
         '
-        'RadioOption12
+        'opt12
         '
-        Me.RadioOption12.AutoSize = True
-        Me.RadioOption12.Location = New System.Drawing.Point(8, 60)
-        Me.RadioOption12.Name = "opt12"
-        Me.RadioOption12.Size = New System.Drawing.Size(37, 17)
-        Me.RadioOption12.TabIndex = 3
-        Me.RadioOption12.TabStop = True
-        Me.RadioOption12.Text = "12"
-        Me.RadioOption12.UseVisualStyleBackColor = True
+        Me.opt12.AutoSize = True
+        Me.opt12.Location = New System.Drawing.Point(8, 60)
+        Me.opt12.Name = "opt12"
+        Me.opt12.Size = New System.Drawing.Size(37, 17)
+        Me.opt12.TabIndex = 3
+        Me.opt12.TabStop = True
+        Me.opt12.Text = "12"
+        Me.opt12.UseVisualStyleBackColor = True
         '
-        'RadioOption13
+        'opt13
         '
-        Me.RadioOption13.AutoSize = True
-        Me.RadioOption13.Location = New System.Drawing.Point(8, 76)
-        Me.RadioOption13.Name = "opt13"
-        Me.RadioOption13.Size = New System.Drawing.Size(37, 17)
-        Me.RadioOption13.TabIndex = 4
-        Me.RadioOption13.TabStop = True
-        Me.RadioOption13.Text = "13"
-        Me.RadioOption13.UseVisualStyleBackColor = True
+        Me.opt13.AutoSize = True
+        Me.opt13.Location = New System.Drawing.Point(8, 76)
+        Me.opt13.Name = "opt13"
+        Me.opt13.Size = New System.Drawing.Size(37, 17)
+        Me.opt13.TabIndex = 4
+        Me.opt13.TabStop = True
+        Me.opt13.Text = "13"
+        Me.opt13.UseVisualStyleBackColor = True
         '
-        'RadioOption20
+        'opt20
         '
-        Me.RadioOption20.AutoSize = True
-        Me.RadioOption20.Location = New System.Drawing.Point(8, 109)
-        Me.RadioOption20.Name = "opt20"
-        Me.RadioOption20.Size = New System.Drawing.Size(37, 17)
-        Me.RadioOption20.TabIndex = 5
-        Me.RadioOption20.TabStop = True
-        Me.RadioOption20.Text = "20"
-        Me.RadioOption20.UseVisualStyleBackColor = True
+        Me.opt20.AutoSize = True
+        Me.opt20.Location = New System.Drawing.Point(8, 109)
+        Me.opt20.Name = "opt20"
+        Me.opt20.Size = New System.Drawing.Size(37, 17)
+        Me.opt20.TabIndex = 5
+        Me.opt20.TabStop = True
+        Me.opt20.Text = "20"
+        Me.opt20.UseVisualStyleBackColor = True
         '
         'opt2E
         '
@@ -196,16 +196,16 @@ Partial Class frmMessage
         Me.opt2E.Text = "2E"
         Me.opt2E.UseVisualStyleBackColor = True
         '
-        'RadioOption23
+        'opt23
         '
-        Me.RadioOption23.AutoSize = True
-        Me.RadioOption23.Location = New System.Drawing.Point(8, 125)
-        Me.RadioOption23.Name = "opt23"
-        Me.RadioOption23.Size = New System.Drawing.Size(37, 17)
-        Me.RadioOption23.TabIndex = 6
-        Me.RadioOption23.TabStop = True
-        Me.RadioOption23.Text = "23"
-        Me.RadioOption23.UseVisualStyleBackColor = True
+        Me.opt23.AutoSize = True
+        Me.opt23.Location = New System.Drawing.Point(8, 125)
+        Me.opt23.Name = "opt23"
+        Me.opt23.Size = New System.Drawing.Size(37, 17)
+        Me.opt23.TabIndex = 6
+        Me.opt23.TabStop = True
+        Me.opt23.Text = "23"
+        Me.opt23.UseVisualStyleBackColor = True
         '
         'opt2F
         '
@@ -218,71 +218,71 @@ Partial Class frmMessage
         Me.opt2F.Text = "2F"
         Me.opt2F.UseVisualStyleBackColor = True
         '
-        'RadioOption33
+        'opt33
         '
-        Me.RadioOption33.AutoSize = True
-        Me.RadioOption33.Location = New System.Drawing.Point(8, 221)
-        Me.RadioOption33.Name = "opt33"
-        Me.RadioOption33.Size = New System.Drawing.Size(37, 17)
-        Me.RadioOption33.TabIndex = 11
-        Me.RadioOption33.TabStop = True
-        Me.RadioOption33.Text = "33"
-        Me.RadioOption33.UseVisualStyleBackColor = True
+        Me.opt33.AutoSize = True
+        Me.opt33.Location = New System.Drawing.Point(8, 221)
+        Me.opt33.Name = "opt33"
+        Me.opt33.Size = New System.Drawing.Size(37, 17)
+        Me.opt33.TabIndex = 11
+        Me.opt33.TabStop = True
+        Me.opt33.Text = "33"
+        Me.opt33.UseVisualStyleBackColor = True
         '
-        'RadioOption30
+        'opt30
         '
-        Me.RadioOption30.AutoSize = True
-        Me.RadioOption30.Location = New System.Drawing.Point(8, 189)
-        Me.RadioOption30.Name = "opt30"
-        Me.RadioOption30.Size = New System.Drawing.Size(37, 17)
-        Me.RadioOption30.TabIndex = 9
-        Me.RadioOption30.TabStop = True
-        Me.RadioOption30.Text = "30"
-        Me.RadioOption30.UseVisualStyleBackColor = True
+        Me.opt30.AutoSize = True
+        Me.opt30.Location = New System.Drawing.Point(8, 189)
+        Me.opt30.Name = "opt30"
+        Me.opt30.Size = New System.Drawing.Size(37, 17)
+        Me.opt30.TabIndex = 9
+        Me.opt30.TabStop = True
+        Me.opt30.Text = "30"
+        Me.opt30.UseVisualStyleBackColor = True
         '
-        'RadioOption31
+        'opt31
         '
-        Me.RadioOption31.AutoSize = True
-        Me.RadioOption31.Location = New System.Drawing.Point(8, 205)
-        Me.RadioOption31.Name = "opt31"
-        Me.RadioOption31.Size = New System.Drawing.Size(37, 17)
-        Me.RadioOption31.TabIndex = 10
-        Me.RadioOption31.TabStop = True
-        Me.RadioOption31.Text = "31"
-        Me.RadioOption31.UseVisualStyleBackColor = True
+        Me.opt31.AutoSize = True
+        Me.opt31.Location = New System.Drawing.Point(8, 205)
+        Me.opt31.Name = "opt31"
+        Me.opt31.Size = New System.Drawing.Size(37, 17)
+        Me.opt31.TabIndex = 10
+        Me.opt31.TabStop = True
+        Me.opt31.Text = "31"
+        Me.opt31.UseVisualStyleBackColor = True
         '
-        'RadioOption47
+        'opt47
         '
-        Me.RadioOption47.AutoSize = True
-        Me.RadioOption47.Location = New System.Drawing.Point(8, 301)
-        Me.RadioOption47.Name = "opt47"
-        Me.RadioOption47.Size = New System.Drawing.Size(37, 17)
-        Me.RadioOption47.TabIndex = 15
-        Me.RadioOption47.TabStop = True
-        Me.RadioOption47.Text = "47"
-        Me.RadioOption47.UseVisualStyleBackColor = True
+        Me.opt47.AutoSize = True
+        Me.opt47.Location = New System.Drawing.Point(8, 301)
+        Me.opt47.Name = "opt47"
+        Me.opt47.Size = New System.Drawing.Size(37, 17)
+        Me.opt47.TabIndex = 15
+        Me.opt47.TabStop = True
+        Me.opt47.Text = "47"
+        Me.opt47.UseVisualStyleBackColor = True
         '
-        'RadioOption45
+        'opt45
         '
-        Me.RadioOption45.AutoSize = True
-        Me.RadioOption45.Location = New System.Drawing.Point(8, 269)
-        Me.RadioOption45.Name = "opt45"
-        Me.RadioOption45.Size = New System.Drawing.Size(37, 17)
-        Me.RadioOption45.TabIndex = 13
-        Me.RadioOption45.TabStop = True
-        Me.RadioOption45.Text = "45"
-        Me.RadioOption45.UseVisualStyleBackColor = True
+        Me.opt45.AutoSize = True
+        Me.opt45.Location = New System.Drawing.Point(8, 269)
+        Me.opt45.Name = "opt45"
+        Me.opt45.Size = New System.Drawing.Size(37, 17)
+        Me.opt45.TabIndex = 13
+        Me.opt45.TabStop = True
+        Me.opt45.Text = "45"
+        Me.opt45.UseVisualStyleBackColor = True
         '
-        'RadioOption46
+        'opt46
         '
-        Me.RadioOption46.AutoSize = True
-        Me.RadioOption46.Location = New System.Drawing.Point(8, 285)
-        Me.RadioOption46.Name = "opt46"
-        Me.RadioOption46.Size = New System.Drawing.Size(37, 17)
-        Me.RadioOption46.TabIndex = 14
-        Me.RadioOption46.TabStop = True
-        Me.RadioOption46.Text = "46"
-        Me.RadioOption46.UseVisualStyleBackColor = True
+        Me.opt46.AutoSize = True
+        Me.opt46.Location = New System.Drawing.Point(8, 285)
+        Me.opt46.Name = "opt46"
+        Me.opt46.Size = New System.Drawing.Size(37, 17)
+        Me.opt46.TabIndex = 14
+        Me.opt46.TabStop = True
+        Me.opt46.Text = "46"
+        Me.opt46.UseVisualStyleBackColor = True
         '
         'opt4C
         '
@@ -295,38 +295,38 @@ Partial Class frmMessage
         Me.opt4C.Text = "4C"
         Me.opt4C.UseVisualStyleBackColor = True
         '
-        'RadioOption48
+        'opt48
         '
-        Me.RadioOption48.AutoSize = True
-        Me.RadioOption48.Location = New System.Drawing.Point(8, 317)
-        Me.RadioOption48.Name = "opt48"
-        Me.RadioOption48.Size = New System.Drawing.Size(37, 17)
-        Me.RadioOption48.TabIndex = 16
-        Me.RadioOption48.TabStop = True
-        Me.RadioOption48.Text = "48"
-        Me.RadioOption48.UseVisualStyleBackColor = True
+        Me.opt48.AutoSize = True
+        Me.opt48.Location = New System.Drawing.Point(8, 317)
+        Me.opt48.Name = "opt48"
+        Me.opt48.Size = New System.Drawing.Size(37, 17)
+        Me.opt48.TabIndex = 16
+        Me.opt48.TabStop = True
+        Me.opt48.Text = "48"
+        Me.opt48.UseVisualStyleBackColor = True
         '
-        'RadioOption49
+        'opt49
         '
-        Me.RadioOption49.AutoSize = True
-        Me.RadioOption49.Location = New System.Drawing.Point(8, 333)
-        Me.RadioOption49.Name = "opt49"
-        Me.RadioOption49.Size = New System.Drawing.Size(37, 17)
-        Me.RadioOption49.TabIndex = 17
-        Me.RadioOption49.TabStop = True
-        Me.RadioOption49.Text = "49"
-        Me.RadioOption49.UseVisualStyleBackColor = True
+        Me.opt49.AutoSize = True
+        Me.opt49.Location = New System.Drawing.Point(8, 333)
+        Me.opt49.Name = "opt49"
+        Me.opt49.Size = New System.Drawing.Size(37, 17)
+        Me.opt49.TabIndex = 17
+        Me.opt49.TabStop = True
+        Me.opt49.Text = "49"
+        Me.opt49.UseVisualStyleBackColor = True
         '
-        'RadioOption42
+        'opt42
         '
-        Me.RadioOption42.AutoSize = True
-        Me.RadioOption42.Location = New System.Drawing.Point(8, 253)
-        Me.RadioOption42.Name = "opt42"
-        Me.RadioOption42.Size = New System.Drawing.Size(37, 17)
-        Me.RadioOption42.TabIndex = 12
-        Me.RadioOption42.TabStop = True
-        Me.RadioOption42.Text = "42"
-        Me.RadioOption42.UseVisualStyleBackColor = True
+        Me.opt42.AutoSize = True
+        Me.opt42.Location = New System.Drawing.Point(8, 253)
+        Me.opt42.Name = "opt42"
+        Me.opt42.Size = New System.Drawing.Size(37, 17)
+        Me.opt42.TabIndex = 12
+        Me.opt42.TabStop = True
+        Me.opt42.Text = "42"
+        Me.opt42.UseVisualStyleBackColor = True
         '
         'opt4D
         '
@@ -339,60 +339,60 @@ Partial Class frmMessage
         Me.opt4D.Text = "4D"
         Me.opt4D.UseVisualStyleBackColor = True
         '
-        'RadioOption50
+        'opt50
         '
-        Me.RadioOption50.AutoSize = True
-        Me.RadioOption50.Location = New System.Drawing.Point(208, 12)
-        Me.RadioOption50.Name = "opt50"
-        Me.RadioOption50.Size = New System.Drawing.Size(37, 17)
-        Me.RadioOption50.TabIndex = 20
-        Me.RadioOption50.TabStop = True
-        Me.RadioOption50.Text = "50"
-        Me.RadioOption50.UseVisualStyleBackColor = True
+        Me.opt50.AutoSize = True
+        Me.opt50.Location = New System.Drawing.Point(208, 12)
+        Me.opt50.Name = "opt50"
+        Me.opt50.Size = New System.Drawing.Size(37, 17)
+        Me.opt50.TabIndex = 20
+        Me.opt50.TabStop = True
+        Me.opt50.Text = "50"
+        Me.opt50.UseVisualStyleBackColor = True
         '
-        'RadioOption52
+        'opt52
         '
-        Me.RadioOption52.AutoSize = True
-        Me.RadioOption52.Location = New System.Drawing.Point(208, 44)
-        Me.RadioOption52.Name = "opt52"
-        Me.RadioOption52.Size = New System.Drawing.Size(37, 17)
-        Me.RadioOption52.TabIndex = 22
-        Me.RadioOption52.TabStop = True
-        Me.RadioOption52.Text = "52"
-        Me.RadioOption52.UseVisualStyleBackColor = True
+        Me.opt52.AutoSize = True
+        Me.opt52.Location = New System.Drawing.Point(208, 44)
+        Me.opt52.Name = "opt52"
+        Me.opt52.Size = New System.Drawing.Size(37, 17)
+        Me.opt52.TabIndex = 22
+        Me.opt52.TabStop = True
+        Me.opt52.Text = "52"
+        Me.opt52.UseVisualStyleBackColor = True
         '
-        'RadioOption56
+        'opt56
         '
-        Me.RadioOption56.AutoSize = True
-        Me.RadioOption56.Location = New System.Drawing.Point(208, 109)
-        Me.RadioOption56.Name = "opt56"
-        Me.RadioOption56.Size = New System.Drawing.Size(37, 17)
-        Me.RadioOption56.TabIndex = 27
-        Me.RadioOption56.TabStop = True
-        Me.RadioOption56.Text = "56"
-        Me.RadioOption56.UseVisualStyleBackColor = True
+        Me.opt56.AutoSize = True
+        Me.opt56.Location = New System.Drawing.Point(208, 109)
+        Me.opt56.Name = "opt56"
+        Me.opt56.Size = New System.Drawing.Size(37, 17)
+        Me.opt56.TabIndex = 27
+        Me.opt56.TabStop = True
+        Me.opt56.Text = "56"
+        Me.opt56.UseVisualStyleBackColor = True
         '
-        'RadioOption58
+        'opt58
         '
-        Me.RadioOption58.AutoSize = True
-        Me.RadioOption58.Location = New System.Drawing.Point(208, 141)
-        Me.RadioOption58.Name = "opt58"
-        Me.RadioOption58.Size = New System.Drawing.Size(37, 17)
-        Me.RadioOption58.TabIndex = 29
-        Me.RadioOption58.TabStop = True
-        Me.RadioOption58.Text = "58"
-        Me.RadioOption58.UseVisualStyleBackColor = True
+        Me.opt58.AutoSize = True
+        Me.opt58.Location = New System.Drawing.Point(208, 141)
+        Me.opt58.Name = "opt58"
+        Me.opt58.Size = New System.Drawing.Size(37, 17)
+        Me.opt58.TabIndex = 29
+        Me.opt58.TabStop = True
+        Me.opt58.Text = "58"
+        Me.opt58.UseVisualStyleBackColor = True
         '
-        'RadioOption59
+        'opt59
         '
-        Me.RadioOption59.AutoSize = True
-        Me.RadioOption59.Location = New System.Drawing.Point(208, 157)
-        Me.RadioOption59.Name = "opt59"
-        Me.RadioOption59.Size = New System.Drawing.Size(37, 17)
-        Me.RadioOption59.TabIndex = 30
-        Me.RadioOption59.TabStop = True
-        Me.RadioOption59.Text = "59"
-        Me.RadioOption59.UseVisualStyleBackColor = True
+        Me.opt59.AutoSize = True
+        Me.opt59.Location = New System.Drawing.Point(208, 157)
+        Me.opt59.Name = "opt59"
+        Me.opt59.Size = New System.Drawing.Size(37, 17)
+        Me.opt59.TabIndex = 30
+        Me.opt59.TabStop = True
+        Me.opt59.Text = "59"
+        Me.opt59.UseVisualStyleBackColor = True
         '
         'opt5D
         '
@@ -427,16 +427,16 @@ Partial Class frmMessage
         Me.opt5C.Text = "5C"
         Me.opt5C.UseVisualStyleBackColor = True
         '
-        'RadioOption57
+        'opt57
         '
-        Me.RadioOption57.AutoSize = True
-        Me.RadioOption57.Location = New System.Drawing.Point(208, 125)
-        Me.RadioOption57.Name = "opt57"
-        Me.RadioOption57.Size = New System.Drawing.Size(37, 17)
-        Me.RadioOption57.TabIndex = 28
-        Me.RadioOption57.TabStop = True
-        Me.RadioOption57.Text = "57"
-        Me.RadioOption57.UseVisualStyleBackColor = True
+        Me.opt57.AutoSize = True
+        Me.opt57.Location = New System.Drawing.Point(208, 125)
+        Me.opt57.Name = "opt57"
+        Me.opt57.Size = New System.Drawing.Size(37, 17)
+        Me.opt57.TabIndex = 28
+        Me.opt57.TabStop = True
+        Me.opt57.Text = "57"
+        Me.opt57.UseVisualStyleBackColor = True
         '
         'opt5F
         '
@@ -449,38 +449,38 @@ Partial Class frmMessage
         Me.opt5F.Text = "5F"
         Me.opt5F.UseVisualStyleBackColor = True
         '
-        'RadioOption53
+        'opt53
         '
-        Me.RadioOption53.AutoSize = True
-        Me.RadioOption53.Location = New System.Drawing.Point(208, 60)
-        Me.RadioOption53.Name = "opt53"
-        Me.RadioOption53.Size = New System.Drawing.Size(37, 17)
-        Me.RadioOption53.TabIndex = 23
-        Me.RadioOption53.TabStop = True
-        Me.RadioOption53.Text = "53"
-        Me.RadioOption53.UseVisualStyleBackColor = True
+        Me.opt53.AutoSize = True
+        Me.opt53.Location = New System.Drawing.Point(208, 60)
+        Me.opt53.Name = "opt53"
+        Me.opt53.Size = New System.Drawing.Size(37, 17)
+        Me.opt53.TabIndex = 23
+        Me.opt53.TabStop = True
+        Me.opt53.Text = "53"
+        Me.opt53.UseVisualStyleBackColor = True
         '
-        'RadioOption54
+        'opt54
         '
-        Me.RadioOption54.AutoSize = True
-        Me.RadioOption54.Location = New System.Drawing.Point(208, 76)
-        Me.RadioOption54.Name = "opt54"
-        Me.RadioOption54.Size = New System.Drawing.Size(37, 17)
-        Me.RadioOption54.TabIndex = 25
-        Me.RadioOption54.TabStop = True
-        Me.RadioOption54.Text = "54"
-        Me.RadioOption54.UseVisualStyleBackColor = True
+        Me.opt54.AutoSize = True
+        Me.opt54.Location = New System.Drawing.Point(208, 76)
+        Me.opt54.Name = "opt54"
+        Me.opt54.Size = New System.Drawing.Size(37, 17)
+        Me.opt54.TabIndex = 25
+        Me.opt54.TabStop = True
+        Me.opt54.Text = "54"
+        Me.opt54.UseVisualStyleBackColor = True
         '
-        'RadioOption51
+        'opt51
         '
-        Me.RadioOption51.AutoSize = True
-        Me.RadioOption51.Location = New System.Drawing.Point(208, 28)
-        Me.RadioOption51.Name = "opt51"
-        Me.RadioOption51.Size = New System.Drawing.Size(37, 17)
-        Me.RadioOption51.TabIndex = 21
-        Me.RadioOption51.TabStop = True
-        Me.RadioOption51.Text = "51"
-        Me.RadioOption51.UseVisualStyleBackColor = True
+        Me.opt51.AutoSize = True
+        Me.opt51.Location = New System.Drawing.Point(208, 28)
+        Me.opt51.Name = "opt51"
+        Me.opt51.Size = New System.Drawing.Size(37, 17)
+        Me.opt51.TabIndex = 21
+        Me.opt51.TabStop = True
+        Me.opt51.Text = "51"
+        Me.opt51.UseVisualStyleBackColor = True
         '
         'opt5A
         '
@@ -504,82 +504,82 @@ Partial Class frmMessage
         Me.opt5E.Text = "5E"
         Me.opt5E.UseVisualStyleBackColor = True
         '
-        'RadioOption55
+        'opt55
         '
-        Me.RadioOption55.AutoSize = True
-        Me.RadioOption55.Location = New System.Drawing.Point(208, 92)
-        Me.RadioOption55.Name = "opt55"
-        Me.RadioOption55.Size = New System.Drawing.Size(37, 17)
-        Me.RadioOption55.TabIndex = 26
-        Me.RadioOption55.TabStop = True
-        Me.RadioOption55.Text = "55"
-        Me.RadioOption55.UseVisualStyleBackColor = True
+        Me.opt55.AutoSize = True
+        Me.opt55.Location = New System.Drawing.Point(208, 92)
+        Me.opt55.Name = "opt55"
+        Me.opt55.Size = New System.Drawing.Size(37, 17)
+        Me.opt55.TabIndex = 26
+        Me.opt55.TabStop = True
+        Me.opt55.Text = "55"
+        Me.opt55.UseVisualStyleBackColor = True
         '
-        'RadioOption60
+        'opt60
         '
-        Me.RadioOption60.AutoSize = True
-        Me.RadioOption60.Location = New System.Drawing.Point(408, 12)
-        Me.RadioOption60.Name = "opt60"
-        Me.RadioOption60.Size = New System.Drawing.Size(37, 17)
-        Me.RadioOption60.TabIndex = 43
-        Me.RadioOption60.TabStop = True
-        Me.RadioOption60.Text = "60"
-        Me.RadioOption60.UseVisualStyleBackColor = True
+        Me.opt60.AutoSize = True
+        Me.opt60.Location = New System.Drawing.Point(408, 12)
+        Me.opt60.Name = "opt60"
+        Me.opt60.Size = New System.Drawing.Size(37, 17)
+        Me.opt60.TabIndex = 43
+        Me.opt60.TabStop = True
+        Me.opt60.Text = "60"
+        Me.opt60.UseVisualStyleBackColor = True
         '
-        'RadioOption61
+        'opt61
         '
-        Me.RadioOption61.AutoSize = True
-        Me.RadioOption61.Location = New System.Drawing.Point(408, 28)
-        Me.RadioOption61.Name = "opt61"
-        Me.RadioOption61.Size = New System.Drawing.Size(37, 17)
-        Me.RadioOption61.TabIndex = 44
-        Me.RadioOption61.TabStop = True
-        Me.RadioOption61.Text = "61"
-        Me.RadioOption61.UseVisualStyleBackColor = True
+        Me.opt61.AutoSize = True
+        Me.opt61.Location = New System.Drawing.Point(408, 28)
+        Me.opt61.Name = "opt61"
+        Me.opt61.Size = New System.Drawing.Size(37, 17)
+        Me.opt61.TabIndex = 44
+        Me.opt61.TabStop = True
+        Me.opt61.Text = "61"
+        Me.opt61.UseVisualStyleBackColor = True
         '
-        'RadioOption62
+        'opt62
         '
-        Me.RadioOption62.AutoSize = True
-        Me.RadioOption62.Location = New System.Drawing.Point(408, 44)
-        Me.RadioOption62.Name = "opt62"
-        Me.RadioOption62.Size = New System.Drawing.Size(37, 17)
-        Me.RadioOption62.TabIndex = 45
-        Me.RadioOption62.TabStop = True
-        Me.RadioOption62.Text = "62"
-        Me.RadioOption62.UseVisualStyleBackColor = True
+        Me.opt62.AutoSize = True
+        Me.opt62.Location = New System.Drawing.Point(408, 44)
+        Me.opt62.Name = "opt62"
+        Me.opt62.Size = New System.Drawing.Size(37, 17)
+        Me.opt62.TabIndex = 45
+        Me.opt62.TabStop = True
+        Me.opt62.Text = "62"
+        Me.opt62.UseVisualStyleBackColor = True
         '
-        'RadioOption66
+        'opt66
         '
-        Me.RadioOption66.AutoSize = True
-        Me.RadioOption66.Location = New System.Drawing.Point(408, 109)
-        Me.RadioOption66.Name = "opt66"
-        Me.RadioOption66.Size = New System.Drawing.Size(37, 17)
-        Me.RadioOption66.TabIndex = 49
-        Me.RadioOption66.TabStop = True
-        Me.RadioOption66.Text = "66"
-        Me.RadioOption66.UseVisualStyleBackColor = True
+        Me.opt66.AutoSize = True
+        Me.opt66.Location = New System.Drawing.Point(408, 109)
+        Me.opt66.Name = "opt66"
+        Me.opt66.Size = New System.Drawing.Size(37, 17)
+        Me.opt66.TabIndex = 49
+        Me.opt66.TabStop = True
+        Me.opt66.Text = "66"
+        Me.opt66.UseVisualStyleBackColor = True
         '
-        'RadioOption68
+        'opt68
         '
-        Me.RadioOption68.AutoSize = True
-        Me.RadioOption68.Location = New System.Drawing.Point(408, 141)
-        Me.RadioOption68.Name = "opt68"
-        Me.RadioOption68.Size = New System.Drawing.Size(37, 17)
-        Me.RadioOption68.TabIndex = 51
-        Me.RadioOption68.TabStop = True
-        Me.RadioOption68.Text = "68"
-        Me.RadioOption68.UseVisualStyleBackColor = True
+        Me.opt68.AutoSize = True
+        Me.opt68.Location = New System.Drawing.Point(408, 141)
+        Me.opt68.Name = "opt68"
+        Me.opt68.Size = New System.Drawing.Size(37, 17)
+        Me.opt68.TabIndex = 51
+        Me.opt68.TabStop = True
+        Me.opt68.Text = "68"
+        Me.opt68.UseVisualStyleBackColor = True
         '
-        'RadioOption69
+        'opt69
         '
-        Me.RadioOption69.AutoSize = True
-        Me.RadioOption69.Location = New System.Drawing.Point(408, 157)
-        Me.RadioOption69.Name = "opt69"
-        Me.RadioOption69.Size = New System.Drawing.Size(37, 17)
-        Me.RadioOption69.TabIndex = 52
-        Me.RadioOption69.TabStop = True
-        Me.RadioOption69.Text = "69"
-        Me.RadioOption69.UseVisualStyleBackColor = True
+        Me.opt69.AutoSize = True
+        Me.opt69.Location = New System.Drawing.Point(408, 157)
+        Me.opt69.Name = "opt69"
+        Me.opt69.Size = New System.Drawing.Size(37, 17)
+        Me.opt69.TabIndex = 52
+        Me.opt69.TabStop = True
+        Me.opt69.Text = "69"
+        Me.opt69.UseVisualStyleBackColor = True
         '
         'opt6A
         '
@@ -636,16 +636,16 @@ Partial Class frmMessage
         Me.opt6C.Text = "6C"
         Me.opt6C.UseVisualStyleBackColor = True
         '
-        'RadioOption67
+        'opt67
         '
-        Me.RadioOption67.AutoSize = True
-        Me.RadioOption67.Location = New System.Drawing.Point(408, 125)
-        Me.RadioOption67.Name = "opt67"
-        Me.RadioOption67.Size = New System.Drawing.Size(37, 17)
-        Me.RadioOption67.TabIndex = 50
-        Me.RadioOption67.TabStop = True
-        Me.RadioOption67.Text = "67"
-        Me.RadioOption67.UseVisualStyleBackColor = True
+        Me.opt67.AutoSize = True
+        Me.opt67.Location = New System.Drawing.Point(408, 125)
+        Me.opt67.Name = "opt67"
+        Me.opt67.Size = New System.Drawing.Size(37, 17)
+        Me.opt67.TabIndex = 50
+        Me.opt67.TabStop = True
+        Me.opt67.Text = "67"
+        Me.opt67.UseVisualStyleBackColor = True
         '
         'opt6F
         '
@@ -658,27 +658,27 @@ Partial Class frmMessage
         Me.opt6F.Text = "6F"
         Me.opt6F.UseVisualStyleBackColor = True
         '
-        'RadioOption63
+        'opt63
         '
-        Me.RadioOption63.AutoSize = True
-        Me.RadioOption63.Location = New System.Drawing.Point(408, 60)
-        Me.RadioOption63.Name = "opt63"
-        Me.RadioOption63.Size = New System.Drawing.Size(37, 17)
-        Me.RadioOption63.TabIndex = 46
-        Me.RadioOption63.TabStop = True
-        Me.RadioOption63.Text = "63"
-        Me.RadioOption63.UseVisualStyleBackColor = True
+        Me.opt63.AutoSize = True
+        Me.opt63.Location = New System.Drawing.Point(408, 60)
+        Me.opt63.Name = "opt63"
+        Me.opt63.Size = New System.Drawing.Size(37, 17)
+        Me.opt63.TabIndex = 46
+        Me.opt63.TabStop = True
+        Me.opt63.Text = "63"
+        Me.opt63.UseVisualStyleBackColor = True
         '
-        'RadioOption64
+        'opt64
         '
-        Me.RadioOption64.AutoSize = True
-        Me.RadioOption64.Location = New System.Drawing.Point(408, 76)
-        Me.RadioOption64.Name = "opt64"
-        Me.RadioOption64.Size = New System.Drawing.Size(37, 17)
-        Me.RadioOption64.TabIndex = 47
-        Me.RadioOption64.TabStop = True
-        Me.RadioOption64.Text = "64"
-        Me.RadioOption64.UseVisualStyleBackColor = True
+        Me.opt64.AutoSize = True
+        Me.opt64.Location = New System.Drawing.Point(408, 76)
+        Me.opt64.Name = "opt64"
+        Me.opt64.Size = New System.Drawing.Size(37, 17)
+        Me.opt64.TabIndex = 47
+        Me.opt64.TabStop = True
+        Me.opt64.Text = "64"
+        Me.opt64.UseVisualStyleBackColor = True
         '
         'opt65
         '
@@ -803,61 +803,61 @@ Partial Class frmMessage
         '
         'grpMessage
         '
-        Me.grpMessage.Controls.Add(Me.RadioOption00)
+        Me.grpMessage.Controls.Add(Me.opt00)
         Me.grpMessage.Controls.Add(Me.opt65)
-        Me.grpMessage.Controls.Add(Me.RadioOption10)
-        Me.grpMessage.Controls.Add(Me.RadioOption55)
-        Me.grpMessage.Controls.Add(Me.RadioOption50)
-        Me.grpMessage.Controls.Add(Me.RadioOption64)
+        Me.grpMessage.Controls.Add(Me.opt10)
+        Me.grpMessage.Controls.Add(Me.opt55)
+        Me.grpMessage.Controls.Add(Me.opt50)
+        Me.grpMessage.Controls.Add(Me.opt64)
         Me.grpMessage.Controls.Add(Me.opt70)
         Me.grpMessage.Controls.Add(Me.opt75)
         Me.grpMessage.Controls.Add(Me.optF0)
         Me.grpMessage.Controls.Add(Me.opt74)
-        Me.grpMessage.Controls.Add(Me.RadioOption51)
-        Me.grpMessage.Controls.Add(Me.RadioOption54)
+        Me.grpMessage.Controls.Add(Me.opt51)
+        Me.grpMessage.Controls.Add(Me.opt54)
         Me.grpMessage.Controls.Add(Me.opt71)
-        Me.grpMessage.Controls.Add(Me.RadioOption13)
+        Me.grpMessage.Controls.Add(Me.opt13)
         Me.grpMessage.Controls.Add(Me.optF3)
-        Me.grpMessage.Controls.Add(Me.RadioOption63)
-        Me.grpMessage.Controls.Add(Me.RadioOption60)
+        Me.grpMessage.Controls.Add(Me.opt63)
+        Me.grpMessage.Controls.Add(Me.opt60)
         Me.grpMessage.Controls.Add(Me.optFF)
-        Me.grpMessage.Controls.Add(Me.RadioOption20)
+        Me.grpMessage.Controls.Add(Me.opt20)
         Me.grpMessage.Controls.Add(Me.opt73)
-        Me.grpMessage.Controls.Add(Me.RadioOption61)
-        Me.grpMessage.Controls.Add(Me.RadioOption53)
-        Me.grpMessage.Controls.Add(Me.RadioOption52)
-        Me.grpMessage.Controls.Add(Me.RadioOption12)
+        Me.grpMessage.Controls.Add(Me.opt61)
+        Me.grpMessage.Controls.Add(Me.opt53)
+        Me.grpMessage.Controls.Add(Me.opt52)
+        Me.grpMessage.Controls.Add(Me.opt12)
         Me.grpMessage.Controls.Add(Me.opt72)
         Me.grpMessage.Controls.Add(Me.opt6F)
         Me.grpMessage.Controls.Add(Me.optFE)
-        Me.grpMessage.Controls.Add(Me.RadioOption67)
-        Me.grpMessage.Controls.Add(Me.RadioOption47)
+        Me.grpMessage.Controls.Add(Me.opt67)
+        Me.grpMessage.Controls.Add(Me.opt47)
         Me.grpMessage.Controls.Add(Me.opt5F)
-        Me.grpMessage.Controls.Add(Me.RadioOption62)
-        Me.grpMessage.Controls.Add(Me.RadioOption57)
-        Me.grpMessage.Controls.Add(Me.RadioOption56)
-        Me.grpMessage.Controls.Add(Me.RadioOption42)
+        Me.grpMessage.Controls.Add(Me.opt62)
+        Me.grpMessage.Controls.Add(Me.opt57)
+        Me.grpMessage.Controls.Add(Me.opt56)
+        Me.grpMessage.Controls.Add(Me.opt42)
         Me.grpMessage.Controls.Add(Me.opt2E)
         Me.grpMessage.Controls.Add(Me.opt6C)
-        Me.grpMessage.Controls.Add(Me.RadioOption66)
-        Me.grpMessage.Controls.Add(Me.RadioOption23)
-        Me.grpMessage.Controls.Add(Me.RadioOption45)
+        Me.grpMessage.Controls.Add(Me.opt66)
+        Me.grpMessage.Controls.Add(Me.opt23)
+        Me.grpMessage.Controls.Add(Me.opt45)
         Me.grpMessage.Controls.Add(Me.opt5C)
-        Me.grpMessage.Controls.Add(Me.RadioOption58)
-        Me.grpMessage.Controls.Add(Me.RadioOption49)
+        Me.grpMessage.Controls.Add(Me.opt58)
+        Me.grpMessage.Controls.Add(Me.opt49)
         Me.grpMessage.Controls.Add(Me.opt2F)
         Me.grpMessage.Controls.Add(Me.opt6B)
-        Me.grpMessage.Controls.Add(Me.RadioOption68)
-        Me.grpMessage.Controls.Add(Me.RadioOption31)
-        Me.grpMessage.Controls.Add(Me.RadioOption46)
+        Me.grpMessage.Controls.Add(Me.opt68)
+        Me.grpMessage.Controls.Add(Me.opt31)
+        Me.grpMessage.Controls.Add(Me.opt46)
         Me.grpMessage.Controls.Add(Me.opt5B)
-        Me.grpMessage.Controls.Add(Me.RadioOption59)
-        Me.grpMessage.Controls.Add(Me.RadioOption48)
+        Me.grpMessage.Controls.Add(Me.opt59)
+        Me.grpMessage.Controls.Add(Me.opt48)
         Me.grpMessage.Controls.Add(Me.opt5A)
-        Me.grpMessage.Controls.Add(Me.RadioOption30)
-        Me.grpMessage.Controls.Add(Me.RadioOption69)
+        Me.grpMessage.Controls.Add(Me.opt30)
+        Me.grpMessage.Controls.Add(Me.opt69)
         Me.grpMessage.Controls.Add(Me.opt6E)
-        Me.grpMessage.Controls.Add(Me.RadioOption33)
+        Me.grpMessage.Controls.Add(Me.opt33)
         Me.grpMessage.Controls.Add(Me.opt4D)
         Me.grpMessage.Controls.Add(Me.opt6A)
         Me.grpMessage.Controls.Add(Me.opt6D)
