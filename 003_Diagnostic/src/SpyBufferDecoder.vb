@@ -63,24 +63,24 @@ Module SpyBufferDecoder
                                 If Repeats <> -1 Then
                                     If LastRepeat = False Then Repeats = Repeats + 1
                                     LastRepeat = False
-                                    strTmp = strTmp & LMsg(3) & " (" & Format(Repeats) & ")"
+                                    strTmp = strTmp & LMsg(LMsgNum.LMSG_NOMESSAGE) & " (" & Format(Repeats) & ")"
                                 Else
-                                    strTmp = strTmp & LMsg(3)
+                                    strTmp = strTmp & LMsg(LMsgNum.LMSG_NOMESSAGE)
                                 End If
                                 ' The count wraps from 16 back to 0.
                                 If Repeats >= 16 Then Repeats = 0
                             Else
                                 c = Color.Black
-                                strTmp = strTmp & LMsg(67)
+                                strTmp = strTmp & LMsg(LMsgNum.LMSG_UNKNOWN)
                             End If
                         Case &H10, &H12, &H13
                             If frm.chkDFCPCommand.Checked = False Then GoTo NextFrame
                             c = Color.DarkGreen
-                            strTmp = strTmp & LMsg(4) & Format(Value)
+                            strTmp = strTmp & LMsg(LMsgNum.LMSG_COMMAND) & Format(Value)
                         Case &H20
                             If frm.chkDFCPTX3.Checked = False Then GoTo NextFrame
                             c = Color.Red
-                            strTmp = strTmp & LMsg(7) & Format(Value)
+                            strTmp = strTmp & LMsg(LMsgNum.LMSG_INPUTVARIATON) & Format(Value)
                         Case &H23
                             If frm.chkDFCPSelfPolling.Checked = False Then GoTo NextFrame
                             ' For example, Value 0x25 (37) gives Repeats (36 \ 16) + 1 = 3 and a
@@ -88,7 +88,7 @@ Module SpyBufferDecoder
                             ' before the division and gives 1 and 1000.
                             Repeats = ((Value - 1) \ 16) + 1
                             c = Color.Blue
-                            strTmp = strTmp & LMsg(8) & Format(Value) & " (" & Format(Repeats) & " - " & Format(1250 + 250 * (((Value - 1)) Mod 16)) & ")"
+                            strTmp = strTmp & LMsg(LMsgNum.LMSG_SELFPOLLING) & Format(Value) & " (" & Format(Repeats) & " - " & Format(1250 + 250 * (((Value - 1)) Mod 16)) & ")"
                             ' A low nibble of 0 makes the next empty frame add one at once.
                             If (Value And &HF) <> 0 Then LastRepeat = True Else LastRepeat = False
                         Case &H2E
@@ -97,104 +97,104 @@ Module SpyBufferDecoder
                             ' Date and time frames decode b4 and b5 rather than Value, and the
                             ' outputs are printed in the order d, t, m.
                             DecodeDate(SpyBuffer(i + 4), SpyBuffer(i + 5), d, t, m)
-                            strTmp = strTmp & LMsg(10) & RightStr("00" + Format(d), 2) & "/" & RightStr("00" + Format(t), 2) & "/" & RightStr("00" + Format(m), 2)
+                            strTmp = strTmp & LMsg(LMsgNum.LMSG_DATE) & RightStr("00" + Format(d), 2) & "/" & RightStr("00" + Format(t), 2) & "/" & RightStr("00" + Format(m), 2)
                         Case &H2F
                             If frm.chkDFCPClock.Checked = False Then GoTo NextFrame
                             c = Color.Black
                             DecodeTime(SpyBuffer(i + 4), SpyBuffer(i + 5), d, m, t)
-                            strTmp = strTmp & LMsg(9)
+                            strTmp = strTmp & LMsg(LMsgNum.LMSG_TIME)
                             ' A d of 0 to 6 selects LMsg(68) to LMsg(74), and any other value adds
                             ' no text.
                             Select Case d
                                 Case 0
-                                    strTmp = strTmp & LMsg(68)
+                                    strTmp = strTmp & LMsg(LMsgNum.LMSG_MONDAY)
                                 Case 1
-                                    strTmp = strTmp & LMsg(69)
+                                    strTmp = strTmp & LMsg(LMsgNum.LMSG_TUESDAY)
                                 Case 2
-                                    strTmp = strTmp & LMsg(70)
+                                    strTmp = strTmp & LMsg(LMsgNum.LMSG_WEDNESDAY)
                                 Case 3
-                                    strTmp = strTmp & LMsg(71)
+                                    strTmp = strTmp & LMsg(LMsgNum.LMSG_THURSDAY)
                                 Case 4
-                                    strTmp = strTmp & LMsg(72)
+                                    strTmp = strTmp & LMsg(LMsgNum.LMSG_FRIDAY)
                                 Case 5
-                                    strTmp = strTmp & LMsg(73)
+                                    strTmp = strTmp & LMsg(LMsgNum.LMSG_SATURDAY)
                                 Case 6
-                                    strTmp = strTmp & LMsg(74)
+                                    strTmp = strTmp & LMsg(LMsgNum.LMSG_SUNDAY)
                             End Select
                             strTmp = strTmp & ":" & RightStr("00" + Format(m), 2) & ":" & RightStr("00" + Format(t), 2)
                         Case &H30
                             If frm.chkDFCPPolling.Checked = False Then GoTo NextFrame
                             Repeats = 0
                             c = Color.Magenta
-                            strTmp = strTmp & LMsg(11) & Format(Value)
+                            strTmp = strTmp & LMsg(LMsgNum.LMSG_POLLINGIN) & Format(Value)
                         Case &H31
                             If frm.chkDFCPPolling.Checked = False Then GoTo NextFrame
                             Repeats = 0
                             c = Color.Magenta
-                            strTmp = strTmp & LMsg(12) & Format(Value)
+                            strTmp = strTmp & LMsg(LMsgNum.LMSG_POLLINGOUT) & Format(Value)
                         Case &H33
                             If frm.chkDFCPPolling.Checked = False Then GoTo NextFrame
                             c = Color.Magenta
                             ' This takes the high nibble minus 4 and keeps it in 0 to 15 with And
                             ' 15, so 0x53 gives 1 and 0x33 gives 15.
-                            strTmp = strTmp & LMsg(13) & Format(((Value \ 16) - 4) And 15)
+                            strTmp = strTmp & LMsg(LMsgNum.LMSG_POLLINGDFCC) & Format(((Value \ 16) - 4) And 15)
                         Case &H42
                             If frm.chkDFCPMemory.Checked = False Then GoTo NextFrame
                             Repeats = 0
                             c = Color.DarkBlue
                             ' This takes the high nibble minus 2, wrapped to 0 to 15, so 0x23
                             ' gives 0 and 0x13 gives 15.
-                            strTmp = strTmp & LMsg(14) & Format(((Value \ 16) - 2) And 15)
+                            strTmp = strTmp & LMsg(LMsgNum.LMSG_DFCKXMEMORYREAD) & Format(((Value \ 16) - 2) And 15)
                         Case &H45
                             If frm.chkDFCPMemory.Checked = False Then GoTo NextFrame
                             Repeats = 0
                             c = Color.DarkBlue
-                            strTmp = strTmp & LMsg(15) & Format(((Value \ 16) - 2) And 15)
+                            strTmp = strTmp & LMsg(LMsgNum.LMSG_DFCKXMEMORYWRITE) & Format(((Value \ 16) - 2) And 15)
                         Case &H46
                             If frm.chkDFCPMemory.Checked = False Then GoTo NextFrame
                             Repeats = 0
                             c = Color.DarkBlue
-                            strTmp = strTmp & LMsg(16) & Format(Value)
+                            strTmp = strTmp & LMsg(LMsgNum.LMSG_INXMEMORYREAD) & Format(Value)
                         Case &H47
                             If frm.chkDFCPMemory.Checked = False Then GoTo NextFrame
                             Repeats = 0
                             c = Color.DarkBlue
-                            strTmp = strTmp & LMsg(17) & Format(Value)
+                            strTmp = strTmp & LMsg(LMsgNum.LMSG_INXMEMORYWRITE) & Format(Value)
                         Case &H48
                             If frm.chkDFCPMemory.Checked = False Then GoTo NextFrame
                             Repeats = 0
                             c = Color.DarkBlue
-                            strTmp = strTmp & LMsg(18) & Format(Value)
+                            strTmp = strTmp & LMsg(LMsgNum.LMSG_OUTXMEMORYREAD) & Format(Value)
                         Case &H49
                             If frm.chkDFCPMemory.Checked = False Then GoTo NextFrame
                             Repeats = 0
                             c = Color.DarkBlue
-                            strTmp = strTmp & LMsg(19) & Format(Value)
+                            strTmp = strTmp & LMsg(LMsgNum.LMSG_OUTXMEMORYWRITE) & Format(Value)
                         Case &H4C
                             If frm.chkDFCPMemory.Checked = False Then GoTo NextFrame
                             Repeats = 0
                             c = Color.DarkBlue
-                            strTmp = strTmp & LMsg(20) & Format(((Value \ 16) And 15))
+                            strTmp = strTmp & LMsg(LMsgNum.LMSG_DFCLXMEMORYREAD) & Format(((Value \ 16) And 15))
                         Case &H4D
                             If frm.chkDFCPMemory.Checked = False Then GoTo NextFrame
                             Repeats = 0
                             c = Color.DarkBlue
-                            strTmp = strTmp & LMsg(21) & Format(((Value \ 16) And 15))
+                            strTmp = strTmp & LMsg(LMsgNum.LMSG_DFCLXMEMORYWRITE) & Format(((Value \ 16) And 15))
                         Case &H50, &H60
                             If frm.chkDFCPMemory.Checked = False Then GoTo NextFrame
                             Repeats = 0
                             c = Color.DarkBlue
-                            strTmp = strTmp & LMsg(38) & Format(Value)
+                            strTmp = strTmp & LMsg(LMsgNum.LMSG_INMEMORYREAD) & Format(Value)
                         Case &H51, &H61
                             If frm.chkDFCPMemory.Checked = False Then GoTo NextFrame
                             Repeats = 0
                             c = Color.DarkBlue
-                            strTmp = strTmp & LMsg(39) & Format(Value)
+                            strTmp = strTmp & LMsg(LMsgNum.LMSG_OUTMEMORYREAD) & Format(Value)
                         Case &H52, &H62
                             If frm.chkDFCPMemory.Checked = False Then GoTo NextFrame
                             Repeats = 0
                             c = Color.DarkBlue
-                            strTmp = strTmp & LMsg(40) & Format(((Value \ 16) - 2) And 15)
+                            strTmp = strTmp & LMsg(LMsgNum.LMSG_DFCKMEMORYREAD) & Format(((Value \ 16) - 2) And 15)
                         Case &H53, &H63
                             If frm.chkDFCPMemory.Checked = False Then GoTo NextFrame
                             Repeats = 0
@@ -203,12 +203,12 @@ Module SpyBufferDecoder
                             ' (0x53) to 9 (0xD3), and any other b3 prints as unknown in black.
                             Select Case b3
                                 Case &H33
-                                    strTmp = strTmp & LMsg(41)
+                                    strTmp = strTmp & LMsg(LMsgNum.LMSG_DFSCMEMORYREAD)
                                 Case &H53 To &HD3
-                                    strTmp = strTmp & LMsg(42) & Format(((Value \ 16) - 4) And 15)
+                                    strTmp = strTmp & LMsg(LMsgNum.LMSG_DFCCMEMORYREAD) & Format(((Value \ 16) - 4) And 15)
                                 Case Else
                                     c = Color.Black
-                                    strTmp = strTmp & LMsg(67)
+                                    strTmp = strTmp & LMsg(LMsgNum.LMSG_UNKNOWN)
                             End Select
                         Case &H54, &H64
                             If frm.chkDFCPMemory.Checked = False Then GoTo NextFrame
@@ -216,166 +216,166 @@ Module SpyBufferDecoder
                             c = Color.DarkBlue
                             Select Case b3
                                 Case &H33
-                                    strTmp = strTmp & LMsg(44)
+                                    strTmp = strTmp & LMsg(LMsgNum.LMSG_DFSCMEMORYWRITE)
                                 Case &H53 To &HD3
-                                    strTmp = strTmp & LMsg(43) & Format(((Value \ 16) - 4) And 15)
+                                    strTmp = strTmp & LMsg(LMsgNum.LMSG_DFCCMEMORYWRITE) & Format(((Value \ 16) - 4) And 15)
                                 Case Else
                                     c = Color.Black
-                                    strTmp = strTmp & LMsg(67)
+                                    strTmp = strTmp & LMsg(LMsgNum.LMSG_UNKNOWN)
                             End Select
                         Case &H55, &H65
                             If frm.chkDFCPMemory.Checked = False Then GoTo NextFrame
                             Repeats = 0
                             c = Color.DarkBlue
-                            strTmp = strTmp & LMsg(45) & Format(((Value \ 16) - 2) And 15)
+                            strTmp = strTmp & LMsg(LMsgNum.LMSG_DFCKMEMORYWRITE) & Format(((Value \ 16) - 2) And 15)
                         Case &H56, &H58, &H66
                             If frm.chkDFCPMemory.Checked = False Then GoTo NextFrame
                             Repeats = 0
                             c = Color.DarkBlue
-                            strTmp = strTmp & LMsg(46) & Format(Value)
+                            strTmp = strTmp & LMsg(LMsgNum.LMSG_INMEMORYWRITE) & Format(Value)
                         Case &H57, &H59, &H67
                             If frm.chkDFCPMemory.Checked = False Then GoTo NextFrame
                             Repeats = 0
                             c = Color.DarkBlue
-                            strTmp = strTmp & LMsg(47) & Format(Value)
+                            strTmp = strTmp & LMsg(LMsgNum.LMSG_OUTMEMORYWRITE) & Format(Value)
                         Case &H5A
                             If frm.chkDFCPMemory.Checked = False Then GoTo NextFrame
                             Repeats = 0
                             c = Color.DarkBlue
-                            strTmp = strTmp & LMsg(32) & Format(Value)
+                            strTmp = strTmp & LMsg(LMsgNum.LMSG_INRAM18MEMORYREAD) & Format(Value)
                         Case &H5B
                             If frm.chkDFCPMemory.Checked = False Then GoTo NextFrame
                             Repeats = 0
                             c = Color.DarkBlue
-                            strTmp = strTmp & LMsg(33) & Format(Value)
+                            strTmp = strTmp & LMsg(LMsgNum.LMSG_INRAM18MEMORYWRITE) & Format(Value)
                         Case &H5E
                             If frm.chkDFCPMemory.Checked = False Then GoTo NextFrame
                             Repeats = 0
                             c = Color.DarkBlue
-                            strTmp = strTmp & LMsg(36) & Format(Value)
+                            strTmp = strTmp & LMsg(LMsgNum.LMSG_OUTRAM18MEMORYREAD) & Format(Value)
                         Case &H5F
                             If frm.chkDFCPMemory.Checked = False Then GoTo NextFrame
                             Repeats = 0
                             c = Color.DarkBlue
-                            strTmp = strTmp & LMsg(37) & Format(Value)
+                            strTmp = strTmp & LMsg(LMsgNum.LMSG_OUTRAM18MEMORYWRITE) & Format(Value)
                         Case &H68
                             If frm.chkDFCPClock.Checked = False Then GoTo NextFrame
                             Repeats = 0
                             c = Color.Red
-                            strTmp = strTmp & LMsg(48)
+                            strTmp = strTmp & LMsg(LMsgNum.LMSG_DATEREAD)
                         Case &H69
                             If frm.chkDFCPClock.Checked = False Then GoTo NextFrame
                             Repeats = 0
                             c = Color.Red
-                            strTmp = strTmp & LMsg(49)
+                            strTmp = strTmp & LMsg(LMsgNum.LMSG_DATEWRITE)
                         Case &H6A
                             If frm.chkDFCPClock.Checked = False Then GoTo NextFrame
                             Repeats = 0
                             c = Color.Red
-                            strTmp = strTmp & LMsg(50)
+                            strTmp = strTmp & LMsg(LMsgNum.LMSG_TIMEREAD)
                         Case &H6B
                             If frm.chkDFCPClock.Checked = False Then GoTo NextFrame
                             Repeats = 0
                             c = Color.Red
-                            strTmp = strTmp & LMsg(51)
+                            strTmp = strTmp & LMsg(LMsgNum.LMSG_TIMEWRITE)
                         Case &H5C, &H6C
                             If frm.chkDFCPMemory.Checked = False Then GoTo NextFrame
                             Repeats = 0
                             c = Color.DarkBlue
-                            strTmp = strTmp & LMsg(52) & Format(((Value \ 16)) And 15)
+                            strTmp = strTmp & LMsg(LMsgNum.LMSG_DFCLMEMORYREAD) & Format(((Value \ 16)) And 15)
                         Case &H5D, &H6D
                             If frm.chkDFCPMemory.Checked = False Then GoTo NextFrame
                             Repeats = 0
                             c = Color.DarkBlue
-                            strTmp = strTmp & LMsg(53) & Format(((Value \ 16)) And 15)
+                            strTmp = strTmp & LMsg(LMsgNum.LMSG_DFCLMEMORYWRITE) & Format(((Value \ 16)) And 15)
                         Case &H6E
                             If frm.chkDFCPID.Checked = False Then GoTo NextFrame
                             Repeats = 0
                             c = Color.Cyan
-                            strTmp = strTmp & LMsg(54) & Format(Value)
+                            strTmp = strTmp & LMsg(LMsgNum.LMSG_INID) & Format(Value)
                         Case &H6F
                             If frm.chkDFCPID.Checked = False Then GoTo NextFrame
                             Repeats = 0
                             c = Color.Cyan
-                            strTmp = strTmp & LMsg(55) & Format(Value)
+                            strTmp = strTmp & LMsg(LMsgNum.LMSG_OUTID) & Format(Value)
                         Case &H70
                             If frm.chkDFCPBoot.Checked = False Then GoTo NextFrame
                             Repeats = 0
                             c = Color.DarkBlue
-                            strTmp = strTmp & LMsg(56)
+                            strTmp = strTmp & LMsg(LMsgNum.LMSG_INBOOT)
                         Case &H71
                             If frm.chkDFCPBoot.Checked = False Then GoTo NextFrame
                             Repeats = 0
                             c = Color.DarkBlue
-                            strTmp = strTmp & LMsg(57)
+                            strTmp = strTmp & LMsg(LMsgNum.LMSG_OUTBOOT)
                         Case &H72
                             If frm.chkDFCPBoot.Checked = False Then GoTo NextFrame
                             Repeats = 0
                             c = Color.DarkBlue
-                            strTmp = strTmp & LMsg(58) & Format(((Value \ 16) - 2) And 15)
+                            strTmp = strTmp & LMsg(LMsgNum.LMSG_DFCKBOOT) & Format(((Value \ 16) - 2) And 15)
                         Case &H73
                             If frm.chkDFCPBoot.Checked = False Then GoTo NextFrame
                             Repeats = 0
                             c = Color.DarkBlue
                             Select Case b3
                                 Case &H33
-                                    strTmp = strTmp & LMsg(59)
+                                    strTmp = strTmp & LMsg(LMsgNum.LMSG_DFSCBOOT)
                                 Case &H53 To &HD3
-                                    strTmp = strTmp & LMsg(60) & Format(((Value \ 16) - 4) And 15)
+                                    strTmp = strTmp & LMsg(LMsgNum.LMSG_DFCCBOOT) & Format(((Value \ 16) - 4) And 15)
                                 Case Else
                                     c = Color.Black
-                                    strTmp = strTmp & LMsg(67)
+                                    strTmp = strTmp & LMsg(LMsgNum.LMSG_UNKNOWN)
                             End Select
                         Case &H74
                             If frm.chkDFCPBoot.Checked = False Then GoTo NextFrame
                             Repeats = 0
                             c = Color.DarkBlue
-                            strTmp = strTmp & LMsg(61) & Format(((Value \ 16)) And 15)
+                            strTmp = strTmp & LMsg(LMsgNum.LMSG_DFCLBOOT) & Format(((Value \ 16)) And 15)
                         ' Acknowledgements leave Repeats as it is, so they do not break a running
                         ' empty-frame count.
                         Case &HB0, &HB1, &HB3, &HC2, &HC6, &HC8, &HCC, &HD0, &HD1, &HD2, &HD3, &HDA, &HDC, &HDE, &HE0, &HE1, &HE2, &HE3, &HE8, &HEA, &HEC, &HEE, &HEF
                             If frm.chkDFCPAcknowledge.Checked = False Then GoTo NextFrame
                             c = Color.Black
-                            strTmp = strTmp & LMsg(62)
+                            strTmp = strTmp & LMsg(LMsgNum.LMSG_ACKNOWLEDGE)
                         Case &HF0, &HF3
                             If frm.chkDFCPProgram.Checked = False Then GoTo NextFrame
                             Repeats = 0
                             c = Color.Brown
                             ' For this kind b4 replaces b3 as the shown number.
                             Value = SpyBuffer(i + 4)
-                            strTmp = strTmp & LMsg(63) & Format(Value)
+                            strTmp = strTmp & LMsg(LMsgNum.LMSG_ADDRESSPROGRAMMMING) & Format(Value)
                         Case &HF8
                             ' 0xF8, 0xF9, 0xFA and 0xFC have no check box and always appear.
                             Repeats = 0
                             c = Color.Orange
-                            strTmp = strTmp & LMsg(77)
+                            strTmp = strTmp & LMsg(LMsgNum.LMSG_SERIALNUMBERDRQ)
                         Case &HF9
                             Repeats = 0
                             c = Color.DarkGray
-                            strTmp = strTmp & LMsg(78)
+                            strTmp = strTmp & LMsg(LMsgNum.LMSG_SERIALNUMBERACK)
                         Case &HFA
                             Repeats = 0
                             c = Color.Brown
-                            strTmp = strTmp & LMsg(79)
+                            strTmp = strTmp & LMsg(LMsgNum.LMSG_SERIALNUMBERSET)
                         Case &HFC
                             Repeats = 0
                             c = Color.Red
-                            strTmp = strTmp & LMsg(80)
+                            strTmp = strTmp & LMsg(LMsgNum.LMSG_ADDRESSRESET)
                         Case &HFE
                             If frm.chkDFCPReset.Checked = False Then GoTo NextFrame
                             Repeats = 0
                             c = Color.Yellow
-                            strTmp = strTmp & LMsg(65) & Format(Value)
+                            strTmp = strTmp & LMsg(LMsgNum.LMSG_INRESET) & Format(Value)
                         Case &HFF
                             If frm.chkDFCPReset.Checked = False Then GoTo NextFrame
                             Repeats = 0
                             c = Color.Yellow
-                            strTmp = strTmp & LMsg(66) & Format(Value)
+                            strTmp = strTmp & LMsg(LMsgNum.LMSG_OUTRESET) & Format(Value)
                         ' Unknown commands are always shown, whatever the check boxes say.
                         Case Else
                             Repeats = 0
                             c = Color.Black
-                            strTmp = strTmp & LMsg(67)
+                            strTmp = strTmp & LMsg(LMsgNum.LMSG_UNKNOWN)
                     End Select
 
                     ' Moving the caret to the end and setting SelectionColor before SelectedText

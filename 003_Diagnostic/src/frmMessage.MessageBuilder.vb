@@ -319,13 +319,13 @@ Partial Public Class frmMessage
     Private Sub frmMessage_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         cmbDOW.Items.Clear()
-        cmbDOW.Items.Add(LMsg(68))
-        cmbDOW.Items.Add(LMsg(69))
-        cmbDOW.Items.Add(LMsg(70))
-        cmbDOW.Items.Add(LMsg(71))
-        cmbDOW.Items.Add(LMsg(72))
-        cmbDOW.Items.Add(LMsg(73))
-        cmbDOW.Items.Add(LMsg(74))
+        cmbDOW.Items.Add(LMsg(LMsgNum.LMSG_MONDAY))
+        cmbDOW.Items.Add(LMsg(LMsgNum.LMSG_TUESDAY))
+        cmbDOW.Items.Add(LMsg(LMsgNum.LMSG_WEDNESDAY))
+        cmbDOW.Items.Add(LMsg(LMsgNum.LMSG_THURSDAY))
+        cmbDOW.Items.Add(LMsg(LMsgNum.LMSG_FRIDAY))
+        cmbDOW.Items.Add(LMsg(LMsgNum.LMSG_SATURDAY))
+        cmbDOW.Items.Add(LMsg(LMsgNum.LMSG_SUNDAY))
         ' Selecting the first entry keeps SelectedIndex from being -1, which would encode day 0 in
         ' the time commands.
         cmbDOW.SelectedIndex = 0
