@@ -87,19 +87,19 @@ Partial Module modBuild
             j = Fix(Val_(ExtractCON))
             Select Case j
             Case 1
-                ExtractCON = LMsg(8) & RightStr(ExtractCON, Len(ExtractCON) - i + 1)
+                ExtractCON = LMsg(LMsgNum.LMSG_MON) & RightStr(ExtractCON, Len(ExtractCON) - i + 1)
             Case 2
-                ExtractCON = LMsg(9) & RightStr(ExtractCON, Len(ExtractCON) - i + 1)
+                ExtractCON = LMsg(LMsgNum.LMSG_TUE) & RightStr(ExtractCON, Len(ExtractCON) - i + 1)
             Case 3
-                ExtractCON = LMsg(10) & RightStr(ExtractCON, Len(ExtractCON) - i + 1)
+                ExtractCON = LMsg(LMsgNum.LMSG_WED) & RightStr(ExtractCON, Len(ExtractCON) - i + 1)
             Case 4
-                ExtractCON = LMsg(11) & RightStr(ExtractCON, Len(ExtractCON) - i + 1)
+                ExtractCON = LMsg(LMsgNum.LMSG_THU) & RightStr(ExtractCON, Len(ExtractCON) - i + 1)
             Case 5
-                ExtractCON = LMsg(12) & RightStr(ExtractCON, Len(ExtractCON) - i + 1)
+                ExtractCON = LMsg(LMsgNum.LMSG_FRI) & RightStr(ExtractCON, Len(ExtractCON) - i + 1)
             Case 6
-                ExtractCON = LMsg(13) & RightStr(ExtractCON, Len(ExtractCON) - i + 1)
+                ExtractCON = LMsg(LMsgNum.LMSG_SAT) & RightStr(ExtractCON, Len(ExtractCON) - i + 1)
             Case 7
-                ExtractCON = LMsg(14) & RightStr(ExtractCON, Len(ExtractCON) - i + 1)
+                ExtractCON = LMsg(LMsgNum.LMSG_SUN) & RightStr(ExtractCON, Len(ExtractCON) - i + 1)
             End Select
         End If
     End Function
@@ -119,19 +119,19 @@ Partial Module modBuild
             j = Fix(Val_(ExtractCOFF))
             Select Case j
             Case 1
-                ExtractCOFF = LMsg(8) & RightStr(ExtractCOFF, Len(ExtractCOFF) - i + 1)
+                ExtractCOFF = LMsg(LMsgNum.LMSG_MON) & RightStr(ExtractCOFF, Len(ExtractCOFF) - i + 1)
             Case 2
-                ExtractCOFF = LMsg(9) & RightStr(ExtractCOFF, Len(ExtractCOFF) - i + 1)
+                ExtractCOFF = LMsg(LMsgNum.LMSG_TUE) & RightStr(ExtractCOFF, Len(ExtractCOFF) - i + 1)
             Case 3
-                ExtractCOFF = LMsg(10) & RightStr(ExtractCOFF, Len(ExtractCOFF) - i + 1)
+                ExtractCOFF = LMsg(LMsgNum.LMSG_WED) & RightStr(ExtractCOFF, Len(ExtractCOFF) - i + 1)
             Case 4
-                ExtractCOFF = LMsg(11) & RightStr(ExtractCOFF, Len(ExtractCOFF) - i + 1)
+                ExtractCOFF = LMsg(LMsgNum.LMSG_THU) & RightStr(ExtractCOFF, Len(ExtractCOFF) - i + 1)
             Case 5
-                ExtractCOFF = LMsg(12) & RightStr(ExtractCOFF, Len(ExtractCOFF) - i + 1)
+                ExtractCOFF = LMsg(LMsgNum.LMSG_FRI) & RightStr(ExtractCOFF, Len(ExtractCOFF) - i + 1)
             Case 6
-                ExtractCOFF = LMsg(13) & RightStr(ExtractCOFF, Len(ExtractCOFF) - i + 1)
+                ExtractCOFF = LMsg(LMsgNum.LMSG_SAT) & RightStr(ExtractCOFF, Len(ExtractCOFF) - i + 1)
             Case 7
-                ExtractCOFF = LMsg(14) & RightStr(ExtractCOFF, Len(ExtractCOFF) - i + 1)
+                ExtractCOFF = LMsg(LMsgNum.LMSG_SUN) & RightStr(ExtractCOFF, Len(ExtractCOFF) - i + 1)
             End Select
         End If
 

@@ -9,7 +9,7 @@ Module modCompiler
         Dim Sr As StreamReader
 
         ' CompilerOutput is reset on every call and returned as the whole log.
-        CompilerOutput = LMsg(1) + FileName + vbCrLf
+        CompilerOutput = LMsg(LMsgNum.LMSG_COMPILING) + FileName + vbCrLf
         If DefRef.Exists = True Then
             Call InitMaps()
             Section = "[ME]"
@@ -127,11 +127,11 @@ Module modCompiler
                 If ErrorCounter = 0 Then Call BuildEEPROM()
                 ShowEqu = Res
 
-                CompilerOutput = CompilerOutput + LMsg(6) + Format(ErrorCounter, "") + vbCrLf
-                CompilerOutput = CompilerOutput + LMsg(7) + Format(WarningCounter, "") + vbCrLf
+                CompilerOutput = CompilerOutput + LMsg(LMsgNum.LMSG_TOTALERRORS) + Format(ErrorCounter, "") + vbCrLf
+                CompilerOutput = CompilerOutput + LMsg(LMsgNum.LMSG_TOTALWARNINGS) + Format(WarningCounter, "") + vbCrLf
             End If
         Else
-            Call WriteError(LMsg(2), False)
+            Call WriteError(LMsg(LMsgNum.LMSG_FILEERROR), False)
         End If
 
         CompileFile = CompilerOutput
@@ -902,7 +902,7 @@ abort:
 
         Res = ""
         Res = Res + "//////////////////////////////////////////////////////////////////////" + vbCrLf
-        Res = Res + "// " + LMsg(15) + vbCrLf
+        Res = Res + "// " + LMsg(LMsgNum.LMSG_USEDINPUT) + vbCrLf
         Res = Res + "//////////////////////////////////////////////////////////////////////" + vbCrLf
 
         For IdxA = LBound(UsedInp, 1) To UBound(UsedInp, 1)
@@ -1030,7 +1030,7 @@ abort:
         Next
 
         Res = Res + "//////////////////////////////////////////////////////////////////////" + vbCrLf
-        Res = Res + "// " + LMsg(16) + vbCrLf
+        Res = Res + "// " + LMsg(LMsgNum.LMSG_USEDOUTPUT) + vbCrLf
         Res = Res + "//////////////////////////////////////////////////////////////////////" + vbCrLf
 
         For IdxA = LBound(UsedOut, 1) To UBound(UsedOut, 1)
@@ -1130,7 +1130,7 @@ abort:
         Next
 
         Res = Res + "//////////////////////////////////////////////////////////////////////" + vbCrLf
-        Res = Res + "// " + LMsg(17) + vbCrLf
+        Res = Res + "// " + LMsg(LMsgNum.LMSG_USEDVIRTUAL) + vbCrLf
         Res = Res + "//////////////////////////////////////////////////////////////////////" + vbCrLf
 
         For IdxA = LBound(VInfo, 1) To UBound(VInfo, 1)

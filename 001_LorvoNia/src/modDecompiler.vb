@@ -66,43 +66,43 @@ Partial Module modDecompiler
                                 ' And binds looser than the arithmetic, so this reads ((i - 1)
                                 ' And &HFC) + 2. For i = 6 it gives 4 + 2 = 6, and the three
                                 ' lines name addresses 6, 7 and 8 of the group 5..8.
-                                s += LMsg(18) & LMsg(20) & Format((i - 1 And &HFC) + 2, "") & ": " & id(Code, Version) & vbCrLf
-                                s += LMsg(18) & LMsg(20) & Format((i - 1 And &HFC) + 3, "") & ": " & id(Code, Version) & vbCrLf
-                                s += LMsg(18) & LMsg(20) & Format((i - 1 And &HFC) + 4, "") & ": " & id(Code, Version) & vbCrLf
+                                s += LMsg(LMsgNum.LMSG_COMMENT) & LMsg(LMsgNum.LMSG_MODULEV) & Format((i - 1 And &HFC) + 2, "") & ": " & id(Code, Version) & vbCrLf
+                                s += LMsg(LMsgNum.LMSG_COMMENT) & LMsg(LMsgNum.LMSG_MODULEV) & Format((i - 1 And &HFC) + 3, "") & ": " & id(Code, Version) & vbCrLf
+                                s += LMsg(LMsgNum.LMSG_COMMENT) & LMsg(LMsgNum.LMSG_MODULEV) & Format((i - 1 And &HFC) + 4, "") & ": " & id(Code, Version) & vbCrLf
                                 B = True
                             Case 133, 149
-                                s += LMsg(18) & LMsg(20) & Format((i - 1 And &HFC) + 3, "") & ": " & id(Code, Version) & vbCrLf
-                                s += LMsg(18) & LMsg(20) & Format((i - 1 And &HFC) + 4, "") & ": " & id(Code, Version) & vbCrLf
+                                s += LMsg(LMsgNum.LMSG_COMMENT) & LMsg(LMsgNum.LMSG_MODULEV) & Format((i - 1 And &HFC) + 3, "") & ": " & id(Code, Version) & vbCrLf
+                                s += LMsg(LMsgNum.LMSG_COMMENT) & LMsg(LMsgNum.LMSG_MODULEV) & Format((i - 1 And &HFC) + 4, "") & ": " & id(Code, Version) & vbCrLf
                                 B = True
                             Case 34, 66, 117, 82, 130, 19, 35, 51, 99, 67, 83, 243, 227, 36, 68, 52, 217, 57, &HA, &H4A, &HB3
-                                s += LMsg(18) & LMsg(19) & Format(i, "") & ": " & id(Code, Version) & vbCrLf
+                                s += LMsg(LMsgNum.LMSG_COMMENT) & LMsg(LMsgNum.LMSG_MODULEO) & Format(i, "") & ": " & id(Code, Version) & vbCrLf
                             ' 211 is &HD3. Its header is worded with the version text of code
                             ' &HE3.
                             Case 211
-                                s += LMsg(18) & LMsg(19) & Format(i, "") & ": " & id(&HE3, Version) & vbCrLf
+                                s += LMsg(LMsgNum.LMSG_COMMENT) & LMsg(LMsgNum.LMSG_MODULEO) & Format(i, "") & ": " & id(&HE3, Version) & vbCrLf
                             ' 159 is &H9F (DFCT), whose declaration spans five output
                             ' addresses, so five consecutive headers are written.
                             Case 159
-                                s += LMsg(18) & LMsg(19) & Format((i + 0), "") & ": " & id(Code, Version) & vbCrLf
-                                s += LMsg(18) & LMsg(19) & Format((i + 1), "") & ": " & id(Code, Version) & vbCrLf
-                                s += LMsg(18) & LMsg(19) & Format((i + 2), "") & ": " & id(Code, Version) & vbCrLf
-                                s += LMsg(18) & LMsg(19) & Format((i + 3), "") & ": " & id(Code, Version) & vbCrLf
-                                s += LMsg(18) & LMsg(19) & Format((i + 4), "") & ": " & id(Code, Version) & vbCrLf
+                                s += LMsg(LMsgNum.LMSG_COMMENT) & LMsg(LMsgNum.LMSG_MODULEO) & Format((i + 0), "") & ": " & id(Code, Version) & vbCrLf
+                                s += LMsg(LMsgNum.LMSG_COMMENT) & LMsg(LMsgNum.LMSG_MODULEO) & Format((i + 1), "") & ": " & id(Code, Version) & vbCrLf
+                                s += LMsg(LMsgNum.LMSG_COMMENT) & LMsg(LMsgNum.LMSG_MODULEO) & Format((i + 2), "") & ": " & id(Code, Version) & vbCrLf
+                                s += LMsg(LMsgNum.LMSG_COMMENT) & LMsg(LMsgNum.LMSG_MODULEO) & Format((i + 3), "") & ": " & id(Code, Version) & vbCrLf
+                                s += LMsg(LMsgNum.LMSG_COMMENT) & LMsg(LMsgNum.LMSG_MODULEO) & Format((i + 4), "") & ": " & id(Code, Version) & vbCrLf
                             ' 138 is &H8A (DFMB-C), which declares two output addresses.
                             Case 138
-                                s += LMsg(18) & LMsg(19) & Format((i + 0), "") & ": " & id(Code, Version) & vbCrLf
-                                s += LMsg(18) & LMsg(19) & Format((i + 1), "") & ": " & id(Code, Version) & vbCrLf
+                                s += LMsg(LMsgNum.LMSG_COMMENT) & LMsg(LMsgNum.LMSG_MODULEO) & Format((i + 0), "") & ": " & id(Code, Version) & vbCrLf
+                                s += LMsg(LMsgNum.LMSG_COMMENT) & LMsg(LMsgNum.LMSG_MODULEO) & Format((i + 1), "") & ": " & id(Code, Version) & vbCrLf
                             ' 89 is &H59 (DFTZ), which may carry outputs on four consecutive
                             ' addresses.
                             Case 89
-                                s += LMsg(18) & LMsg(19) & Format((i + 0), "") & ": " & id(Code, Version) & vbCrLf
-                                s += LMsg(18) & LMsg(19) & Format((i + 1), "") & ": " & id(Code, Version) & vbCrLf
-                                s += LMsg(18) & LMsg(19) & Format((i + 2), "") & ": " & id(Code, Version) & vbCrLf
-                                s += LMsg(18) & LMsg(19) & Format((i + 3), "") & ": " & id(Code, Version) & vbCrLf
+                                s += LMsg(LMsgNum.LMSG_COMMENT) & LMsg(LMsgNum.LMSG_MODULEO) & Format((i + 0), "") & ": " & id(Code, Version) & vbCrLf
+                                s += LMsg(LMsgNum.LMSG_COMMENT) & LMsg(LMsgNum.LMSG_MODULEO) & Format((i + 1), "") & ": " & id(Code, Version) & vbCrLf
+                                s += LMsg(LMsgNum.LMSG_COMMENT) & LMsg(LMsgNum.LMSG_MODULEO) & Format((i + 2), "") & ": " & id(Code, Version) & vbCrLf
+                                s += LMsg(LMsgNum.LMSG_COMMENT) & LMsg(LMsgNum.LMSG_MODULEO) & Format((i + 3), "") & ": " & id(Code, Version) & vbCrLf
                             ' An unrecognised code still gets a header, but without version
                             ' text.
                             Case Else
-                                s += LMsg(18) & LMsg(19) & Format(i, "") & vbCrLf
+                                s += LMsg(LMsgNum.LMSG_COMMENT) & LMsg(LMsgNum.LMSG_MODULEO) & Format(i, "") & vbCrLf
                         End Select
                         s += SEP_LINE & vbCrLf
                         A = True
@@ -909,7 +909,7 @@ Partial Module modDecompiler
                         Case &H8
                             bs += " & "
                         Case &H18
-                            Return LMsg(21)
+                            Return LMsg(LMsgNum.LMSG_DECOMPILERROR)
                         Case Else
                             ' The "0.0" pattern keeps one decimal: 0x00 0x32 is 50 steps,
                             ' written as 10.0.
@@ -980,7 +980,7 @@ Partial Module modDecompiler
                         Case &H20
                             bs += " & "
                         Case &H60
-                            Return LMsg(21)
+                            Return LMsg(LMsgNum.LMSG_DECOMPILERROR)
                         Case Else
                             Time1 = Format(((EquBin(Ptr + 1) * 256 + EquBin(Ptr + 2)) * 0.2), "0.0")
                             Time2 = Format(((EquBin(Ptr + 3) * 256 + EquBin(Ptr + 4)) * 0.2), "0.0")
@@ -1037,13 +1037,13 @@ Partial Module modDecompiler
                     ' text.
                     Select Case LO And &H18
                         Case &H10
-                            s = LMsg(21)
+                            s = LMsg(LMsgNum.LMSG_DECOMPILERROR)
                             Return s
                         Case &H8
                             bs += " & "
                             Continue Do
                         Case &H18
-                            s = LMsg(21)
+                            s = LMsg(LMsgNum.LMSG_DECOMPILERROR)
                             Return s
                         Case Else
                             bs += " & "
@@ -1061,13 +1061,13 @@ Partial Module modDecompiler
                     DoW1 = 1 + time \ 1440
                     If (DoW1 <= 7) And (DoW1 >= 1) Then
                         Select Case DoW1
-                            Case 1 : bs += LMsg(8)
-                            Case 2 : bs += LMsg(9)
-                            Case 3 : bs += LMsg(10)
-                            Case 4 : bs += LMsg(11)
-                            Case 5 : bs += LMsg(12)
-                            Case 6 : bs += LMsg(13)
-                            Case 7 : bs += LMsg(14)
+                            Case 1 : bs += LMsg(LMsgNum.LMSG_MON)
+                            Case 2 : bs += LMsg(LMsgNum.LMSG_TUE)
+                            Case 3 : bs += LMsg(LMsgNum.LMSG_WED)
+                            Case 4 : bs += LMsg(LMsgNum.LMSG_THU)
+                            Case 5 : bs += LMsg(LMsgNum.LMSG_FRI)
+                            Case 6 : bs += LMsg(LMsgNum.LMSG_SAT)
+                            Case 7 : bs += LMsg(LMsgNum.LMSG_SUN)
                         End Select
                     End If
                     bs += ":"
@@ -1080,13 +1080,13 @@ Partial Module modDecompiler
                     DoW2 = 1 + time \ 1440
                     If (DoW2 <= 7) And (DoW2 >= 1) Then
                         Select Case DoW2
-                            Case 1 : bs += LMsg(8)
-                            Case 2 : bs += LMsg(9)
-                            Case 3 : bs += LMsg(10)
-                            Case 4 : bs += LMsg(11)
-                            Case 5 : bs += LMsg(12)
-                            Case 6 : bs += LMsg(13)
-                            Case 7 : bs += LMsg(14)
+                            Case 1 : bs += LMsg(LMsgNum.LMSG_MON)
+                            Case 2 : bs += LMsg(LMsgNum.LMSG_TUE)
+                            Case 3 : bs += LMsg(LMsgNum.LMSG_WED)
+                            Case 4 : bs += LMsg(LMsgNum.LMSG_THU)
+                            Case 5 : bs += LMsg(LMsgNum.LMSG_FRI)
+                            Case 6 : bs += LMsg(LMsgNum.LMSG_SAT)
+                            Case 7 : bs += LMsg(LMsgNum.LMSG_SUN)
                         End Select
                     End If
                     bs += ":"
@@ -1125,13 +1125,13 @@ Partial Module modDecompiler
                     bs += Format((LO And &HF) + 1, "")
                     Select Case LO And &H60
                         Case &H40
-                            s = LMsg(21)
+                            s = LMsg(LMsgNum.LMSG_DECOMPILERROR)
                             Return s
                         Case &H20
                             bs += " & "
                             Continue Do
                         Case &H60
-                            s = LMsg(21)
+                            s = LMsg(LMsgNum.LMSG_DECOMPILERROR)
                             Return s
                         Case Else
                             bs += " & "
@@ -1146,13 +1146,13 @@ Partial Module modDecompiler
                     DoW1 = 1 + time \ 1440
                     If (DoW1 <= 7) And (DoW1 >= 1) Then
                         Select Case DoW1
-                            Case 1 : bs += LMsg(8)
-                            Case 2 : bs += LMsg(9)
-                            Case 3 : bs += LMsg(10)
-                            Case 4 : bs += LMsg(11)
-                            Case 5 : bs += LMsg(12)
-                            Case 6 : bs += LMsg(13)
-                            Case 7 : bs += LMsg(14)
+                            Case 1 : bs += LMsg(LMsgNum.LMSG_MON)
+                            Case 2 : bs += LMsg(LMsgNum.LMSG_TUE)
+                            Case 3 : bs += LMsg(LMsgNum.LMSG_WED)
+                            Case 4 : bs += LMsg(LMsgNum.LMSG_THU)
+                            Case 5 : bs += LMsg(LMsgNum.LMSG_FRI)
+                            Case 6 : bs += LMsg(LMsgNum.LMSG_SAT)
+                            Case 7 : bs += LMsg(LMsgNum.LMSG_SUN)
                         End Select
                     End If
                     bs += ":"
@@ -1165,13 +1165,13 @@ Partial Module modDecompiler
                     DoW2 = 1 + time \ 1440
                     If (DoW2 <= 7) And (DoW2 >= 1) Then
                         Select Case DoW2
-                            Case 1 : bs += LMsg(8)
-                            Case 2 : bs += LMsg(9)
-                            Case 3 : bs += LMsg(10)
-                            Case 4 : bs += LMsg(11)
-                            Case 5 : bs += LMsg(12)
-                            Case 6 : bs += LMsg(13)
-                            Case 7 : bs += LMsg(14)
+                            Case 1 : bs += LMsg(LMsgNum.LMSG_MON)
+                            Case 2 : bs += LMsg(LMsgNum.LMSG_TUE)
+                            Case 3 : bs += LMsg(LMsgNum.LMSG_WED)
+                            Case 4 : bs += LMsg(LMsgNum.LMSG_THU)
+                            Case 5 : bs += LMsg(LMsgNum.LMSG_FRI)
+                            Case 6 : bs += LMsg(LMsgNum.LMSG_SAT)
+                            Case 7 : bs += LMsg(LMsgNum.LMSG_SUN)
                         End Select
                     End If
                     bs += ":"
@@ -1250,7 +1250,7 @@ Partial Module modDecompiler
                 s = s & t & " | \" & vbCrLf & Space(8)
                 t = ""
             ElseIf Lop = &H60 Then
-                Return LMsg(21)
+                Return LMsg(LMsgNum.LMSG_DECOMPILERROR)
             Else
                 Exit Do
             End If
@@ -1311,7 +1311,7 @@ Partial Module modDecompiler
                 ElseIf Lop = &H8 Then
                     s += " & "
                 ElseIf Lop = &H18 Then
-                    Return LMsg(21)
+                    Return LMsg(LMsgNum.LMSG_DECOMPILERROR)
                 Else
                     Exit Do
                 End If
@@ -1367,7 +1367,7 @@ Partial Module modDecompiler
                 ElseIf Lop = &H20 Then
                     s += " & "
                 ElseIf Lop = &H60 Then
-                    Return LMsg(21)
+                    Return LMsg(LMsgNum.LMSG_DECOMPILERROR)
                 Else
                     Exit Do
                 End If
@@ -1429,7 +1429,7 @@ Partial Module modDecompiler
                 ElseIf Lop = &H8 Then
                     s += " & "
                 ElseIf Lop = &H18 Then
-                    Return LMsg(21)
+                    Return LMsg(LMsgNum.LMSG_DECOMPILERROR)
                 Else
                     Exit Do
                 End If
@@ -1501,7 +1501,7 @@ Partial Module modDecompiler
                 ElseIf Lop = &H20 Then
                     s += " & "
                 ElseIf Lop = &H60 Then
-                    Return LMsg(21)
+                    Return LMsg(LMsgNum.LMSG_DECOMPILERROR)
                 Else
                     Exit Do
                 End If
@@ -1645,7 +1645,7 @@ Partial Module modDecompiler
                     If (LO And &HE0) = &HA0 Then
                         s += " | \" & vbCrLf & Space(8)
                     Else
-                        Return LMsg(21)
+                        Return LMsg(LMsgNum.LMSG_DECOMPILERROR)
                     End If
                 Else
                     Exit Do
@@ -1707,7 +1707,7 @@ Partial Module modDecompiler
                 ElseIf Lop2 = &H20 Then
                     s += " & "
                 ElseIf Lop2 = &H60 Then
-                    Return LMsg(21)
+                    Return LMsg(LMsgNum.LMSG_DECOMPILERROR)
                 Else
                     Exit Do
                 End If
@@ -2122,133 +2122,133 @@ Partial Module modDecompiler
         Dim s As String
         Select Case IDCode
             Case &H41
-                s = LMsg(22) & Format(CInt(IDVersion \ 16), "") & "." & Format(CInt(IDVersion Mod 16), "")
+                s = LMsg(LMsgNum.LMSG_DF4I) & Format(CInt(IDVersion \ 16), "") & "." & Format(CInt(IDVersion Mod 16), "")
             Case &H91
-                s = LMsg(23) & Format(CInt(IDVersion \ 16), "") & "." & Format(CInt(IDVersion Mod 16), "")
+                s = LMsg(LMsgNum.LMSG_DF8I) & Format(CInt(IDVersion \ 16), "") & "." & Format(CInt(IDVersion Mod 16), "")
             Case &H61
-                s = LMsg(24) & Format(CInt(IDVersion \ 16), "") & "." & Format(CInt(IDVersion Mod 16), "")
+                s = LMsg(LMsgNum.LMSG_DF16I) & Format(CInt(IDVersion \ 16), "") & "." & Format(CInt(IDVersion Mod 16), "")
             Case &H81
-                s = LMsg(25) & Format(CInt(IDVersion \ 16), "") & "." & Format(CInt(IDVersion Mod 16), "")
+                s = LMsg(LMsgNum.LMSG_ARCS) & Format(CInt(IDVersion \ 16), "") & "." & Format(CInt(IDVersion Mod 16), "")
             Case &H18
-                s = LMsg(26) & Format(CInt(IDVersion \ 16), "") & "." & Format(CInt(IDVersion Mod 16), "")
+                s = LMsg(LMsgNum.LMSG_DFTA) & Format(CInt(IDVersion \ 16), "") & "." & Format(CInt(IDVersion Mod 16), "")
             Case &H38
-                s = LMsg(74) & Format(CInt(IDVersion \ 16), "") & "." & Format(CInt(IDVersion Mod 16), "")
+                s = LMsg(LMsgNum.LMSG_DFTGLASS) & Format(CInt(IDVersion \ 16), "") & "." & Format(CInt(IDVersion Mod 16), "")
 
             Case &H28
-                s = LMsg(27) & Format(CInt(IDVersion \ 16), "") & "." & Format(CInt(IDVersion Mod 16), "")
+                s = LMsg(LMsgNum.LMSG_DFTE) & Format(CInt(IDVersion \ 16), "") & "." & Format(CInt(IDVersion Mod 16), "")
             Case &H88
-                s = LMsg(28) & Format(CInt(IDVersion \ 16), "") & "." & Format(CInt(IDVersion Mod 16), "")
+                s = LMsg(LMsgNum.LMSG_DFAI) & Format(CInt(IDVersion \ 16), "") & "." & Format(CInt(IDVersion Mod 16), "")
             Case &H98
-                s = LMsg(78) & Format(CInt(IDVersion \ 16), "") & "." & Format(CInt(IDVersion Mod 16), "")
+                s = LMsg(LMsgNum.LMSG_DFAM2) & Format(CInt(IDVersion \ 16), "") & "." & Format(CInt(IDVersion Mod 16), "")
             Case &HF8
-                s = LMsg(29) & Format(CInt(IDVersion \ 16), "") & "." & Format(CInt(IDVersion Mod 16), "")
+                s = LMsg(LMsgNum.LMSG_DFLUX) & Format(CInt(IDVersion \ 16), "") & "." & Format(CInt(IDVersion Mod 16), "")
             Case &H19, &H29
-                s = LMsg(72) & Format(CInt(IDVersion \ 16), "") & "." & Format(CInt(IDVersion Mod 16), "")
+                s = LMsg(LMsgNum.LMSG_DFLS) & Format(CInt(IDVersion \ 16), "") & "." & Format(CInt(IDVersion Mod 16), "")
             Case &H15
-                s = LMsg(30) & Format(CInt(IDVersion \ 16), "") & "." & Format(CInt(IDVersion Mod 16), "")
+                s = LMsg(LMsgNum.LMSG_DFIR) & Format(CInt(IDVersion \ 16), "") & "." & Format(CInt(IDVersion Mod 16), "")
             Case &HA1
-                s = LMsg(31) & Format(CInt(IDVersion \ 16), "") & "." & Format(CInt(IDVersion Mod 16), "")
+                s = LMsg(LMsgNum.LMSG_DFWRX) & Format(CInt(IDVersion \ 16), "") & "." & Format(CInt(IDVersion Mod 16), "")
             Case &H22
-                s = LMsg(32) & Format(CInt(IDVersion \ 16), "") & "." & Format(CInt(IDVersion Mod 16), "")
+                s = LMsg(LMsgNum.LMSG_DF2R) & Format(CInt(IDVersion \ 16), "") & "." & Format(CInt(IDVersion Mod 16), "")
             Case &H42
-                s = LMsg(33) & Format(CInt(IDVersion \ 16), "") & "." & Format(CInt(IDVersion Mod 16), "")
+                s = LMsg(LMsgNum.LMSG_DF4R) & Format(CInt(IDVersion \ 16), "") & "." & Format(CInt(IDVersion Mod 16), "")
             Case &H52
-                s = LMsg(34) & Format(CInt(IDVersion \ 16), "") & "." & Format(CInt(IDVersion Mod 16), "")
+                s = LMsg(LMsgNum.LMSG_DF4RP) & Format(CInt(IDVersion \ 16), "") & "." & Format(CInt(IDVersion Mod 16), "")
             Case &H82
-                s = LMsg(55) & Format(CInt(IDVersion \ 16), "") & "." & Format(CInt(IDVersion Mod 16), "")
+                s = LMsg(LMsgNum.LMSG_DF4RPI) & Format(CInt(IDVersion \ 16), "") & "." & Format(CInt(IDVersion Mod 16), "")
             Case &H75
-                s = LMsg(35) & Format(CInt(IDVersion \ 16), "") & "." & Format(CInt(IDVersion Mod 16), "")
+                s = LMsg(LMsgNum.LMSG_DF4IL) & Format(CInt(IDVersion \ 16), "") & "." & Format(CInt(IDVersion Mod 16), "")
             Case &H45
-                s = LMsg(36) & Format(CInt(IDVersion \ 16), "") & "." & Format(CInt(IDVersion Mod 16), "")
+                s = LMsg(LMsgNum.LMSG_DF4IV) & Format(CInt(IDVersion \ 16), "") & "." & Format(CInt(IDVersion Mod 16), "")
             Case &H85
-                s = LMsg(37) & Format(CInt(IDVersion \ 16), "") & "." & Format(CInt(IDVersion Mod 16), "")
+                s = LMsg(LMsgNum.LMSG_DF8IL) & Format(CInt(IDVersion \ 16), "") & "." & Format(CInt(IDVersion Mod 16), "")
             Case &H95
-                s = LMsg(38) & Format(CInt(IDVersion \ 16), "") & "." & Format(CInt(IDVersion Mod 16), "")
+                s = LMsg(LMsgNum.LMSG_DFBR88) & Format(CInt(IDVersion \ 16), "") & "." & Format(CInt(IDVersion Mod 16), "")
 
             Case &HD9
-                s = LMsg(60) & Format(CInt(IDVersion \ 16), "") & "." & Format(CInt(IDVersion Mod 16), "")
+                s = LMsg(LMsgNum.LMSG_DFIGLASS) & Format(CInt(IDVersion \ 16), "") & "." & Format(CInt(IDVersion Mod 16), "")
             Case &H39
-                s = LMsg(68) & Format(CInt(IDVersion \ 16), "") & "." & Format(CInt(IDVersion Mod 16), "")
+                s = LMsg(LMsgNum.LMSG_DFCAP6) & Format(CInt(IDVersion \ 16), "") & "." & Format(CInt(IDVersion Mod 16), "")
             Case &HB5
-                s = LMsg(71) & Format(CInt(IDVersion \ 16), "") & "." & Format(CInt(IDVersion Mod 16), "")
+                s = LMsg(LMsgNum.LMSG_DF8IT) & Format(CInt(IDVersion \ 16), "") & "." & Format(CInt(IDVersion Mod 16), "")
             Case &HA
-                s = LMsg(69) & Format(CInt(IDVersion \ 16), "") & "." & Format(CInt(IDVersion Mod 16), "")
+                s = LMsg(LMsgNum.LMSG_DF8RIT) & Format(CInt(IDVersion \ 16), "") & "." & Format(CInt(IDVersion Mod 16), "")
             Case &H4A
-                s = LMsg(70) & Format(CInt(IDVersion \ 16), "") & "." & Format(CInt(IDVersion Mod 16), "")
+                s = LMsg(LMsgNum.LMSG_DF4RI) & Format(CInt(IDVersion \ 16), "") & "." & Format(CInt(IDVersion Mod 16), "")
 
             Case &H13
-                s = LMsg(39) & Format(CInt(IDVersion \ 16), "") & "." & Format(CInt(IDVersion Mod 16), "")
+                s = LMsg(LMsgNum.LMSG_DFDM) & Format(CInt(IDVersion \ 16), "") & "." & Format(CInt(IDVersion Mod 16), "")
             Case &H63
-                s = LMsg(75) & Format(CInt(IDVersion \ 16), "") & "." & Format(CInt(IDVersion Mod 16), "")
+                s = LMsg(LMsgNum.LMSG_DFDIM) & Format(CInt(IDVersion \ 16), "") & "." & Format(CInt(IDVersion Mod 16), "")
             Case &H23
-                s = LMsg(61) & Format(CInt(IDVersion \ 16), "") & "." & Format(CInt(IDVersion Mod 16), "")
+                s = LMsg(LMsgNum.LMSG_DFDT) & Format(CInt(IDVersion \ 16), "") & "." & Format(CInt(IDVersion Mod 16), "")
             Case &H33
-                s = LMsg(40) & Format(CInt(IDVersion \ 16), "") & "." & Format(CInt(IDVersion Mod 16), "")
+                s = LMsg(LMsgNum.LMSG_DFDI) & Format(CInt(IDVersion \ 16), "") & "." & Format(CInt(IDVersion Mod 16), "")
             Case &H43
-                s = LMsg(40) & Format(CInt(IDVersion \ 16), "") & "." & Format(CInt(IDVersion Mod 16), "")
+                s = LMsg(LMsgNum.LMSG_DFDI) & Format(CInt(IDVersion \ 16), "") & "." & Format(CInt(IDVersion Mod 16), "")
             Case &H53
-                s = LMsg(40) & Format(CInt(IDVersion \ 16), "") & "." & Format(CInt(IDVersion Mod 16), "")
+                s = LMsg(LMsgNum.LMSG_DFDI) & Format(CInt(IDVersion \ 16), "") & "." & Format(CInt(IDVersion Mod 16), "")
 
             Case &H83
-                s = LMsg(41) & Format(CInt(IDVersion \ 16), "") & "." & Format(CInt(IDVersion Mod 16), "")
+                s = LMsg(LMsgNum.LMSG_DFART) & Format(CInt(IDVersion \ 16), "") & "." & Format(CInt(IDVersion Mod 16), "")
             Case &H24
-                s = LMsg(42) & Format(CInt(IDVersion \ 16), "") & "." & Format(CInt(IDVersion Mod 16), "")
+                s = LMsg(LMsgNum.LMSG_DFTP) & Format(CInt(IDVersion \ 16), "") & "." & Format(CInt(IDVersion Mod 16), "")
             Case &H44
-                s = LMsg(43) & Format(CInt(IDVersion \ 16), "") & "." & Format(CInt(IDVersion Mod 16), "")
+                s = LMsg(LMsgNum.LMSG_DFTPI) & Format(CInt(IDVersion \ 16), "") & "." & Format(CInt(IDVersion Mod 16), "")
             Case &H34
-                s = LMsg(44) & Format(CInt(IDVersion \ 16), "") & "." & Format(CInt(IDVersion Mod 16), "")
+                s = LMsg(LMsgNum.LMSG_DFTR) & Format(CInt(IDVersion \ 16), "") & "." & Format(CInt(IDVersion Mod 16), "")
             Case &HF3
-                s = LMsg(45) & Format(CInt(IDVersion \ 16), "") & "." & Format(CInt(IDVersion Mod 16), "")
+                s = LMsg(LMsgNum.LMSG_DFDV) & Format(CInt(IDVersion \ 16), "") & "." & Format(CInt(IDVersion Mod 16), "")
             Case &HE3
-                s = LMsg(67) & Format(CInt(IDVersion \ 16), "") & "." & Format(CInt(IDVersion Mod 16), "")
+                s = LMsg(LMsgNum.LMSG_DF4DV) & Format(CInt(IDVersion \ 16), "") & "." & Format(CInt(IDVersion Mod 16), "")
             ' For &HF a version byte of zero prints a fixed range instead of 0.0.
             Case &HF
                 If IDVersion = 0 Then
-                    s = LMsg(46) & "1.x/2.x"
+                    s = LMsg(LMsgNum.LMSG_DFCK) & "1.x/2.x"
                 Else
-                    s = LMsg(46) & Format(CInt(IDVersion \ 16), "") & "." & Format(CInt(IDVersion Mod 16), "")
+                    s = LMsg(LMsgNum.LMSG_DFCK) & Format(CInt(IDVersion \ 16), "") & "." & Format(CInt(IDVersion Mod 16), "")
                 End If
             Case &H71
-                s = LMsg(46) & Format(CInt(IDVersion \ 16), "") & "." & Format(CInt(IDVersion Mod 16), "")
+                s = LMsg(LMsgNum.LMSG_DFCK) & Format(CInt(IDVersion \ 16), "") & "." & Format(CInt(IDVersion Mod 16), "")
             Case &HB9
-                s = LMsg(65) & Format(CInt(IDVersion \ 16), "") & "." & Format(CInt(IDVersion Mod 16), "")
+                s = LMsg(LMsgNum.LMSG_DFCC2I) & Format(CInt(IDVersion \ 16), "") & "." & Format(CInt(IDVersion Mod 16), "")
             Case &H49
-                s = LMsg(66) & Format(CInt(IDVersion \ 16), "") & "." & Format(CInt(IDVersion Mod 16), "")
+                s = LMsg(LMsgNum.LMSG_DFCC2O) & Format(CInt(IDVersion \ 16), "") & "." & Format(CInt(IDVersion Mod 16), "")
             Case &H4F
-                s = LMsg(47) & Format(CInt(IDVersion \ 16), "") & "." & Format(CInt(IDVersion Mod 16), "")
+                s = LMsg(LMsgNum.LMSG_DFSC) & Format(CInt(IDVersion \ 16), "") & "." & Format(CInt(IDVersion Mod 16), "")
             Case &H3F
-                s = LMsg(48) & Format(CInt(IDVersion \ 16), "") & "." & Format(CInt(IDVersion Mod 16), "")
+                s = LMsg(LMsgNum.LMSG_DFCL) & Format(CInt(IDVersion \ 16), "") & "." & Format(CInt(IDVersion Mod 16), "")
             Case &H5F
-                s = LMsg(49) & Format(CInt(IDVersion \ 16), "") & "." & Format(CInt(IDVersion Mod 16), "")
+                s = LMsg(LMsgNum.LMSG_DFCC) & Format(CInt(IDVersion \ 16), "") & "." & Format(CInt(IDVersion Mod 16), "")
             Case &H55
-                s = LMsg(50) & Format(CInt(IDVersion \ 16), "") & "." & Format(CInt(IDVersion Mod 16), "")
+                s = LMsg(LMsgNum.LMSG_DFGSM) & Format(CInt(IDVersion \ 16), "") & "." & Format(CInt(IDVersion Mod 16), "")
             Case &H93
-                s = LMsg(51) & Format(CInt(IDVersion \ 16), "") & "." & Format(CInt(IDVersion Mod 16), "")
+                s = LMsg(LMsgNum.LMSG_DMX) & Format(CInt(IDVersion \ 16), "") & "." & Format(CInt(IDVersion Mod 16), "")
             Case &HA3
-                s = LMsg(56) & Format(CInt(IDVersion \ 16), "") & "." & Format(CInt(IDVersion Mod 16), "")
+                s = LMsg(LMsgNum.LMSG_DALI) & Format(CInt(IDVersion \ 16), "") & "." & Format(CInt(IDVersion Mod 16), "")
             Case &HB3
-                s = LMsg(76) & Format(CInt(IDVersion \ 16), "") & "." & Format(CInt(IDVersion Mod 16), "")
+                s = LMsg(LMsgNum.LMSG_DALI64) & Format(CInt(IDVersion \ 16), "") & "." & Format(CInt(IDVersion Mod 16), "")
             Case &HE8
-                s = LMsg(59) & Format(CInt(IDVersion \ 16), "") & "." & Format(CInt(IDVersion Mod 16), "")
+                s = LMsg(LMsgNum.LMSG_DFRHT) & Format(CInt(IDVersion \ 16), "") & "." & Format(CInt(IDVersion Mod 16), "")
             Case &HBF
-                s = LMsg(52) & Format(CInt(IDVersion \ 16), "") & "." & Format(CInt(IDVersion Mod 16), "")
+                s = LMsg(LMsgNum.LMSG_DFMETEO) & Format(CInt(IDVersion \ 16), "") & "." & Format(CInt(IDVersion Mod 16), "")
             Case &H99, &H9F
-                s = LMsg(53) & Format(CInt(IDVersion \ 16), "") & "." & Format(CInt(IDVersion Mod 16), "")
+                s = LMsg(LMsgNum.LMSG_DFCT) & Format(CInt(IDVersion \ 16), "") & "." & Format(CInt(IDVersion Mod 16), "")
             Case &H8A, &H9A
-                s = LMsg(79) & Format(CInt(IDVersion \ 16), "") & "." & Format(CInt(IDVersion Mod 16), "")
+                s = LMsg(LMsgNum.LMSG_DFMBC) & Format(CInt(IDVersion \ 16), "") & "." & Format(CInt(IDVersion Mod 16), "")
             Case &H59, &H69
-                s = LMsg(64) & Format(CInt(IDVersion \ 16), "") & "." & Format(CInt(IDVersion Mod 16), "")
+                s = LMsg(LMsgNum.LMSG_DFTZ) & Format(CInt(IDVersion \ 16), "") & "." & Format(CInt(IDVersion Mod 16), "")
             Case &H79
-                s = LMsg(62) & Format(CInt(IDVersion \ 16), "") & "." & Format(CInt(IDVersion Mod 16), "")
+                s = LMsg(LMsgNum.LMSG_DFANAI) & Format(CInt(IDVersion \ 16), "") & "." & Format(CInt(IDVersion Mod 16), "")
             Case &H89
-                s = LMsg(63) & Format(CInt(IDVersion \ 16), "") & "." & Format(CInt(IDVersion Mod 16), "")
+                s = LMsg(LMsgNum.LMSG_DFANAO) & Format(CInt(IDVersion \ 16), "") & "." & Format(CInt(IDVersion Mod 16), "")
             Case &HE5, &HF5
-                s = LMsg(77) & Format(CInt(IDVersion \ 16), "") & "." & Format(CInt(IDVersion Mod 16), "")
+                s = LMsg(LMsgNum.LMSG_DFANAM) & Format(CInt(IDVersion \ 16), "") & "." & Format(CInt(IDVersion Mod 16), "")
 
             ' An unknown code prints both bytes as two hex digits each: code 7 with version
             ' &H12 gives 0712.
             Case Else
-                s = LMsg(54) & RightStr("00" & Hex(IDCode), 2) & RightStr("00" & Hex(IDVersion), 2)
+                s = LMsg(LMsgNum.LMSG_UNKNOWN) & RightStr("00" & Hex(IDCode), 2) & RightStr("00" & Hex(IDVersion), 2)
         End Select
         Return s
     End Function

@@ -10,15 +10,15 @@ Public Sub WriteError(ByVal ErrorText As String, Optional ByVal ShowLine As Bool
       ' Outside BDTools the message carries the Section name and a line number shifted back by
       ' DCPIDEOffset.
       If Application.ProductName = "BDTools" Then
-         CompilerOutput = CompilerOutput & LMsg(3) & "(" & Format(LineCounter, "") & ") - " & LMsg(5) & ErrorText & vbCrLf
+         CompilerOutput = CompilerOutput & LMsg(LMsgNum.LMSG_LINEERROR) & "(" & Format(LineCounter, "") & ") - " & LMsg(LMsgNum.LMSG_MSGERROR) & ErrorText & vbCrLf
       Else
-         CompilerOutput = CompilerOutput & Section & " " & LMsg(3) & "(" & Format(LineCounter - DCPIDEOffset, "") & ") - " & LMsg(5) & ErrorText & vbCrLf
+         CompilerOutput = CompilerOutput & Section & " " & LMsg(LMsgNum.LMSG_LINEERROR) & "(" & Format(LineCounter - DCPIDEOffset, "") & ") - " & LMsg(LMsgNum.LMSG_MSGERROR) & ErrorText & vbCrLf
       End If
    Else
       If Application.ProductName = "BDTools" Then
-         CompilerOutput = CompilerOutput & LMsg(5) & ErrorText & vbCrLf
+         CompilerOutput = CompilerOutput & LMsg(LMsgNum.LMSG_MSGERROR) & ErrorText & vbCrLf
       Else
-         CompilerOutput = CompilerOutput & Section & " " & LMsg(5) & ErrorText & vbCrLf
+         CompilerOutput = CompilerOutput & Section & " " & LMsg(LMsgNum.LMSG_MSGERROR) & ErrorText & vbCrLf
       End If
    End If
    If ShowEqu Then
@@ -34,15 +34,15 @@ Public Sub WriteWarning(ByVal s As String, Optional ByVal ShowLineNumber As Bool
    WarningCounter = WarningCounter + 1
    If ShowLineNumber Then
       If Application.ProductName = "BDTools" Then
-         CompilerOutput = CompilerOutput & LMsg(4) & "(" & Format(LineCounter, "") & ") - " & LMsg(73) & s & vbCrLf
+         CompilerOutput = CompilerOutput & LMsg(LMsgNum.LMSG_LINEWARNING) & "(" & Format(LineCounter, "") & ") - " & LMsg(LMsgNum.LMSG_WARNING) & s & vbCrLf
       Else
-         CompilerOutput = CompilerOutput & Section & " " & LMsg(4) & "(" & Format(LineCounter - DCPIDEOffset, "") & ") - " & LMsg(73) & s & vbCrLf
+         CompilerOutput = CompilerOutput & Section & " " & LMsg(LMsgNum.LMSG_LINEWARNING) & "(" & Format(LineCounter - DCPIDEOffset, "") & ") - " & LMsg(LMsgNum.LMSG_WARNING) & s & vbCrLf
       End If
    Else
       If Application.ProductName = "BDTools" Then
-         CompilerOutput = CompilerOutput & LMsg(73) & s & vbCrLf
+         CompilerOutput = CompilerOutput & LMsg(LMsgNum.LMSG_WARNING) & s & vbCrLf
       Else
-         CompilerOutput = CompilerOutput & Section & " " & LMsg(73) & s & vbCrLf
+         CompilerOutput = CompilerOutput & Section & " " & LMsg(LMsgNum.LMSG_WARNING) & s & vbCrLf
       End If
    End If
    If ShowEqu Then
