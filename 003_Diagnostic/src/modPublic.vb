@@ -184,11 +184,8 @@ End Sub
 ''' returns as DoW 1. A total outside 0..65535 does not fit the UShort result.
 ''' </summary>
 Public Function EncodeTime(ByVal DoW As Integer, ByVal HH As Integer, ByVal MM As Integer) As UShort
-    Dim t As UShort
-
     If DoW = 0 Then DoW = 1
-    t = CUShort(1440 * (DoW - 1) + 60 * HH + MM)
-    Return t
+    Return CUShort(1440 * (DoW - 1) + 60 * HH + MM)
 End Function
 
 ''' <summary>
@@ -213,11 +210,8 @@ End Sub
 ''' 0 is not adjusted. EncodeDate(0, 2, 0) = 31, which decodes as day 31 of month 1.
 ''' </summary>
 Public Function EncodeDate(ByVal DD As Integer, ByVal MN As Integer, ByVal YY As Integer) As UShort
-    Dim d As UShort
-
     If MN = 0 Then MN = 1
-    d = CUShort(372 * YY + 31 * (MN - 1) + DD)
-    Return d
+    Return CUShort(372 * YY + 31 * (MN - 1) + DD)
 End Function
 
 ''' <summary>
