@@ -11,40 +11,40 @@ Partial Module modBuild
         Dim Posi As Integer
         Dim PosE As Integer
 
-        Dim StringYY As String
-        Dim CYYYY As Integer
-        Dim LYYYY As Integer
+        Dim DescText As String
+        Dim Unit As Integer
+        Dim Slot As Integer
         Dim Carac As Integer
 
         Equ = RightStr(Equ, Len(Equ) - 4)
         ' Only a single character followed by a dot puts InStr at 2. For example, "3.W=..."
-        ' selects group 3, and any other line uses group 1.
+        ' selects unit 3, and any other line uses unit 1.
         Posi = InStr(Equ, ".") + 1
         If Posi <> 3 Then
-            CYYYY = 1
+            Unit = 1
             Posi = 1
         Else
-            CYYYY = Fix(Val_(MidStr(Equ, 1, 2)))
+            Unit = Fix(Val_(MidStr(Equ, 1, 2)))
             Equ = RightStr(Equ, Len(Equ) - 2)
         End If
         If MidStr(Equ, 1, 1) = "W" Then
             Posi = InStr(Equ, "=")
             PosE = InStr(Posi + 1, Equ, ",")
             If Not (Posi = 0 Or PosE = 0) Then
-                MaxWatt(CYYYY, 1) = Fix(Val_(MidStr(Equ, Posi + 1, PosE - Posi)))
+                MaxWatt(Unit, 1) = Fix(Val_(MidStr(Equ, Posi + 1, PosE - Posi)))
                 Posi = PosE
                 PosE = InStr(Posi + 1, Equ, ",")
                 If Posi = 0 Or PosE = 0 Then GoTo BuildSError
-                MaxWatt(CYYYY, 2) = Fix(Val_(MidStr(Equ, Posi + 1, PosE - Posi)))
+                MaxWatt(Unit, 2) = Fix(Val_(MidStr(Equ, Posi + 1, PosE - Posi)))
                 Posi = PosE
                 PosE = InStr(Posi + 1, Equ, ",")
                 If Posi = 0 Or PosE = 0 Then GoTo BuildSError
-                MaxWatt(CYYYY, 3) = Fix(Val_(MidStr(Equ, Posi + 1, PosE - Posi)))
+                MaxWatt(Unit, 3) = Fix(Val_(MidStr(Equ, Posi + 1, PosE - Posi)))
                 Posi = PosE
                 ' The fourth limit runs to the end of the line.
                 PosE = Len(Equ)
                 If Posi = 0 Or Posi > PosE Then GoTo BuildSError
-                MaxWatt(CYYYY, 4) = Fix(Val_(MidStr(Equ, Posi + 1, PosE - Posi)))
+                MaxWatt(Unit, 4) = Fix(Val_(MidStr(Equ, Posi + 1, PosE - Posi)))
             Else
                 GoTo BuildSError
             End If
@@ -60,19 +60,19 @@ Partial Module modBuild
             GetID(ExtractID(Equ), IAdd, IPun, False)
             If CIVar = True And DFINType(IAdd) <> 74 Then VInfo(IAdd, IPun) = True
 
-            DFCCPAdd(CYYYY) = CByte(IAdd)
+            DFCCPAdd(Unit) = CByte(IAdd)
             ' Bit 7 flags a "V" prefix and the low bits hold the zero-based point. For example, V
             ' at point 5 stores 4 Or 128 = 132. Point 0 gives -1, which overflows CByte and lands
             ' in DFCCError.
-            If CIVar = True Then DFCCPPun(CYYYY) = CByte(IPun - 1 Or 128) Else DFCCPPun(CYYYY) = CByte(IPun - 1)
+            If CIVar = True Then DFCCPPun(Unit) = CByte(IPun - 1 Or 128) Else DFCCPPun(Unit) = CByte(IPun - 1)
             UsedInp(IAdd, IPun) = True
         Else
             ' The output slot is one digit, taken from the first character.
-            LYYYY = Fix(Val_(MidStr(Equ, 1, 1)))
+            Slot = Fix(Val_(MidStr(Equ, 1, 1)))
             ' A nonzero OAdd marks this output slot as already defined, so a repeated definition
             ' is rejected.
-            If DFCCInfo(CYYYY, LYYYY).OAdd <> 0 Then
-                WriteError(Errors(79) & Format(LYYYY, ""), True)
+            If DFCCInfo(Unit, Slot).OAdd <> 0 Then
+                WriteError(Errors(79) & Format(Slot, ""), True)
                 BuildDFCC = False
                 Exit Function
             End If
@@ -85,12 +85,12 @@ Partial Module modBuild
                     BuildDFCC = False
                     Exit Function
                 End If
-                StringYY = MidStr(Equ, Posi + 1, PosE - Posi - 1)
-                If Len(StringYY) > 8 Then WriteWarning(Warnings(1) & StringYY, True)
+                DescText = MidStr(Equ, Posi + 1, PosE - Posi - 1)
+                If Len(DescText) > 8 Then WriteWarning(Warnings(1) & DescText, True)
                 ' Labels are always exactly 8 characters: longer ones are cut after the warning
                 ' and shorter ones are padded with spaces.
-                StringYY = LeftStr(StringYY & "        ", 8)
-                DFCCInfo(CYYYY, LYYYY).Desc = StringYY
+                DescText = LeftStr(DescText & "        ", 8)
+                DFCCInfo(Unit, Slot).Desc = DescText
                 ' Drops the ")" and the one character after it.
                 Equ = RightStr(Equ, Len(Equ) - PosE - 1)
                 If MidStr(Equ, 1, 1) = "V" Then
@@ -102,8 +102,8 @@ Partial Module modBuild
                 GetID(ExtractID(Equ), OAdd, OPun, False)
                 If CIVar = True And DFOUTType(OAdd) <> 74 Then VInfo(OAdd, OPun) = True
 
-                DFCCInfo(CYYYY, LYYYY).OAdd = CByte(OAdd)
-                If CIVar = True Then DFCCInfo(CYYYY, LYYYY).OPun = CByte(OPun - 1 Or 128) Else DFCCInfo(CYYYY, LYYYY).OPun = CByte(OPun - 1)
+                DFCCInfo(Unit, Slot).OAdd = CByte(OAdd)
+                If CIVar = True Then DFCCInfo(Unit, Slot).OPun = CByte(OPun - 1 Or 128) Else DFCCInfo(Unit, Slot).OPun = CByte(OPun - 1)
                 ' Each output may be claimed by only one slot across all lines.
                 If UsedOut(OAdd, OPun) = True Then
                     WriteError(Errors(17) & Format(OAdd, "") & "." & Format(OPun, ""), True)
@@ -115,25 +115,25 @@ Partial Module modBuild
                 If Posi = 0 Then GoTo BuildSError
                 ' Reads at most 4 characters, and values above 255 overflow CByte.
                 Carac = Fix(Val_(MidStr(Equ, Posi + 1, 4)))
-                DFCCInfo(CYYYY, LYYYY).TMinON = CByte(Carac)
+                DFCCInfo(Unit, Slot).TMinON = CByte(Carac)
                 Posi = InStr(Posi + 1, Equ, ",")
                 If Posi = 0 Then GoTo BuildSError
                 Carac = Fix(Val_(MidStr(Equ, Posi + 1, 4)))
-                DFCCInfo(CYYYY, LYYYY).TMinOFF = CByte(Carac)
+                DFCCInfo(Unit, Slot).TMinOFF = CByte(Carac)
                 Posi = InStr(Posi + 1, Equ, ",")
                 If Posi = 0 Then GoTo BuildSError
                 Carac = Fix(Val_(MidStr(Equ, Posi + 1, 4)))
-                DFCCInfo(CYYYY, LYYYY).TMaxOFF = CByte(Carac)
+                DFCCInfo(Unit, Slot).TMaxOFF = CByte(Carac)
                 Posi = InStr(Equ, ",P")
                 If Posi = 0 Then GoTo BuildSError
                 ' The priority is the single digit after ",P".
                 Carac = Fix(Val_(MidStr(Equ, Posi + 2, 1)))
-                DFCCInfo(CYYYY, LYYYY).Prio = CByte(Carac)
+                DFCCInfo(Unit, Slot).Prio = CByte(Carac)
                 ' The trailing input is optional, and 0/0 means no input.
                 Posi = InStr(Posi + 1, Equ, ",")
                 If Posi = 0 Then
-                    DFCCInfo(CYYYY, LYYYY).IAdd = 0
-                    DFCCInfo(CYYYY, LYYYY).IPun = 0
+                    DFCCInfo(Unit, Slot).IAdd = 0
+                    DFCCInfo(Unit, Slot).IPun = 0
                     GoTo SendOK
                 End If
                 Equ = RightStr(Equ, Len(Equ) - Posi)
@@ -146,8 +146,8 @@ Partial Module modBuild
                 GetID(ExtractID(Equ), IAdd, IPun, False)
                 If CIVar = True And DFINType(IAdd) <> 74 Then VInfo(IAdd, IPun) = True
 
-                DFCCInfo(CYYYY, LYYYY).IAdd = CByte(IAdd)
-                If CIVar = True Then DFCCInfo(CYYYY, LYYYY).IPun = CByte(IPun - 1 Or 128) Else DFCCInfo(CYYYY, LYYYY).IPun = CByte(IPun - 1)
+                DFCCInfo(Unit, Slot).IAdd = CByte(IAdd)
+                If CIVar = True Then DFCCInfo(Unit, Slot).IPun = CByte(IPun - 1 Or 128) Else DFCCInfo(Unit, Slot).IPun = CByte(IPun - 1)
                 UsedInp(IAdd, IPun) = True
             End If
         End If
