@@ -343,7 +343,7 @@ ErrHandler:
         Dim ZToPC As Boolean
         Dim Parenthesis As Integer
         Dim VanBT As Byte
-        Dim Viri As Boolean
+        Dim IsVirtual As Boolean
         Dim j As Integer
         Dim m As Integer
 
@@ -355,9 +355,9 @@ ErrHandler:
 
         ' "O" names a real output, "V" a virtual one; anything else is rejected.
         If MidStr(Equ, 1, 1) = "O" Then
-            Viri = False
+            IsVirtual = False
         ElseIf MidStr(Equ, 1, 1) = "V" Then
-            Viri = True
+            IsVirtual = True
         Else
             GoTo ErrTL
         End If
@@ -385,7 +385,7 @@ ErrHandler:
             Exit Function
         End If
 
-        If Viri Then
+        If IsVirtual Then
 
             ' On a type-74 module only virtual points 5 to 8 are allowed.
             If DFOUTType(OAdd) = 74 Then
@@ -429,7 +429,7 @@ ErrHandler:
 
         ' A ")" just before "=" carries a timeout on the left-hand side.
         If MidStr(Equ, Parenthesis - 1, 1) = ")" Then
-            If Viri Then
+            If IsVirtual Then
                 i = Val(ExtractTO(LeftStr(Equ, Parenthesis - 1)))
                 OInfo(OAdd, OPun).TOut = (i)
                 ' A timeout on a virtual output is kept but always draws warning 6.
