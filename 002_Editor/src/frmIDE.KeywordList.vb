@@ -13,7 +13,7 @@ Partial Public Class frmIDE
 
         Dim itemselected As String
 
-        Dim modAddress As Byte
+        Dim modId As Byte
         Dim modAdd As Byte     'FIRST MODULE ADD USED BY MODULE
 
         If CType(sender, ListBox).SelectedItem Is "" Then Exit Sub
@@ -21,7 +21,7 @@ Partial Public Class frmIDE
 
         itemselected = CType(sender, ListBox).SelectedItem.ToString
 
-        modAddress = 0
+        modId = 0
 
         If tabKeywords.SelectedIndex = 1 Then    '   DISPLAY FORM DETO
             'SET PERMISSION FOR EDITING CAN SET ONLY 1 CONF FROM EDITOR CONFIG
@@ -31,12 +31,12 @@ Partial Public Class frmIDE
             clsSupervisor.ShowEditor()
             ' Read after ShowEditor returns, so the values are those the dialog holds at that
             ' moment.
-            modAddress = clsSupervisor.frmEd.ModuleId
+            modId = clsSupervisor.frmEd.ModuleId
             modAdd = clsSupervisor.frmEd.ModuleAdd
             ' On the module tab a ModuleId of 0 after the dialog means no module was set, and
-            ' nothing is inserted. On the other tab modAddress stays 0 and modAdd keeps its
+            ' nothing is inserted. On the other tab modId stays 0 and modAdd keeps its
             ' default 0, which those templates do not use.
-            If modAddress = 0 Then Exit Sub
+            If modId = 0 Then Exit Sub
         End If
         ' A keyword matched by no Case is inserted as its bare name.
         Select Case itemselected

@@ -291,7 +291,7 @@ Partial Public Class frmIDE
         ShowHideKeyword()
     End Sub
 
-    Private Sub ShowDefineListToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles smnuCompileDefine.Click, _
+    Private Sub smnuCompileDefine_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles smnuCompileDefine.Click, _
         tsbDefines.Click
         ShowHideDefine()
     End Sub
@@ -627,7 +627,7 @@ Partial Public Class frmIDE
         smnuHelpDF4DV.Click, smnuHelpDFTZ.Click, smnuHelpDFCC2.Click, smnuHelpDFLS.Click, smnuHelpDF8IT.Click, _
         smnuHelpDF4RI.Click, smnuHelpDF8RIT.Click, smnuHelpDF4RPI.Click, smnuHelpDFDALI64.Click, smnuHelpDFIGLASSCTT.Click, _
         smnuHelpDFMBC.Click, smnuHelpDFANAM.Click
-        Dim DFFiles(), FileName, LangPrefix As String
+        Dim DFFiles(), FileName, FilePrefix As String
         Dim I As Integer
 
         'Variables for Shell
@@ -675,15 +675,15 @@ Partial Public Class frmIDE
             ' The DPRO item uses a fixed prefix. Every other item builds it from its own caption,
             ' so a caption like DFTS looks for files containing "DFTS_".
             If CType(sender, ToolStripMenuItem).Name = "smnuHelpDPRO" Then
-                LangPrefix = "DPRO_"
+                FilePrefix = "DPRO_"
             Else
-                LangPrefix = CType(sender, ToolStripMenuItem).Text & "_"
+                FilePrefix = CType(sender, ToolStripMenuItem).Text & "_"
             End If
             For I = 0 To DFFiles.Length - 1
                 ' The match is a substring search over the full path, and the loop does not stop
                 ' at the first hit. When several files contain the prefix, the last one returned
                 ' by GetFiles is opened.
-                If InStr(DFFiles(I), LangPrefix) Then
+                If InStr(DFFiles(I), FilePrefix) Then
                     FileName = DFFiles(I)
                 End If
             Next I

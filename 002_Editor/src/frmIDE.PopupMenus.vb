@@ -145,14 +145,14 @@ Partial Public Class frmIDE
 
     Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
 
-        Dim ptrPortHWND As IntPtr
+        Dim ptrEvent As IntPtr
 
         If m.Msg = WM_DEVICECHANGE Then
 
-            ptrPortHWND = m.WParam
+            ptrEvent = m.WParam
             ' Subtracting 32768 maps DBT_DEVICEARRIVAL to 0 and DBT_DEVICEREMOVECOMPLETE (32772)
             ' to 4; every other device event is ignored.
-            Select Case ptrPortHWND.ToInt32 - 32768
+            Select Case ptrEvent.ToInt32 - 32768
                 Case 0
                     tslUSB.Text = "USB Inserted"
                     ' On arrival the ports are refreshed only while the port is closed or offline,

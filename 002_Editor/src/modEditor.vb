@@ -1,7 +1,7 @@
 Imports System.Runtime.InteropServices
 
 Module modEditor
-    Public Function FindNext(ByRef rtb As RichTextBox, ByVal text As String, ByVal match As Boolean) As Integer
+    Public Function FindNext(ByRef rtb As RichTextBox, ByVal text As String, ByVal matchCase As Boolean) As Integer
         Dim r As Integer
         Dim i As RichTextBox
 
@@ -10,7 +10,7 @@ Module modEditor
         i = rtb
         r = i.SelectionStart
         If r > i.TextLength Then r = 0
-        If match = True Then
+        If matchCase = True Then
             r = i.Find(text, r, RichTextBoxFinds.MatchCase)
             ' No match from the caret, so wrap and search again from the start. A negative result
             ' means no match anywhere, and the selection is kept.
@@ -80,7 +80,7 @@ Module modEditor
     Public Function GetEquationFromEdit(ByRef rtb As RichTextBox) As String
         Dim sout As String
         Dim index As Integer
-        Dim startin As Integer
+        Dim lineEnd As Integer
         Dim StartFind As Integer
         Dim doit As Boolean
         Dim i As RichTextBox
@@ -92,35 +92,35 @@ Module modEditor
         StartFind = index
         index = i.GetFirstCharIndexFromLine(i.GetLineFromCharIndex(index - 1))
         If index = 0 Then index = 1
-        startin = (InStr(index + 1, i.Text, vbLf) - 1)
-        sout = MidStr(rtb.Text, index, startin - index + 1)
+        lineEnd = (InStr(index + 1, i.Text, vbLf) - 1)
+        sout = MidStr(rtb.Text, index, lineEnd - index + 1)
         ' Walk back while the line holds a backslash or is empty. StartFind ends on the first line
         ' of the statement.
         Do While ((InStr(sout, "\") <> 0 Or sout = ""))
             StartFind = index
             index = i.GetFirstCharIndexFromLine(i.GetLineFromCharIndex(index - 1))
             If index = 0 Then index = 1
-            startin = (InStr(index + 1, i.Text, vbLf) - 1)
-            sout = MidStr(rtb.Text, index, startin - index + 1)
+            lineEnd = (InStr(index + 1, i.Text, vbLf) - 1)
+            sout = MidStr(rtb.Text, index, lineEnd - index + 1)
         Loop
         index = i.GetFirstCharIndexOfCurrentLine
         If index = 0 Then index = 1
-        startin = (InStr(index + 1, i.Text, vbLf) - 1)
-        ' Extend forward over backslash or empty lines, so startin ends at the line break that
+        lineEnd = (InStr(index + 1, i.Text, vbLf) - 1)
+        ' Extend forward over backslash or empty lines, so lineEnd ends at the line break that
         ' closes the statement.
         Do
-            sout = MidStr(rtb.Text, index, startin - index + 1)
+            sout = MidStr(rtb.Text, index, lineEnd - index + 1)
             If ((InStr(sout, "\") <> 0 Or sout = "")) Then
-                index = startin + 1
-                startin = (InStr(startin + 2, i.Text, vbLf) - 1)
+                index = lineEnd + 1
+                lineEnd = (InStr(lineEnd + 2, i.Text, vbLf) - 1)
             Else
                 Exit Do
             End If
             doit = True
         Loop Until doit = False
         i.SelectionStart = StartFind
-        i.SelectionLength = startin - StartFind
+        i.SelectionLength = lineEnd - StartFind
         If StartFind = 0 Then StartFind = 1
-        Return MidStr(rtb.Text, StartFind, startin - StartFind + 1)
+        Return MidStr(rtb.Text, StartFind, lineEnd - StartFind + 1)
     End Function
 End Module

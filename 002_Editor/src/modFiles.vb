@@ -167,15 +167,15 @@ Module modFiles
 
     Public Sub SaveBak(ByVal FileName As String)
         Dim BackFile As String
-        Dim iDummy As Integer
+        Dim DotPos As Integer
 
         ' Any error while copying is ignored so the save itself still goes ahead.
         On Error Resume Next
         ' The extension is replaced after the last dot: "C:\p\prog.EQU" gives "C:\p\prog.bak". A
         ' name with no dot gets ".bak" appended.
-        iDummy = InStrRev(FileName, ".")
-        If iDummy Then
-            BackFile = LeftStr(FileName, iDummy - 1) & ".bak"
+        DotPos = InStrRev(FileName, ".")
+        If DotPos Then
+            BackFile = LeftStr(FileName, DotPos - 1) & ".bak"
         Else
             BackFile = FileName & ".bak"
         End If

@@ -172,29 +172,29 @@ Friend Class ThreadExceptionHandler
     End Sub
 
     Private Function ShowThreadExceptionDialog(ByVal ex As System.Exception) As DialogResult
-        Dim errorMsg As New frmErrorHandler
+        Dim errorForm As New frmErrorHandler
 
         ' This first assignment replaces any text in the box; the lines below append.
-        errorMsg.rtbError.Text = "Unhandled Exception: " + ex.Message & vbCrLf
-        errorMsg.rtbError.Text &= "Source :" + ex.Source & vbCrLf
-        errorMsg.rtbError.Text &= "Type :" + ex.GetType.ToString + vbCrLf & vbCrLf
+        errorForm.rtbError.Text = "Unhandled Exception: " + ex.Message & vbCrLf
+        errorForm.rtbError.Text &= "Source :" + ex.Source & vbCrLf
+        errorForm.rtbError.Text &= "Type :" + ex.GetType.ToString + vbCrLf & vbCrLf
 
-        errorMsg.rtbError.Text &= "Stack Trace:" & vbCrLf
-        errorMsg.rtbError.Text &= ex.StackTrace & vbCrLf & vbCrLf
+        errorForm.rtbError.Text &= "Stack Trace:" & vbCrLf
+        errorForm.rtbError.Text &= ex.StackTrace & vbCrLf & vbCrLf
 
-        errorMsg.rtbError.Text &= "Program version:" & vbCrLf
-        errorMsg.rtbError.Text &= "  LorbeTro:    " & Application.ProductVersion & vbCrLf
+        errorForm.rtbError.Text &= "Program version:" & vbCrLf
+        errorForm.rtbError.Text &= "  LorbeTro:    " & Application.ProductVersion & vbCrLf
         ' Any of these version lookups that throws lands in the caller's Catch, which shows
         ' the fatal box and exits instead of this report.
-        errorMsg.rtbError.Text &= "  DXPDriver:  " & DXPDriver.clsDriver.Version & vbCrLf
-        errorMsg.rtbError.Text &= "  LorvoNia: " & LorvoNia.clsCompiler.Version & vbCrLf
-        errorMsg.rtbError.Text &= "  Program:    " & Program.clsProgram.Version & vbCrLf
-        errorMsg.rtbError.Text &= "  Supervisor: " & Supervisor.clsSupervisor.Version & vbCrLf
-        errorMsg.rtbError.Text &= "  Diagnostic: " & Diagnostic.clsDiagnostic.Version & vbCrLf & vbCrLf
-        errorMsg.rtbError.Text &= "Running on:" & vbCrLf
-        errorMsg.rtbError.Text &= "  " & Environment.OSVersion.VersionString & vbCrLf
-        errorMsg.rtbError.Text &= "  Microsoft Framework " & Environment.Version.ToString & vbCrLf
-        Return ShowDialogForm(CType(errorMsg, Form), "LorbeTro")
+        errorForm.rtbError.Text &= "  DXPDriver:  " & DXPDriver.clsDriver.Version & vbCrLf
+        errorForm.rtbError.Text &= "  LorvoNia: " & LorvoNia.clsCompiler.Version & vbCrLf
+        errorForm.rtbError.Text &= "  Program:    " & Program.clsProgram.Version & vbCrLf
+        errorForm.rtbError.Text &= "  Supervisor: " & Supervisor.clsSupervisor.Version & vbCrLf
+        errorForm.rtbError.Text &= "  Diagnostic: " & Diagnostic.clsDiagnostic.Version & vbCrLf & vbCrLf
+        errorForm.rtbError.Text &= "Running on:" & vbCrLf
+        errorForm.rtbError.Text &= "  " & Environment.OSVersion.VersionString & vbCrLf
+        errorForm.rtbError.Text &= "  Microsoft Framework " & Environment.Version.ToString & vbCrLf
+        Return ShowDialogForm(CType(errorForm, Form), "LorbeTro")
     End Function
 
 End Class
