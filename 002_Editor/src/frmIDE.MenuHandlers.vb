@@ -714,7 +714,7 @@ Partial Public Class frmIDE
     End Sub
 
     Private Sub smnuHelpRelease_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles smnuHelpRelease.Click
-        Dim ReleaseFile, Path As String
+        Dim Path As String
 
         ' The release notes replace the editor contents, so unsaved work is offered for saving
         ' first. Answering no to the save prompt leaves everything unchanged.

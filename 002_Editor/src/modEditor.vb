@@ -3,31 +3,29 @@ Imports System.Runtime.InteropServices
 Module modEditor
     Public Function FindNext(ByRef rtb As RichTextBox, ByVal text As String, ByVal matchCase As Boolean) As Integer
         Dim r As Integer
-        Dim i As RichTextBox
 
         ' An empty search returns -1 and leaves the selection as it is.
         If text = "" Then Return -1
-        i = rtb
-        r = i.SelectionStart
-        If r > i.TextLength Then r = 0
+        r = rtb.SelectionStart
+        If r > rtb.TextLength Then r = 0
         If matchCase = True Then
-            r = i.Find(text, r, RichTextBoxFinds.MatchCase)
+            r = rtb.Find(text, r, RichTextBoxFinds.MatchCase)
             ' No match from the caret, so wrap and search again from the start. A negative result
             ' means no match anywhere, and the selection is kept.
             If r < 0 Then
                 r = 0
-                r = i.Find(text, r, RichTextBoxFinds.MatchCase)
+                r = rtb.Find(text, r, RichTextBoxFinds.MatchCase)
             End If
         Else
-            r = i.Find(text, r, RichTextBoxFinds.None)
+            r = rtb.Find(text, r, RichTextBoxFinds.None)
             If r < 0 Then
                 r = 0
-                r = i.Find(text, r, RichTextBoxFinds.None)
+                r = rtb.Find(text, r, RichTextBoxFinds.None)
             End If
         End If
         If r >= 0 Then
-            i.SelectionStart = r
-            i.SelectionLength = Len(text)
+            rtb.SelectionStart = r
+            rtb.SelectionLength = Len(text)
         End If
         Return r
     End Function
@@ -83,43 +81,41 @@ Module modEditor
         Dim lineEnd As Integer
         Dim StartFind As Integer
         Dim doit As Boolean
-        Dim i As RichTextBox
 
-        i = rtb
-        If i.TextLength = 0 Then Return ""
+        If rtb.TextLength = 0 Then Return ""
         sout = ""
-        index = i.GetFirstCharIndexOfCurrentLine
+        index = rtb.GetFirstCharIndexOfCurrentLine
         StartFind = index
-        index = i.GetFirstCharIndexFromLine(i.GetLineFromCharIndex(index - 1))
+        index = rtb.GetFirstCharIndexFromLine(rtb.GetLineFromCharIndex(index - 1))
         If index = 0 Then index = 1
-        lineEnd = (InStr(index + 1, i.Text, vbLf) - 1)
+        lineEnd = (InStr(index + 1, rtb.Text, vbLf) - 1)
         sout = MidStr(rtb.Text, index, lineEnd - index + 1)
         ' Walk back while the line holds a backslash or is empty. StartFind ends on the first line
         ' of the statement.
         Do While ((InStr(sout, "\") <> 0 Or sout = ""))
             StartFind = index
-            index = i.GetFirstCharIndexFromLine(i.GetLineFromCharIndex(index - 1))
+            index = rtb.GetFirstCharIndexFromLine(rtb.GetLineFromCharIndex(index - 1))
             If index = 0 Then index = 1
-            lineEnd = (InStr(index + 1, i.Text, vbLf) - 1)
+            lineEnd = (InStr(index + 1, rtb.Text, vbLf) - 1)
             sout = MidStr(rtb.Text, index, lineEnd - index + 1)
         Loop
-        index = i.GetFirstCharIndexOfCurrentLine
+        index = rtb.GetFirstCharIndexOfCurrentLine
         If index = 0 Then index = 1
-        lineEnd = (InStr(index + 1, i.Text, vbLf) - 1)
+        lineEnd = (InStr(index + 1, rtb.Text, vbLf) - 1)
         ' Extend forward over backslash or empty lines, so lineEnd ends at the line break that
         ' closes the statement.
         Do
             sout = MidStr(rtb.Text, index, lineEnd - index + 1)
             If ((InStr(sout, "\") <> 0 Or sout = "")) Then
                 index = lineEnd + 1
-                lineEnd = (InStr(lineEnd + 2, i.Text, vbLf) - 1)
+                lineEnd = (InStr(lineEnd + 2, rtb.Text, vbLf) - 1)
             Else
                 Exit Do
             End If
             doit = True
         Loop Until doit = False
-        i.SelectionStart = StartFind
-        i.SelectionLength = lineEnd - StartFind
+        rtb.SelectionStart = StartFind
+        rtb.SelectionLength = lineEnd - StartFind
         If StartFind = 0 Then StartFind = 1
         Return MidStr(rtb.Text, StartFind, lineEnd - StartFind + 1)
     End Function

@@ -5,13 +5,10 @@ Module modFiles
 
     Public Function AskForSaving(ByRef rtb As RichTextBox, ByVal Filename As String) As Boolean
         Dim hRT As New HandleRef(rtb, rtb.Handle)
-        Dim Ret As Long
         Dim msgresp As MsgBoxResult
 
-        ' A nonzero Ret (Modified is True) means the editor has changes since the last load or save.
-        Ret = CLng(rtb.Modified)
-
-        If Ret <> 0 Then
+        ' Modified is True when the editor has changes since the last load or save.
+        If rtb.Modified Then
             msgresp = MsgBox(LMsg(11) & Filename & "?", MsgBoxStyle.YesNoCancel + MsgBoxStyle.Question + MsgBoxStyle.SystemModal)
             Select Case msgresp
                 ' False tells the caller to abandon the close or load.
@@ -69,7 +66,6 @@ Module modFiles
         ' EQUFileName must be set before UpdateFileList, which files it into the recent list.
         EQUFileName = filename
 
-        Dim iDummy As Long
         ' Clearing the modify flag stops the freshly loaded text from counting as unsaved in
         ' AskForSaving.
         rtb.Modified = False
@@ -92,7 +88,6 @@ Module modFiles
     Public Sub SaveEQUFile(ByRef rtb As RichTextBox)
         Dim sTemp As String
         Dim nIdx As Integer
-        Dim iDummy As Integer
         Dim hRT As New HandleRef(rtb, rtb.Handle)
 
         ' "UNTITLED.EQU" marks a buffer with no file yet. Cancelling the dialog leaves without a
@@ -189,14 +184,8 @@ Module modFiles
         Dim fi As FileInfo
         Dim sTemp As String
         Dim nLen As Integer
-        Dim bStartInIDE As Boolean = False
-        Dim bPrintPage As Boolean = False
-        Dim dDummy As Double
-        Dim sFontName As String
-        dDummy = 8
-        sFontName = "Courier New"
-        UserFont.Name = sFontName
-        UserFont.Size = dDummy
+        UserFont.Name = "Courier New"
+        UserFont.Size = 8
 
         fi = New FileInfo(IO.Path.Combine(My.Application.Info.DirectoryPath, "LorbeTro.ini"))
 
@@ -471,7 +460,6 @@ Module modFiles
             PutColored(rtb, rtbColor, True)
             KeepUndo(rtb, True)
             EQUFileName = filename
-            Dim iDummy As Long
             rtb.Modified = False
             UpdateFileList()
         End If

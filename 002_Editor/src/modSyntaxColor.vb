@@ -864,7 +864,7 @@ NO_DEFINE:
     Public Sub UncommentBlock(ByRef rtbSource As System.Windows.Forms.RichTextBox, ByRef rtbColor As System.Windows.Forms.RichTextBox)
 
         Dim iPos, iPosNext As Integer
-        Dim iCount, iLastLine, iLen As Integer
+        Dim iCount, iLastLine As Integer
         Dim iSelStart As Integer
         Dim iSelLen As Integer
 
@@ -1013,7 +1013,7 @@ NO_DEFINE:
     Public Sub UnTABBlock(ByRef rtbSource As System.Windows.Forms.RichTextBox, ByRef rtbColor As System.Windows.Forms.RichTextBox)
 
         Dim iPos, iPosNext As Integer
-        Dim iCount, iLastLine, iLen As Integer
+        Dim iCount, iLastLine As Integer
         Dim iSelStart As Integer
         Dim iSelLen As Integer
 
