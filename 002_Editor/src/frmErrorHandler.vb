@@ -23,13 +23,13 @@ Public Class frmErrorHandler
         Dim oProcess As New System.Diagnostics.Process()
         Dim mailto As String
 
-        ' The mail body only carries LMsg(29), so the report goes to the clipboard first for the
+        ' The mail body only carries LMSG_PASTEERROR, so the report goes to the clipboard first for the
         ' user to paste.
         Call My.Computer.Clipboard.SetText(Me.rtbError.Text)
 
         mailto = "mailto:support@helpdesk.example"
         mailto = mailto & "?subject=BDTools: " & Me.Text
-        mailto = mailto & "&body=%0A" & LMsg(29) & "%0A"
+        mailto = mailto & "&body=%0A" & LMsg(LMsgNum.LMSG_PASTEERROR) & "%0A"
 
         oProcess.StartInfo.FileName = mailto
         ' Shell execution is needed so the mailto URI opens the default mail handler.

@@ -22,7 +22,7 @@ Public Class frmFind
             Windows.Forms.Cursor.Current = Windows.Forms.Cursors.Default
             ' Hide the topmost dialog while the message shows, then bring it back.
             Me.Hide()
-            MsgBox(LMsg(24), MsgBoxStyle.Critical Or MsgBoxStyle.SystemModal, LMsg(25))
+            MsgBox(LMsg(LMsgNum.LMSG_TEXTNOTFOUND), MsgBoxStyle.Critical Or MsgBoxStyle.SystemModal, LMsg(LMsgNum.LMSG_FIND))
             Me.Show()
         End If
 

@@ -18,9 +18,9 @@ Partial Public Class frmIDE
             Me.rtbCompiler.Focus()
             ' A CompilerError of zero means success. Any other value shows the error box.
             If clsCompiler.CompilerError = 0 Then
-                MsgBox(LMsg(27), MsgBoxStyle.Information + MsgBoxStyle.SystemModal)
+                MsgBox(LMsg(LMsgNum.LMSG_COMPILEOK), MsgBoxStyle.Information + MsgBoxStyle.SystemModal)
             Else
-                MsgBox(LMsg(28), MsgBoxStyle.Critical + MsgBoxStyle.SystemModal)
+                MsgBox(LMsg(LMsgNum.LMSG_COMPILEKO), MsgBoxStyle.Critical + MsgBoxStyle.SystemModal)
             End If
         End If
     End Sub

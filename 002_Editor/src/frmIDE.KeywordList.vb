@@ -272,13 +272,13 @@ Partial Public Class frmIDE
                 itemselected = "V = OSC(Ton, TOff)         // Ton,Toff in sec"
             ' These cases match localized text, so the list entry must equal LMsg exactly in the
             ' current language.
-            Case modLanguage.LMsg(33)
+            Case modLanguage.LMsg(LMsgNum.LMSG_THRESHOLD)
                 itemselected = "O = AI > 0,0"
-            Case modLanguage.LMsg(34)
+            Case modLanguage.LMsg(LMsgNum.LMSG_SHUTTER)
                 itemselected = "O(60) = OI | CI | HI | OP(0)I | CP(0)I | G()I"
             Case "DIMMER"
                 itemselected = "O(R,Min,Max) = UI | DI | MI | P(V,R)I"
-            Case modLanguage.LMsg(35)
+            Case modLanguage.LMsg(LMsgNum.LMSG_AUTOREGULATION)
                 itemselected = "O =  UI | DI | MI | I & A( SP,H,PER )AI"
             Case "DEFINE"
                 itemselected = "DEFINE  a    b"

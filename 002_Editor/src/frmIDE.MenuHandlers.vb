@@ -105,7 +105,7 @@ Partial Public Class frmIDE
         Catch ex As Exception
             ' Any exception raised while choosing the text or showing the preview ends in the same
             ' message.
-            MsgBox(LMsg(12), MsgBoxStyle.SystemModal, Text)
+            MsgBox(LMsg(LMsgNum.LMSG_PRINTERROR), MsgBoxStyle.SystemModal, Text)
         End Try
     End Sub
 
@@ -155,7 +155,7 @@ Partial Public Class frmIDE
             ' wait cursor is not left on screen.
             If FindNext(rtbEditor, frmFind.txtFind.Text, frmFind.chkCase.Checked) = -1 Then
                 Cursor.Current = Cursors.Default
-                MsgBox(LMsg(24), MsgBoxStyle.Critical Or MsgBoxStyle.SystemModal, LMsg(25))
+                MsgBox(LMsg(LMsgNum.LMSG_TEXTNOTFOUND), MsgBoxStyle.Critical Or MsgBoxStyle.SystemModal, LMsg(LMsgNum.LMSG_FIND))
             End If
             Cursor.Current = Cursors.Default
         End If
@@ -689,12 +689,12 @@ Partial Public Class frmIDE
             Next I
 
             If FileName = "" Then
-                MsgBox(LMsg(13), MsgBoxStyle.Critical Or MsgBoxStyle.SystemModal, "BDTools")
+                MsgBox(LMsg(LMsgNum.LMSG_PDFERROR), MsgBoxStyle.Critical Or MsgBoxStyle.SystemModal, "BDTools")
                 Exit Sub
             Else
                 Dim File As New FileInfo(FileName)
                 If File.Exists = False Then
-                    MsgBox(LMsg(13), MsgBoxStyle.Critical Or MsgBoxStyle.SystemModal, "BDTools")
+                    MsgBox(LMsg(LMsgNum.LMSG_PDFERROR), MsgBoxStyle.Critical Or MsgBoxStyle.SystemModal, "BDTools")
                     Exit Sub
                 End If
                 ' This overwrites the reader path set above. With UseShellExecute the PDF opens
@@ -708,7 +708,7 @@ Partial Public Class frmIDE
                 Proc.Dispose()
             End If
         Else
-            MsgBox(LMsg(13), MsgBoxStyle.Critical Or MsgBoxStyle.SystemModal, "BDTools")
+            MsgBox(LMsg(LMsgNum.LMSG_PDFERROR), MsgBoxStyle.Critical Or MsgBoxStyle.SystemModal, "BDTools")
             Exit Sub
         End If
     End Sub

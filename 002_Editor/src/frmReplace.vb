@@ -14,7 +14,7 @@ Public Class frmReplace
 
         If modEditor.FindNext(RTB, txtFind.Text, chkCase.Checked) = -1 Then
             Me.Hide()
-            MsgBox(LMsg(24), MsgBoxStyle.Critical Or MsgBoxStyle.SystemModal, LMsg(25))
+            MsgBox(LMsg(LMsgNum.LMSG_TEXTNOTFOUND), MsgBoxStyle.Critical Or MsgBoxStyle.SystemModal, LMsg(LMsgNum.LMSG_FIND))
             Me.Show()
         End If
     End Sub
@@ -61,9 +61,9 @@ Public Class frmReplace
 
         Me.Hide()
         If Count = 1 Then
-            MsgBox(Count & " " & LMsg(9), MsgBoxStyle.Information Or MsgBoxStyle.SystemModal, Text)
+            MsgBox(Count & " " & LMsg(LMsgNum.LMSG_SUBSTITUTION), MsgBoxStyle.Information Or MsgBoxStyle.SystemModal, Text)
         Else
-            MsgBox(Count & " " & LMsg(10), MsgBoxStyle.Information Or MsgBoxStyle.SystemModal, Text)
+            MsgBox(Count & " " & LMsg(LMsgNum.LMSG_SUBSTITUTIONS), MsgBoxStyle.Information Or MsgBoxStyle.SystemModal, Text)
         End If
         Me.Show()
     End Sub

@@ -9,7 +9,7 @@ Module modFiles
 
         ' Modified is True when the editor has changes since the last load or save.
         If rtb.Modified Then
-            msgresp = MsgBox(LMsg(11) & Filename & "?", MsgBoxStyle.YesNoCancel + MsgBoxStyle.Question + MsgBoxStyle.SystemModal)
+            msgresp = MsgBox(LMsg(LMsgNum.LMSG_SAVEFILE) & Filename & "?", MsgBoxStyle.YesNoCancel + MsgBoxStyle.Question + MsgBoxStyle.SystemModal)
             Select Case msgresp
                 ' False tells the caller to abandon the close or load.
                 Case MsgBoxResult.Cancel
@@ -77,7 +77,7 @@ Module modFiles
     End Sub
 
     Public Sub OpenEQUFile(ByRef rtb As RichTextBox, ByRef rtbColor As RichTextBox)
-        frmIDE.dlgOpen.Filter = LMsg(5)
+        frmIDE.dlgOpen.Filter = LMsg(LMsgNum.LMSG_EQUFILE)
         frmIDE.dlgOpen.FilterIndex = 1
         frmIDE.dlgOpen.FileName = ""
         If (frmIDE.dlgOpen.ShowDialog = Windows.Forms.DialogResult.OK) Then
@@ -93,7 +93,7 @@ Module modFiles
         ' "UNTITLED.EQU" marks a buffer with no file yet. Cancelling the dialog leaves without a
         ' backup or a write.
         If EQUFileName = "UNTITLED.EQU" Then
-            frmIDE.dlgSave.Filter = LMsg(5)
+            frmIDE.dlgSave.Filter = LMsg(LMsgNum.LMSG_EQUFILE)
             frmIDE.dlgSave.FilterIndex = 1
             frmIDE.dlgSave.DefaultExt = ".EQU"
 

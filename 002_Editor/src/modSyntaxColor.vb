@@ -124,9 +124,9 @@ Module modSyntaxColor
         Keyword(9).sKey = KEY_OSC
         ' These three keys come from LMsg rather than constants. The same entries are also added
         ' to lstEquations below.
-        Keyword(10).sKey = LMsg(33)
-        Keyword(11).sKey = LMsg(34)
-        Keyword(12).sKey = LMsg(35)
+        Keyword(10).sKey = LMsg(LMsgNum.LMSG_THRESHOLD)
+        Keyword(11).sKey = LMsg(LMsgNum.LMSG_SHUTTER)
+        Keyword(12).sKey = LMsg(LMsgNum.LMSG_AUTOREGULATION)
         Keyword(13).sKey = KEY_DIMMER
         Keyword(14).sKey = KEY_DF4I
         Keyword(15).sKey = KEY_ARCS
@@ -217,9 +217,9 @@ Module modSyntaxColor
         frmIDE.lstEquations.Items.Add(KEY_CLOCK)
         frmIDE.lstEquations.Items.Add(KEY_DATE)
         frmIDE.lstEquations.Items.Add(KEY_OSC)
-        frmIDE.lstEquations.Items.Add(LMsg(33))
-        frmIDE.lstEquations.Items.Add(LMsg(34))
-        frmIDE.lstEquations.Items.Add(LMsg(35))
+        frmIDE.lstEquations.Items.Add(LMsg(LMsgNum.LMSG_THRESHOLD))
+        frmIDE.lstEquations.Items.Add(LMsg(LMsgNum.LMSG_SHUTTER))
+        frmIDE.lstEquations.Items.Add(LMsg(LMsgNum.LMSG_AUTOREGULATION))
         frmIDE.lstEquations.Items.Add(KEY_DIMMER)
         ' "DALI" is offered here but is not in the Keyword table. It is coloured by its own pass
         ' in Colorize.
