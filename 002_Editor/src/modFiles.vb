@@ -40,8 +40,7 @@ Module modFiles
         rtbColor.Text = srInput.ReadToEnd
         srInput.Close()
 
-        ' The marker is removed along with the character after it, which is why 12 characters are
-        ' cut.
+        ' The 12 characters cut are the marker itself; the line break after it stays.
         If Left(rtbColor.Text, 12) = "//[LORBETRO]" Then
             rtbColor.Text = RightStr(rtbColor.Text, Len(rtbColor.Text) - 12)
         End If
