@@ -31,7 +31,7 @@ Public Class frmAddress
     Private Sub btnProgram_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles btnProgram.Click
         Dim Addr As Byte 'Old addre
         Dim naddr As Byte 'New address
-        Dim HK As IntPtr
+        Dim NoLock As IntPtr
 
         If clsDriver.PortOpen = False Then 'is port connected?
             clsDriver.ShowDriver()
@@ -158,7 +158,7 @@ Public Class frmAddress
         End If
 
 ReleaseLock:
-        clsDriver.Locked = HK
+        clsDriver.Locked = NoLock
     End Sub
 
     Private Sub txtBoxes_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtOld.Enter, txtNew.Enter

@@ -498,7 +498,7 @@ Public Class frmDFANAMCfg
     End Sub
 
     Private Sub btnID_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnID.Click
-        Dim pOwner As IntPtr
+        Dim NoLock As IntPtr
 
         If clsDriver.PortOpen = False Then
             clsDriver.ShowDriver()
@@ -516,8 +516,8 @@ Public Class frmDFANAMCfg
             ' "2.A".
             lblStatus.Text = "DFANA-M - " & LMsg(LMsgNum.LMSG_VER) & ": " & Format(clsDriver.RxData(3) \ 16, "") & "." & Hex(clsDriver.RxData(3) Mod 16)
         End If
-        ' pOwner is never assigned, so Locked is set to IntPtr.Zero.
-        clsDriver.Locked = pOwner
+        ' NoLock is never assigned, so Locked is set to IntPtr.Zero.
+        clsDriver.Locked = NoLock
 
     End Sub
 
@@ -721,7 +721,7 @@ Public Class frmDFANAMCfg
     Private Sub btnProgram_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnProgram.Click
         Dim Ind As Integer
         Dim Address As Byte
-        Dim pOwner As IntPtr
+        Dim NoLock As IntPtr
 
         If clsDriver.PortOpen = False Then
             clsDriver.ShowDriver()
@@ -774,14 +774,14 @@ Public Class frmDFANAMCfg
         lblStatus.Text = LMsg(LMsgNum.LMSG_DONE)
 
 exitout:
-        clsDriver.Locked = pOwner
+        clsDriver.Locked = NoLock
 
     End Sub
 
     Private Sub btnRead_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRead.Click
         Dim Address As Byte
         Dim Ind As Integer
-        Dim pOwner As IntPtr
+        Dim NoLock As IntPtr
 
         If clsDriver.PortOpen = False Then
             clsDriver.ShowDriver()
@@ -821,13 +821,13 @@ exitout:
         lblStatus.Text = ""
 
 exitout:
-        clsDriver.Locked = pOwner
+        clsDriver.Locked = NoLock
 
     End Sub
 
     Private Sub btnResEn_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btnResEn.MouseDown
         Dim Address As Byte
-        Dim pOwner As IntPtr
+        Dim NoLock As IntPtr
 
         If clsDriver.PortOpen = False Then
             clsDriver.ShowDriver()
@@ -856,12 +856,12 @@ exitout:
         ' The hour meter uses 2 where this uses 1.
         SetDFOUT(18, Address, 1, 1)
 exitout:
-        clsDriver.Locked = pOwner
+        clsDriver.Locked = NoLock
     End Sub
 
     Private Sub btnResEn_MouseUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btnResEn.MouseUp
         Dim Address As Byte
-        Dim pOwner As IntPtr
+        Dim NoLock As IntPtr
 
         If clsDriver.PortOpen = False Then
             clsDriver.ShowDriver()
@@ -888,14 +888,14 @@ exitout:
         SetDFOUT(18, Address, 1, 0)
 
 exitout:
-        clsDriver.Locked = pOwner
+        clsDriver.Locked = NoLock
         Cursor.Current = Cursors.Default
 
     End Sub
 
     Private Sub btnResH_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btnResH.MouseDown
         Dim Address As Byte
-        Dim pOwner As IntPtr
+        Dim NoLock As IntPtr
 
         If clsDriver.PortOpen = False Then
             clsDriver.ShowDriver()
@@ -920,12 +920,12 @@ exitout:
         SetDFOUT(18, Address, 2, 2)
 
 exitout:
-        clsDriver.Locked = pOwner
+        clsDriver.Locked = NoLock
     End Sub
 
     Private Sub btnResH_MouseUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btnResH.MouseUp
         Dim Address As Byte
-        Dim pOwner As IntPtr
+        Dim NoLock As IntPtr
 
         If clsDriver.PortOpen = False Then
             clsDriver.ShowDriver()
@@ -950,7 +950,7 @@ exitout:
         SetDFOUT(18, Address, 2, 0)
 
 exitout:
-        clsDriver.Locked = pOwner
+        clsDriver.Locked = NoLock
         Cursor.Current = Cursors.Default
 
     End Sub

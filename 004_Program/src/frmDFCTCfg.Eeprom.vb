@@ -263,7 +263,7 @@ SetError:
     Private Sub btnID_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnID.Click
 
         Dim add As Byte
-        Dim tmphd As IntPtr
+        Dim NoLock As IntPtr
 
         If Not clsDriver.PortOpen Then
             clsDriver.ShowDriver()
@@ -303,14 +303,14 @@ SetError:
 
         End If
 
-        ' tmphd is never assigned, so this sets Locked back to IntPtr.Zero.
-        clsDriver.Locked = tmphd
+        ' NoLock is never assigned, so this sets Locked back to IntPtr.Zero.
+        clsDriver.Locked = NoLock
 
     End Sub
 
     Private Sub btnRead_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnRead.Click
 
-        Dim tmphd As IntPtr
+        Dim NoLock As IntPtr
 
         Dim add As Byte
         Dim i As Integer
@@ -369,13 +369,13 @@ SetError:
 
 REnd:
         EnableButton(True)
-        clsDriver.Locked = tmphd
+        clsDriver.Locked = NoLock
 
     End Sub
 
     Private Sub btnProgram_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnProgram.Click
 
-        Dim tmphd As IntPtr
+        Dim NoLock As IntPtr
 
         Dim add As Byte
         Dim i As Integer
@@ -440,7 +440,7 @@ REnd:
 
 PEnd:
         EnableButton(True)
-        clsDriver.Locked = tmphd
+        clsDriver.Locked = NoLock
 
     End Sub
 

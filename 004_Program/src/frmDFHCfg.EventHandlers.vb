@@ -324,7 +324,7 @@ Partial Public Class frmDFHCfg
 #Region "EEPROM Commands"
     Private Sub btnRead_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRead.Click
         Dim i As Integer
-        Dim lParent As IntPtr
+        Dim PrevLock As IntPtr
 
         If clsDriver.PortOpen = False Then
             clsDriver.ShowDriver()
@@ -335,7 +335,7 @@ Partial Public Class frmDFHCfg
         clsDriver.WaitPendingRx()
         ' The previous lock owner is saved and restored at Weiter, on success and on failure
         ' alike.
-        lParent = clsDriver.Locked
+        PrevLock = clsDriver.Locked
         clsDriver.Locked = Me.Handle
         MaxRetry = clsDriver.SetRetry()
 
@@ -385,13 +385,13 @@ Partial Public Class frmDFHCfg
 
 Weiter:
         Cursor.Current = Cursors.Default
-        clsDriver.Locked = lParent
+        clsDriver.Locked = PrevLock
     End Sub
 
     Private Sub btnProgram_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnProgram.Click
         Dim i As Integer
         Dim j As Integer
-        Dim lParent As IntPtr
+        Dim PrevLock As IntPtr
 
         Dim Data(63) As Byte
 
@@ -402,7 +402,7 @@ Weiter:
             End If
         End If
         clsDriver.WaitPendingRx()
-        lParent = clsDriver.Locked
+        PrevLock = clsDriver.Locked
         clsDriver.Locked = Me.Handle
         MaxRetry = clsDriver.SetRetry()
 
@@ -446,7 +446,7 @@ Weiter:
 
 Weiter:
         Cursor.Current = Cursors.Default
-        clsDriver.Locked = lParent
+        clsDriver.Locked = PrevLock
     End Sub
 #End Region
 

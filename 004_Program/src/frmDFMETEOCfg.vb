@@ -11,7 +11,7 @@ Public Class frmDFMETEOCfg
     Private Sub btnID_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnID.Click
 
         Dim Add As Byte
-        Dim hTemp As IntPtr
+        Dim NoLock As IntPtr
 
         If Not PortOpen Then
             ShowDriver()
@@ -34,14 +34,14 @@ Public Class frmDFMETEOCfg
             lblStatus.Text = "DFMETEO - Ver.: " & Format(RxData(3) \ 16, "") & "." & Hex(RxData(3) Mod 16)
         End If
 
-        ' hTemp is never assigned, so this resets Locked to IntPtr.Zero.
-        Locked = hTemp
+        ' NoLock is never assigned, so this resets Locked to IntPtr.Zero.
+        Locked = NoLock
 
     End Sub
 
     Private Sub btnRead_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRead.Click
 
-        Dim hTemp As IntPtr
+        Dim NoLock As IntPtr
         Dim Add As Byte
         Dim rd(11) As Byte
         Dim i As Integer
@@ -124,13 +124,13 @@ Public Class frmDFMETEOCfg
 ErrHandler:
 
 ExitSub:
-        Locked = hTemp
+        Locked = NoLock
 
     End Sub
 
     Private Sub btnProgram_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnProgram.Click
 
-        Dim hTemp As IntPtr
+        Dim NoLock As IntPtr
         Dim Add As Byte
         Dim wr(11) As Byte
         Dim i As Integer
@@ -172,7 +172,7 @@ ExitSub:
             wr(3) = CByte(txtBrightnessTime.Text)
             wr(4) = CByte(txtWindSpeedTime.Text)
         Catch ex As InvalidCastException
-            Locked = hTemp
+            Locked = NoLock
             Exit Sub
         End Try
         ' Inverse of the decode in btnRead. Example: 25.0 gives 2980, so byte 6 is 11 and byte 7
@@ -210,7 +210,7 @@ ExitSub:
 ErrHandler:
 
 ExitSub:
-        Locked = hTemp
+        Locked = NoLock
 
     End Sub
 

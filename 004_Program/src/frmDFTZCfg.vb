@@ -345,7 +345,7 @@ VaLoRrAnGiNg:
 
     Private Sub btnID_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnID.Click
         Dim nAdd As Byte
-        Dim Lthat As IntPtr
+        Dim NoLock As IntPtr
         If Not DXPDriver.clsDriver.PortOpen Then
             DXPDriver.clsDriver.ShowDriver()
             If Not DXPDriver.clsDriver.PortOpen Then Exit Sub
@@ -357,12 +357,12 @@ VaLoRrAnGiNg:
         ' The version byte is shown as the high nibble in decimal, a dot, then the low nibble in
         ' hex, e.g. &H1A shows "1.A".
         If ReadID(nAdd, &H6E, &H59, lblStatus) Then lblStatus.Text = "DFTZ - Ver.: " & Format(DXPDriver.clsDriver.RxData(3) \ 16, "") & "." & Hex(DXPDriver.clsDriver.RxData(3) Mod 16)
-        ' Lthat is never assigned, so this always sets Locked back to IntPtr.Zero.
-        DXPDriver.clsDriver.Locked = Lthat
+        ' NoLock is never assigned, so this always sets Locked back to IntPtr.Zero.
+        DXPDriver.clsDriver.Locked = NoLock
     End Sub
 
     Private Sub btnRead_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRead.Click
-        Dim Lthat As IntPtr
+        Dim NoLock As IntPtr
         Dim nAdd As Byte
         Dim I As Integer
 
@@ -380,7 +380,7 @@ VaLoRrAnGiNg:
         ' legge l'ID e la versione
         If Not ReadID(nAdd, &H6E, &H59, lblStatus) Then
             Call EnableButton(True)
-            DXPDriver.clsDriver.Locked = Lthat
+            DXPDriver.clsDriver.Locked = NoLock
             Exit Sub
         End If
         ' Reads bytes up to &H41 so the recall pairs at 56..65 are included. A failed read skips
@@ -396,11 +396,11 @@ VaLoRrAnGiNg:
 ' lock is released.
 RoUtInEeXiT:
         Call EnableButton(True)
-        DXPDriver.clsDriver.Locked = Lthat
+        DXPDriver.clsDriver.Locked = NoLock
     End Sub
 
     Private Sub btnProgram_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnProgram.Click
-        Dim Lthat As IntPtr
+        Dim NoLock As IntPtr
         Dim nAdd As Byte
         Dim I As Integer
 
@@ -438,7 +438,7 @@ NeXtEeProm:
         lblStatus.Text = LMsg(2)        'Program completed
 PrOgRrAmReXiT:
         Call EnableButton(True)
-        DXPDriver.clsDriver.Locked = Lthat
+        DXPDriver.clsDriver.Locked = NoLock
     End Sub
     Private Sub btnDefault_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDefault.Click
         DefaultValues()

@@ -332,8 +332,8 @@ Public Class frmDFWRXCfg
     End Sub
 
     Private Sub btnID_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnID.Click
-        Dim ww As Byte
-        Dim oldcursor As IntPtr
+        Dim ModAdd As Byte
+        Dim NoLock As IntPtr
 
         If PortOpen = False Then ShowDriver()
         If PortOpen = False Then Exit Sub
@@ -342,22 +342,22 @@ Public Class frmDFWRXCfg
         MaxRetry = SetRetry()
 
         tmrPoll.Enabled = False
-        ww = txtAdd.Text
-        If ReadID(ww, 110, 161, lblStatus) Then
+        ModAdd = txtAdd.Text
+        If ReadID(ModAdd, 110, 161, lblStatus) Then
             ' High nibble is shown in decimal and low nibble in hex. Example: &H1A shows "1.A".
             lblStatus.Text = "DFWRX - Ver.: " & Format$(RxData(3) \ 16, "") & "." & Hex(RxData(3) Mod 16)
         End If
         tmrPoll.Enabled = True
 
-        ' oldcursor is never assigned, so Locked gets IntPtr.Zero after holding Me.Handle during
+        ' NoLock is never assigned, so Locked gets IntPtr.Zero after holding Me.Handle during
         ' the exchange.
-        Locked = oldcursor
+        Locked = NoLock
     End Sub
 
     Private Sub btnRead_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnRead.Click
         Dim index As Integer
-        Dim oldcursor As IntPtr
-        Dim ww As Byte
+        Dim NoLock As IntPtr
+        Dim ModAdd As Byte
 
         If PortOpen = False Then ShowDriver()
         If PortOpen = False Then Exit Sub
@@ -367,11 +367,11 @@ Public Class frmDFWRXCfg
         Locked = Me.Handle
         MaxRetry = SetRetry()
 
-        ww = txtAdd.Text
-        If ReadID(ww, 110, 161, lblStatus) = False Then GoTo Pend
+        ModAdd = txtAdd.Text
+        If ReadID(ModAdd, 110, 161, lblStatus) = False Then GoTo Pend
 
         For index = 0 To 31
-            If ReadDFINEEPROM(ww, index, lblStatus) = False Then GoTo Pend
+            If ReadDFINEEPROM(ModAdd, index, lblStatus) = False Then GoTo Pend
             DFWRXEEPROM(index) = RxData(3)
         Next index
         lblStatus.Text = ""
@@ -380,14 +380,14 @@ Public Class frmDFWRXCfg
 Pend:
         tmrPoll.Enabled = True
         EnableButton(True)
-        Locked = oldcursor
+        Locked = NoLock
 
     End Sub
 
     Private Sub btnProgram_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnProgram.Click
         Dim idx As Integer
-        Dim oldcursor As IntPtr
-        Dim ww As Byte
+        Dim NoLock As IntPtr
+        Dim ModAdd As Byte
 
         If PortOpen = False Then ShowDriver()
         If PortOpen = False Then Exit Sub
@@ -398,16 +398,16 @@ Pend:
         Locked = Me.Handle
         MaxRetry = SetRetry()
 
-        ww = txtAdd.Text
-        If ReadID(ww, 110, 161, lblStatus) = False Then GoTo Pend
+        ModAdd = txtAdd.Text
+        If ReadID(ModAdd, 110, 161, lblStatus) = False Then GoTo Pend
 
         'EEPROM configuration:
         For idx = 31 To 1 Step -1
             'programs configuration value at specific address:
-            If ProgramDFINEEPROM(ww, idx, DFWRXEEPROM(idx), lblStatus) = False Then GoTo Pend
+            If ProgramDFINEEPROM(ModAdd, idx, DFWRXEEPROM(idx), lblStatus) = False Then GoTo Pend
         Next idx
         'performs reset:
-        If ResetDFIN(ww, lblStatus) = False Then GoTo Pend
+        If ResetDFIN(ModAdd, lblStatus) = False Then GoTo Pend
         ' This is reached only after bytes 31 down to 1 were all written and the reset succeeded.
         ' The first failure jumps to Pend with the higher bytes already written. Byte 0 is never
         ' written.
@@ -416,13 +416,13 @@ Pend:
 Pend:
         tmrPoll.Enabled = True
         EnableButton(True)
-        Locked = oldcursor
+        Locked = NoLock
     End Sub
 
     Private Sub btnDelete_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnDelete4.Click, btnDelete3.Click, btnDelete2.Click, btnDelete1.Click
-        Dim aa As IntPtr
+        Dim NoLock As IntPtr
         Dim index, num As Integer
-        Dim ww As Byte
+        Dim ModAdd As Byte
 
         If MsgBox(LMsg(61), MsgBoxStyle.Question Or MsgBoxStyle.YesNo Or MsgBoxStyle.SystemModal, "BDTools") = MsgBoxResult.Yes Then
             If PortOpen = False Then ShowDriver()
@@ -443,28 +443,28 @@ Pend:
             WaitPendingRx()
             Locked = Me.Handle
             MaxRetry = SetRetry()
-            ww = txtAdd.Text
-            If ReadID(ww, 110, 161, lblStatus) = False Then GoTo Pend
+            ModAdd = txtAdd.Text
+            If ReadID(ModAdd, 110, 161, lblStatus) = False Then GoTo Pend
 
             'EEPROM configuration:
             For index = 16 To 19
                 'programs configuration value at specific address:
-                If ProgramDFINEEPROM(ww, CByte(num + index), DFWRXEEPROM(num + index), lblStatus) = False Then GoTo Pend
+                If ProgramDFINEEPROM(ModAdd, CByte(num + index), DFWRXEEPROM(num + index), lblStatus) = False Then GoTo Pend
             Next index
             'performs reset:
-            If ResetDFIN(ww, lblStatus) = False Then GoTo Pend
+            If ResetDFIN(ModAdd, lblStatus) = False Then GoTo Pend
             lblStatus.Text = LMsg(2)
 
 Pend:
             tmrPoll.Enabled = True
-            Locked = aa
+            Locked = NoLock
         End If
     End Sub
 
     Private Sub btnClear_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnClear.Click
-        Dim aa As IntPtr
+        Dim NoLock As IntPtr
         Dim idx As Integer
-        Dim ww As Byte
+        Dim ModAdd As Byte
 
         If MsgBox(LMsg(54), MsgBoxStyle.Question Or MsgBoxStyle.YesNo Or MsgBoxStyle.SystemModal, "BDTools") = MsgBoxResult.Yes Then
             If PortOpen = False Then ShowDriver()
@@ -481,13 +481,13 @@ Pend:
             WaitPendingRx()
             Locked = Me.Handle
             MaxRetry = SetRetry()
-            ww = txtAdd.Text
-            If ReadID(ww, 110, 161, lblStatus) = False Then GoTo Pend
+            ModAdd = txtAdd.Text
+            If ReadID(ModAdd, 110, 161, lblStatus) = False Then GoTo Pend
 
             'EEPROM configuration:
             For idx = 31 To 1 Step -1
                 'programs configuration value at specific address:
-                If ProgramDFINEEPROM(ww, idx, DFWRXEEPROM(idx), lblStatus) = False Then GoTo Pend
+                If ProgramDFINEEPROM(ModAdd, idx, DFWRXEEPROM(idx), lblStatus) = False Then GoTo Pend
             Next idx
 
             ' The indicators go green only once every byte was written; a failed write leaves them
@@ -518,18 +518,18 @@ Pend:
             shpBattery4.FillGradientColor = Color.Lime
 
             'performs reset:
-            If ResetDFIN(ww, lblStatus) = False Then GoTo Pend
+            If ResetDFIN(ModAdd, lblStatus) = False Then GoTo Pend
             lblStatus.Text = LMsg(2)
 
 Pend:
             tmrPoll.Enabled = True
-            Locked = aa
+            Locked = NoLock
         End If
     End Sub
 
     Private Sub btnAcquire_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnAcquire.Click
-        Dim oldcursor As IntPtr
-        Dim ww As Byte
+        Dim NoLock As IntPtr
+        Dim ModAdd As Byte
 
         If PortOpen = False Then ShowDriver()
         If PortOpen = False Then Exit Sub
@@ -538,20 +538,20 @@ Pend:
         MaxRetry = SetRetry()
         tmrPoll.Enabled = False
 
-        ww = txtAdd.Text
-        If ReadID(ww, 110, 161, lblStatus) = False Then GoTo Pend
+        ModAdd = txtAdd.Text
+        If ReadID(ModAdd, 110, 161, lblStatus) = False Then GoTo Pend
         ' Only this one byte is written, and no reset follows, unlike Program.
-        If ProgramDFINEEPROM(ww, &HF, &HA5, lblStatus) = False Then GoTo Pend
+        If ProgramDFINEEPROM(ModAdd, &HF, &HA5, lblStatus) = False Then GoTo Pend
         lblStatus.Text = ""
 
 Pend:
         tmrPoll.Enabled = True
-        Locked = oldcursor
+        Locked = NoLock
     End Sub
 
     Private Sub btnReset_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnReset.Click
-        Dim oldcursor As IntPtr
-        Dim ww As Byte
+        Dim NoLock As IntPtr
+        Dim ModAdd As Byte
 
         If PortOpen = False Then ShowDriver()
         If PortOpen = False Then Exit Sub
@@ -560,13 +560,13 @@ Pend:
         MaxRetry = SetRetry()
         tmrPoll.Enabled = False
 
-        ww = txtAdd.Text
-        If ReadID(ww, 110, 161, lblStatus) = False Then GoTo Pend
-        If ResetDFIN(ww, lblStatus) = False Then GoTo Pend
+        ModAdd = txtAdd.Text
+        If ReadID(ModAdd, 110, 161, lblStatus) = False Then GoTo Pend
+        If ResetDFIN(ModAdd, lblStatus) = False Then GoTo Pend
 
 Pend:
         tmrPoll.Enabled = True
-        Locked = oldcursor
+        Locked = NoLock
     End Sub
 
     Private Sub txtBoxes_Enter(ByVal sender As Object, ByVal e As EventArgs) Handles txtNum.Enter, txtAdd.Enter
@@ -602,7 +602,7 @@ Pend:
 
     Private Sub txtBoxes_LostFocus(ByVal sender As Object, ByVal e As EventArgs) Handles txtNum.LostFocus, txtAdd.LostFocus
         Dim IBC As TextBox
-        Dim aa As Byte
+        Dim BaseAdd As Byte
 
         IBC = CType(sender, TextBox)
 
@@ -610,14 +610,14 @@ Pend:
         ' stays until the box first loses focus, and the poll tick skips address 0.
         If Val(IBC.Text) < 1 Then IBC.Text = "1"
         If Val(IBC.Text) > 255 Then IBC.Text = "255"
-        aa = IBC.Text
+        BaseAdd = IBC.Text
 
-        ' aa + 1 is computed as Integer, so aa = 255 shows 256 to 258 without overflow. This runs
-        ' for txtNum too, so leaving either box rewrites this column.
-        dgvMemory.Item(0, 0).Value = Format$(aa, "")
-        dgvMemory.Item(0, 1).Value = Format$(aa + 1, "")
-        dgvMemory.Item(0, 2).Value = Format$(aa + 2, "")
-        dgvMemory.Item(0, 3).Value = Format$(aa + 3, "")
+        ' BaseAdd + 1 is computed as Integer, so BaseAdd = 255 shows 256 to 258 without overflow.
+        ' This runs for txtNum too, so leaving either box rewrites this column.
+        dgvMemory.Item(0, 0).Value = Format$(BaseAdd, "")
+        dgvMemory.Item(0, 1).Value = Format$(BaseAdd + 1, "")
+        dgvMemory.Item(0, 2).Value = Format$(BaseAdd + 2, "")
+        dgvMemory.Item(0, 3).Value = Format$(BaseAdd + 3, "")
     End Sub
 
     Private Sub frmDFWRXCfg_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
@@ -716,8 +716,8 @@ Pend:
         Dim x As Integer
         Dim CMDB As Byte
         Dim ACKB As Byte
-        Dim ww As Byte
-        Dim oldcursor As IntPtr
+        Dim ModAdd As Byte
+        Dim NoLock As IntPtr
 
         ' This is checked before the port test so the form hides even with no port open, as long
         ' as the timer is running.
@@ -740,11 +740,11 @@ Pend:
         If lblAcq.Text = "" Or tmrPoll.Interval = 3000 Then
             tmrPoll.Interval = 100
             'gets current module address:
-            ww = txtAdd.Text
+            ModAdd = txtAdd.Text
             'address of master module is never polled:
-            If ww <> 0 Then
+            If ModAdd <> 0 Then
                 'saves total number of transmitters in memory:
-                If ReadDFINEEPROM(ww, 1, Nothing) Then
+                If ReadDFINEEPROM(ModAdd, 1, Nothing) Then
                     ' The count is re-read on every poll, so the sweep length follows the module.
                     ' A failed read keeps the previous text.
                     txtNum.Text = Format$(RxData(3), "")
@@ -752,12 +752,12 @@ Pend:
 
                 'if module answers to poll, shows its status of inputs,
                 'otherwise shows its status of inputs as unknown:
-                If ww + DFWRXAddress <= 255 AndAlso PollDFIN(CByte(ww + DFWRXAddress)) Then
+                If ModAdd + DFWRXAddress <= 255 AndAlso PollDFIN(CByte(ModAdd + DFWRXAddress)) Then
                     'gets answer:
                     CMDB = RxData(0)
                     ACKB = RxData(1)
                     'if adress is correct, shows status:
-                    If CMDB = 176 And ACKB = ww + DFWRXAddress Then
+                    If CMDB = 176 And ACKB = ModAdd + DFWRXAddress Then
                         ' The reply must echo the polled address. Otherwise the indicators keep
                         ' their previous colours.
                         UpdateStatus()
@@ -773,11 +773,11 @@ Pend:
                     DFWRXAddress = 0
 
                     'reads the last acquired serials at bytes from 210 to 219:
-                    ww = txtAdd.Text
+                    ModAdd = txtAdd.Text
                     For x = 210 To 219
                         ' Any failed byte leaves the serials grid unchanged for this sweep, though
                         ' earlier bytes in DFWRRAM are already overwritten.
-                        If ReadDFINRAM(ww, x, Nothing) = False Then GoTo Pend
+                        If ReadDFINRAM(ModAdd, x, Nothing) = False Then GoTo Pend
                         DFWRRAM(x) = RxData(3)
                     Next x
 
@@ -792,7 +792,7 @@ Pend:
 
 Pend:
         tmrPoll.Enabled = True
-        Locked = oldcursor
+        Locked = NoLock
 
     End Sub
 
