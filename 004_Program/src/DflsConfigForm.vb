@@ -201,14 +201,14 @@ Public Class DflsConfigForm
     End Sub
 
     Private Sub txtDelay_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtDelay.LostFocus
-        Dim iTir As Integer
+        Dim DelaySec As Integer
 
-        iTir = CInt(Val(txtDelay.Text))
+        DelaySec = CInt(Val(txtDelay.Text))
 
-        If iTir > 3600 Then iTir = 3600
-        If iTir < 0 Then iTir = 0
+        If DelaySec > 3600 Then DelaySec = 3600
+        If DelaySec < 0 Then DelaySec = 0
 
-        txtDelay.Text = CStr(iTir)
+        txtDelay.Text = CStr(DelaySec)
 
     End Sub
 

@@ -55,10 +55,10 @@ Public Class frmDFAM2Cfg
 
     Private Sub UpdateForm()
 
-        Dim uvNum As UInt16
+        Dim RawValue As UInt16
         Dim ch1type As Integer
         Dim ch2type As Integer
-        Dim siv1 As Integer
+        Dim Samples As Integer
 
         ' ch1 settings
         ch1type = (Memory(1) And &HF) - 1
@@ -69,24 +69,24 @@ Public Class frmDFAM2Cfg
             Case 0 'current
                 optCH1Amp.Checked = True
                 ' Words are stored high byte first, at the lower address.
-                uvNum = Memory(8) * 256 + Memory(9)
-                If uvNum < 32768 Then
-                    txtCH1AZero4.Text = CStr(uvNum)
+                RawValue = Memory(8) * 256 + Memory(9)
+                If RawValue < 32768 Then
+                    txtCH1AZero4.Text = CStr(RawValue)
                 Else
                     ' Values of 32768 and above are negative in 16-bit two's complement, and
                     ' inverting and adding 1 gives the magnitude. Example: bytes 254 and 12 read
                     ' as 65036, giving 499 + 1 = 500, shown as "-500".
-                    uvNum = uvNum Xor &HFFFF
-                    uvNum += 1
-                    txtCH1AZero4.Text = CStr(-uvNum)
+                    RawValue = RawValue Xor &HFFFF
+                    RawValue += 1
+                    txtCH1AZero4.Text = CStr(-RawValue)
                 End If
-                uvNum = Memory(DFAM2ADDCH1FS) * 256 + Memory(11)
-                If uvNum < 32768 Then
-                    txtCH1AFS4.Text = CStr(uvNum)
+                RawValue = Memory(DFAM2ADDCH1FS) * 256 + Memory(11)
+                If RawValue < 32768 Then
+                    txtCH1AFS4.Text = CStr(RawValue)
                 Else
-                    uvNum = uvNum Xor &HFFFF
-                    uvNum += 1
-                    txtCH1AFS4.Text = CStr(-uvNum)
+                    RawValue = RawValue Xor &HFFFF
+                    RawValue += 1
+                    txtCH1AFS4.Text = CStr(-RawValue)
                 End If
                 ' The stored zero is the value at 0 mA (see UpdateEeprom), so the combo is put
                 ' back on the 0 point to match the number shown.
@@ -99,21 +99,21 @@ Public Class frmDFAM2Cfg
                 optCH1NTC.Checked = True
             Case Else ' volt
                 optCH1Volt.Checked = True
-                uvNum = Memory(8) * 256 + Memory(9)
-                If uvNum < 32768 Then
-                    txtCH1VZero1.Text = CStr(uvNum)
+                RawValue = Memory(8) * 256 + Memory(9)
+                If RawValue < 32768 Then
+                    txtCH1VZero1.Text = CStr(RawValue)
                 Else
-                    uvNum = uvNum Xor &HFFFF
-                    uvNum += 1
-                    txtCH1VZero1.Text = CStr(-uvNum)
+                    RawValue = RawValue Xor &HFFFF
+                    RawValue += 1
+                    txtCH1VZero1.Text = CStr(-RawValue)
                 End If
-                uvNum = Memory(DFAM2ADDCH1FS) * 256 + Memory(11)
-                If uvNum < 32768 Then
-                    txtCH1VFS1.Text = CStr(uvNum)
+                RawValue = Memory(DFAM2ADDCH1FS) * 256 + Memory(11)
+                If RawValue < 32768 Then
+                    txtCH1VFS1.Text = CStr(RawValue)
                 Else
-                    uvNum = uvNum Xor &HFFFF
-                    uvNum += 1
-                    txtCH1VFS1.Text = CStr(-uvNum)
+                    RawValue = RawValue Xor &HFFFF
+                    RawValue += 1
+                    txtCH1VFS1.Text = CStr(-RawValue)
                 End If
                 ' The stored zero is the value at 0 V, so the combo is put back on the 0 point to
                 ' match.
@@ -127,21 +127,21 @@ Public Class frmDFAM2Cfg
         Select Case ch2type
             Case 16 'current
                 optCH2Amp.Checked = True
-                uvNum = Memory(DFAM2ADDCH2ZERO) * 256 + Memory(13)
-                If uvNum < 32768 Then
-                    txtCH2AZero4.Text = CStr(uvNum)
+                RawValue = Memory(DFAM2ADDCH2ZERO) * 256 + Memory(13)
+                If RawValue < 32768 Then
+                    txtCH2AZero4.Text = CStr(RawValue)
                 Else
-                    uvNum = uvNum Xor &HFFFF
-                    uvNum += 1
-                    txtCH2AZero4.Text = CStr(-uvNum)
+                    RawValue = RawValue Xor &HFFFF
+                    RawValue += 1
+                    txtCH2AZero4.Text = CStr(-RawValue)
                 End If
-                uvNum = Memory(DFAM2ADDCH2FS) * 256 + Memory(15)
-                If uvNum < 32768 Then
-                    txtCH2AFS4.Text = CStr(uvNum)
+                RawValue = Memory(DFAM2ADDCH2FS) * 256 + Memory(15)
+                If RawValue < 32768 Then
+                    txtCH2AFS4.Text = CStr(RawValue)
                 Else
-                    uvNum = uvNum Xor &HFFFF
-                    uvNum += 1
-                    txtCH2AFS4.Text = CStr(-uvNum)
+                    RawValue = RawValue Xor &HFFFF
+                    RawValue += 1
+                    txtCH2AFS4.Text = CStr(-RawValue)
                 End If
                 cmbCH2AZero0.SelectedIndex = 0
             Case 32 'pt100
@@ -152,30 +152,30 @@ Public Class frmDFAM2Cfg
                 optCH2NTC.Checked = True
             Case Else ' volt
                 optCH2Volt.Checked = True
-                uvNum = Memory(DFAM2ADDCH2ZERO) * 256 + Memory(13)
-                If uvNum < 32768 Then
-                    txtCH2VZero1.Text = CStr(uvNum)
+                RawValue = Memory(DFAM2ADDCH2ZERO) * 256 + Memory(13)
+                If RawValue < 32768 Then
+                    txtCH2VZero1.Text = CStr(RawValue)
                 Else
-                    uvNum = uvNum Xor &HFFFF
-                    uvNum += 1
-                    txtCH2VZero1.Text = CStr(-uvNum)
+                    RawValue = RawValue Xor &HFFFF
+                    RawValue += 1
+                    txtCH2VZero1.Text = CStr(-RawValue)
                 End If
-                uvNum = Memory(DFAM2ADDCH2FS) * 256 + Memory(15)
-                If uvNum < 32768 Then
-                    txtCH2VFS1.Text = CStr(uvNum)
+                RawValue = Memory(DFAM2ADDCH2FS) * 256 + Memory(15)
+                If RawValue < 32768 Then
+                    txtCH2VFS1.Text = CStr(RawValue)
                 Else
-                    uvNum = uvNum Xor &HFFFF
-                    uvNum += 1
-                    txtCH2VFS1.Text = CStr(-uvNum)
+                    RawValue = RawValue Xor &HFFFF
+                    RawValue += 1
+                    txtCH2VFS1.Text = CStr(-RawValue)
                 End If
                 cmbCH2VZero0.SelectedIndex = 0
         End Select
 
         ' number of averaged samples
-        siv1 = Memory(2) And &H30
+        Samples = Memory(2) And &H30
         ' Bits 4-5 of byte 2 select 1, 2, 4 or 8 averaged samples. Other values leave the current
         ' choice unchanged.
-        Select Case siv1
+        Select Case Samples
             Case 0
                 opt1.Checked = True
             Case 16
@@ -676,15 +676,15 @@ Public Class frmDFAM2Cfg
     End Sub
 
     Private Sub txtBoxes_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtAdd.KeyPress
-        Dim nacode As Integer
+        Dim KeyAscii As Integer
 
-        nacode = Asc(e.KeyChar)
+        KeyAscii = Asc(e.KeyChar)
         ' Only keys accepted by InputDigit reach the address box. Enter moves focus to the Program
         ' button, and every other key is discarded.
-        If InputDigit(nacode) Then
+        If InputDigit(KeyAscii) Then
             ' do nothing
         Else
-            If nacode = Keys.Enter Then
+            If KeyAscii = Keys.Enter Then
                 btnProgram.Focus()
             End If
             e.Handled = True
@@ -711,12 +711,12 @@ Public Class frmDFAM2Cfg
     End Sub
 
     Private Sub txtVZero_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtCH1VZero1.KeyPress, txtCH2VZero1.KeyPress
-        Dim nacode As Integer
+        Dim KeyAscii As Integer
 
-        nacode = Asc(e.KeyChar)
+        KeyAscii = Asc(e.KeyChar)
         ' Digits, both decimal separators and a minus sign are accepted. The text is parsed later
         ' with CPoint or Val.
-        If InputDigit(nacode) OrElse e.KeyChar = "." OrElse e.KeyChar = "," OrElse e.KeyChar = "-" Then
+        If InputDigit(KeyAscii) OrElse e.KeyChar = "." OrElse e.KeyChar = "," OrElse e.KeyChar = "-" Then
             ' do nothing
         Else
             e.Handled = True
@@ -744,10 +744,10 @@ Public Class frmDFAM2Cfg
     End Sub
 
     Private Sub txtVFS_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtCH1VFS1.KeyPress, txtCH2VFS1.KeyPress
-        Dim nacode As Integer
+        Dim KeyAscii As Integer
 
-        nacode = Asc(e.KeyChar)
-        If InputDigit(nacode) OrElse e.KeyChar = "." OrElse e.KeyChar = "," OrElse e.KeyChar = "-" Then
+        KeyAscii = Asc(e.KeyChar)
+        If InputDigit(KeyAscii) OrElse e.KeyChar = "." OrElse e.KeyChar = "," OrElse e.KeyChar = "-" Then
             ' do nothing
         Else
             e.Handled = True
@@ -775,10 +775,10 @@ Public Class frmDFAM2Cfg
     End Sub
 
     Private Sub txtAZero4_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtCH1AZero4.KeyPress, txtCH2AZero4.KeyPress
-        Dim nacode As Integer
+        Dim KeyAscii As Integer
 
-        nacode = Asc(e.KeyChar)
-        If InputDigit(nacode) OrElse e.KeyChar = "." OrElse e.KeyChar = "," OrElse e.KeyChar = "-" Then
+        KeyAscii = Asc(e.KeyChar)
+        If InputDigit(KeyAscii) OrElse e.KeyChar = "." OrElse e.KeyChar = "," OrElse e.KeyChar = "-" Then
             ' do nothing
         Else
             e.Handled = True
@@ -806,10 +806,10 @@ Public Class frmDFAM2Cfg
     End Sub
 
     Private Sub txtAFS4_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtCH1AFS4.KeyPress, txtCH2AFS4.KeyPress
-        Dim nacode As Integer
+        Dim KeyAscii As Integer
 
-        nacode = Asc(e.KeyChar)
-        If InputDigit(nacode) OrElse e.KeyChar = "." OrElse e.KeyChar = "," OrElse e.KeyChar = "-" Then
+        KeyAscii = Asc(e.KeyChar)
+        If InputDigit(KeyAscii) OrElse e.KeyChar = "." OrElse e.KeyChar = "," OrElse e.KeyChar = "-" Then
             ' do nothing
         Else
             e.Handled = True
@@ -837,10 +837,10 @@ Public Class frmDFAM2Cfg
     End Sub
 
     Private Sub txtOffset_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtOffset1.KeyPress, txtOffset2.KeyPress
-        Dim nacode As Integer
+        Dim KeyAscii As Integer
 
-        nacode = Asc(e.KeyChar)
-        If InputDigit(nacode) OrElse e.KeyChar = "." OrElse e.KeyChar = "," OrElse e.KeyChar = "-" Then
+        KeyAscii = Asc(e.KeyChar)
+        If InputDigit(KeyAscii) OrElse e.KeyChar = "." OrElse e.KeyChar = "," OrElse e.KeyChar = "-" Then
             ' do nothing
         Else
             e.Handled = True

@@ -574,10 +574,10 @@ Pend:
     End Sub
 
     Private Sub txtBoxes_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtNum.KeyPress, txtAdd.KeyPress
-        Dim IBC As TextBox
+        Dim Box As TextBox
         Dim txt As String
 
-        IBC = sender
+        Box = sender
         ' Digits, '.', ',' and '-' pass through. Enter moves from txtAdd to txtNum to btnProgram.
         ' Every other key is dropped.
         If InputDigit(Asc(e.KeyChar)) Then Exit Sub
@@ -585,7 +585,7 @@ Pend:
         If e.KeyChar = "," Then Exit Sub
         If e.KeyChar = "-" Then Exit Sub
         If Asc(e.KeyChar) = 13 Then
-            txt = IBC.Name
+            txt = Box.Name
             Select Case txt
                 Case "txtAdd"
                     txtNum.Focus()
@@ -601,16 +601,16 @@ Pend:
     End Sub
 
     Private Sub txtBoxes_LostFocus(ByVal sender As Object, ByVal e As EventArgs) Handles txtNum.LostFocus, txtAdd.LostFocus
-        Dim IBC As TextBox
+        Dim Box As TextBox
         Dim BaseAdd As Byte
 
-        IBC = CType(sender, TextBox)
+        Box = CType(sender, TextBox)
 
         ' Val of empty or non-numeric text is 0, so it becomes "1". The designer's "0" in txtAdd
         ' stays until the box first loses focus, and the poll tick skips address 0.
-        If Val(IBC.Text) < 1 Then IBC.Text = "1"
-        If Val(IBC.Text) > 255 Then IBC.Text = "255"
-        BaseAdd = IBC.Text
+        If Val(Box.Text) < 1 Then Box.Text = "1"
+        If Val(Box.Text) > 255 Then Box.Text = "255"
+        BaseAdd = Box.Text
 
         ' BaseAdd + 1 is computed as Integer, so BaseAdd = 255 shows 256 to 258 without overflow.
         ' This runs for txtNum too, so leaving either box rewrites this column.
