@@ -140,8 +140,8 @@ Public Class DflsConfigForm
 
     Private Sub frmLCCfg_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
-        ' Closing is cancelled and the form is hidden, so the same instance and its entered values
-        ' are reused.
+        ' A close by the user is cancelled and the form is hidden, so the same instance and its
+        ' entered values are reused.
         If e.CloseReason = CloseReason.UserClosing Then
             e.Cancel = True
             Me.Hide()

@@ -212,8 +212,8 @@ EndPGM:
     '*******************************************************************************************************************
     '*******************************************************************************************************************
     Private Sub frmDFDMCfg_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        ' Every close, including the Close button and the window's close box, becomes a hide, so
-        ' the form is never disposed here.
+        ' A close by the user, from the Close button or the window's close box, becomes a hide, so
+        ' the form is not disposed then. Other closes go ahead.
         If e.CloseReason = System.Windows.Forms.CloseReason.UserClosing Then
             e.Cancel = True
             Me.Hide()

@@ -88,7 +88,7 @@ Clean:
     End Sub
 
     Private Sub frmDFAICfg_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        ' Closing only hides the form, as the Close button does, so the instance is reused.
+        ' A close by the user only hides the form, as the Close button does, so the instance is reused.
         If e.CloseReason = CloseReason.UserClosing Then
             e.Cancel = True
             Me.Hide()

@@ -273,8 +273,8 @@ ReleasePort:
 
     End Sub
     Private Sub frmDFCTLog_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing
-        ' Hiding keeps the created shapes and the read data for the next showing. btnClose also
-        ' ends up here.
+        ' On a close by the user, hiding keeps the created shapes and the read data for the next
+        ' showing. btnClose also ends up here.
         If e.CloseReason = CloseReason.UserClosing Then
             e.Cancel = True
             Me.Hide()

@@ -157,7 +157,8 @@ L01:
     End Sub
 
     Private Sub frmDFDMXCfg_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        ' Hiding instead of closing keeps the form and its channels for the next opening.
+        ' When the user closes it, hiding instead of closing keeps the form and its channels for the
+        ' next opening.
         If e.CloseReason = CloseReason.UserClosing Then
             e.Cancel = True
             Me.Hide()

@@ -164,8 +164,8 @@ Public Class frmDFLS20Cfg
     End Sub
 
     Private Sub frmLCCfg_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        ' Closing is cancelled and the form hidden, so the instance and its field values survive
-        ' until it is shown again.
+        ' A close by the user is cancelled and the form hidden, so the instance and its field values
+        ' survive until it is shown again.
         If e.CloseReason = CloseReason.UserClosing Then
             e.Cancel = True
             Me.Hide()

@@ -621,8 +621,8 @@ Pend:
     End Sub
 
     Private Sub frmDFWRXCfg_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        ' Closing is always cancelled so this instance and the data it has read survive to the
-        ' next Show.
+        ' A close by the user is always cancelled so this instance and the data it has read survive
+        ' to the next Show.
         If e.CloseReason = CloseReason.UserClosing Then
             e.Cancel = True
             Hide()

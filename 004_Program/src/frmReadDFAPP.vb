@@ -144,7 +144,8 @@ Public Class frmReadDFAPP
     End Sub
 
     Private Sub frmReadDFAPP_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        ' Hiding instead of closing keeps the shared instance for the next opening.
+        ' When the user closes it, hiding instead of closing keeps the shared instance for the next
+        ' opening.
         If e.CloseReason = CloseReason.UserClosing Then
             e.Cancel = True
             Me.Hide()
