@@ -1257,8 +1257,7 @@ ExchangeFailed:
                 If a(i) = 0 Then Exit For
             Next
         End If
-        s = enc.GetString(a, 0, i)
-        Return s
+        Return enc.GetString(a, 0, i)
     End Function
 
 End Module
