@@ -69,7 +69,7 @@ Public Class frmDFAM2Cfg
             Case 0 'current
                 optCH1Amp.Checked = True
                 ' Words are stored high byte first, at the lower address.
-                RawValue = Memory(8) * 256 + Memory(9)
+                RawValue = Memory(DFAM2ADDCH1ZERO) * 256 + Memory(9)
                 If RawValue < 32768 Then
                     txtCH1AZero4.Text = CStr(RawValue)
                 Else
@@ -99,7 +99,7 @@ Public Class frmDFAM2Cfg
                 optCH1NTC.Checked = True
             Case Else ' volt
                 optCH1Volt.Checked = True
-                RawValue = Memory(8) * 256 + Memory(9)
+                RawValue = Memory(DFAM2ADDCH1ZERO) * 256 + Memory(9)
                 If RawValue < 32768 Then
                     txtCH1VZero1.Text = CStr(RawValue)
                 Else
@@ -187,17 +187,17 @@ Public Class frmDFAM2Cfg
         End Select
 
         ' Offsets
-        If Memory(6) And &H80 Then
+        If Memory(DFAM2ADDCH1OFFSET) And &H80 Then
             ' A set sign bit means a negative offset: the magnitude is (Not b And &HFF) + 1.
             ' Example: &HF1 gives 14 + 1 = 15, shown as "-1.5".
-            txtOffset1.Text = "-" & Format((((Not Memory(6)) And &HFF) + 1) / 10, "0.0")
+            txtOffset1.Text = "-" & Format((((Not Memory(DFAM2ADDCH1OFFSET)) And &HFF) + 1) / 10, "0.0")
         Else
-            txtOffset1.Text = Format((Memory(6)) / 10, "0.0")
+            txtOffset1.Text = Format((Memory(DFAM2ADDCH1OFFSET)) / 10, "0.0")
         End If
-        If Memory(7) And &H80 Then
-            txtOffset2.Text = "-" & Format((((Not Memory(7)) And &HFF) + 1) / 10, "0.0")
+        If Memory(DFAM2ADDCH2OFFSET) And &H80 Then
+            txtOffset2.Text = "-" & Format((((Not Memory(DFAM2ADDCH2OFFSET)) And &HFF) + 1) / 10, "0.0")
         Else
-            txtOffset2.Text = Format((Memory(7)) / 10, "0.0")
+            txtOffset2.Text = Format((Memory(DFAM2ADDCH2OFFSET)) / 10, "0.0")
         End If
 
     End Sub
@@ -326,16 +326,16 @@ Public Class frmDFAM2Cfg
         If CPoint(txtOffset1.Text) < 0 Then
             ' The offset is one signed byte in tenths of a degree, two's complement. Example: -1.5
             ' gives 15 - 1 = 14, and Not 14 = 241 (&HF1), which is -15 as a signed byte.
-            Memory(6) = Not (CByte(Math.Abs(CPoint(txtOffset1.Text) * 10) - 1))
+            Memory(DFAM2ADDCH1OFFSET) = Not (CByte(Math.Abs(CPoint(txtOffset1.Text) * 10) - 1))
         Else
             ' Positive offsets are stored as tenths. Example: 12.7 gives 127, the largest positive
             ' value of the signed byte.
-            Memory(6) = CByte(CPoint(txtOffset1.Text) * 10)
+            Memory(DFAM2ADDCH1OFFSET) = CByte(CPoint(txtOffset1.Text) * 10)
         End If
         If CPoint(txtOffset2.Text) < 0 Then
-            Memory(7) = Not (CByte(Math.Abs(CPoint(txtOffset2.Text) * 10) - 1))
+            Memory(DFAM2ADDCH2OFFSET) = Not (CByte(Math.Abs(CPoint(txtOffset2.Text) * 10) - 1))
         Else
-            Memory(7) = CByte(CPoint(txtOffset2.Text) * 10)
+            Memory(DFAM2ADDCH2OFFSET) = CByte(CPoint(txtOffset2.Text) * 10)
         End If
 
     End Sub
