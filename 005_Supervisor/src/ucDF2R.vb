@@ -151,10 +151,10 @@ Public Class ucDF2R
         Me.Hide()
     End Sub
 
-    Private Const DF2R_ID As Byte = &H10 'set output
+    Private Const CMD_SET_OUTPUT As Byte = &H10 'set output
     Private Sub SetOut(ByVal dh As Byte, ByVal dl As Byte)
         clsDriver.Locked = Me.Handle
-        clsDriver.Transmit(DF2R_ID, DFXXAddress, dh, dl)
+        clsDriver.Transmit(CMD_SET_OUTPUT, DFXXAddress, dh, dl)
         Dim ChangeHandle As IntPtr
         ' wait until answer arrives
         If clsDriver.DataAvailable Then

@@ -171,19 +171,19 @@ Public Class ucDF8RITS
         Me.Hide()
     End Sub
 
-    Private Const ModOUT As Byte = &H10 'set output
-    Private Const MaxDevicePerModule As Integer = 255 'poll index of the outputs
+    Private Const CMD_SET_OUTPUT As Byte = &H10 'set output
+    Private Const OUTPUT_POLL_BASE As Integer = 255 'poll index of the outputs
     Private Sub SetOut(ByVal dh As Byte, ByVal dl As Byte)
         Dim OldHandle As IntPtr = clsDriver.Locked
 
         ' The driver holds this control's handle while the send and the reply are handled.
         clsDriver.Locked = Me.Handle
-        clsDriver.Transmit(ModOUT, DFXXAddress, dh, dl)
+        clsDriver.Transmit(CMD_SET_OUTPUT, DFXXAddress, dh, dl)
         If clsDriver.DataAvailable Then
             clsDriver.Process()
             If clsDriver.Ack() Then
                 ' PollAddress changes only when the reply is acknowledged.
-                clsSupervisor.PollAddress = MaxDevicePerModule + DFXXAddress
+                clsSupervisor.PollAddress = OUTPUT_POLL_BASE + DFXXAddress
             End If
         End If
         clsDriver.Locked = OldHandle

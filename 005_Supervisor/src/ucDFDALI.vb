@@ -347,13 +347,13 @@ Public Class ucDFDALI
 		Me.Hide()
 	End Sub
 
-	Private Const CTRL_BYTE_T As Byte = &H10 'set output
+	Private Const CMD_SET_OUTPUT As Byte = &H10 'set output
 	Private Sub SetOut(ByVal a As Byte, ByVal dh As Byte, ByVal dl As Byte)
 		Dim Res As IntPtr
 
 		' Locked holds this control's handle while the frame is sent and the reply processed.
 		clsDriver.Locked = Me.Handle
-		clsDriver.Transmit(CTRL_BYTE_T, a, dh, dl)
+		clsDriver.Transmit(CMD_SET_OUTPUT, a, dh, dl)
 
 		If clsDriver.DataAvailable Then
 			clsDriver.Process()

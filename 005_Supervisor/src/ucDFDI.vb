@@ -219,13 +219,13 @@ Public Class ucDFDI
         Me.Hide()
     End Sub
 
-    Private Const MODDFDI As Byte = &H10 'set output
+    Private Const CMD_SET_OUTPUT As Byte = &H10 'set output
     Private Sub SetOut(ByVal dh As Byte, ByVal dl As Byte)
         Dim lastHandle As IntPtr = DXPDriver.clsDriver.Locked
         ' Locked holds this handle only while the transmit is in progress. lastHandle restores
         ' the holder saved before.
         DXPDriver.clsDriver.Locked = Me.Handle
-        DXPDriver.clsDriver.Transmit(MODDFDI, DFXXAddress, dh, dl)
+        DXPDriver.clsDriver.Transmit(CMD_SET_OUTPUT, DFXXAddress, dh, dl)
         If DXPDriver.clsDriver.DataAvailable Then
             DXPDriver.clsDriver.Process()
             ' Only an acknowledged write sets PollAddress, to &H100 plus the address. For address

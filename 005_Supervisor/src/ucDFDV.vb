@@ -232,13 +232,13 @@ Public Class ucDFDV
 #End Region
 
 #Region "Funzioni private"
-    Private Const SET_DFOT As Byte = &H10 'set output
+    Private Const CMD_SET_OUTPUT As Byte = &H10 'set output
     Private Sub SetOut(ByVal dh As Byte, ByVal dl As Byte)
         Dim h As IntPtr
         ' The driver is bound to this control for the exchange. It is then reset to h, which is
         ' never assigned and so is IntPtr.Zero.
         clsDriver.Locked = Me.Handle
-        clsDriver.Transmit(SET_DFOT, DFXXAddress, dh, dl)
+        clsDriver.Transmit(CMD_SET_OUTPUT, DFXXAddress, dh, dl)
         If clsDriver.DataAvailable Then
             clsDriver.Process()
             ' The poll address changes only when a reply was processed and acknowledged.

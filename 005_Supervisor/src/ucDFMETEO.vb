@@ -606,9 +606,9 @@ Public Class ucDFMETEO
     End Sub
 
 
-    Private Const xxCODE_SET As Byte = &H10 'set output
-    Private Const xxOUT1_ADD_L As Byte = 0 'first output is the module address
-    Private Const xxNUM_XXXX As Integer = 255 'poll index of the outputs
+    Private Const CMD_SET_OUTPUT As Byte = &H10 'set output
+    Private Const FIRST_OUTPUT_OFFSET As Byte = 0 'first output is the module address
+    Private Const OUTPUT_POLL_BASE As Integer = 255 'poll index of the outputs
     Private Sub SetOut(ByVal a As Byte, ByVal dh As Byte, ByVal dl As Byte)
         ' CurrentOwner saves the line lock, which is set back to it afterwards.
         Dim CurrentOwner As IntPtr = clsDriver.Locked
@@ -617,7 +617,7 @@ Public Class ucDFMETEO
         ' Riservare la linea
         clsDriver.Locked = Me.Handle
         ' Invio del messaggio di set
-        clsDriver.Transmit(xxCODE_SET, xxOUT1_ADD_L + a, dh, dl)
+        clsDriver.Transmit(CMD_SET_OUTPUT, FIRST_OUTPUT_OFFSET + a, dh, dl)
         ' In quecia fase io mastere devo aspettare l'ack. Quindi la linea
         ' non deve essere lasciata libera. Controllo se è disponibile
         ' l'ack. (Per il momento aspetto e basta)
@@ -629,7 +629,7 @@ Public Class ucDFMETEO
                 ' risposto è ancora un mio slave. Imposto il counter
                 ' a 1 seguo gli aggiornamenti del modulo senza 
                 ' aspettare il turno di interrogazione
-                clsSupervisor.PollAddress = xxNUM_XXXX + a
+                clsSupervisor.PollAddress = OUTPUT_POLL_BASE + a
             End If
         End If
         ' Rilascio la linea

@@ -166,12 +166,12 @@ Public Class ucDFRHT
         End Set
     End Property
 
-    Private Const COM_DST_SET As Byte = &H10 'set output
+    Private Const CMD_SET_OUTPUT As Byte = &H10 'set output
     Private Sub SetOut(ByVal a As Byte, ByVal dh As Byte, ByVal dl As Byte)
 
         ' Locked holds this control's handle for the length of the exchange and is set back to 0
         ' when it ends, with or without a reply.
-        Locked = Me.Handle : Transmit(COM_DST_SET, a, dh, dl)
+        Locked = Me.Handle : Transmit(CMD_SET_OUTPUT, a, dh, dl)
         If DataAvailable Then
             ' PollAddress changes only when Ack confirms the reply. It becomes &HFF plus the
             ' address, e.g. 265 for address 10.

@@ -258,7 +258,7 @@ Public Class ucDFTPI
 #End Region
 
     Private Const WriteIOCmd As Byte = &H10 'set output
-    Private Const PollAndCheckID As Integer = 255 'poll index of the outputs
+    Private Const OUTPUT_POLL_BASE As Integer = 255 'poll index of the outputs
     Private Sub SetOut(ByVal dh As Byte, ByVal dl As Byte)
         ' The driver is tagged with this control's handle for the exchange and released at the
         ' end.
@@ -269,7 +269,7 @@ Public Class ucDFTPI
             DXPDriver.clsDriver.Process()
             If DXPDriver.clsDriver.Ack Then
                 ' The poll address is updated only when the write is acknowledged.
-                clsSupervisor.PollAddress = PollAndCheckID + DFXXAddress
+                clsSupervisor.PollAddress = OUTPUT_POLL_BASE + DFXXAddress
             End If
         End If
         DXPDriver.clsDriver.Locked = IntPtr.Zero
