@@ -342,10 +342,10 @@ Public Class ucBRIDGE88
     End Sub
     Private Const CMD_SENDDATA As Byte = &H10 'set output
     Private Sub SetOut(ByVal a As Byte, ByVal dh As Byte, ByVal dl As Byte)
-        Dim wReturn As IntPtr = clsDriver.Locked
+        Dim OldHandle As IntPtr = clsDriver.Locked
 
         ' Locked holds this control's handle for the whole send-and-reply exchange. Afterwards it
-        ' is reset to the holder saved in wReturn.
+        ' is reset to the holder saved in OldHandle.
         clsDriver.Locked = Handle
         clsDriver.Transmit(CMD_SENDDATA, a, dh, dl)
 
@@ -358,7 +358,7 @@ Public Class ucBRIDGE88
             If clsDriver.Ack Then clsSupervisor.PollAddress = a - 1
         End If
 
-        clsDriver.Locked = wReturn
+        clsDriver.Locked = OldHandle
     End Sub
     Private Sub lblDesc_DoubleClick(ByVal sender As Object, ByVal e As EventArgs) Handles lblAdd1.DoubleClick, lblDesc16.DoubleClick, lblDesc15.DoubleClick, lblDesc14.DoubleClick, lblDesc13.DoubleClick, lblDesc12.DoubleClick, lblDesc11.DoubleClick, lblDesc10.DoubleClick, lblDesc9.DoubleClick, lblDesc8.DoubleClick, lblDesc7.DoubleClick, lblDesc6.DoubleClick, lblDesc5.DoubleClick, lblDesc4.DoubleClick, lblDesc3.DoubleClick, lblDesc2.DoubleClick, lblDesc1.DoubleClick, lblName.DoubleClick
         Dim d As Object

@@ -155,7 +155,7 @@ Public Class ucDF2R
     Private Sub SetOut(ByVal dh As Byte, ByVal dl As Byte)
         clsDriver.Locked = Me.Handle
         clsDriver.Transmit(CMD_SET_OUTPUT, DFXXAddress, dh, dl)
-        Dim ChangeHandle As IntPtr
+        Dim OldHandle As IntPtr
         ' wait until answer arrives
         If clsDriver.DataAvailable Then
             clsDriver.Process()
@@ -164,9 +164,9 @@ Public Class ucDF2R
                 clsSupervisor.PollAddress = 255 + DFXXAddress
             End If
         End If
-        ' ChangeHandle is never assigned, so this always resets Locked to IntPtr.Zero, whether or
+        ' OldHandle is never assigned, so this always resets Locked to IntPtr.Zero, whether or
         ' not an answer was processed.
-        clsDriver.Locked = ChangeHandle
+        clsDriver.Locked = OldHandle
     End Sub
 #End Region
 

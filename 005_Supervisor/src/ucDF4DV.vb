@@ -517,7 +517,7 @@ Public Class ucDF4DV
     End Sub
 
     Private Sub SetOut(ByVal c As Byte, ByVal a As Byte, ByVal dh As Byte, ByVal dl As Byte)
-        Dim Prevd As IntPtr
+        Dim OldHandle As IntPtr
         ' The driver's Locked value holds this control's handle for the length of the exchange.
         clsDriver.Locked = Me.Handle
         clsDriver.Transmit(c, a, dh, dl)
@@ -529,7 +529,7 @@ Public Class ucDF4DV
                 clsSupervisor.PollAddress = a + &HFFS
             End If
         End If
-        clsDriver.Locked = Prevd
+        clsDriver.Locked = OldHandle
     End Sub
 
     Private Sub lblDesc_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDesc6.DoubleClick, _

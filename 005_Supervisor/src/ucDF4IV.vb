@@ -423,7 +423,7 @@ Public Class ucDF4IV
     End Sub
 
     Private Sub SetOut(ByVal a As Byte, ByVal dh As Byte, ByVal dl As Byte)
-        Dim ThisHandle As IntPtr
+        Dim OldHandle As IntPtr
 
         ' The driver stays locked to this control's handle for the transmit and the reply.
         clsDriver.Locked = Me.Handle
@@ -434,9 +434,9 @@ Public Class ucDF4IV
             ' written module.
             If clsDriver.Ack(False) = True Then clsSupervisor.PollAddress = a - 1
         End If
-        ' ThisHandle is never assigned, so Locked goes back to IntPtr.Zero after the exchange,
+        ' OldHandle is never assigned, so Locked goes back to IntPtr.Zero after the exchange,
         ' whether or not a reply arrived.
-        clsDriver.Locked = ThisHandle
+        clsDriver.Locked = OldHandle
     End Sub
 
     Private Sub lblDesc_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblDesc1.DoubleClick, lblDesc2.DoubleClick, lblDesc3.DoubleClick, lblDesc4.DoubleClick, lblDesc5.DoubleClick, lblDesc6.DoubleClick, lblDesc7.DoubleClick, lblDesc8.DoubleClick, lblDesc9.DoubleClick, lblDesc10.DoubleClick, lblDesc11.DoubleClick, lblDesc12.DoubleClick, lblDesc13.DoubleClick, lblDesc14.DoubleClick, lblDesc15.DoubleClick, lblDesc16.DoubleClick, lblName.DoubleClick, lblAdd1.DoubleClick

@@ -251,12 +251,12 @@ Public Class ucDFART
         set_dac = &H10 'set output
     End Enum
     Private Sub SetOut(ByVal a As Byte, ByVal dh As Byte, ByVal dl As Byte)
-        Dim ActivePth As IntPtr
+        Dim OldHandle As IntPtr
 
         ' Our own handle is set as the lock while the command is sent, so the echo of this message
-        ' is ignored. Afterwards Locked goes back to ActivePth, the holder saved before the lock
+        ' is ignored. Afterwards Locked goes back to OldHandle, the holder saved before the lock
         ' was taken.
-        ActivePth = clsDriver.Locked
+        OldHandle = clsDriver.Locked
         clsDriver.Locked = Me.Handle 'To ignore the poly message sent to ourself
 
         clsDriver.Transmit(Cmd.set_dac, a, dh, dl)
@@ -267,7 +267,7 @@ Public Class ucDFART
             If clsDriver.Ack Then clsSupervisor.PollAddress = a - 1
         End If
 
-        clsDriver.Locked = ActivePth
+        clsDriver.Locked = OldHandle
     End Sub 'sets DFXX output volume
 
     Private Sub lblDesc_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblDesc4.DoubleClick, lblAdd1.DoubleClick, lblName.DoubleClick, lblDesc3.DoubleClick, lblDesc2.DoubleClick, lblDesc1.DoubleClick, lblDesc9.DoubleClick, lblDesc6.DoubleClick, lblDesc5.DoubleClick, lblDesc10.DoubleClick

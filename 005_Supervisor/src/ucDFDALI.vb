@@ -349,7 +349,7 @@ Public Class ucDFDALI
 
 	Private Const CMD_SET_OUTPUT As Byte = &H10 'set output
 	Private Sub SetOut(ByVal a As Byte, ByVal dh As Byte, ByVal dl As Byte)
-		Dim Res As IntPtr
+		Dim OldHandle As IntPtr
 
 		' Locked holds this control's handle while the frame is sent and the reply processed.
 		clsDriver.Locked = Me.Handle
@@ -363,8 +363,8 @@ Public Class ucDFDALI
 			End If
 		End If
 
-		' Res is never assigned, so Locked goes back to IntPtr.Zero.
-		clsDriver.Locked = Res
+		' OldHandle is never assigned, so Locked goes back to IntPtr.Zero.
+		clsDriver.Locked = OldHandle
 	End Sub
 
 	Private Sub lblDesc_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDesc1.DoubleClick, lblDesc2.DoubleClick, lblDesc3.DoubleClick, lblDesc4.DoubleClick, lblDesc5.DoubleClick, lblDesc6.DoubleClick, _

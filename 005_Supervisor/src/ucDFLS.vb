@@ -353,7 +353,7 @@ Public Class ucDFLS
     End Sub
 
     Private Sub SetOut(ByVal c As Byte, ByVal a As Byte, ByVal dh As Byte, ByVal dl As Byte)
-        Dim ReadPointer As IntPtr
+        Dim OldHandle As IntPtr
 
         ' The driver is locked to this control's handle for the whole exchange. Only a reply
         ' already available when Transmit returns is processed; none is waited for.
@@ -370,8 +370,8 @@ Public Class ucDFLS
                 clsSupervisor.PollAddress = 255 + a
             End If
         End If
-        ' ReadPointer is never assigned, so the lock is set back to its default value.
-        DXPDriver.clsDriver.Locked = ReadPointer
+        ' OldHandle is never assigned, so the lock is set back to its default value.
+        DXPDriver.clsDriver.Locked = OldHandle
     End Sub
 
     ' Gestisce il caricamento del valore iniziale all'interno della textbox

@@ -529,7 +529,7 @@ Public Class ucDFTZ
   'Set output
   '=================================================
   Private Sub SetOut(ByVal c As Byte, ByVal a As Byte, ByVal dh As Byte, ByVal dl As Byte)
-    Dim Result As IntPtr
+    Dim OldHandle As IntPtr
     ' The driver is marked as held by this panel for the whole transmit and reply cycle.
     clsDriver.Locked = Me.Handle
     clsDriver.Transmit(c, a, dh, dl)
@@ -541,8 +541,8 @@ Public Class ucDFTZ
         clsSupervisor.PollAddress = &HFF + a
       End If
     End If
-    ' Result is never assigned, so this stores IntPtr.Zero to release the driver.
-    clsDriver.Locked = Result
+    ' OldHandle is never assigned, so this stores IntPtr.Zero to release the driver.
+    clsDriver.Locked = OldHandle
   End Sub
 #End Region
 
