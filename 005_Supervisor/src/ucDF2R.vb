@@ -119,19 +119,19 @@ Public Class ucDF2R
         ' s = status word
 
         ' OUT1
-        If (s And (CInt(1))) <> 0 Then
+        If (s And 1) <> 0 Then
             shpOUT1.FillGradientColor = Color.Red
         Else
             shpOUT1.FillGradientColor = Color.Lime
         End If
         ' OUT2
-        If (s And (CInt(2))) <> 0 Then
+        If (s And 2) <> 0 Then
             shpOUT2.FillGradientColor = Color.Red
         Else
             shpOUT2.FillGradientColor = Color.Lime
         End If
         ' MULTI-ADDRESS
-        If (s And (CInt(32768))) <> 0 Then
+        If (s And 32768) <> 0 Then
             lblAdd.BackColor = Color.Lime
         Else
             lblAdd.BackColor = Color.White
@@ -217,13 +217,13 @@ Public Class ucDF2R
 
     Private Sub lblDesc_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblAdd.MouseEnter, lblDesc1.MouseEnter, lblDesc2.MouseEnter, lblName.MouseEnter
         ' The parent form's ParentForm must be an mdiMaps, or the cast throws.
-        With CType(CType(Me.ParentForm, Form).ParentForm, mdiMaps) ' link to parent form
+        With CType(Me.ParentForm.ParentForm, mdiMaps) ' link to parent form
             .tltSupervisor.SetToolTip(DirectCast(sender, System.Windows.Forms.Label), DirectCast(sender, System.Windows.Forms.Label).Text)
         End With
     End Sub
 
     Private Sub shpOUT_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles shpOUT1.MouseEnter, shpOUT2.MouseEnter
-        With CType(CType(Me.ParentForm, Form).ParentForm, mdiMaps) ' link to parent form
+        With CType(Me.ParentForm.ParentForm, mdiMaps) ' link to parent form
             Dim s As Microsoft.VisualBasic.PowerPacks.RectangleShape = DirectCast(sender, Microsoft.VisualBasic.PowerPacks.RectangleShape)
             .tltSupervisor.Show(CStr(s.Tag), Me, s.Left + s.Width, s.Top, 1000)
         End With

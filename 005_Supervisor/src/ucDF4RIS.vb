@@ -242,7 +242,7 @@ Public Class ucDF4RIS
     Private Sub shpOUT_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles shpScale1.MouseEnter, shpOUT1.MouseEnter
         Dim f As mdiMaps = CType(Me.ParentForm.ParentForm, mdiMaps)
         Dim shp As RectangleShape = CType(sender, RectangleShape)
-        f.tltSupervisor.Show(CStr(shp.Tag), CType(Me, IWin32Window), shp.Left + shp.Width, shp.Top, 1000)
+        f.tltSupervisor.Show(CStr(shp.Tag), Me, shp.Left + shp.Width, shp.Top, 1000)
     End Sub
 
     Private Sub lblOut1_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles shpScale1.DoubleClick, shpOUT1.DoubleClick, lblOut1.DoubleClick

@@ -199,9 +199,9 @@ Public Class ucDF4RP
         If e.Button = Windows.Forms.MouseButtons.Left Then
             ' Left click sets bit i in both nibbles and right click only in the high nibble. For
             ' example, OUT3 (i = 2) sends &H44 on a left click and &H40 on a right click.
-            SetOut(0, CByte((CByte(&H10) * 2 ^ i) + (1 * 2 ^ i)))
+            SetOut(0, CByte((&H10 * 2 ^ i) + (1 * 2 ^ i)))
         ElseIf e.Button = Windows.Forms.MouseButtons.Right Then
-            SetOut(0, CByte((CByte(&H10) * 2 ^ i)))
+            SetOut(0, CByte((&H10 * 2 ^ i)))
         End If
     End Sub
 End Class

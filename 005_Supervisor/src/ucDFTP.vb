@@ -194,7 +194,7 @@ Public Class ucDFTP
         OldLocked = Locked
         Locked = Me.Handle
         ' Lamp clicks pass 0 as the second byte; level edits pass the output number 1 or 2.
-        Transmit(16, CByte(DFXXAddress), dh, dl)
+        Transmit(16, DFXXAddress, dh, dl)
         If DataAvailable Then
             Process()
             If Ack Then

@@ -196,8 +196,8 @@ Public Class ucDFWRX
             ElseIf (Control.ModifierKeys And Keys.Shift) = Keys.Shift Then
                 ' A click on shpModule passes a non-Label sender, so only lblAdd is forwarded to
                 ' the Label cast in the edit handler.
-                If CType(sender, Object) Is lblAdd Then
-                    lblDesc_DoubleClick(CType(sender, Object), e)
+                If sender Is lblAdd Then
+                    lblDesc_DoubleClick(sender, e)
                 End If
             End If
         End If
