@@ -248,7 +248,7 @@ Public Class ucDFLS
                     lblIn5.Text = Format$(Status, "")
                     ' The label above keeps the unclamped reading. Only the marker is limited, so
                     ' 1023 lux gives 30.49, rounded to 30, and it stays within the scale.
-                    If Status > 1023 Then Status = 1023
+                    If Status > LX_MAX Then Status = LX_MAX
                     ' Marker diameter is the scale width times log2(1 + lux / 1000). 0 lux gives
                     ' 0, 500 lux gives 30 * 0.585, rounded to 18, and 1000 lux fills the 30-pixel
                     ' scale.
