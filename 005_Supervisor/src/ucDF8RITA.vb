@@ -76,10 +76,10 @@ Public Class ucDF8RITA
         End Get
     End Property
     Public Sub Shrink(ByVal s As SizeF)
-        Dim dpa As Microsoft.VisualBasic.PowerPacks.Shape
+        Dim shp As Microsoft.VisualBasic.PowerPacks.Shape
 
-        For Each dpa In ShapeContainer1.Shapes
-            dpa.Scale(s)
+        For Each shp In ShapeContainer1.Shapes
+            shp.Scale(s)
         Next
     End Sub
     Public Sub ShowLabels(ByVal DFXXZoom As Integer)

@@ -210,15 +210,15 @@ Public Class ucDFDALI64I
     End Sub
     Private Sub lblAdd_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles shpModule.MouseDown, lblAdd.MouseDown
         ' The parent form must be a frmGroup for the copy and delete calls.
-        Dim frmXXX As frmGroup = Me.ParentForm
+        Dim grp As frmGroup = Me.ParentForm
         If e.Button = Windows.Forms.MouseButtons.Left Then
             ' Ctrl is tested before Alt and Shift, so Ctrl+Alt copies and does not delete.
             If (ModifierKeys And Keys.Control) = Keys.Control Then
                 ' L'utente tiene premuto il tasto CTRL e clicca sul modulo: viene quindi creata una Copia
-                frmXXX.CopyModule(Me.Handle)
+                grp.CopyModule(Me.Handle)
             ElseIf (ModifierKeys And Keys.Alt) = Keys.Alt Then
                 ' L'utente tiene premuto il tasto ALT e clicca sul modulo: viene quindi eliminata una modulo
-                frmXXX.DeleteModule(Me.Handle)
+                grp.DeleteModule(Me.Handle)
             ElseIf (ModifierKeys And Keys.Shift) = Keys.Shift Then
                 ' L'utente tiene premuto il tasto SHIFT e clicca sul modulo: viene quindi rinominato il modulo
                 If sender Is lblAdd Then lblDesc_DoubleClick(sender, e)

@@ -110,8 +110,8 @@ Public Class ucDFDI2
     Public Sub ShowLabels(ByVal DFXXZoom As Int32)
         ' These offsets are taken before shpModule2 moves, so the scale and bar keep their place
         ' inside it.
-        Dim lblo1 As Int32 = shpOUT1.Left - shpModule2.Left
-        Dim lbls As Int32 = shpScale1.Left - shpModule2.Left
+        Dim Out1Offset As Int32 = shpOUT1.Left - shpModule2.Left
+        Dim Scale1Offset As Int32 = shpScale1.Left - shpModule2.Left
 
         ' Each zoom step doubles the width: zoom 1 gives 120 per half, zoom 2 gives 240 per half
         ' and a 480 wide control.
@@ -148,8 +148,8 @@ Public Class ucDFDI2
         lblName.Width = shpModule1.Width + shpModule2.Width - 2 * lblName.Left
 
         lblOut1.Left = shpModule2.Left + lblAdd.Left
-        shpScale1.Left = shpModule2.Left + lbls
-        shpOUT1.Left = shpModule2.Left + lblo1
+        shpScale1.Left = shpModule2.Left + Scale1Offset
+        shpOUT1.Left = shpModule2.Left + Out1Offset
 
         shpFrame.Width = Math.Pow(2, DFXXZoom - 1) * 2 * 120
         Me.Width = Math.Pow(2, DFXXZoom - 1) * 2 * 120
@@ -157,8 +157,8 @@ Public Class ucDFDI2
     End Sub
 
     Public Sub HideLabels(ByVal DFXXZoom As Int32)
-        Dim lblo1 As Int32 = shpOUT1.Left - shpModule2.Left
-        Dim lbls As Int32 = shpScale1.Left - shpModule2.Left
+        Dim Out1Offset As Int32 = shpOUT1.Left - shpModule2.Left
+        Dim Scale1Offset As Int32 = shpScale1.Left - shpModule2.Left
 
         shpModule1.Width = Math.Pow(2, DFXXZoom - 1) * 40
         shpModule2.Width = Math.Pow(2, DFXXZoom - 1) * 40
@@ -176,8 +176,8 @@ Public Class ucDFDI2
         Next obj
 
         lblOut1.Left = shpModule2.Left + lblAdd.Left
-        shpScale1.Left = shpModule2.Left + lbls
-        shpOUT1.Left = shpModule2.Left + lblo1
+        shpScale1.Left = shpModule2.Left + Scale1Offset
+        shpOUT1.Left = shpModule2.Left + Out1Offset
 
         shpFrame.Width = Math.Pow(2, DFXXZoom - 1) * 2 * 40
         Me.Width = Math.Pow(2, DFXXZoom - 1) * 2 * 40
