@@ -579,7 +579,7 @@ Partial Class DaliConfigForm
         '
         'lblAddress1
         '
-        Me.lblAddress1.Location = New System.Drawing.Point(467, CMD_GROUP15)
+        Me.lblAddress1.Location = New System.Drawing.Point(467, 143)
         Me.lblAddress1.Name = "lblAddress1"
         Me.lblAddress1.Size = New System.Drawing.Size(263, 23)
         Me.lblAddress1.TabIndex = 23
@@ -588,7 +588,7 @@ Partial Class DaliConfigForm
         '
         'lblAddress0
         '
-        Me.lblAddress0.Location = New System.Drawing.Point(467, MAXCMD)
+        Me.lblAddress0.Location = New System.Drawing.Point(467, 58)
         Me.lblAddress0.Name = "lblAddress0"
         Me.lblAddress0.Size = New System.Drawing.Size(263, 23)
         Me.lblAddress0.TabIndex = 22
@@ -630,7 +630,7 @@ Partial Class DaliConfigForm
         Me.optAddress5.AutoSize = True
         Me.optAddress5.Location = New System.Drawing.Point(30, 217)
         Me.optAddress5.Name = "optAddress5"
-        Me.optAddress5.Size = New System.Drawing.Size(CMD_RESTOREDEFAULT, 17)
+        Me.optAddress5.Size = New System.Drawing.Size(227, 17)
         Me.optAddress5.TabIndex = 18
         Me.optAddress5.Text = "Restore default setting for specified ballast "
         Me.optAddress5.UseVisualStyleBackColor = True
@@ -660,8 +660,8 @@ Partial Class DaliConfigForm
         Me.optAddress2.AutoSize = True
         Me.optAddress2.Location = New System.Drawing.Point(30, 123)
         Me.optAddress2.Name = "optAddress2"
-        Me.optAddress2.Size = New System.Drawing.Size(CMD_BYTE2, 17)
-        Me.optAddress2.TabIndex = NROWSCMD
+        Me.optAddress2.Size = New System.Drawing.Size(233, 17)
+        Me.optAddress2.TabIndex = 15
         Me.optAddress2.Text = "Remove address from all connected ballasts"
         Me.optAddress2.UseVisualStyleBackColor = True
         '
@@ -681,7 +681,7 @@ Partial Class DaliConfigForm
         Me.optAddress0.Checked = True
         Me.optAddress0.Location = New System.Drawing.Point(30, 50)
         Me.optAddress0.Name = "optAddress0"
-        Me.optAddress0.Size = New System.Drawing.Size(CMD_RECALL1, 17)
+        Me.optAddress0.Size = New System.Drawing.Size(201, 17)
         Me.optAddress0.TabIndex = 12
         Me.optAddress0.TabStop = True
         Me.optAddress0.Text = "Set address for all connected ballasts"
@@ -712,8 +712,8 @@ Partial Class DaliConfigForm
         Me.linAddress4.Name = "linAddress4"
         Me.linAddress4.X1 = 20
         Me.linAddress4.X2 = 780
-        Me.linAddress4.Y1 = BROADCAST
-        Me.linAddress4.Y2 = BROADCAST
+        Me.linAddress4.Y1 = 255
+        Me.linAddress4.Y2 = 255
         '
         'linAddress3
         '

@@ -26,7 +26,7 @@ Partial Class DaliConfigForm
         '
         'btnOff34
         '
-        Me.btnOff34.Location = New System.Drawing.Point(CMD_RAMP30, 8)
+        Me.btnOff34.Location = New System.Drawing.Point(170, 8)
         Me.btnOff34.Margin = New System.Windows.Forms.Padding(0)
         Me.btnOff34.Name = "btnOff34"
         Me.btnOff34.Size = New System.Drawing.Size(22, 22)
@@ -48,7 +48,7 @@ Partial Class DaliConfigForm
         '
         'btnOff32
         '
-        Me.btnOff32.Location = New System.Drawing.Point(CMD_DOWN, 8)
+        Me.btnOff32.Location = New System.Drawing.Point(126, 8)
         Me.btnOff32.Margin = New System.Windows.Forms.Padding(0)
         Me.btnOff32.Name = "btnOff32"
         Me.btnOff32.Size = New System.Drawing.Size(22, 22)
@@ -115,7 +115,7 @@ Partial Class DaliConfigForm
         Me.dgvGroup.ShowRowErrors = False
         Me.dgvGroup.Size = New System.Drawing.Size(745, 343)
         Me.dgvGroup.StandardTab = True
-        Me.dgvGroup.TabIndex = NROWSCMD
+        Me.dgvGroup.TabIndex = 15
         '
         'btnAllOn1
         '
@@ -255,29 +255,29 @@ Partial Class DaliConfigForm
         Me.lblLastValue.Margin = New System.Windows.Forms.Padding(1)
         Me.lblLastValue.Name = "lblLastValue"
         Me.lblLastValue.Size = New System.Drawing.Size(105, 13)
-        Me.lblLastValue.TabIndex = CMD_RAMP50
+        Me.lblLastValue.TabIndex = 172
         Me.lblLastValue.Text = "( * ) 101 = Last value"
         '
         'Label2
         '
         Me.Label2.AutoSize = True
         Me.Label2.Font = New System.Drawing.Font("Microsoft Sans Serif", 14.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Label2.Location = New System.Drawing.Point(CMD_GROUP5, 265)
+        Me.Label2.Location = New System.Drawing.Point(133, 265)
         Me.Label2.Margin = New System.Windows.Forms.Padding(1)
         Me.Label2.Name = "Label2"
         Me.Label2.Size = New System.Drawing.Size(17, 24)
-        Me.Label2.TabIndex = CMD_RAMP40
+        Me.Label2.TabIndex = 171
         Me.Label2.Text = "*"
         '
         'Label1
         '
         Me.Label1.AutoSize = True
         Me.Label1.Font = New System.Drawing.Font("Microsoft Sans Serif", 14.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Label1.Location = New System.Drawing.Point(CMD_GROUP5, 175)
+        Me.Label1.Location = New System.Drawing.Point(133, 175)
         Me.Label1.Margin = New System.Windows.Forms.Padding(1)
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(17, 24)
-        Me.Label1.TabIndex = CMD_RAMP30
+        Me.Label1.TabIndex = 170
         Me.Label1.Text = "*"
         '
         'btnPowerOn
@@ -314,7 +314,7 @@ Partial Class DaliConfigForm
         Me.lblPowerOn.Location = New System.Drawing.Point(49, 271)
         Me.lblPowerOn.Margin = New System.Windows.Forms.Padding(1)
         Me.lblPowerOn.Name = "lblPowerOn"
-        Me.lblPowerOn.Size = New System.Drawing.Size(STORE_DTR_POWERON_LEVEL, 13)
+        Me.lblPowerOn.Size = New System.Drawing.Size(45, 13)
         Me.lblPowerOn.TabIndex = 100
         Me.lblPowerOn.Text = "Pwr On:"
         '
@@ -380,10 +380,10 @@ Partial Class DaliConfigForm
         '
         'btnM8
         '
-        Me.btnM8.Location = New System.Drawing.Point(484, CMD_RESTOREDEFAULT)
+        Me.btnM8.Location = New System.Drawing.Point(484, 227)
         Me.btnM8.Name = "btnM8"
         Me.btnM8.Size = New System.Drawing.Size(79, 22)
-        Me.btnM8.TabIndex = CMD_GROUP13
+        Me.btnM8.TabIndex = 141
         Me.btnM8.Tag = "8"
         Me.btnM8.Text = "Store"
         Me.btnM8.UseVisualStyleBackColor = True
@@ -403,7 +403,7 @@ Partial Class DaliConfigForm
         Me.btnM6.Location = New System.Drawing.Point(484, 183)
         Me.btnM6.Name = "btnM6"
         Me.btnM6.Size = New System.Drawing.Size(79, 22)
-        Me.btnM6.TabIndex = CMD_GROUP5
+        Me.btnM6.TabIndex = 133
         Me.btnM6.Tag = "6"
         Me.btnM6.Text = "Store"
         Me.btnM6.UseVisualStyleBackColor = True
@@ -413,7 +413,7 @@ Partial Class DaliConfigForm
         Me.btnM5.Location = New System.Drawing.Point(484, 161)
         Me.btnM5.Name = "btnM5"
         Me.btnM5.Size = New System.Drawing.Size(79, 22)
-        Me.btnM5.TabIndex = CMD_GROUP1
+        Me.btnM5.TabIndex = 129
         Me.btnM5.Tag = "5"
         Me.btnM5.Text = "Store"
         Me.btnM5.UseVisualStyleBackColor = True
@@ -423,7 +423,7 @@ Partial Class DaliConfigForm
         Me.btnM4.Location = New System.Drawing.Point(484, 139)
         Me.btnM4.Name = "btnM4"
         Me.btnM4.Size = New System.Drawing.Size(79, 22)
-        Me.btnM4.TabIndex = CMD_UP
+        Me.btnM4.TabIndex = 125
         Me.btnM4.Tag = "4"
         Me.btnM4.Text = "Store"
         Me.btnM4.UseVisualStyleBackColor = True
@@ -453,7 +453,7 @@ Partial Class DaliConfigForm
         Me.btnM1.Location = New System.Drawing.Point(484, 73)
         Me.btnM1.Name = "btnM1"
         Me.btnM1.Size = New System.Drawing.Size(79, 22)
-        Me.btnM1.TabIndex = CMD_POLLON
+        Me.btnM1.TabIndex = 113
         Me.btnM1.Tag = "1"
         Me.btnM1.Text = "Store"
         Me.btnM1.UseVisualStyleBackColor = True
@@ -497,7 +497,7 @@ Partial Class DaliConfigForm
         '
         'btnMin
         '
-        Me.btnMin.Location = New System.Drawing.Point(197, CMD_GROUP4)
+        Me.btnMin.Location = New System.Drawing.Point(197, 132)
         Me.btnMin.Name = "btnMin"
         Me.btnMin.Size = New System.Drawing.Size(79, 23)
         Me.btnMin.TabIndex = 89
@@ -511,7 +511,7 @@ Partial Class DaliConfigForm
         Me.grpDestination.Controls.Add(Me.optSingle)
         Me.grpDestination.Controls.Add(Me.optGroup)
         Me.grpDestination.Controls.Add(Me.optBroadcast)
-        Me.grpDestination.Location = New System.Drawing.Point(STORE_DTR_FADE_TIME, 13)
+        Me.grpDestination.Location = New System.Drawing.Point(46, 13)
         Me.grpDestination.Name = "grpDestination"
         Me.grpDestination.Size = New System.Drawing.Size(239, 100)
         Me.grpDestination.TabIndex = 85
@@ -520,7 +520,7 @@ Partial Class DaliConfigForm
         '
         'txtSingle
         '
-        Me.txtSingle.Location = New System.Drawing.Point(83, STORE_DTR_SCENE)
+        Me.txtSingle.Location = New System.Drawing.Point(83, 64)
         Me.txtSingle.MaxLength = 2
         Me.txtSingle.Name = "txtSingle"
         Me.txtSingle.Size = New System.Drawing.Size(30, 20)
@@ -551,7 +551,7 @@ Partial Class DaliConfigForm
         'optGroup
         '
         Me.optGroup.AutoSize = True
-        Me.optGroup.Location = New System.Drawing.Point(6, STORE_DTR_MAX_LEVEL)
+        Me.optGroup.Location = New System.Drawing.Point(6, 42)
         Me.optGroup.Name = "optGroup"
         Me.optGroup.Size = New System.Drawing.Size(54, 17)
         Me.optGroup.TabIndex = 1
@@ -634,16 +634,16 @@ Partial Class DaliConfigForm
         'lblBusF
         '
         Me.lblBusF.AutoSize = True
-        Me.lblBusF.Location = New System.Drawing.Point(49, CMD_SAVE1)
+        Me.lblBusF.Location = New System.Drawing.Point(49, 181)
         Me.lblBusF.Margin = New System.Windows.Forms.Padding(1)
         Me.lblBusF.Name = "lblBusF"
-        Me.lblBusF.Size = New System.Drawing.Size(STORE_DTR_SYSTEM_FAILURE, 13)
+        Me.lblBusF.Size = New System.Drawing.Size(44, 13)
         Me.lblBusF.TabIndex = 94
         Me.lblBusF.Text = "BUS F.:"
         '
         'txtMin
         '
-        Me.txtMin.Location = New System.Drawing.Point(91, CMD_GROUP6)
+        Me.txtMin.Location = New System.Drawing.Point(91, 134)
         Me.txtMin.Margin = New System.Windows.Forms.Padding(1)
         Me.txtMin.Name = "txtMin"
         Me.txtMin.Size = New System.Drawing.Size(40, 20)
@@ -736,13 +736,13 @@ Partial Class DaliConfigForm
         Me.btnMemory9.Margin = New System.Windows.Forms.Padding(1)
         Me.btnMemory9.Name = "btnMemory9"
         Me.btnMemory9.Size = New System.Drawing.Size(22, 22)
-        Me.btnMemory9.TabIndex = CMD_GROUP16
+        Me.btnMemory9.TabIndex = 144
         Me.btnMemory9.Tag = "9"
         Me.btnMemory9.UseVisualStyleBackColor = True
         '
         'btnMemory8
         '
-        Me.btnMemory8.Location = New System.Drawing.Point(458, CMD_RESTOREDEFAULT)
+        Me.btnMemory8.Location = New System.Drawing.Point(458, 227)
         Me.btnMemory8.Margin = New System.Windows.Forms.Padding(1)
         Me.btnMemory8.Name = "btnMemory8"
         Me.btnMemory8.Size = New System.Drawing.Size(22, 22)
@@ -766,7 +766,7 @@ Partial Class DaliConfigForm
         Me.btnMemory6.Margin = New System.Windows.Forms.Padding(1)
         Me.btnMemory6.Name = "btnMemory6"
         Me.btnMemory6.Size = New System.Drawing.Size(22, 22)
-        Me.btnMemory6.TabIndex = CMD_GROUP4
+        Me.btnMemory6.TabIndex = 132
         Me.btnMemory6.Tag = "6"
         Me.btnMemory6.UseVisualStyleBackColor = True
         '
@@ -816,7 +816,7 @@ Partial Class DaliConfigForm
         Me.btnMemory1.Margin = New System.Windows.Forms.Padding(1)
         Me.btnMemory1.Name = "btnMemory1"
         Me.btnMemory1.Size = New System.Drawing.Size(22, 22)
-        Me.btnMemory1.TabIndex = CMD_POLLOFF
+        Me.btnMemory1.TabIndex = 112
         Me.btnMemory1.Tag = "1"
         Me.btnMemory1.UseVisualStyleBackColor = True
         '
@@ -965,7 +965,7 @@ Partial Class DaliConfigForm
         Me.txtMemory9.Margin = New System.Windows.Forms.Padding(1)
         Me.txtMemory9.Name = "txtMemory9"
         Me.txtMemory9.Size = New System.Drawing.Size(40, 20)
-        Me.txtMemory9.TabIndex = CMD_GROUP15
+        Me.txtMemory9.TabIndex = 143
         Me.txtMemory9.Tag = "9"
         Me.txtMemory9.Text = "100"
         '
@@ -976,12 +976,12 @@ Partial Class DaliConfigForm
         Me.lblMemory9.Margin = New System.Windows.Forms.Padding(1)
         Me.lblMemory9.Name = "lblMemory9"
         Me.lblMemory9.Size = New System.Drawing.Size(31, 13)
-        Me.lblMemory9.TabIndex = CMD_GROUP14
+        Me.lblMemory9.TabIndex = 142
         Me.lblMemory9.Text = "M10:"
         '
         'txtMemory8
         '
-        Me.txtMemory8.Location = New System.Drawing.Point(416, CMD_SAVEGROUP)
+        Me.txtMemory8.Location = New System.Drawing.Point(416, 229)
         Me.txtMemory8.Margin = New System.Windows.Forms.Padding(1)
         Me.txtMemory8.Name = "txtMemory8"
         Me.txtMemory8.Size = New System.Drawing.Size(40, 20)
@@ -992,7 +992,7 @@ Partial Class DaliConfigForm
         'lblMemory8
         '
         Me.lblMemory8.AutoSize = True
-        Me.lblMemory8.Location = New System.Drawing.Point(374, CMD_BYTE1)
+        Me.lblMemory8.Location = New System.Drawing.Point(374, 232)
         Me.lblMemory8.Margin = New System.Windows.Forms.Padding(1)
         Me.lblMemory8.Name = "lblMemory8"
         Me.lblMemory8.Size = New System.Drawing.Size(25, 13)
@@ -1016,7 +1016,7 @@ Partial Class DaliConfigForm
         Me.lblMemory7.Margin = New System.Windows.Forms.Padding(1)
         Me.lblMemory7.Name = "lblMemory7"
         Me.lblMemory7.Size = New System.Drawing.Size(25, 13)
-        Me.lblMemory7.TabIndex = CMD_GROUP6
+        Me.lblMemory7.TabIndex = 134
         Me.lblMemory7.Text = "M8:"
         '
         'txtMemory6
@@ -1025,7 +1025,7 @@ Partial Class DaliConfigForm
         Me.txtMemory6.Margin = New System.Windows.Forms.Padding(1)
         Me.txtMemory6.Name = "txtMemory6"
         Me.txtMemory6.Size = New System.Drawing.Size(40, 20)
-        Me.txtMemory6.TabIndex = CMD_GROUP3
+        Me.txtMemory6.TabIndex = 131
         Me.txtMemory6.Tag = "6"
         Me.txtMemory6.Text = "80"
         '
@@ -1036,7 +1036,7 @@ Partial Class DaliConfigForm
         Me.lblMemory6.Margin = New System.Windows.Forms.Padding(1)
         Me.lblMemory6.Name = "lblMemory6"
         Me.lblMemory6.Size = New System.Drawing.Size(25, 13)
-        Me.lblMemory6.TabIndex = CMD_GROUP2
+        Me.lblMemory6.TabIndex = 130
         Me.lblMemory6.Text = "M7:"
         '
         'txtMemory5
@@ -1045,7 +1045,7 @@ Partial Class DaliConfigForm
         Me.txtMemory5.Margin = New System.Windows.Forms.Padding(1)
         Me.txtMemory5.Name = "txtMemory5"
         Me.txtMemory5.Size = New System.Drawing.Size(40, 20)
-        Me.txtMemory5.TabIndex = CMD_MONO
+        Me.txtMemory5.TabIndex = 127
         Me.txtMemory5.Tag = "5"
         Me.txtMemory5.Text = "70"
         '
@@ -1056,12 +1056,12 @@ Partial Class DaliConfigForm
         Me.lblMemory5.Margin = New System.Windows.Forms.Padding(1)
         Me.lblMemory5.Name = "lblMemory5"
         Me.lblMemory5.Size = New System.Drawing.Size(25, 13)
-        Me.lblMemory5.TabIndex = CMD_DOWN
+        Me.lblMemory5.TabIndex = 126
         Me.lblMemory5.Text = "M6:"
         '
         'txtMemory4
         '
-        Me.txtMemory4.Location = New System.Drawing.Point(416, CMD_GROUP13)
+        Me.txtMemory4.Location = New System.Drawing.Point(416, 141)
         Me.txtMemory4.Margin = New System.Windows.Forms.Padding(1)
         Me.txtMemory4.Name = "txtMemory4"
         Me.txtMemory4.Size = New System.Drawing.Size(40, 20)
@@ -1072,7 +1072,7 @@ Partial Class DaliConfigForm
         'lblMemory4
         '
         Me.lblMemory4.AutoSize = True
-        Me.lblMemory4.Location = New System.Drawing.Point(374, CMD_GROUP16)
+        Me.lblMemory4.Location = New System.Drawing.Point(374, 144)
         Me.lblMemory4.Margin = New System.Windows.Forms.Padding(1)
         Me.lblMemory4.Name = "lblMemory4"
         Me.lblMemory4.Size = New System.Drawing.Size(25, 13)

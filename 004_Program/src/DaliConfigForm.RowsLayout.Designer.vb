@@ -19,7 +19,7 @@ Partial Public Class DaliConfigForm
 		Me.chkMap32.AutoSize = True
 		Me.chkMap32.Location = New System.Drawing.Point(844, 369)
 		Me.chkMap32.Name = "chkMap32"
-		Me.chkMap32.Size = New System.Drawing.Size(NROWSCMD, 14)
+		Me.chkMap32.Size = New System.Drawing.Size(15, 14)
 		Me.chkMap32.TabIndex = 4
 		Me.chkMap32.Tag = "32"
 		Me.chkMap32.UseVisualStyleBackColor = True
@@ -169,7 +169,7 @@ Partial Public Class DaliConfigForm
 		Me.chkMap16.AutoSize = True
 		Me.chkMap16.Location = New System.Drawing.Point(623, 29)
 		Me.chkMap16.Name = "chkMap16"
-		Me.chkMap16.Size = New System.Drawing.Size(NROWSCMD, 14)
+		Me.chkMap16.Size = New System.Drawing.Size(15, 14)
 		Me.chkMap16.TabIndex = 4
 		Me.chkMap16.Tag = "16"
 		Me.chkMap16.UseVisualStyleBackColor = True
@@ -214,7 +214,7 @@ Partial Public Class DaliConfigForm
 		Me.chkMap17.AutoSize = True
 		Me.chkMap17.Location = New System.Drawing.Point(623, 53)
 		Me.chkMap17.Name = "chkMap17"
-		Me.chkMap17.Size = New System.Drawing.Size(NROWSCMD, 14)
+		Me.chkMap17.Size = New System.Drawing.Size(15, 14)
 		Me.chkMap17.TabIndex = 4
 		Me.chkMap17.Tag = "17"
 		Me.chkMap17.UseVisualStyleBackColor = True
@@ -290,7 +290,7 @@ Partial Public Class DaliConfigForm
 		Me.chkMap24.AutoSize = True
 		Me.chkMap24.Location = New System.Drawing.Point(623, 221)
 		Me.chkMap24.Name = "chkMap24"
-		Me.chkMap24.Size = New System.Drawing.Size(NROWSCMD, 14)
+		Me.chkMap24.Size = New System.Drawing.Size(15, 14)
 		Me.chkMap24.TabIndex = 4
 		Me.chkMap24.Tag = "24"
 		Me.chkMap24.UseVisualStyleBackColor = True
@@ -311,7 +311,7 @@ Partial Public Class DaliConfigForm
 		Me.chkMap31.AutoSize = True
 		Me.chkMap31.Location = New System.Drawing.Point(623, 389)
 		Me.chkMap31.Name = "chkMap31"
-		Me.chkMap31.Size = New System.Drawing.Size(NROWSCMD, 14)
+		Me.chkMap31.Size = New System.Drawing.Size(15, 14)
 		Me.chkMap31.TabIndex = 4
 		Me.chkMap31.Tag = "31"
 		Me.chkMap31.UseVisualStyleBackColor = True
@@ -381,7 +381,7 @@ Partial Public Class DaliConfigForm
 		Me.chkMap25.AutoSize = True
 		Me.chkMap25.Location = New System.Drawing.Point(623, 245)
 		Me.chkMap25.Name = "chkMap25"
-		Me.chkMap25.Size = New System.Drawing.Size(NROWSCMD, 14)
+		Me.chkMap25.Size = New System.Drawing.Size(15, 14)
 		Me.chkMap25.TabIndex = 4
 		Me.chkMap25.Tag = "25"
 		Me.chkMap25.UseVisualStyleBackColor = True
@@ -414,7 +414,7 @@ Partial Public Class DaliConfigForm
 		Me.chkMap18.AutoSize = True
 		Me.chkMap18.Location = New System.Drawing.Point(623, 77)
 		Me.chkMap18.Name = "chkMap18"
-		Me.chkMap18.Size = New System.Drawing.Size(NROWSCMD, 14)
+		Me.chkMap18.Size = New System.Drawing.Size(15, 14)
 		Me.chkMap18.TabIndex = 4
 		Me.chkMap18.Tag = "18"
 		Me.chkMap18.UseVisualStyleBackColor = True
@@ -516,7 +516,7 @@ Partial Public Class DaliConfigForm
 		Me.chkMap19.AutoSize = True
 		Me.chkMap19.Location = New System.Drawing.Point(623, 101)
 		Me.chkMap19.Name = "chkMap19"
-		Me.chkMap19.Size = New System.Drawing.Size(NROWSCMD, 14)
+		Me.chkMap19.Size = New System.Drawing.Size(15, 14)
 		Me.chkMap19.TabIndex = 4
 		Me.chkMap19.Tag = "19"
 		Me.chkMap19.UseVisualStyleBackColor = True
@@ -526,7 +526,7 @@ Partial Public Class DaliConfigForm
 		Me.chkMap28.AutoSize = True
 		Me.chkMap28.Location = New System.Drawing.Point(623, 317)
 		Me.chkMap28.Name = "chkMap28"
-		Me.chkMap28.Size = New System.Drawing.Size(NROWSCMD, 14)
+		Me.chkMap28.Size = New System.Drawing.Size(15, 14)
 		Me.chkMap28.TabIndex = 4
 		Me.chkMap28.Tag = "28"
 		Me.chkMap28.UseVisualStyleBackColor = True
@@ -715,7 +715,7 @@ Partial Public Class DaliConfigForm
 		Me.chkMap29.AutoSize = True
 		Me.chkMap29.Location = New System.Drawing.Point(623, 341)
 		Me.chkMap29.Name = "chkMap29"
-		Me.chkMap29.Size = New System.Drawing.Size(NROWSCMD, 14)
+		Me.chkMap29.Size = New System.Drawing.Size(15, 14)
 		Me.chkMap29.TabIndex = 4
 		Me.chkMap29.Tag = "29"
 		Me.chkMap29.UseVisualStyleBackColor = True
@@ -758,7 +758,7 @@ Partial Public Class DaliConfigForm
 		Me.chkMap30.AutoSize = True
 		Me.chkMap30.Location = New System.Drawing.Point(623, 365)
 		Me.chkMap30.Name = "chkMap30"
-		Me.chkMap30.Size = New System.Drawing.Size(NROWSCMD, 14)
+		Me.chkMap30.Size = New System.Drawing.Size(15, 14)
 		Me.chkMap30.TabIndex = 4
 		Me.chkMap30.Tag = "30"
 		Me.chkMap30.UseVisualStyleBackColor = True
@@ -768,7 +768,7 @@ Partial Public Class DaliConfigForm
 		Me.chkMap22.AutoSize = True
 		Me.chkMap22.Location = New System.Drawing.Point(623, 173)
 		Me.chkMap22.Name = "chkMap22"
-		Me.chkMap22.Size = New System.Drawing.Size(NROWSCMD, 14)
+		Me.chkMap22.Size = New System.Drawing.Size(15, 14)
 		Me.chkMap22.TabIndex = 4
 		Me.chkMap22.Tag = "22"
 		Me.chkMap22.UseVisualStyleBackColor = True
@@ -778,7 +778,7 @@ Partial Public Class DaliConfigForm
 		Me.chkMap26.AutoSize = True
 		Me.chkMap26.Location = New System.Drawing.Point(623, 269)
 		Me.chkMap26.Name = "chkMap26"
-		Me.chkMap26.Size = New System.Drawing.Size(NROWSCMD, 14)
+		Me.chkMap26.Size = New System.Drawing.Size(15, 14)
 		Me.chkMap26.TabIndex = 4
 		Me.chkMap26.Tag = "26"
 		Me.chkMap26.UseVisualStyleBackColor = True
@@ -788,7 +788,7 @@ Partial Public Class DaliConfigForm
 		Me.chkMap21.AutoSize = True
 		Me.chkMap21.Location = New System.Drawing.Point(623, 149)
 		Me.chkMap21.Name = "chkMap21"
-		Me.chkMap21.Size = New System.Drawing.Size(NROWSCMD, 14)
+		Me.chkMap21.Size = New System.Drawing.Size(15, 14)
 		Me.chkMap21.TabIndex = 4
 		Me.chkMap21.Tag = "21"
 		Me.chkMap21.UseVisualStyleBackColor = True
@@ -884,7 +884,7 @@ Partial Public Class DaliConfigForm
 		Me.chkMap20.AutoSize = True
 		Me.chkMap20.Location = New System.Drawing.Point(623, 125)
 		Me.chkMap20.Name = "chkMap20"
-		Me.chkMap20.Size = New System.Drawing.Size(NROWSCMD, 14)
+		Me.chkMap20.Size = New System.Drawing.Size(15, 14)
 		Me.chkMap20.TabIndex = 4
 		Me.chkMap20.Tag = "20"
 		Me.chkMap20.UseVisualStyleBackColor = True
@@ -984,7 +984,7 @@ Partial Public Class DaliConfigForm
 		Me.chkMap27.AutoSize = True
 		Me.chkMap27.Location = New System.Drawing.Point(623, 293)
 		Me.chkMap27.Name = "chkMap27"
-		Me.chkMap27.Size = New System.Drawing.Size(NROWSCMD, 14)
+		Me.chkMap27.Size = New System.Drawing.Size(15, 14)
 		Me.chkMap27.TabIndex = 4
 		Me.chkMap27.Tag = "27"
 		Me.chkMap27.UseVisualStyleBackColor = True
@@ -994,7 +994,7 @@ Partial Public Class DaliConfigForm
 		Me.chkMap23.AutoSize = True
 		Me.chkMap23.Location = New System.Drawing.Point(623, 197)
 		Me.chkMap23.Name = "chkMap23"
-		Me.chkMap23.Size = New System.Drawing.Size(NROWSCMD, 14)
+		Me.chkMap23.Size = New System.Drawing.Size(15, 14)
 		Me.chkMap23.TabIndex = 4
 		Me.chkMap23.Tag = "23"
 		Me.chkMap23.UseVisualStyleBackColor = True

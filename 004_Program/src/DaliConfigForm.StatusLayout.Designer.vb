@@ -79,7 +79,7 @@ Partial Class DaliConfigForm
         '
         'txtPreset
         '
-        Me.txtPreset.Location = New System.Drawing.Point(416, NROWSCMD)
+        Me.txtPreset.Location = New System.Drawing.Point(416, 15)
         Me.txtPreset.Margin = New System.Windows.Forms.Padding(1)
         Me.txtPreset.Name = "txtPreset"
         Me.txtPreset.Size = New System.Drawing.Size(40, 20)
@@ -214,7 +214,7 @@ Partial Class DaliConfigForm
         '
         'btnPollOn0
         '
-        Me.btnPollOn0.Location = New System.Drawing.Point(80, NROWSCMD)
+        Me.btnPollOn0.Location = New System.Drawing.Point(80, 15)
         Me.btnPollOn0.Margin = New System.Windows.Forms.Padding(0)
         Me.btnPollOn0.Name = "btnPollOn0"
         Me.btnPollOn0.Size = New System.Drawing.Size(22, 22)
@@ -225,7 +225,7 @@ Partial Class DaliConfigForm
         '
         'btnPollOff0
         '
-        Me.btnPollOff0.Location = New System.Drawing.Point(MAXCMD, NROWSCMD)
+        Me.btnPollOff0.Location = New System.Drawing.Point(58, 15)
         Me.btnPollOff0.Margin = New System.Windows.Forms.Padding(0)
         Me.btnPollOff0.Name = "btnPollOff0"
         Me.btnPollOff0.Size = New System.Drawing.Size(22, 22)
@@ -333,8 +333,8 @@ Partial Class DaliConfigForm
         Me.pnlCommand.Controls.Add(Me.optCmdNone)
         Me.pnlCommand.Location = New System.Drawing.Point(768, 169)
         Me.pnlCommand.Name = "pnlCommand"
-        Me.pnlCommand.Size = New System.Drawing.Size(108, CMD_GROUP13)
-        Me.pnlCommand.TabIndex = NROWSCMD
+        Me.pnlCommand.Size = New System.Drawing.Size(108, 141)
+        Me.pnlCommand.TabIndex = 15
         Me.pnlCommand.Visible = False
         '
         'optCmdOff
@@ -434,7 +434,7 @@ Partial Class DaliConfigForm
         Me.txtIV.Location = New System.Drawing.Point(419, 211)
         Me.txtIV.MaxLength = 8
         Me.txtIV.Name = "txtIV"
-        Me.txtIV.Size = New System.Drawing.Size(STORE_DTR_SYSTEM_FAILURE, 20)
+        Me.txtIV.Size = New System.Drawing.Size(44, 20)
         Me.txtIV.TabIndex = 14
         Me.txtIV.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         Me.txtIV.Visible = False
@@ -466,7 +466,7 @@ Partial Class DaliConfigForm
         DataGridViewCellStyle29.WrapMode = System.Windows.Forms.DataGridViewTriState.[False]
         Me.dgvIV.DefaultCellStyle = DataGridViewCellStyle29
         Me.dgvIV.EditMode = System.Windows.Forms.DataGridViewEditMode.EditProgrammatically
-        Me.dgvIV.Location = New System.Drawing.Point(CMD_GROUP1, 3)
+        Me.dgvIV.Location = New System.Drawing.Point(129, 3)
         Me.dgvIV.MultiSelect = False
         Me.dgvIV.Name = "dgvIV"
         DataGridViewCellStyle30.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
@@ -746,7 +746,7 @@ Partial Class DaliConfigForm
         Me.txtReg.Location = New System.Drawing.Point(356, 86)
         Me.txtReg.MaxLength = 8
         Me.txtReg.Name = "txtReg"
-        Me.txtReg.Size = New System.Drawing.Size(STORE_DTR_SYSTEM_FAILURE, 20)
+        Me.txtReg.Size = New System.Drawing.Size(44, 20)
         Me.txtReg.TabIndex = 21
         Me.txtReg.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         Me.txtReg.Visible = False

@@ -817,7 +817,7 @@ Partial Class frmDFDALI64Cfg
         Me.lblAddress2.TabIndex = 24
         Me.lblAddress2.Text = "Ballast Address:"
         Me.lblAddress2.TextAlign = System.Drawing.ContentAlignment.MiddleRight
-        Me.lblAddress1.Location = New System.Drawing.Point(467, CMD_GROUP15)
+        Me.lblAddress1.Location = New System.Drawing.Point(467, 143)
         Me.lblAddress1.Name = "lblAddress1"
         Me.lblAddress1.Size = New System.Drawing.Size(263, 23)
         Me.lblAddress1.TabIndex = 23
@@ -844,7 +844,7 @@ Partial Class frmDFDALI64Cfg
         Me.txtBallastAdd1.TabIndex = 20
         Me.txtBallastAdd1.Text = "1"
         Me.txtBallastAdd1.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
-        Me.txtBallastAdd0.Location = New System.Drawing.Point(736, MAXCMD)
+        Me.txtBallastAdd0.Location = New System.Drawing.Point(736, 60)
         Me.txtBallastAdd0.MaxLength = 3
         Me.txtBallastAdd0.Name = "txtBallastAdd0"
         Me.txtBallastAdd0.Size = New System.Drawing.Size(38, 20)
@@ -855,7 +855,7 @@ Partial Class frmDFDALI64Cfg
         Me.optAddress5.AutoSize = True
         Me.optAddress5.Location = New System.Drawing.Point(30, 217)
         Me.optAddress5.Name = "optAddress5"
-        Me.optAddress5.Size = New System.Drawing.Size(CMD_RESTOREDEFAULT, 17)
+        Me.optAddress5.Size = New System.Drawing.Size(227, 17)
         Me.optAddress5.TabIndex = 18
         Me.optAddress5.Text = "Restore default setting for specified ballast "
         Me.optAddress5.UseVisualStyleBackColor = True
@@ -876,8 +876,8 @@ Partial Class frmDFDALI64Cfg
         Me.optAddress2.AutoSize = True
         Me.optAddress2.Location = New System.Drawing.Point(30, 123)
         Me.optAddress2.Name = "optAddress2"
-        Me.optAddress2.Size = New System.Drawing.Size(CMD_BYTE2, 17)
-        Me.optAddress2.TabIndex = NROWSCMD
+        Me.optAddress2.Size = New System.Drawing.Size(233, 17)
+        Me.optAddress2.TabIndex = 15
         Me.optAddress2.Text = "Remove address from all connected ballasts"
         Me.optAddress2.UseVisualStyleBackColor = True
         Me.optAddress1.AutoSize = True
@@ -892,7 +892,7 @@ Partial Class frmDFDALI64Cfg
         Me.optAddress0.Checked = True
         Me.optAddress0.Location = New System.Drawing.Point(30, 50)
         Me.optAddress0.Name = "optAddress0"
-        Me.optAddress0.Size = New System.Drawing.Size(CMD_RECALL1, 17)
+        Me.optAddress0.Size = New System.Drawing.Size(201, 17)
         Me.optAddress0.TabIndex = 12
         Me.optAddress0.TabStop = True
         Me.optAddress0.Text = "Set address for all connected ballasts"
@@ -915,8 +915,8 @@ Partial Class frmDFDALI64Cfg
         Me.linAddress4.Name = "linAddress4"
         Me.linAddress4.X1 = 20
         Me.linAddress4.X2 = 780
-        Me.linAddress4.Y1 = BROADCAST
-        Me.linAddress4.Y2 = BROADCAST
+        Me.linAddress4.Y1 = 255
+        Me.linAddress4.Y2 = 255
         Me.linAddress3.Name = "linAddress3"
         Me.linAddress3.X1 = 20
         Me.linAddress3.X2 = 780

@@ -30,7 +30,7 @@ Partial Class frmDFDALI64Cfg
         Me.btnOn38g.Tag = "38"
         Me.btnOn38g.Text = "|"
         Me.btnOn38g.UseVisualStyleBackColor = True
-        Me.btnOn37g.Location = New System.Drawing.Point(CMD_GENERICL_TWICE, 30)
+        Me.btnOn37g.Location = New System.Drawing.Point(236, 30)
         Me.btnOn37g.Margin = New System.Windows.Forms.Padding(0)
         Me.btnOn37g.Name = "btnOn37g"
         Me.btnOn37g.Size = New System.Drawing.Size(22, 22)
@@ -54,7 +54,7 @@ Partial Class frmDFDALI64Cfg
         Me.btnOn35g.Tag = "35"
         Me.btnOn35g.Text = "|"
         Me.btnOn35g.UseVisualStyleBackColor = True
-        Me.btnOn34g.Location = New System.Drawing.Point(CMD_RAMP30, 30)
+        Me.btnOn34g.Location = New System.Drawing.Point(170, 30)
         Me.btnOn34g.Margin = New System.Windows.Forms.Padding(0)
         Me.btnOn34g.Name = "btnOn34g"
         Me.btnOn34g.Size = New System.Drawing.Size(22, 22)
@@ -70,7 +70,7 @@ Partial Class frmDFDALI64Cfg
         Me.btnOn33g.Tag = "33"
         Me.btnOn33g.Text = "|"
         Me.btnOn33g.UseVisualStyleBackColor = True
-        Me.btnOn32g.Location = New System.Drawing.Point(CMD_DOWN, 30)
+        Me.btnOn32g.Location = New System.Drawing.Point(126, 30)
         Me.btnOn32g.Margin = New System.Windows.Forms.Padding(0)
         Me.btnOn32g.Name = "btnOn32g"
         Me.btnOn32g.Size = New System.Drawing.Size(22, 22)
@@ -286,7 +286,7 @@ Partial Class frmDFDALI64Cfg
         Me.btnOff38g.Tag = "38"
         Me.btnOff38g.Text = "0"
         Me.btnOff38g.UseVisualStyleBackColor = True
-        Me.btnOff37g.Location = New System.Drawing.Point(CMD_GENERICL_TWICE, 8)
+        Me.btnOff37g.Location = New System.Drawing.Point(236, 8)
         Me.btnOff37g.Margin = New System.Windows.Forms.Padding(0)
         Me.btnOff37g.Name = "btnOff37g"
         Me.btnOff37g.Size = New System.Drawing.Size(22, 22)
@@ -310,7 +310,7 @@ Partial Class frmDFDALI64Cfg
         Me.btnOff35g.Tag = "35"
         Me.btnOff35g.Text = "0"
         Me.btnOff35g.UseVisualStyleBackColor = True
-        Me.btnOff34g.Location = New System.Drawing.Point(CMD_RAMP30, 8)
+        Me.btnOff34g.Location = New System.Drawing.Point(170, 8)
         Me.btnOff34g.Margin = New System.Windows.Forms.Padding(0)
         Me.btnOff34g.Name = "btnOff34g"
         Me.btnOff34g.Size = New System.Drawing.Size(22, 22)
@@ -326,7 +326,7 @@ Partial Class frmDFDALI64Cfg
         Me.btnOff33g.Tag = "33"
         Me.btnOff33g.Text = "0"
         Me.btnOff33g.UseVisualStyleBackColor = True
-        Me.btnOff32g.Location = New System.Drawing.Point(CMD_DOWN, 8)
+        Me.btnOff32g.Location = New System.Drawing.Point(126, 8)
         Me.btnOff32g.Margin = New System.Windows.Forms.Padding(0)
         Me.btnOff32g.Name = "btnOff32g"
         Me.btnOff32g.Size = New System.Drawing.Size(22, 22)
@@ -381,7 +381,7 @@ Partial Class frmDFDALI64Cfg
         Me.dgvGroup.ShowRowErrors = False
         Me.dgvGroup.Size = New System.Drawing.Size(745, 343)
         Me.dgvGroup.StandardTab = True
-        Me.dgvGroup.TabIndex = NROWSCMD
+        Me.dgvGroup.TabIndex = 15
         Me.btnAllOn1.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.btnAllOn1.Location = New System.Drawing.Point(4, 36)
         Me.btnAllOn1.Margin = New System.Windows.Forms.Padding(1)
@@ -506,23 +506,23 @@ Partial Class frmDFDALI64Cfg
         Me.lblLastValue.Margin = New System.Windows.Forms.Padding(1)
         Me.lblLastValue.Name = "lblLastValue"
         Me.lblLastValue.Size = New System.Drawing.Size(105, 13)
-        Me.lblLastValue.TabIndex = CMD_RAMP50
+        Me.lblLastValue.TabIndex = 172
         Me.lblLastValue.Text = "( * ) 101 = Last value"
         Me.Label2.AutoSize = True
         Me.Label2.Font = New System.Drawing.Font("Microsoft Sans Serif", 14.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Label2.Location = New System.Drawing.Point(CMD_GROUP5, 265)
+        Me.Label2.Location = New System.Drawing.Point(133, 265)
         Me.Label2.Margin = New System.Windows.Forms.Padding(1)
         Me.Label2.Name = "Label2"
         Me.Label2.Size = New System.Drawing.Size(17, 24)
-        Me.Label2.TabIndex = CMD_RAMP40
+        Me.Label2.TabIndex = 171
         Me.Label2.Text = "*"
         Me.Label1.AutoSize = True
         Me.Label1.Font = New System.Drawing.Font("Microsoft Sans Serif", 14.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Label1.Location = New System.Drawing.Point(CMD_GROUP5, 175)
+        Me.Label1.Location = New System.Drawing.Point(133, 175)
         Me.Label1.Margin = New System.Windows.Forms.Padding(1)
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(17, 24)
-        Me.Label1.TabIndex = CMD_RAMP30
+        Me.Label1.TabIndex = 170
         Me.Label1.Text = "*"
         Me.btnPowerOn.Location = New System.Drawing.Point(197, 266)
         Me.btnPowerOn.Name = "btnPowerOn"
@@ -547,7 +547,7 @@ Partial Class frmDFDALI64Cfg
         Me.lblPowerOn.Location = New System.Drawing.Point(49, 271)
         Me.lblPowerOn.Margin = New System.Windows.Forms.Padding(1)
         Me.lblPowerOn.Name = "lblPowerOn"
-        Me.lblPowerOn.Size = New System.Drawing.Size(STORE_DTR_POWERON_LEVEL, 13)
+        Me.lblPowerOn.Size = New System.Drawing.Size(45, 13)
         Me.lblPowerOn.TabIndex = 100
         Me.lblPowerOn.Text = "Pwr On:"
         Me.btnM14.Location = New System.Drawing.Point(484, 359)
@@ -592,10 +592,10 @@ Partial Class frmDFDALI64Cfg
         Me.btnM9.Tag = "9"
         Me.btnM9.Text = "Store"
         Me.btnM9.UseVisualStyleBackColor = True
-        Me.btnM8.Location = New System.Drawing.Point(484, CMD_RESTOREDEFAULT)
+        Me.btnM8.Location = New System.Drawing.Point(484, 227)
         Me.btnM8.Name = "btnM8"
         Me.btnM8.Size = New System.Drawing.Size(79, 22)
-        Me.btnM8.TabIndex = CMD_GROUP13
+        Me.btnM8.TabIndex = 141
         Me.btnM8.Tag = "8"
         Me.btnM8.Text = "Store"
         Me.btnM8.UseVisualStyleBackColor = True
@@ -609,21 +609,21 @@ Partial Class frmDFDALI64Cfg
         Me.btnM6.Location = New System.Drawing.Point(484, 183)
         Me.btnM6.Name = "btnM6"
         Me.btnM6.Size = New System.Drawing.Size(79, 22)
-        Me.btnM6.TabIndex = CMD_GROUP5
+        Me.btnM6.TabIndex = 133
         Me.btnM6.Tag = "6"
         Me.btnM6.Text = "Store"
         Me.btnM6.UseVisualStyleBackColor = True
         Me.btnM5.Location = New System.Drawing.Point(484, 161)
         Me.btnM5.Name = "btnM5"
         Me.btnM5.Size = New System.Drawing.Size(79, 22)
-        Me.btnM5.TabIndex = CMD_GROUP1
+        Me.btnM5.TabIndex = 129
         Me.btnM5.Tag = "5"
         Me.btnM5.Text = "Store"
         Me.btnM5.UseVisualStyleBackColor = True
         Me.btnM4.Location = New System.Drawing.Point(484, 139)
         Me.btnM4.Name = "btnM4"
         Me.btnM4.Size = New System.Drawing.Size(79, 22)
-        Me.btnM4.TabIndex = CMD_UP
+        Me.btnM4.TabIndex = 125
         Me.btnM4.Tag = "4"
         Me.btnM4.Text = "Store"
         Me.btnM4.UseVisualStyleBackColor = True
@@ -644,7 +644,7 @@ Partial Class frmDFDALI64Cfg
         Me.btnM1.Location = New System.Drawing.Point(484, 73)
         Me.btnM1.Name = "btnM1"
         Me.btnM1.Size = New System.Drawing.Size(79, 22)
-        Me.btnM1.TabIndex = CMD_POLLON
+        Me.btnM1.TabIndex = 113
         Me.btnM1.Tag = "1"
         Me.btnM1.Text = "Store"
         Me.btnM1.UseVisualStyleBackColor = True
@@ -664,7 +664,7 @@ Partial Class frmDFDALI64Cfg
         Me.btnBusF.Location = New System.Drawing.Point(197, 176)
         Me.btnBusF.Name = "btnBusF"
         Me.btnBusF.Size = New System.Drawing.Size(79, 23)
-        Me.btnBusF.TabIndex = ADDINPUTSTATUS
+        Me.btnBusF.TabIndex = 96
         Me.btnBusF.Text = "Store"
         Me.btnBusF.UseVisualStyleBackColor = True
         Me.btnMax.Location = New System.Drawing.Point(197, 154)
@@ -673,7 +673,7 @@ Partial Class frmDFDALI64Cfg
         Me.btnMax.TabIndex = 93
         Me.btnMax.Text = "Store"
         Me.btnMax.UseVisualStyleBackColor = True
-        Me.btnMin.Location = New System.Drawing.Point(197, CMD_GROUP4)
+        Me.btnMin.Location = New System.Drawing.Point(197, 132)
         Me.btnMin.Name = "btnMin"
         Me.btnMin.Size = New System.Drawing.Size(79, 23)
         Me.btnMin.TabIndex = 89
@@ -684,13 +684,13 @@ Partial Class frmDFDALI64Cfg
         Me.grpDestination.Controls.Add(Me.optSingle)
         Me.grpDestination.Controls.Add(Me.optGroup)
         Me.grpDestination.Controls.Add(Me.optBroadcast)
-        Me.grpDestination.Location = New System.Drawing.Point(STORE_DTR_FADE_TIME, 13)
+        Me.grpDestination.Location = New System.Drawing.Point(46, 13)
         Me.grpDestination.Name = "grpDestination"
         Me.grpDestination.Size = New System.Drawing.Size(239, 100)
         Me.grpDestination.TabIndex = 85
         Me.grpDestination.TabStop = False
         Me.grpDestination.Text = "Destination"
-        Me.txtSingle.Location = New System.Drawing.Point(83, STORE_DTR_SCENE)
+        Me.txtSingle.Location = New System.Drawing.Point(83, 64)
         Me.txtSingle.MaxLength = 2
         Me.txtSingle.Name = "txtSingle"
         Me.txtSingle.Size = New System.Drawing.Size(30, 20)
@@ -712,7 +712,7 @@ Partial Class frmDFDALI64Cfg
         Me.optSingle.Text = "Single"
         Me.optSingle.UseVisualStyleBackColor = True
         Me.optGroup.AutoSize = True
-        Me.optGroup.Location = New System.Drawing.Point(6, STORE_DTR_MAX_LEVEL)
+        Me.optGroup.Location = New System.Drawing.Point(6, 42)
         Me.optGroup.Name = "optGroup"
         Me.optGroup.Size = New System.Drawing.Size(54, 17)
         Me.optGroup.TabIndex = 1
@@ -771,13 +771,13 @@ Partial Class frmDFDALI64Cfg
         Me.lblRamp.TabIndex = 97
         Me.lblRamp.Text = "Ramp:"
         Me.lblBusF.AutoSize = True
-        Me.lblBusF.Location = New System.Drawing.Point(49, CMD_SAVE1)
+        Me.lblBusF.Location = New System.Drawing.Point(49, 181)
         Me.lblBusF.Margin = New System.Windows.Forms.Padding(1)
         Me.lblBusF.Name = "lblBusF"
-        Me.lblBusF.Size = New System.Drawing.Size(STORE_DTR_SYSTEM_FAILURE, 13)
+        Me.lblBusF.Size = New System.Drawing.Size(44, 13)
         Me.lblBusF.TabIndex = 94
         Me.lblBusF.Text = "BUS F.:"
-        Me.txtMin.Location = New System.Drawing.Point(91, CMD_GROUP6)
+        Me.txtMin.Location = New System.Drawing.Point(91, 134)
         Me.txtMin.Margin = New System.Windows.Forms.Padding(1)
         Me.txtMin.Name = "txtMin"
         Me.txtMin.Size = New System.Drawing.Size(40, 20)

@@ -17,7 +17,7 @@ Partial Class frmDFDALI64Cfg
         '
         'btnOff3
         '
-        Me.btnOff3.Location = New System.Drawing.Point(53, ADDINPUTSTATUS)
+        Me.btnOff3.Location = New System.Drawing.Point(53, 96)
         Me.btnOff3.Margin = New System.Windows.Forms.Padding(1)
         Me.btnOff3.Name = "btnOff3"
         Me.btnOff3.Size = New System.Drawing.Size(22, 22)
@@ -29,7 +29,7 @@ Partial Class frmDFDALI64Cfg
         'lblRemap3
         '
         Me.lblRemap3.AutoSize = True
-        Me.lblRemap3.Location = New System.Drawing.Point(CMD_MONO, 101)
+        Me.lblRemap3.Location = New System.Drawing.Point(127, 101)
         Me.lblRemap3.Margin = New System.Windows.Forms.Padding(1)
         Me.lblRemap3.Name = "lblRemap3"
         Me.lblRemap3.Size = New System.Drawing.Size(28, 13)
@@ -41,7 +41,7 @@ Partial Class frmDFDALI64Cfg
         Me.chkMap3.AutoSize = True
         Me.chkMap3.Location = New System.Drawing.Point(185, 101)
         Me.chkMap3.Name = "chkMap3"
-        Me.chkMap3.Size = New System.Drawing.Size(NROWSCMD, 14)
+        Me.chkMap3.Size = New System.Drawing.Size(15, 14)
         Me.chkMap3.TabIndex = 4
         Me.chkMap3.Tag = "3"
         Me.chkMap3.UseVisualStyleBackColor = True
@@ -60,7 +60,7 @@ Partial Class frmDFDALI64Cfg
         '
         'btnOn3
         '
-        Me.btnOn3.Location = New System.Drawing.Point(77, ADDINPUTSTATUS)
+        Me.btnOn3.Location = New System.Drawing.Point(77, 96)
         Me.btnOn3.Margin = New System.Windows.Forms.Padding(1)
         Me.btnOn3.Name = "btnOn3"
         Me.btnOn3.Size = New System.Drawing.Size(22, 22)
@@ -99,7 +99,7 @@ Partial Class frmDFDALI64Cfg
         Me.chkMap2.AutoSize = True
         Me.chkMap2.Location = New System.Drawing.Point(185, 77)
         Me.chkMap2.Name = "chkMap2"
-        Me.chkMap2.Size = New System.Drawing.Size(NROWSCMD, 14)
+        Me.chkMap2.Size = New System.Drawing.Size(15, 14)
         Me.chkMap2.TabIndex = 4
         Me.chkMap2.Tag = "2"
         Me.chkMap2.UseVisualStyleBackColor = True
@@ -130,7 +130,7 @@ Partial Class frmDFDALI64Cfg
         'lblRemap2
         '
         Me.lblRemap2.AutoSize = True
-        Me.lblRemap2.Location = New System.Drawing.Point(CMD_MONO, 77)
+        Me.lblRemap2.Location = New System.Drawing.Point(127, 77)
         Me.lblRemap2.Margin = New System.Windows.Forms.Padding(1)
         Me.lblRemap2.Name = "lblRemap2"
         Me.lblRemap2.Size = New System.Drawing.Size(28, 13)
@@ -176,7 +176,7 @@ Partial Class frmDFDALI64Cfg
         'lblRemap1
         '
         Me.lblRemap1.AutoSize = True
-        Me.lblRemap1.Location = New System.Drawing.Point(CMD_MONO, 53)
+        Me.lblRemap1.Location = New System.Drawing.Point(127, 53)
         Me.lblRemap1.Margin = New System.Windows.Forms.Padding(1)
         Me.lblRemap1.Name = "lblRemap1"
         Me.lblRemap1.Size = New System.Drawing.Size(28, 13)
@@ -200,7 +200,7 @@ Partial Class frmDFDALI64Cfg
         Me.chkMap1.AutoSize = True
         Me.chkMap1.Location = New System.Drawing.Point(185, 53)
         Me.chkMap1.Name = "chkMap1"
-        Me.chkMap1.Size = New System.Drawing.Size(NROWSCMD, 14)
+        Me.chkMap1.Size = New System.Drawing.Size(15, 14)
         Me.chkMap1.TabIndex = 4
         Me.chkMap1.Tag = "1"
         Me.chkMap1.UseVisualStyleBackColor = True
@@ -261,7 +261,7 @@ Partial Class frmDFDALI64Cfg
         Me.chkMap0.AutoSize = True
         Me.chkMap0.Location = New System.Drawing.Point(185, 29)
         Me.chkMap0.Name = "chkMap0"
-        Me.chkMap0.Size = New System.Drawing.Size(NROWSCMD, 14)
+        Me.chkMap0.Size = New System.Drawing.Size(15, 14)
         Me.chkMap0.TabIndex = 4
         Me.chkMap0.Tag = "0"
         Me.chkMap0.UseVisualStyleBackColor = True
@@ -281,7 +281,7 @@ Partial Class frmDFDALI64Cfg
         'lblRemap0
         '
         Me.lblRemap0.AutoSize = True
-        Me.lblRemap0.Location = New System.Drawing.Point(CMD_MONO, 29)
+        Me.lblRemap0.Location = New System.Drawing.Point(127, 29)
         Me.lblRemap0.Margin = New System.Windows.Forms.Padding(1)
         Me.lblRemap0.Name = "lblRemap0"
         Me.lblRemap0.Size = New System.Drawing.Size(28, 13)
@@ -488,9 +488,9 @@ Partial Class frmDFDALI64Cfg
         'lblGroups
         '
         Me.lblGroups.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.lblGroups.Location = New System.Drawing.Point(10, CMD_RAMP40)
+        Me.lblGroups.Location = New System.Drawing.Point(10, 171)
         Me.lblGroups.Name = "lblGroups"
-        Me.lblGroups.Size = New System.Drawing.Size(20, CMD_GROUP13)
+        Me.lblGroups.Size = New System.Drawing.Size(20, 141)
         Me.lblGroups.TabIndex = 22
         Me.lblGroups.Text = "Groups"
         '
@@ -500,7 +500,7 @@ Partial Class frmDFDALI64Cfg
         Me.lblBallast.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.lblBallast.Location = New System.Drawing.Point(57, 19)
         Me.lblBallast.Name = "lblBallast"
-        Me.lblBallast.Size = New System.Drawing.Size(STORE_DTR_SCENE, 20)
+        Me.lblBallast.Size = New System.Drawing.Size(64, 20)
         Me.lblBallast.TabIndex = 21
         Me.lblBallast.Text = "Ballast"
         '

@@ -73,7 +73,7 @@ Partial Class frmDFDALI64Cfg
         Me.lblLevel3.Location = New System.Drawing.Point(480, 332)
         Me.lblLevel3.Name = "lblLevel3"
         Me.lblLevel3.Size = New System.Drawing.Size(92, 13)
-        Me.lblLevel3.TabIndex = CMD_POLLON
+        Me.lblLevel3.TabIndex = 113
         Me.lblLevel3.Text = "Addresses 15 - 18"
         '
         'lblLevel2
@@ -82,13 +82,13 @@ Partial Class frmDFDALI64Cfg
         Me.lblLevel2.Location = New System.Drawing.Point(480, 223)
         Me.lblLevel2.Name = "lblLevel2"
         Me.lblLevel2.Size = New System.Drawing.Size(92, 13)
-        Me.lblLevel2.TabIndex = CMD_POLLOFF
+        Me.lblLevel2.TabIndex = 112
         Me.lblLevel2.Text = "Addresses 11 - 14"
         '
         'lblLevel1
         '
         Me.lblLevel1.AutoSize = True
-        Me.lblLevel1.Location = New System.Drawing.Point(480, CMD_POLLOFF)
+        Me.lblLevel1.Location = New System.Drawing.Point(480, 112)
         Me.lblLevel1.Name = "lblLevel1"
         Me.lblLevel1.Size = New System.Drawing.Size(86, 13)
         Me.lblLevel1.TabIndex = 111
@@ -203,7 +203,7 @@ Partial Class frmDFDALI64Cfg
         Me.txtMemorize13.Margin = New System.Windows.Forms.Padding(1)
         Me.txtMemorize13.Name = "txtMemorize13"
         Me.txtMemorize13.Size = New System.Drawing.Size(140, 20)
-        Me.txtMemorize13.TabIndex = ADDINPUTSTATUS
+        Me.txtMemorize13.TabIndex = 96
         Me.txtMemorize13.TabStop = False
         Me.txtMemorize13.Tag = "13"
         '
@@ -296,7 +296,7 @@ Partial Class frmDFDALI64Cfg
         'btnRemove8
         '
         Me.btnRemove8.Image = CType(resources.GetObject("btnRemove8.Image"), System.Drawing.Image)
-        Me.btnRemove8.Location = New System.Drawing.Point(603, CMD_GENERICL_ONCE)
+        Me.btnRemove8.Location = New System.Drawing.Point(603, 235)
         Me.btnRemove8.Name = "btnRemove8"
         Me.btnRemove8.Size = New System.Drawing.Size(23, 23)
         Me.btnRemove8.TabIndex = 88
@@ -317,7 +317,7 @@ Partial Class frmDFDALI64Cfg
         'btnAdd8
         '
         Me.btnAdd8.Image = CType(resources.GetObject("btnAdd8.Image"), System.Drawing.Image)
-        Me.btnAdd8.Location = New System.Drawing.Point(418, CMD_GENERICL_ONCE)
+        Me.btnAdd8.Location = New System.Drawing.Point(418, 235)
         Me.btnAdd8.Name = "btnAdd8"
         Me.btnAdd8.Size = New System.Drawing.Size(23, 23)
         Me.btnAdd8.TabIndex = 87
@@ -434,7 +434,7 @@ Partial Class frmDFDALI64Cfg
         '
         'txtMemorize6
         '
-        Me.txtMemorize6.Location = New System.Drawing.Point(453, CMD_RAMP30)
+        Me.txtMemorize6.Location = New System.Drawing.Point(453, 170)
         Me.txtMemorize6.Margin = New System.Windows.Forms.Padding(1)
         Me.txtMemorize6.Name = "txtMemorize6"
         Me.txtMemorize6.Size = New System.Drawing.Size(140, 20)
@@ -488,7 +488,7 @@ Partial Class frmDFDALI64Cfg
         'btnAdd6
         '
         Me.btnAdd6.Image = CType(resources.GetObject("btnAdd6.Image"), System.Drawing.Image)
-        Me.btnAdd6.Location = New System.Drawing.Point(418, CMD_RAMP30)
+        Me.btnAdd6.Location = New System.Drawing.Point(418, 170)
         Me.btnAdd6.Name = "btnAdd6"
         Me.btnAdd6.Size = New System.Drawing.Size(23, 23)
         Me.btnAdd6.TabIndex = 79
@@ -509,7 +509,7 @@ Partial Class frmDFDALI64Cfg
         '
         'txtMemorize4
         '
-        Me.txtMemorize4.Location = New System.Drawing.Point(453, CMD_DOWN)
+        Me.txtMemorize4.Location = New System.Drawing.Point(453, 126)
         Me.txtMemorize4.Margin = New System.Windows.Forms.Padding(1)
         Me.txtMemorize4.Name = "txtMemorize4"
         Me.txtMemorize4.Size = New System.Drawing.Size(140, 20)
@@ -558,7 +558,7 @@ Partial Class frmDFDALI64Cfg
         Me.btnRemove0.Margin = New System.Windows.Forms.Padding(0)
         Me.btnRemove0.Name = "btnRemove0"
         Me.btnRemove0.Size = New System.Drawing.Size(23, 23)
-        Me.btnRemove0.TabIndex = STORE_DTR_SCENE
+        Me.btnRemove0.TabIndex = 64
         Me.btnRemove0.TabStop = False
         Me.btnRemove0.Tag = "0"
         Me.btnRemove0.UseVisualStyleBackColor = True
@@ -591,7 +591,7 @@ Partial Class frmDFDALI64Cfg
         Me.txtMemorize1.Margin = New System.Windows.Forms.Padding(1)
         Me.txtMemorize1.Name = "txtMemorize1"
         Me.txtMemorize1.Size = New System.Drawing.Size(140, 20)
-        Me.txtMemorize1.TabIndex = MAXCMD
+        Me.txtMemorize1.TabIndex = 60
         Me.txtMemorize1.TabStop = False
         Me.txtMemorize1.Tag = "1"
         '
@@ -693,7 +693,7 @@ Partial Class frmDFDALI64Cfg
         Me.txtReg.Location = New System.Drawing.Point(419, 211)
         Me.txtReg.MaxLength = 8
         Me.txtReg.Name = "txtReg"
-        Me.txtReg.Size = New System.Drawing.Size(STORE_DTR_SYSTEM_FAILURE, 20)
+        Me.txtReg.Size = New System.Drawing.Size(44, 20)
         Me.txtReg.TabIndex = 23
         Me.txtReg.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         Me.txtReg.Visible = False

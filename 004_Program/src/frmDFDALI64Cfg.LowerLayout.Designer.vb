@@ -77,9 +77,9 @@ Partial Public Class frmDFDALI64Cfg
         'chkMap20
         '
         Me.chkMap20.AutoSize = True
-        Me.chkMap20.Location = New System.Drawing.Point(384, CMD_UP)
+        Me.chkMap20.Location = New System.Drawing.Point(384, 125)
         Me.chkMap20.Name = "chkMap20"
-        Me.chkMap20.Size = New System.Drawing.Size(NROWSCMD, 14)
+        Me.chkMap20.Size = New System.Drawing.Size(15, 14)
         Me.chkMap20.TabIndex = 4
         Me.chkMap20.Tag = "20"
         Me.chkMap20.UseVisualStyleBackColor = True
@@ -167,7 +167,7 @@ Partial Public Class frmDFDALI64Cfg
         'lblRemap20
         '
         Me.lblRemap20.AutoSize = True
-        Me.lblRemap20.Location = New System.Drawing.Point(326, CMD_UP)
+        Me.lblRemap20.Location = New System.Drawing.Point(326, 125)
         Me.lblRemap20.Margin = New System.Windows.Forms.Padding(1)
         Me.lblRemap20.Name = "lblRemap20"
         Me.lblRemap20.Size = New System.Drawing.Size(28, 13)
@@ -179,7 +179,7 @@ Partial Public Class frmDFDALI64Cfg
         Me.chkMap27.AutoSize = True
         Me.chkMap27.Location = New System.Drawing.Point(384, 293)
         Me.chkMap27.Name = "chkMap27"
-        Me.chkMap27.Size = New System.Drawing.Size(NROWSCMD, 14)
+        Me.chkMap27.Size = New System.Drawing.Size(15, 14)
         Me.chkMap27.TabIndex = 4
         Me.chkMap27.Tag = "27"
         Me.chkMap27.UseVisualStyleBackColor = True
@@ -189,7 +189,7 @@ Partial Public Class frmDFDALI64Cfg
         Me.chkMap23.AutoSize = True
         Me.chkMap23.Location = New System.Drawing.Point(384, 197)
         Me.chkMap23.Name = "chkMap23"
-        Me.chkMap23.Size = New System.Drawing.Size(NROWSCMD, 14)
+        Me.chkMap23.Size = New System.Drawing.Size(15, 14)
         Me.chkMap23.TabIndex = 4
         Me.chkMap23.Tag = "23"
         Me.chkMap23.UseVisualStyleBackColor = True
@@ -405,7 +405,7 @@ Partial Public Class frmDFDALI64Cfg
         'lblRemap8
         '
         Me.lblRemap8.AutoSize = True
-        Me.lblRemap8.Location = New System.Drawing.Point(CMD_MONO, 221)
+        Me.lblRemap8.Location = New System.Drawing.Point(127, 221)
         Me.lblRemap8.Margin = New System.Windows.Forms.Padding(1)
         Me.lblRemap8.Name = "lblRemap8"
         Me.lblRemap8.Size = New System.Drawing.Size(28, 13)
@@ -415,7 +415,7 @@ Partial Public Class frmDFDALI64Cfg
         'lblRemap15
         '
         Me.lblRemap15.AutoSize = True
-        Me.lblRemap15.Location = New System.Drawing.Point(CMD_MONO, 389)
+        Me.lblRemap15.Location = New System.Drawing.Point(127, 389)
         Me.lblRemap15.Margin = New System.Windows.Forms.Padding(1)
         Me.lblRemap15.Name = "lblRemap15"
         Me.lblRemap15.Size = New System.Drawing.Size(28, 13)
@@ -450,7 +450,7 @@ Partial Public Class frmDFDALI64Cfg
         Me.chkMap8.AutoSize = True
         Me.chkMap8.Location = New System.Drawing.Point(185, 221)
         Me.chkMap8.Name = "chkMap8"
-        Me.chkMap8.Size = New System.Drawing.Size(NROWSCMD, 14)
+        Me.chkMap8.Size = New System.Drawing.Size(15, 14)
         Me.chkMap8.TabIndex = 4
         Me.chkMap8.Tag = "8"
         Me.chkMap8.UseVisualStyleBackColor = True
@@ -460,7 +460,7 @@ Partial Public Class frmDFDALI64Cfg
         Me.chkMap15.AutoSize = True
         Me.chkMap15.Location = New System.Drawing.Point(185, 389)
         Me.chkMap15.Name = "chkMap15"
-        Me.chkMap15.Size = New System.Drawing.Size(NROWSCMD, 14)
+        Me.chkMap15.Size = New System.Drawing.Size(15, 14)
         Me.chkMap15.TabIndex = 4
         Me.chkMap15.Tag = "15"
         Me.chkMap15.UseVisualStyleBackColor = True
@@ -482,7 +482,7 @@ Partial Public Class frmDFDALI64Cfg
         'lblRemap12
         '
         Me.lblRemap12.AutoSize = True
-        Me.lblRemap12.Location = New System.Drawing.Point(CMD_MONO, 317)
+        Me.lblRemap12.Location = New System.Drawing.Point(127, 317)
         Me.lblRemap12.Margin = New System.Windows.Forms.Padding(1)
         Me.lblRemap12.Name = "lblRemap12"
         Me.lblRemap12.Size = New System.Drawing.Size(28, 13)
@@ -494,7 +494,7 @@ Partial Public Class frmDFDALI64Cfg
         Me.chkMap9.AutoSize = True
         Me.chkMap9.Location = New System.Drawing.Point(185, 245)
         Me.chkMap9.Name = "chkMap9"
-        Me.chkMap9.Size = New System.Drawing.Size(NROWSCMD, 14)
+        Me.chkMap9.Size = New System.Drawing.Size(15, 14)
         Me.chkMap9.TabIndex = 4
         Me.chkMap9.Tag = "9"
         Me.chkMap9.UseVisualStyleBackColor = True
@@ -538,7 +538,7 @@ Partial Public Class frmDFDALI64Cfg
         'lblRemap9
         '
         Me.lblRemap9.AutoSize = True
-        Me.lblRemap9.Location = New System.Drawing.Point(CMD_MONO, 245)
+        Me.lblRemap9.Location = New System.Drawing.Point(127, 245)
         Me.lblRemap9.Margin = New System.Windows.Forms.Padding(1)
         Me.lblRemap9.Name = "lblRemap9"
         Me.lblRemap9.Size = New System.Drawing.Size(28, 13)
@@ -572,7 +572,7 @@ Partial Public Class frmDFDALI64Cfg
         Me.chkMap12.AutoSize = True
         Me.chkMap12.Location = New System.Drawing.Point(185, 317)
         Me.chkMap12.Name = "chkMap12"
-        Me.chkMap12.Size = New System.Drawing.Size(NROWSCMD, 14)
+        Me.chkMap12.Size = New System.Drawing.Size(15, 14)
         Me.chkMap12.TabIndex = 4
         Me.chkMap12.Tag = "12"
         Me.chkMap12.UseVisualStyleBackColor = True
@@ -633,7 +633,7 @@ Partial Public Class frmDFDALI64Cfg
         'lblRemap10
         '
         Me.lblRemap10.AutoSize = True
-        Me.lblRemap10.Location = New System.Drawing.Point(CMD_MONO, 269)
+        Me.lblRemap10.Location = New System.Drawing.Point(127, 269)
         Me.lblRemap10.Margin = New System.Windows.Forms.Padding(1)
         Me.lblRemap10.Name = "lblRemap10"
         Me.lblRemap10.Size = New System.Drawing.Size(28, 13)
@@ -668,7 +668,7 @@ Partial Public Class frmDFDALI64Cfg
         Me.chkMap13.AutoSize = True
         Me.chkMap13.Location = New System.Drawing.Point(185, 341)
         Me.chkMap13.Name = "chkMap13"
-        Me.chkMap13.Size = New System.Drawing.Size(NROWSCMD, 14)
+        Me.chkMap13.Size = New System.Drawing.Size(15, 14)
         Me.chkMap13.TabIndex = 4
         Me.chkMap13.Tag = "13"
         Me.chkMap13.UseVisualStyleBackColor = True
@@ -689,7 +689,7 @@ Partial Public Class frmDFDALI64Cfg
         Me.chkMap14.AutoSize = True
         Me.chkMap14.Location = New System.Drawing.Point(185, 365)
         Me.chkMap14.Name = "chkMap14"
-        Me.chkMap14.Size = New System.Drawing.Size(NROWSCMD, 14)
+        Me.chkMap14.Size = New System.Drawing.Size(15, 14)
         Me.chkMap14.TabIndex = 4
         Me.chkMap14.Tag = "14"
         Me.chkMap14.UseVisualStyleBackColor = True
@@ -699,7 +699,7 @@ Partial Public Class frmDFDALI64Cfg
         Me.chkMap10.AutoSize = True
         Me.chkMap10.Location = New System.Drawing.Point(185, 269)
         Me.chkMap10.Name = "chkMap10"
-        Me.chkMap10.Size = New System.Drawing.Size(NROWSCMD, 14)
+        Me.chkMap10.Size = New System.Drawing.Size(15, 14)
         Me.chkMap10.TabIndex = 4
         Me.chkMap10.Tag = "10"
         Me.chkMap10.UseVisualStyleBackColor = True
@@ -730,7 +730,7 @@ Partial Public Class frmDFDALI64Cfg
         'lblRemap13
         '
         Me.lblRemap13.AutoSize = True
-        Me.lblRemap13.Location = New System.Drawing.Point(CMD_MONO, 341)
+        Me.lblRemap13.Location = New System.Drawing.Point(127, 341)
         Me.lblRemap13.Margin = New System.Windows.Forms.Padding(1)
         Me.lblRemap13.Name = "lblRemap13"
         Me.lblRemap13.Size = New System.Drawing.Size(28, 13)
@@ -789,7 +789,7 @@ Partial Public Class frmDFDALI64Cfg
         'lblRemap14
         '
         Me.lblRemap14.AutoSize = True
-        Me.lblRemap14.Location = New System.Drawing.Point(CMD_MONO, 365)
+        Me.lblRemap14.Location = New System.Drawing.Point(127, 365)
         Me.lblRemap14.Margin = New System.Windows.Forms.Padding(1)
         Me.lblRemap14.Name = "lblRemap14"
         Me.lblRemap14.Size = New System.Drawing.Size(28, 13)
@@ -801,7 +801,7 @@ Partial Public Class frmDFDALI64Cfg
         Me.chkMap11.AutoSize = True
         Me.chkMap11.Location = New System.Drawing.Point(185, 293)
         Me.chkMap11.Name = "chkMap11"
-        Me.chkMap11.Size = New System.Drawing.Size(NROWSCMD, 14)
+        Me.chkMap11.Size = New System.Drawing.Size(15, 14)
         Me.chkMap11.TabIndex = 4
         Me.chkMap11.Tag = "11"
         Me.chkMap11.UseVisualStyleBackColor = True
@@ -820,7 +820,7 @@ Partial Public Class frmDFDALI64Cfg
         'lblRemap11
         '
         Me.lblRemap11.AutoSize = True
-        Me.lblRemap11.Location = New System.Drawing.Point(CMD_MONO, 293)
+        Me.lblRemap11.Location = New System.Drawing.Point(127, 293)
         Me.lblRemap11.Margin = New System.Windows.Forms.Padding(1)
         Me.lblRemap11.Name = "lblRemap11"
         Me.lblRemap11.Size = New System.Drawing.Size(28, 13)
@@ -916,7 +916,7 @@ Partial Public Class frmDFDALI64Cfg
         'lblRemap7
         '
         Me.lblRemap7.AutoSize = True
-        Me.lblRemap7.Location = New System.Drawing.Point(CMD_MONO, 197)
+        Me.lblRemap7.Location = New System.Drawing.Point(127, 197)
         Me.lblRemap7.Margin = New System.Windows.Forms.Padding(1)
         Me.lblRemap7.Name = "lblRemap7"
         Me.lblRemap7.Size = New System.Drawing.Size(28, 13)
@@ -939,7 +939,7 @@ Partial Public Class frmDFDALI64Cfg
         Me.chkMap7.AutoSize = True
         Me.chkMap7.Location = New System.Drawing.Point(185, 197)
         Me.chkMap7.Name = "chkMap7"
-        Me.chkMap7.Size = New System.Drawing.Size(NROWSCMD, 14)
+        Me.chkMap7.Size = New System.Drawing.Size(15, 14)
         Me.chkMap7.TabIndex = 4
         Me.chkMap7.Tag = "7"
         Me.chkMap7.UseVisualStyleBackColor = True
@@ -947,7 +947,7 @@ Partial Public Class frmDFDALI64Cfg
         'lblRemap4
         '
         Me.lblRemap4.AutoSize = True
-        Me.lblRemap4.Location = New System.Drawing.Point(CMD_MONO, CMD_UP)
+        Me.lblRemap4.Location = New System.Drawing.Point(127, 125)
         Me.lblRemap4.Margin = New System.Windows.Forms.Padding(1)
         Me.lblRemap4.Name = "lblRemap4"
         Me.lblRemap4.Size = New System.Drawing.Size(28, 13)
@@ -992,9 +992,9 @@ Partial Public Class frmDFDALI64Cfg
         'chkMap4
         '
         Me.chkMap4.AutoSize = True
-        Me.chkMap4.Location = New System.Drawing.Point(185, CMD_UP)
+        Me.chkMap4.Location = New System.Drawing.Point(185, 125)
         Me.chkMap4.Name = "chkMap4"
-        Me.chkMap4.Size = New System.Drawing.Size(NROWSCMD, 14)
+        Me.chkMap4.Size = New System.Drawing.Size(15, 14)
         Me.chkMap4.TabIndex = 4
         Me.chkMap4.Tag = "4"
         Me.chkMap4.UseVisualStyleBackColor = True
@@ -1043,7 +1043,7 @@ Partial Public Class frmDFDALI64Cfg
         Me.chkMap5.AutoSize = True
         Me.chkMap5.Location = New System.Drawing.Point(185, 149)
         Me.chkMap5.Name = "chkMap5"
-        Me.chkMap5.Size = New System.Drawing.Size(NROWSCMD, 14)
+        Me.chkMap5.Size = New System.Drawing.Size(15, 14)
         Me.chkMap5.TabIndex = 4
         Me.chkMap5.Tag = "5"
         Me.chkMap5.UseVisualStyleBackColor = True
@@ -1051,9 +1051,9 @@ Partial Public Class frmDFDALI64Cfg
         'chkMap6
         '
         Me.chkMap6.AutoSize = True
-        Me.chkMap6.Location = New System.Drawing.Point(185, CMD_RAMP60)
+        Me.chkMap6.Location = New System.Drawing.Point(185, 173)
         Me.chkMap6.Name = "chkMap6"
-        Me.chkMap6.Size = New System.Drawing.Size(NROWSCMD, 14)
+        Me.chkMap6.Size = New System.Drawing.Size(15, 14)
         Me.chkMap6.TabIndex = 4
         Me.chkMap6.Tag = "6"
         Me.chkMap6.UseVisualStyleBackColor = True
@@ -1073,7 +1073,7 @@ Partial Public Class frmDFDALI64Cfg
         'lblRemap5
         '
         Me.lblRemap5.AutoSize = True
-        Me.lblRemap5.Location = New System.Drawing.Point(CMD_MONO, 149)
+        Me.lblRemap5.Location = New System.Drawing.Point(127, 149)
         Me.lblRemap5.Margin = New System.Windows.Forms.Padding(1)
         Me.lblRemap5.Name = "lblRemap5"
         Me.lblRemap5.Size = New System.Drawing.Size(28, 13)
@@ -1094,7 +1094,7 @@ Partial Public Class frmDFDALI64Cfg
         '
         'btnOn5
         '
-        Me.btnOn5.Location = New System.Drawing.Point(77, CMD_GROUP16)
+        Me.btnOn5.Location = New System.Drawing.Point(77, 144)
         Me.btnOn5.Margin = New System.Windows.Forms.Padding(1)
         Me.btnOn5.Name = "btnOn5"
         Me.btnOn5.Size = New System.Drawing.Size(22, 22)
@@ -1106,7 +1106,7 @@ Partial Public Class frmDFDALI64Cfg
         'lblRemap6
         '
         Me.lblRemap6.AutoSize = True
-        Me.lblRemap6.Location = New System.Drawing.Point(CMD_MONO, CMD_RAMP60)
+        Me.lblRemap6.Location = New System.Drawing.Point(127, 173)
         Me.lblRemap6.Margin = New System.Windows.Forms.Padding(1)
         Me.lblRemap6.Name = "lblRemap6"
         Me.lblRemap6.Size = New System.Drawing.Size(28, 13)
@@ -1115,7 +1115,7 @@ Partial Public Class frmDFDALI64Cfg
         '
         'btnOff5
         '
-        Me.btnOff5.Location = New System.Drawing.Point(53, CMD_GROUP16)
+        Me.btnOff5.Location = New System.Drawing.Point(53, 144)
         Me.btnOff5.Margin = New System.Windows.Forms.Padding(1)
         Me.btnOff5.Name = "btnOff5"
         Me.btnOff5.Size = New System.Drawing.Size(22, 22)

@@ -57,7 +57,7 @@ Partial Class frmDFDALI64Cfg
         'lblRemap52
         '
         Me.lblRemap52.AutoSize = True
-        Me.lblRemap52.Location = New System.Drawing.Point(764, CMD_UP)
+        Me.lblRemap52.Location = New System.Drawing.Point(764, 125)
         Me.lblRemap52.Margin = New System.Windows.Forms.Padding(1)
         Me.lblRemap52.Name = "lblRemap52"
         Me.lblRemap52.Size = New System.Drawing.Size(28, 13)
@@ -69,7 +69,7 @@ Partial Class frmDFDALI64Cfg
         Me.chkMap47.AutoSize = True
         Me.chkMap47.Location = New System.Drawing.Point(623, 389)
         Me.chkMap47.Name = "chkMap47"
-        Me.chkMap47.Size = New System.Drawing.Size(NROWSCMD, 14)
+        Me.chkMap47.Size = New System.Drawing.Size(15, 14)
         Me.chkMap47.TabIndex = 539
         Me.chkMap47.Tag = "47"
         Me.chkMap47.UseVisualStyleBackColor = True
@@ -79,7 +79,7 @@ Partial Class frmDFDALI64Cfg
         Me.chkMap59.AutoSize = True
         Me.chkMap59.Location = New System.Drawing.Point(822, 293)
         Me.chkMap59.Name = "chkMap59"
-        Me.chkMap59.Size = New System.Drawing.Size(NROWSCMD, 14)
+        Me.chkMap59.Size = New System.Drawing.Size(15, 14)
         Me.chkMap59.TabIndex = 430
         Me.chkMap59.Tag = "59"
         Me.chkMap59.UseVisualStyleBackColor = True
@@ -89,7 +89,7 @@ Partial Class frmDFDALI64Cfg
         Me.chkMap40.AutoSize = True
         Me.chkMap40.Location = New System.Drawing.Point(623, 221)
         Me.chkMap40.Name = "chkMap40"
-        Me.chkMap40.Size = New System.Drawing.Size(NROWSCMD, 14)
+        Me.chkMap40.Size = New System.Drawing.Size(15, 14)
         Me.chkMap40.TabIndex = 502
         Me.chkMap40.Tag = "40"
         Me.chkMap40.UseVisualStyleBackColor = True
@@ -99,7 +99,7 @@ Partial Class frmDFDALI64Cfg
         Me.chkMap55.AutoSize = True
         Me.chkMap55.Location = New System.Drawing.Point(822, 197)
         Me.chkMap55.Name = "chkMap55"
-        Me.chkMap55.Size = New System.Drawing.Size(NROWSCMD, 14)
+        Me.chkMap55.Size = New System.Drawing.Size(15, 14)
         Me.chkMap55.TabIndex = 579
         Me.chkMap55.Tag = "55"
         Me.chkMap55.UseVisualStyleBackColor = True
@@ -507,7 +507,7 @@ Partial Class frmDFDALI64Cfg
         Me.chkMap16.AutoSize = True
         Me.chkMap16.Location = New System.Drawing.Point(384, 29)
         Me.chkMap16.Name = "chkMap16"
-        Me.chkMap16.Size = New System.Drawing.Size(NROWSCMD, 14)
+        Me.chkMap16.Size = New System.Drawing.Size(15, 14)
         Me.chkMap16.TabIndex = 4
         Me.chkMap16.Tag = "16"
         Me.chkMap16.UseVisualStyleBackColor = True
@@ -552,7 +552,7 @@ Partial Class frmDFDALI64Cfg
         Me.chkMap17.AutoSize = True
         Me.chkMap17.Location = New System.Drawing.Point(384, 53)
         Me.chkMap17.Name = "chkMap17"
-        Me.chkMap17.Size = New System.Drawing.Size(NROWSCMD, 14)
+        Me.chkMap17.Size = New System.Drawing.Size(15, 14)
         Me.chkMap17.TabIndex = 4
         Me.chkMap17.Tag = "17"
         Me.chkMap17.UseVisualStyleBackColor = True
@@ -628,7 +628,7 @@ Partial Class frmDFDALI64Cfg
         Me.chkMap24.AutoSize = True
         Me.chkMap24.Location = New System.Drawing.Point(384, 221)
         Me.chkMap24.Name = "chkMap24"
-        Me.chkMap24.Size = New System.Drawing.Size(NROWSCMD, 14)
+        Me.chkMap24.Size = New System.Drawing.Size(15, 14)
         Me.chkMap24.TabIndex = 4
         Me.chkMap24.Tag = "24"
         Me.chkMap24.UseVisualStyleBackColor = True
@@ -649,7 +649,7 @@ Partial Class frmDFDALI64Cfg
         Me.chkMap31.AutoSize = True
         Me.chkMap31.Location = New System.Drawing.Point(384, 389)
         Me.chkMap31.Name = "chkMap31"
-        Me.chkMap31.Size = New System.Drawing.Size(NROWSCMD, 14)
+        Me.chkMap31.Size = New System.Drawing.Size(15, 14)
         Me.chkMap31.TabIndex = 4
         Me.chkMap31.Tag = "31"
         Me.chkMap31.UseVisualStyleBackColor = True
@@ -719,7 +719,7 @@ Partial Class frmDFDALI64Cfg
         Me.chkMap25.AutoSize = True
         Me.chkMap25.Location = New System.Drawing.Point(384, 245)
         Me.chkMap25.Name = "chkMap25"
-        Me.chkMap25.Size = New System.Drawing.Size(NROWSCMD, 14)
+        Me.chkMap25.Size = New System.Drawing.Size(15, 14)
         Me.chkMap25.TabIndex = 4
         Me.chkMap25.Tag = "25"
         Me.chkMap25.UseVisualStyleBackColor = True
@@ -752,7 +752,7 @@ Partial Class frmDFDALI64Cfg
         Me.chkMap18.AutoSize = True
         Me.chkMap18.Location = New System.Drawing.Point(384, 77)
         Me.chkMap18.Name = "chkMap18"
-        Me.chkMap18.Size = New System.Drawing.Size(NROWSCMD, 14)
+        Me.chkMap18.Size = New System.Drawing.Size(15, 14)
         Me.chkMap18.TabIndex = 4
         Me.chkMap18.Tag = "18"
         Me.chkMap18.UseVisualStyleBackColor = True
@@ -806,7 +806,7 @@ Partial Class frmDFDALI64Cfg
         '
         'btnOn19
         '
-        Me.btnOn19.Location = New System.Drawing.Point(276, ADDINPUTSTATUS)
+        Me.btnOn19.Location = New System.Drawing.Point(276, 96)
         Me.btnOn19.Margin = New System.Windows.Forms.Padding(1)
         Me.btnOn19.Name = "btnOn19"
         Me.btnOn19.Size = New System.Drawing.Size(22, 22)
@@ -854,7 +854,7 @@ Partial Class frmDFDALI64Cfg
         Me.chkMap19.AutoSize = True
         Me.chkMap19.Location = New System.Drawing.Point(384, 101)
         Me.chkMap19.Name = "chkMap19"
-        Me.chkMap19.Size = New System.Drawing.Size(NROWSCMD, 14)
+        Me.chkMap19.Size = New System.Drawing.Size(15, 14)
         Me.chkMap19.TabIndex = 4
         Me.chkMap19.Tag = "19"
         Me.chkMap19.UseVisualStyleBackColor = True
@@ -864,7 +864,7 @@ Partial Class frmDFDALI64Cfg
         Me.chkMap28.AutoSize = True
         Me.chkMap28.Location = New System.Drawing.Point(384, 317)
         Me.chkMap28.Name = "chkMap28"
-        Me.chkMap28.Size = New System.Drawing.Size(NROWSCMD, 14)
+        Me.chkMap28.Size = New System.Drawing.Size(15, 14)
         Me.chkMap28.TabIndex = 4
         Me.chkMap28.Tag = "28"
         Me.chkMap28.UseVisualStyleBackColor = True
@@ -892,7 +892,7 @@ Partial Class frmDFDALI64Cfg
         '
         'btnOff19
         '
-        Me.btnOff19.Location = New System.Drawing.Point(252, ADDINPUTSTATUS)
+        Me.btnOff19.Location = New System.Drawing.Point(252, 96)
         Me.btnOff19.Margin = New System.Windows.Forms.Padding(1)
         Me.btnOff19.Name = "btnOff19"
         Me.btnOff19.Size = New System.Drawing.Size(22, 22)
@@ -973,7 +973,7 @@ Partial Class frmDFDALI64Cfg
         '
         'btnOff21
         '
-        Me.btnOff21.Location = New System.Drawing.Point(252, CMD_GROUP16)
+        Me.btnOff21.Location = New System.Drawing.Point(252, 144)
         Me.btnOff21.Margin = New System.Windows.Forms.Padding(1)
         Me.btnOff21.Name = "btnOff21"
         Me.btnOff21.Size = New System.Drawing.Size(22, 22)
@@ -995,7 +995,7 @@ Partial Class frmDFDALI64Cfg
         'lblRemap22
         '
         Me.lblRemap22.AutoSize = True
-        Me.lblRemap22.Location = New System.Drawing.Point(326, CMD_RAMP60)
+        Me.lblRemap22.Location = New System.Drawing.Point(326, 173)
         Me.lblRemap22.Margin = New System.Windows.Forms.Padding(1)
         Me.lblRemap22.Name = "lblRemap22"
         Me.lblRemap22.Size = New System.Drawing.Size(28, 13)
@@ -1015,7 +1015,7 @@ Partial Class frmDFDALI64Cfg
         '
         'btnOn21
         '
-        Me.btnOn21.Location = New System.Drawing.Point(276, CMD_GROUP16)
+        Me.btnOn21.Location = New System.Drawing.Point(276, 144)
         Me.btnOn21.Margin = New System.Windows.Forms.Padding(1)
         Me.btnOn21.Name = "btnOn21"
         Me.btnOn21.Size = New System.Drawing.Size(22, 22)
@@ -1053,7 +1053,7 @@ Partial Class frmDFDALI64Cfg
         Me.chkMap29.AutoSize = True
         Me.chkMap29.Location = New System.Drawing.Point(384, 341)
         Me.chkMap29.Name = "chkMap29"
-        Me.chkMap29.Size = New System.Drawing.Size(NROWSCMD, 14)
+        Me.chkMap29.Size = New System.Drawing.Size(15, 14)
         Me.chkMap29.TabIndex = 4
         Me.chkMap29.Tag = "29"
         Me.chkMap29.UseVisualStyleBackColor = True
@@ -1096,7 +1096,7 @@ Partial Class frmDFDALI64Cfg
         Me.chkMap30.AutoSize = True
         Me.chkMap30.Location = New System.Drawing.Point(384, 365)
         Me.chkMap30.Name = "chkMap30"
-        Me.chkMap30.Size = New System.Drawing.Size(NROWSCMD, 14)
+        Me.chkMap30.Size = New System.Drawing.Size(15, 14)
         Me.chkMap30.TabIndex = 4
         Me.chkMap30.Tag = "30"
         Me.chkMap30.UseVisualStyleBackColor = True
@@ -1104,9 +1104,9 @@ Partial Class frmDFDALI64Cfg
         'chkMap22
         '
         Me.chkMap22.AutoSize = True
-        Me.chkMap22.Location = New System.Drawing.Point(384, CMD_RAMP60)
+        Me.chkMap22.Location = New System.Drawing.Point(384, 173)
         Me.chkMap22.Name = "chkMap22"
-        Me.chkMap22.Size = New System.Drawing.Size(NROWSCMD, 14)
+        Me.chkMap22.Size = New System.Drawing.Size(15, 14)
         Me.chkMap22.TabIndex = 4
         Me.chkMap22.Tag = "22"
         Me.chkMap22.UseVisualStyleBackColor = True
@@ -1116,7 +1116,7 @@ Partial Class frmDFDALI64Cfg
         Me.chkMap26.AutoSize = True
         Me.chkMap26.Location = New System.Drawing.Point(384, 269)
         Me.chkMap26.Name = "chkMap26"
-        Me.chkMap26.Size = New System.Drawing.Size(NROWSCMD, 14)
+        Me.chkMap26.Size = New System.Drawing.Size(15, 14)
         Me.chkMap26.TabIndex = 4
         Me.chkMap26.Tag = "26"
         Me.chkMap26.UseVisualStyleBackColor = True
@@ -1126,7 +1126,7 @@ Partial Class frmDFDALI64Cfg
         Me.chkMap21.AutoSize = True
         Me.chkMap21.Location = New System.Drawing.Point(384, 149)
         Me.chkMap21.Name = "chkMap21"
-        Me.chkMap21.Size = New System.Drawing.Size(NROWSCMD, 14)
+        Me.chkMap21.Size = New System.Drawing.Size(15, 14)
         Me.chkMap21.TabIndex = 4
         Me.chkMap21.Tag = "21"
         Me.chkMap21.UseVisualStyleBackColor = True

@@ -28,7 +28,7 @@ Partial Public Class frmDFDALI64Cfg
         Me.chkMap57.AutoSize = True
         Me.chkMap57.Location = New System.Drawing.Point(822, 245)
         Me.chkMap57.Name = "chkMap57"
-        Me.chkMap57.Size = New System.Drawing.Size(NROWSCMD, 14)
+        Me.chkMap57.Size = New System.Drawing.Size(15, 14)
         Me.chkMap57.TabIndex = 405
         Me.chkMap57.Tag = "57"
         Me.chkMap57.UseVisualStyleBackColor = True
@@ -36,9 +36,9 @@ Partial Public Class frmDFDALI64Cfg
         'chkMap38
         '
         Me.chkMap38.AutoSize = True
-        Me.chkMap38.Location = New System.Drawing.Point(623, CMD_RAMP60)
+        Me.chkMap38.Location = New System.Drawing.Point(623, 173)
         Me.chkMap38.Name = "chkMap38"
-        Me.chkMap38.Size = New System.Drawing.Size(NROWSCMD, 14)
+        Me.chkMap38.Size = New System.Drawing.Size(15, 14)
         Me.chkMap38.TabIndex = 490
         Me.chkMap38.Tag = "38"
         Me.chkMap38.UseVisualStyleBackColor = True
@@ -59,7 +59,7 @@ Partial Public Class frmDFDALI64Cfg
         Me.chkMap37.AutoSize = True
         Me.chkMap37.Location = New System.Drawing.Point(623, 149)
         Me.chkMap37.Name = "chkMap37"
-        Me.chkMap37.Size = New System.Drawing.Size(NROWSCMD, 14)
+        Me.chkMap37.Size = New System.Drawing.Size(15, 14)
         Me.chkMap37.TabIndex = 484
         Me.chkMap37.Tag = "37"
         Me.chkMap37.UseVisualStyleBackColor = True
@@ -92,7 +92,7 @@ Partial Public Class frmDFDALI64Cfg
         Me.chkMap50.AutoSize = True
         Me.chkMap50.Location = New System.Drawing.Point(822, 77)
         Me.chkMap50.Name = "chkMap50"
-        Me.chkMap50.Size = New System.Drawing.Size(NROWSCMD, 14)
+        Me.chkMap50.Size = New System.Drawing.Size(15, 14)
         Me.chkMap50.TabIndex = 554
         Me.chkMap50.Tag = "50"
         Me.chkMap50.UseVisualStyleBackColor = True
@@ -151,9 +151,9 @@ Partial Public Class frmDFDALI64Cfg
         'chkMap36
         '
         Me.chkMap36.AutoSize = True
-        Me.chkMap36.Location = New System.Drawing.Point(623, CMD_UP)
+        Me.chkMap36.Location = New System.Drawing.Point(623, 125)
         Me.chkMap36.Name = "chkMap36"
-        Me.chkMap36.Size = New System.Drawing.Size(NROWSCMD, 14)
+        Me.chkMap36.Size = New System.Drawing.Size(15, 14)
         Me.chkMap36.TabIndex = 475
         Me.chkMap36.Tag = "36"
         Me.chkMap36.UseVisualStyleBackColor = True
@@ -207,7 +207,7 @@ Partial Public Class frmDFDALI64Cfg
         '
         'btnOn51
         '
-        Me.btnOn51.Location = New System.Drawing.Point(714, ADDINPUTSTATUS)
+        Me.btnOn51.Location = New System.Drawing.Point(714, 96)
         Me.btnOn51.Margin = New System.Windows.Forms.Padding(1)
         Me.btnOn51.Name = "btnOn51"
         Me.btnOn51.Size = New System.Drawing.Size(22, 22)
@@ -242,7 +242,7 @@ Partial Public Class frmDFDALI64Cfg
         'lblRemap36
         '
         Me.lblRemap36.AutoSize = True
-        Me.lblRemap36.Location = New System.Drawing.Point(565, CMD_UP)
+        Me.lblRemap36.Location = New System.Drawing.Point(565, 125)
         Me.lblRemap36.Margin = New System.Windows.Forms.Padding(1)
         Me.lblRemap36.Name = "lblRemap36"
         Me.lblRemap36.Size = New System.Drawing.Size(28, 13)
@@ -266,7 +266,7 @@ Partial Public Class frmDFDALI64Cfg
         Me.chkMap39.AutoSize = True
         Me.chkMap39.Location = New System.Drawing.Point(623, 197)
         Me.chkMap39.Name = "chkMap39"
-        Me.chkMap39.Size = New System.Drawing.Size(NROWSCMD, 14)
+        Me.chkMap39.Size = New System.Drawing.Size(15, 14)
         Me.chkMap39.TabIndex = 496
         Me.chkMap39.Tag = "39"
         Me.chkMap39.UseVisualStyleBackColor = True
@@ -298,7 +298,7 @@ Partial Public Class frmDFDALI64Cfg
         Me.chkMap51.AutoSize = True
         Me.chkMap51.Location = New System.Drawing.Point(822, 101)
         Me.chkMap51.Name = "chkMap51"
-        Me.chkMap51.Size = New System.Drawing.Size(NROWSCMD, 14)
+        Me.chkMap51.Size = New System.Drawing.Size(15, 14)
         Me.chkMap51.TabIndex = 418
         Me.chkMap51.Tag = "51"
         Me.chkMap51.UseVisualStyleBackColor = True
@@ -318,7 +318,7 @@ Partial Public Class frmDFDALI64Cfg
         Me.chkMap60.AutoSize = True
         Me.chkMap60.Location = New System.Drawing.Point(822, 317)
         Me.chkMap60.Name = "chkMap60"
-        Me.chkMap60.Size = New System.Drawing.Size(NROWSCMD, 14)
+        Me.chkMap60.Size = New System.Drawing.Size(15, 14)
         Me.chkMap60.TabIndex = 435
         Me.chkMap60.Tag = "60"
         Me.chkMap60.UseVisualStyleBackColor = True
@@ -379,7 +379,7 @@ Partial Public Class frmDFDALI64Cfg
         '
         'btnOff51
         '
-        Me.btnOff51.Location = New System.Drawing.Point(690, ADDINPUTSTATUS)
+        Me.btnOff51.Location = New System.Drawing.Point(690, 96)
         Me.btnOff51.Margin = New System.Windows.Forms.Padding(1)
         Me.btnOff51.Name = "btnOff51"
         Me.btnOff51.Size = New System.Drawing.Size(22, 22)
@@ -534,7 +534,7 @@ Partial Public Class frmDFDALI64Cfg
         '
         'btnOff53
         '
-        Me.btnOff53.Location = New System.Drawing.Point(690, CMD_GROUP16)
+        Me.btnOff53.Location = New System.Drawing.Point(690, 144)
         Me.btnOff53.Margin = New System.Windows.Forms.Padding(1)
         Me.btnOff53.Name = "btnOff53"
         Me.btnOff53.Size = New System.Drawing.Size(22, 22)
@@ -548,7 +548,7 @@ Partial Public Class frmDFDALI64Cfg
         Me.chkMap43.AutoSize = True
         Me.chkMap43.Location = New System.Drawing.Point(623, 293)
         Me.chkMap43.Name = "chkMap43"
-        Me.chkMap43.Size = New System.Drawing.Size(NROWSCMD, 14)
+        Me.chkMap43.Size = New System.Drawing.Size(15, 14)
         Me.chkMap43.TabIndex = 517
         Me.chkMap43.Tag = "43"
         Me.chkMap43.UseVisualStyleBackColor = True
@@ -576,7 +576,7 @@ Partial Public Class frmDFDALI64Cfg
         'lblRemap54
         '
         Me.lblRemap54.AutoSize = True
-        Me.lblRemap54.Location = New System.Drawing.Point(764, CMD_RAMP60)
+        Me.lblRemap54.Location = New System.Drawing.Point(764, 173)
         Me.lblRemap54.Margin = New System.Windows.Forms.Padding(1)
         Me.lblRemap54.Name = "lblRemap54"
         Me.lblRemap54.Size = New System.Drawing.Size(28, 13)
@@ -682,7 +682,7 @@ Partial Public Class frmDFDALI64Cfg
         Me.chkMap61.AutoSize = True
         Me.chkMap61.Location = New System.Drawing.Point(822, 341)
         Me.chkMap61.Name = "chkMap61"
-        Me.chkMap61.Size = New System.Drawing.Size(NROWSCMD, 14)
+        Me.chkMap61.Size = New System.Drawing.Size(15, 14)
         Me.chkMap61.TabIndex = 439
         Me.chkMap61.Tag = "61"
         Me.chkMap61.UseVisualStyleBackColor = True
@@ -736,7 +736,7 @@ Partial Public Class frmDFDALI64Cfg
         Me.chkMap42.AutoSize = True
         Me.chkMap42.Location = New System.Drawing.Point(623, 269)
         Me.chkMap42.Name = "chkMap42"
-        Me.chkMap42.Size = New System.Drawing.Size(NROWSCMD, 14)
+        Me.chkMap42.Size = New System.Drawing.Size(15, 14)
         Me.chkMap42.TabIndex = 512
         Me.chkMap42.Tag = "42"
         Me.chkMap42.UseVisualStyleBackColor = True
@@ -758,7 +758,7 @@ Partial Public Class frmDFDALI64Cfg
         Me.chkMap46.AutoSize = True
         Me.chkMap46.Location = New System.Drawing.Point(623, 365)
         Me.chkMap46.Name = "chkMap46"
-        Me.chkMap46.Size = New System.Drawing.Size(NROWSCMD, 14)
+        Me.chkMap46.Size = New System.Drawing.Size(15, 14)
         Me.chkMap46.TabIndex = 534
         Me.chkMap46.Tag = "46"
         Me.chkMap46.UseVisualStyleBackColor = True
@@ -768,7 +768,7 @@ Partial Public Class frmDFDALI64Cfg
         Me.chkMap62.AutoSize = True
         Me.chkMap62.Location = New System.Drawing.Point(822, 365)
         Me.chkMap62.Name = "chkMap62"
-        Me.chkMap62.Size = New System.Drawing.Size(NROWSCMD, 14)
+        Me.chkMap62.Size = New System.Drawing.Size(15, 14)
         Me.chkMap62.TabIndex = 442
         Me.chkMap62.Tag = "62"
         Me.chkMap62.UseVisualStyleBackColor = True
@@ -787,9 +787,9 @@ Partial Public Class frmDFDALI64Cfg
         'chkMap54
         '
         Me.chkMap54.AutoSize = True
-        Me.chkMap54.Location = New System.Drawing.Point(822, CMD_RAMP60)
+        Me.chkMap54.Location = New System.Drawing.Point(822, 173)
         Me.chkMap54.Name = "chkMap54"
-        Me.chkMap54.Size = New System.Drawing.Size(NROWSCMD, 14)
+        Me.chkMap54.Size = New System.Drawing.Size(15, 14)
         Me.chkMap54.TabIndex = 574
         Me.chkMap54.Tag = "54"
         Me.chkMap54.UseVisualStyleBackColor = True
@@ -799,7 +799,7 @@ Partial Public Class frmDFDALI64Cfg
         Me.chkMap45.AutoSize = True
         Me.chkMap45.Location = New System.Drawing.Point(623, 341)
         Me.chkMap45.Name = "chkMap45"
-        Me.chkMap45.Size = New System.Drawing.Size(NROWSCMD, 14)
+        Me.chkMap45.Size = New System.Drawing.Size(15, 14)
         Me.chkMap45.TabIndex = 524
         Me.chkMap45.Tag = "45"
         Me.chkMap45.UseVisualStyleBackColor = True
@@ -809,7 +809,7 @@ Partial Public Class frmDFDALI64Cfg
         Me.chkMap58.AutoSize = True
         Me.chkMap58.Location = New System.Drawing.Point(822, 269)
         Me.chkMap58.Name = "chkMap58"
-        Me.chkMap58.Size = New System.Drawing.Size(NROWSCMD, 14)
+        Me.chkMap58.Size = New System.Drawing.Size(15, 14)
         Me.chkMap58.TabIndex = 423
         Me.chkMap58.Tag = "58"
         Me.chkMap58.UseVisualStyleBackColor = True
@@ -831,7 +831,7 @@ Partial Public Class frmDFDALI64Cfg
         Me.chkMap53.AutoSize = True
         Me.chkMap53.Location = New System.Drawing.Point(822, 149)
         Me.chkMap53.Name = "chkMap53"
-        Me.chkMap53.Size = New System.Drawing.Size(NROWSCMD, 14)
+        Me.chkMap53.Size = New System.Drawing.Size(15, 14)
         Me.chkMap53.TabIndex = 417
         Me.chkMap53.Tag = "53"
         Me.chkMap53.UseVisualStyleBackColor = True
@@ -987,7 +987,7 @@ Partial Public Class frmDFDALI64Cfg
         Me.chkMap44.AutoSize = True
         Me.chkMap44.Location = New System.Drawing.Point(623, 317)
         Me.chkMap44.Name = "chkMap44"
-        Me.chkMap44.Size = New System.Drawing.Size(NROWSCMD, 14)
+        Me.chkMap44.Size = New System.Drawing.Size(15, 14)
         Me.chkMap44.TabIndex = 520
         Me.chkMap44.Tag = "44"
         Me.chkMap44.UseVisualStyleBackColor = True
@@ -1020,9 +1020,9 @@ Partial Public Class frmDFDALI64Cfg
         'chkMap52
         '
         Me.chkMap52.AutoSize = True
-        Me.chkMap52.Location = New System.Drawing.Point(822, CMD_UP)
+        Me.chkMap52.Location = New System.Drawing.Point(822, 125)
         Me.chkMap52.Name = "chkMap52"
-        Me.chkMap52.Size = New System.Drawing.Size(NROWSCMD, 14)
+        Me.chkMap52.Size = New System.Drawing.Size(15, 14)
         Me.chkMap52.TabIndex = 564
         Me.chkMap52.Tag = "52"
         Me.chkMap52.UseVisualStyleBackColor = True
@@ -1147,7 +1147,7 @@ Partial Public Class frmDFDALI64Cfg
         Me.chkMap41.AutoSize = True
         Me.chkMap41.Location = New System.Drawing.Point(623, 245)
         Me.chkMap41.Name = "chkMap41"
-        Me.chkMap41.Size = New System.Drawing.Size(NROWSCMD, 14)
+        Me.chkMap41.Size = New System.Drawing.Size(15, 14)
         Me.chkMap41.TabIndex = 506
         Me.chkMap41.Tag = "41"
     End Sub
