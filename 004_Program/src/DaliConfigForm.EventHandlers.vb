@@ -13,7 +13,7 @@ Partial Public Class DaliConfigForm
     Private Sub btnLoadReg_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles btnLoadReg.Click
         Dim FNum As Integer
         FNum = FreeFile()
-        dlgOpen.Filter = LMsg(CMD_SAVE1)
+        dlgOpen.Filter = LMsg(181)
         dlgOpen.FilterIndex = 1
         dlgOpen.FileName = ""
         If dlgOpen.ShowDialog = DialogResult.OK Then
@@ -45,7 +45,7 @@ Partial Public Class DaliConfigForm
     Private Sub btnSaveReg_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles btnSaveReg.Click
         Dim FNum As Integer
         FNum = FreeFile()
-        dlgSave.Filter = LMsg(CMD_SAVE1)
+        dlgSave.Filter = LMsg(181)
         dlgSave.FilterIndex = 1
         dlgSave.DefaultExt = ".REG"
         If dlgSave.ShowDialog() = DialogResult.OK AndAlso dlgSave.FileName <> "" Then
@@ -324,15 +324,15 @@ Partial Public Class DaliConfigForm
                 .Item(13, I).Value = ""
                 .Item(14, I).Value = ""
                 .Item(14, I).Style.BackColor = Color.FromKnownColor(KnownColor.ButtonFace)
-                .Item(NROWSCMD, I).Value = ""
+                .Item(15, I).Value = ""
                 .Item(16, I).Value = ""
                 .Item(17, I).Value = ""
                 .Item(18, I).Value = ""
-                ' Only the last two rows (I > RowCount - 3) shade columns NROWSCMD, 16, 17 and 18.
+                ' Only the last two rows (I > RowCount - 3) shade columns 15, 16, 17 and 18.
                 ' These are the same cells the double-click handler refuses to edit.
                 If I > .RowCount - 3 Then
-                    .Item(NROWSCMD, I).Style.BackColor = Color.FromKnownColor(KnownColor.ButtonFace)
-                    .Item(NROWSCMD, I).Style.SelectionBackColor = Color.FromKnownColor(KnownColor.ButtonFace)
+                    .Item(15, I).Style.BackColor = Color.FromKnownColor(KnownColor.ButtonFace)
+                    .Item(15, I).Style.SelectionBackColor = Color.FromKnownColor(KnownColor.ButtonFace)
                     .Item(16, I).Style.BackColor = Color.FromKnownColor(KnownColor.ButtonFace)
                     .Item(16, I).Style.SelectionBackColor = Color.FromKnownColor(KnownColor.ButtonFace)
                     .Item(17, I).Style.BackColor = Color.FromKnownColor(KnownColor.ButtonFace)

@@ -417,7 +417,7 @@ Err2:
         ' txtAdd must hold a number up to 255, because the conversion to Byte throws otherwise.
         ModuleAddress = CByte(Val(txtAdd.Text))
 
-        If Not ReadDFOUT18RAM(ModuleAddress, CMD_GROUP1, lblStatus) Then
+        If Not ReadDFOUT18RAM(ModuleAddress, &H81, lblStatus) Then
             dgvStatus.Cursor = Cursors.Default
             Cursor.Current = Cursors.Default
             clsDriver.Locked = LockReturn
@@ -451,7 +451,7 @@ Err2:
             ua += 16
             ' After the For, ua is 289, and adding 16 gives 305. That is never below 32, so the
             ' block runs at most once.
-            If ua >= 2 * (ADDLAMPVALUE >> 4) Then Exit Do
+            If ua >= 32 Then Exit Do
 
         Loop
 
@@ -460,9 +460,9 @@ Err2:
         For ua = 0 To 31
             Dim col As Integer
             Dim row As Integer
-            ' NROWSCMD (15) also works as a bit mask here. Cells 0–15 go to column 1 and 16–31 to
+            ' The mask &HF picks the row. Cells 0–15 go to column 1 and 16–31 to
             ' column 3. Cell 20 lands on row 4, column 3, which the editor writes back as lamp 21.
-            row = (ua And NROWSCMD)
+            row = (ua And &HF)
             col = 2 * (ua >> 4) + 1
             ' Values 101–127 and 130–254 match no case and leave the cell as it was. 129 changes
             ' the cell only when Testing is set.

@@ -330,26 +330,26 @@ Partial Public Class DaliConfigForm
                 If FillEEPROM(True) = False Then GoTo Fine
                 ' The writes are bracketed by writing 0 and then 165 to NROWSCMD. An abort in
                 ' between leaves the 165 write unsent.
-                If Not ProgramDFOUTEEPROM(ModuleAddress, NROWSCMD, 0, lblStatus) Then
+                If Not ProgramDFOUTEEPROM(ModuleAddress, 15, 0, lblStatus) Then
                     GoTo Error11
                 End If
                 ' The addresses run 16 + 3x + 0..2 for x from 0 to 57. That is 16 to 189, 174
                 ' bytes in a row; x = 57 gives 187, 188 and 189.
                 For x As Integer = 0 To 57
-                    lblStatus.Text = LMsg(STORE_DTR_FADE_TIME) & Format(ModuleAddress, "") & " - " & Format(16 + 3 * x + 0, "")
+                    lblStatus.Text = LMsg(46) & Format(ModuleAddress, "") & " - " & Format(16 + 3 * x + 0, "")
                     If Not ProgramDFOUTEEPROM(ModuleAddress, 16 + 3 * x + 0, DFDALIEEPROM(16 + 3 * x + 0), lblStatus) Then
                         GoTo Error11
                     End If
-                    lblStatus.Text = LMsg(STORE_DTR_FADE_TIME) & Format(ModuleAddress, "") & " - " & Format(16 + 3 * x + 1, "")
+                    lblStatus.Text = LMsg(46) & Format(ModuleAddress, "") & " - " & Format(16 + 3 * x + 1, "")
                     If Not ProgramDFOUTEEPROM(ModuleAddress, 16 + 3 * x + 1, DFDALIEEPROM(16 + 3 * x + 1), lblStatus) Then
                         GoTo Error11
                     End If
-                    lblStatus.Text = LMsg(STORE_DTR_FADE_TIME) & Format(ModuleAddress, "") & " - " & Format(16 + 3 * x + 2, "")
+                    lblStatus.Text = LMsg(46) & Format(ModuleAddress, "") & " - " & Format(16 + 3 * x + 2, "")
                     If Not ProgramDFOUTEEPROM(ModuleAddress, 16 + 3 * x + 2, DFDALIEEPROM(16 + 3 * x + 2), lblStatus) Then
                         GoTo Error11
                     End If
                 Next
-                If Not ProgramDFOUTEEPROM(ModuleAddress, NROWSCMD, 165, lblStatus) Then
+                If Not ProgramDFOUTEEPROM(ModuleAddress, 15, 165, lblStatus) Then
                     GoTo Error11
                 End If
                 lblStatus.Text = LMsg(2)
@@ -382,46 +382,46 @@ Partial Public Class DaliConfigForm
                 lblStatus.Text = LMsg(4)
             Case 6 'Send EEPROM Data - Scenes
                 If FillEEPROM(False) = False Then GoTo Fine
-                If Not ProgramDFOUTEEPROM(ModuleAddress, NROWSCMD, 0, lblStatus) Then
+                If Not ProgramDFOUTEEPROM(ModuleAddress, 15, 0, lblStatus) Then
                     GoTo Error12
                 End If
                 ' Scene addresses run 192 + 8x + 0..7, which is 192 to 255, 64 bytes. This range
                 ' does not overlap the settings range.
                 For x As Integer = 0 To 7
-                    lblStatus.Text = LMsg(STORE_DTR_FADE_TIME) & Format(ModuleAddress, "") & " - " & Format(192 + 8 * x + 0, "")
+                    lblStatus.Text = LMsg(46) & Format(ModuleAddress, "") & " - " & Format(192 + 8 * x + 0, "")
                     If Not ProgramDFOUTEEPROM(ModuleAddress, 192 + 8 * x + 0, DFDALIEEPROM(192 + 8 * x + 0), lblStatus) Then
                         GoTo Error12
                     End If
-                    lblStatus.Text = LMsg(STORE_DTR_FADE_TIME) & Format(ModuleAddress, "") & " - " & Format(192 + 8 * x + 1, "")
+                    lblStatus.Text = LMsg(46) & Format(ModuleAddress, "") & " - " & Format(192 + 8 * x + 1, "")
                     If Not ProgramDFOUTEEPROM(ModuleAddress, 192 + 8 * x + 1, DFDALIEEPROM(192 + 8 * x + 1), lblStatus) Then
                         GoTo Error12
                     End If
-                    lblStatus.Text = LMsg(STORE_DTR_FADE_TIME) & Format(ModuleAddress, "") & " - " & Format(192 + 8 * x + 2, "")
+                    lblStatus.Text = LMsg(46) & Format(ModuleAddress, "") & " - " & Format(192 + 8 * x + 2, "")
                     If Not ProgramDFOUTEEPROM(ModuleAddress, 192 + 8 * x + 2, DFDALIEEPROM(192 + 8 * x + 2), lblStatus) Then
                         GoTo Error12
                     End If
-                    lblStatus.Text = LMsg(STORE_DTR_FADE_TIME) & Format(ModuleAddress, "") & " - " & Format(192 + 8 * x + 3, "")
+                    lblStatus.Text = LMsg(46) & Format(ModuleAddress, "") & " - " & Format(192 + 8 * x + 3, "")
                     If Not ProgramDFOUTEEPROM(ModuleAddress, 192 + 8 * x + 3, DFDALIEEPROM(192 + 8 * x + 3), lblStatus) Then
                         GoTo Error12
                     End If
-                    lblStatus.Text = LMsg(STORE_DTR_FADE_TIME) & Format(ModuleAddress, "") & " - " & Format(192 + 8 * x + 4, "")
+                    lblStatus.Text = LMsg(46) & Format(ModuleAddress, "") & " - " & Format(192 + 8 * x + 4, "")
                     If Not ProgramDFOUTEEPROM(ModuleAddress, 192 + 8 * x + 4, DFDALIEEPROM(192 + 8 * x + 4), lblStatus) Then
                         GoTo Error12
                     End If
-                    lblStatus.Text = LMsg(STORE_DTR_FADE_TIME) & Format(ModuleAddress, "") & " - " & Format(192 + 8 * x + 5, "")
+                    lblStatus.Text = LMsg(46) & Format(ModuleAddress, "") & " - " & Format(192 + 8 * x + 5, "")
                     If Not ProgramDFOUTEEPROM(ModuleAddress, 192 + 8 * x + 5, DFDALIEEPROM(192 + 8 * x + 5), lblStatus) Then
                         GoTo Error12
                     End If
-                    lblStatus.Text = LMsg(STORE_DTR_FADE_TIME) & Format(ModuleAddress, "") & " - " & Format(192 + 8 * x + 6, "")
+                    lblStatus.Text = LMsg(46) & Format(ModuleAddress, "") & " - " & Format(192 + 8 * x + 6, "")
                     If Not ProgramDFOUTEEPROM(ModuleAddress, 192 + 8 * x + 6, DFDALIEEPROM(192 + 8 * x + 6), lblStatus) Then
                         GoTo Error12
                     End If
-                    lblStatus.Text = LMsg(STORE_DTR_FADE_TIME) & Format(ModuleAddress, "") & " - " & Format(192 + 8 * x + 7, "")
+                    lblStatus.Text = LMsg(46) & Format(ModuleAddress, "") & " - " & Format(192 + 8 * x + 7, "")
                     If Not ProgramDFOUTEEPROM(ModuleAddress, 192 + 8 * x + 7, DFDALIEEPROM(192 + 8 * x + 7), lblStatus) Then
                         GoTo Error12
                     End If
                 Next
-                If Not ProgramDFOUTEEPROM(ModuleAddress, NROWSCMD, 165, lblStatus) Then
+                If Not ProgramDFOUTEEPROM(ModuleAddress, 15, 165, lblStatus) Then
                     GoTo Error12
                 End If
                 ' A failed reset shows the scene error and then falls back through Fine and

@@ -151,11 +151,11 @@ Partial Public Class DaliConfigForm
                         Value = ""
                     End If
                     Value = Value & Format(DFDALIEEPROM(16 + 3 * i + 0), "")
-                    Value = Value & "." & Format((DFDALIEEPROM(16 + 3 * i + 1) And NROWSCMD) + 1, "")
+                    Value = Value & "." & Format((DFDALIEEPROM(16 + 3 * i + 1) And &HF) + 1, "")
                     dgvIV(col + 0, c).Value = Value
                     ' The command sits in the upper bits of byte 1. These text codes must match
                     ' those in FillEEPROM and ShowPanelCommand.
-                    Cmd = DFDALIEEPROM(16 + 3 * i + 1) And CMD_POLLOFF
+                    Cmd = DFDALIEEPROM(16 + 3 * i + 1) And &H70
                     Select Case Cmd
                         Case &H10
                             Value = "M"
@@ -180,7 +180,7 @@ Partial Public Class DaliConfigForm
                     If Value <> "" Then
                         dgvIV(col + 2, c).Value = Format((DFDALIEEPROM(16 + 3 * i + 2) And &HF0) \ &H10, "")
                         If Value = "R" Or Value = "S" Then
-                            dgvIV(col + 3, c).Value = Format((DFDALIEEPROM(16 + 3 * i + 2) And NROWSCMD) + 1, "")
+                            dgvIV(col + 3, c).Value = Format((DFDALIEEPROM(16 + 3 * i + 2) And &HF) + 1, "")
                         Else
                             dgvIV(col + 3, c).Value = ""
                         End If
@@ -220,7 +220,7 @@ Partial Public Class DaliConfigForm
                     dgvReg(4, c).Value = ""
                 End If
                 If DFDALIEEPROM(199 + c * 8) Then
-                    dgvReg(6, c).Value = DFDALIEEPROM(199 + c * 8) And CMD_MONO
+                    dgvReg(6, c).Value = DFDALIEEPROM(199 + c * 8) And &H7F
                     If Not (DFDALIEEPROM(199 + c * 8) And &H80) = 0 Then
                         dgvReg(7, c).Value = True
                     Else
@@ -332,8 +332,8 @@ Partial Public Class DaliConfigForm
                     DFDALIEEPROM(192 + 8 * i) = dgvReg(0, i).Value
                     ' The lamp value is split into a high byte and a low byte. UpdateTable joins
                     ' them again as high * ADDLAMPVALUE + low.
-                    DFDALIEEPROM(193 + 8 * i) = (CInt(dgvReg(1, i).Value) And &HFF00) \ ADDLAMPVALUE And BROADCAST
-                    DFDALIEEPROM(194 + 8 * i) = CInt(dgvReg(1, i).Value) And BROADCAST
+                    DFDALIEEPROM(193 + 8 * i) = (CInt(dgvReg(1, i).Value) And &HFF00) \ 256 And &HFF
+                    DFDALIEEPROM(194 + 8 * i) = CInt(dgvReg(1, i).Value) And &HFF
                     DFDALIEEPROM(195 + 8 * i) = dgvReg(2, i).Value
                     DFDALIEEPROM(196 + 8 * i) = dgvReg(3, i).Value
                     DFDALIEEPROM(197 + 8 * i) = dgvReg(4, i).Value

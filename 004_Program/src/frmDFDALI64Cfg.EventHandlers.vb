@@ -30,31 +30,31 @@ Partial Public Class frmDFDALI64Cfg
                 ' When FillXEEPROM returns False, nothing is written and control falls through to
                 ' EndMemorize without an error box.
                 If FillXEEPROM(True) Then
-                    If Not ProgramDFOUTEEPROM(ModuleAddress, NROWSCMD, 0, lblStatus) Then GoTo ErrorMemorize
+                    If Not ProgramDFOUTEEPROM(ModuleAddress, 15, 0, lblStatus) Then GoTo ErrorMemorize
                     ' The loop runs for j = 0 to NROWSCMD inclusive, which is 16 passes of 8
                     ' bytes. That writes 128 bytes to addresses 256 through 383. For example, j =
                     ' 15 with offset 7 gives &H100 + 127 = 383. DFDALI64XEEPROM must therefore
                     ' hold at least indices 0 to 127.
                     For j = 0 To NROWSCMD
-                        lblStatus.Text = LMsg(STORE_DTR_FADE_TIME) & Format(ModuleAddress, "") & " - " & Format(ADDLAMPVALUE + 8 * j + 0, "")
+                        lblStatus.Text = LMsg(46) & Format(ModuleAddress, "") & " - " & Format(ADDLAMPVALUE + 8 * j + 0, "")
                         If Not ProgramDFOUTXEEPROM(ModuleAddress, ADDLAMPVALUE + 8 * j + 0, DFDALI64XEEPROM(8 * j + 0), lblStatus) Then GoTo ErrorMemorize
-                        lblStatus.Text = LMsg(STORE_DTR_FADE_TIME) & Format(ModuleAddress, "") & " - " & Format(ADDLAMPVALUE + 8 * j + 1, "")
+                        lblStatus.Text = LMsg(46) & Format(ModuleAddress, "") & " - " & Format(ADDLAMPVALUE + 8 * j + 1, "")
                         If Not ProgramDFOUTXEEPROM(ModuleAddress, ADDLAMPVALUE + 8 * j + 1, DFDALI64XEEPROM(8 * j + 1), lblStatus) Then GoTo ErrorMemorize
-                        lblStatus.Text = LMsg(STORE_DTR_FADE_TIME) & Format(ModuleAddress, "") & " - " & Format(ADDLAMPVALUE + 8 * j + 2, "")
+                        lblStatus.Text = LMsg(46) & Format(ModuleAddress, "") & " - " & Format(ADDLAMPVALUE + 8 * j + 2, "")
                         If Not ProgramDFOUTXEEPROM(ModuleAddress, ADDLAMPVALUE + 8 * j + 2, DFDALI64XEEPROM(8 * j + 2), lblStatus) Then GoTo ErrorMemorize
-                        lblStatus.Text = LMsg(STORE_DTR_FADE_TIME) & Format(ModuleAddress, "") & " - " & Format(ADDLAMPVALUE + 8 * j + 3, "")
+                        lblStatus.Text = LMsg(46) & Format(ModuleAddress, "") & " - " & Format(ADDLAMPVALUE + 8 * j + 3, "")
                         If Not ProgramDFOUTXEEPROM(ModuleAddress, ADDLAMPVALUE + 8 * j + 3, DFDALI64XEEPROM(8 * j + 3), lblStatus) Then GoTo ErrorMemorize
-                        lblStatus.Text = LMsg(STORE_DTR_FADE_TIME) & Format(ModuleAddress, "") & " - " & Format(ADDLAMPVALUE + 8 * j + 4, "")
+                        lblStatus.Text = LMsg(46) & Format(ModuleAddress, "") & " - " & Format(ADDLAMPVALUE + 8 * j + 4, "")
                         If Not ProgramDFOUTXEEPROM(ModuleAddress, ADDLAMPVALUE + 8 * j + 4, DFDALI64XEEPROM(8 * j + 4), lblStatus) Then GoTo ErrorMemorize
-                        lblStatus.Text = LMsg(STORE_DTR_FADE_TIME) & Format(ModuleAddress, "") & " - " & Format(ADDLAMPVALUE + 8 * j + 5, "")
+                        lblStatus.Text = LMsg(46) & Format(ModuleAddress, "") & " - " & Format(ADDLAMPVALUE + 8 * j + 5, "")
                         If Not ProgramDFOUTXEEPROM(ModuleAddress, ADDLAMPVALUE + 8 * j + 5, DFDALI64XEEPROM(8 * j + 5), lblStatus) Then GoTo ErrorMemorize
-                        lblStatus.Text = LMsg(STORE_DTR_FADE_TIME) & Format(ModuleAddress, "") & " - " & Format(ADDLAMPVALUE + 8 * j + 6, "")
+                        lblStatus.Text = LMsg(46) & Format(ModuleAddress, "") & " - " & Format(ADDLAMPVALUE + 8 * j + 6, "")
                         If Not ProgramDFOUTXEEPROM(ModuleAddress, ADDLAMPVALUE + 8 * j + 6, DFDALI64XEEPROM(8 * j + 6), lblStatus) Then GoTo ErrorMemorize
-                        lblStatus.Text = LMsg(STORE_DTR_FADE_TIME) & Format(ModuleAddress, "") & " - " & Format(ADDLAMPVALUE + 8 * j + 7, "")
+                        lblStatus.Text = LMsg(46) & Format(ModuleAddress, "") & " - " & Format(ADDLAMPVALUE + 8 * j + 7, "")
                         If Not ProgramDFOUTXEEPROM(ModuleAddress, ADDLAMPVALUE + 8 * j + 7, DFDALI64XEEPROM(8 * j + 7), lblStatus) Then GoTo ErrorMemorize
                     Next j
                     ' This is the last write and only runs when all 128 data bytes were accepted.
-                    If Not ProgramDFOUTEEPROM(ModuleAddress, NROWSCMD, &HA5, lblStatus) Then GoTo ErrorMemorize
+                    If Not ProgramDFOUTEEPROM(ModuleAddress, 15, &HA5, lblStatus) Then GoTo ErrorMemorize
                     lblStatus.Text = LMsg(2)
                 End If
 ' Every path ends here: success, a False from FillXEEPROM, and the error box via ErrorMemorize.

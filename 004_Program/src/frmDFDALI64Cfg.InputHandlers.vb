@@ -757,30 +757,30 @@ Partial Public Class frmDFDALI64Cfg
         dgvStatus.SuspendLayout()
         For i = 0 To NROWSCMD
             ' Every block of 16 entries moves two columns to the right: i = 0..15 goes to column
-            ' 1, i = 16..31 to column 3. The row is i masked with NROWSCMD.
+            ' 1, i = 16..31 to column 3. The row is i masked with &HF.
             j = 2 * (i \ 16) + 1
 
             ' A value that matches no case leaves the cell unchanged. CMD_GROUP1 is drawn only in
             ' Testing mode and is otherwise left as it was.
             Select Case StatusMemory(i)
                 Case Is = BROADCAST
-                    dgvStatus.Item(j, i And NROWSCMD).Style.BackColor = Color.LightGray
-                    dgvStatus.Item(j, i And NROWSCMD).Style.SelectionBackColor = Color.LightGray
-                    dgvStatus.Item(j, i And NROWSCMD).Value = "-"
+                    dgvStatus.Item(j, i And &HF).Style.BackColor = Color.LightGray
+                    dgvStatus.Item(j, i And &HF).Style.SelectionBackColor = Color.LightGray
+                    dgvStatus.Item(j, i And &HF).Value = "-"
                 Case Is = CMD_GROUP1
                     If Testing Then
-                        dgvStatus.Item(j, i And NROWSCMD).Style.BackColor = Color.Yellow
-                        dgvStatus.Item(j, i And NROWSCMD).Style.SelectionBackColor = Color.Yellow
-                        dgvStatus.Item(j, i And NROWSCMD).Value = "?"
+                        dgvStatus.Item(j, i And &HF).Style.BackColor = Color.Yellow
+                        dgvStatus.Item(j, i And &HF).Style.SelectionBackColor = Color.Yellow
+                        dgvStatus.Item(j, i And &HF).Value = "?"
                     End If
                 Case Is = CMD_NOP
-                    dgvStatus.Item(j, i And NROWSCMD).Style.BackColor = Color.Pink
-                    dgvStatus.Item(j, i And NROWSCMD).Style.SelectionBackColor = Color.Pink
-                    dgvStatus.Item(j, i And NROWSCMD).Value = "X"
+                    dgvStatus.Item(j, i And &HF).Style.BackColor = Color.Pink
+                    dgvStatus.Item(j, i And &HF).Style.SelectionBackColor = Color.Pink
+                    dgvStatus.Item(j, i And &HF).Value = "X"
                 Case 0 To 100
-                    dgvStatus.Item(j, i And NROWSCMD).Style.BackColor = SystemColors.Window
-                    dgvStatus.Item(j, i And NROWSCMD).Style.SelectionBackColor = SystemColors.Window
-                    dgvStatus.Item(j, i And NROWSCMD).Value = Format(StatusMemory(i))
+                    dgvStatus.Item(j, i And &HF).Style.BackColor = SystemColors.Window
+                    dgvStatus.Item(j, i And &HF).Style.SelectionBackColor = SystemColors.Window
+                    dgvStatus.Item(j, i And &HF).Value = Format(StatusMemory(i))
             End Select
         Next i
 

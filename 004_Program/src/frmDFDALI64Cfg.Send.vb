@@ -467,29 +467,29 @@ Partial Public Class frmDFDALI64Cfg
                     ' only after every write has returned true. An interrupted write therefore
                     ' leaves it at 0. If FillXEEPROM returns false, nothing is written and no
                     ' message is shown.
-                    If Not ProgramDFOUTEEPROM(ModuleAddress, NROWSCMD, 0, lblStatus) Then GoTo Ko
+                    If Not ProgramDFOUTEEPROM(ModuleAddress, 15, 0, lblStatus) Then GoTo Ko
                     For idx_X = 0 To NROWSCMD
-                        lblStatus.Text = LMsg(STORE_DTR_FADE_TIME) & Format(ModuleAddress) & " - " & Format(ADDLAMPVALUE + idx_X * 8 + 0)
+                        lblStatus.Text = LMsg(46) & Format(ModuleAddress) & " - " & Format(ADDLAMPVALUE + idx_X * 8 + 0)
                         ' Each pass writes 8 bytes, where device address ADDLAMPVALUE + n takes
                         ' table entry n. For example, idx_X 2 and byte 3 write entry 19 to
                         ' ADDLAMPVALUE + 19.
                         If Not ProgramDFOUTXEEPROM(ModuleAddress, ADDLAMPVALUE + idx_X * 8 + 0, DFDALI64XEEPROM(idx_X * 8 + 0), lblStatus) Then GoTo Ko
-                        lblStatus.Text = LMsg(STORE_DTR_FADE_TIME) & Format(ModuleAddress) & " - " & Format(ADDLAMPVALUE + idx_X * 8 + 1)
+                        lblStatus.Text = LMsg(46) & Format(ModuleAddress) & " - " & Format(ADDLAMPVALUE + idx_X * 8 + 1)
                         If Not ProgramDFOUTXEEPROM(ModuleAddress, ADDLAMPVALUE + idx_X * 8 + 1, DFDALI64XEEPROM(idx_X * 8 + 1), lblStatus) Then GoTo Ko
-                        lblStatus.Text = LMsg(STORE_DTR_FADE_TIME) & Format(ModuleAddress) & " - " & Format(ADDLAMPVALUE + idx_X * 8 + 2)
+                        lblStatus.Text = LMsg(46) & Format(ModuleAddress) & " - " & Format(ADDLAMPVALUE + idx_X * 8 + 2)
                         If Not ProgramDFOUTXEEPROM(ModuleAddress, ADDLAMPVALUE + idx_X * 8 + 2, DFDALI64XEEPROM(idx_X * 8 + 2), lblStatus) Then GoTo Ko
-                        lblStatus.Text = LMsg(STORE_DTR_FADE_TIME) & Format(ModuleAddress) & " - " & Format(ADDLAMPVALUE + idx_X * 8 + 3)
+                        lblStatus.Text = LMsg(46) & Format(ModuleAddress) & " - " & Format(ADDLAMPVALUE + idx_X * 8 + 3)
                         If Not ProgramDFOUTXEEPROM(ModuleAddress, ADDLAMPVALUE + idx_X * 8 + 3, DFDALI64XEEPROM(idx_X * 8 + 3), lblStatus) Then GoTo Ko
-                        lblStatus.Text = LMsg(STORE_DTR_FADE_TIME) & Format(ModuleAddress) & " - " & Format(ADDLAMPVALUE + idx_X * 8 + 4)
+                        lblStatus.Text = LMsg(46) & Format(ModuleAddress) & " - " & Format(ADDLAMPVALUE + idx_X * 8 + 4)
                         If Not ProgramDFOUTXEEPROM(ModuleAddress, ADDLAMPVALUE + idx_X * 8 + 4, DFDALI64XEEPROM(idx_X * 8 + 4), lblStatus) Then GoTo Ko
-                        lblStatus.Text = LMsg(STORE_DTR_FADE_TIME) & Format(ModuleAddress) & " - " & Format(ADDLAMPVALUE + idx_X * 8 + 5)
+                        lblStatus.Text = LMsg(46) & Format(ModuleAddress) & " - " & Format(ADDLAMPVALUE + idx_X * 8 + 5)
                         If Not ProgramDFOUTXEEPROM(ModuleAddress, ADDLAMPVALUE + idx_X * 8 + 5, DFDALI64XEEPROM(idx_X * 8 + 5), lblStatus) Then GoTo Ko
-                        lblStatus.Text = LMsg(STORE_DTR_FADE_TIME) & Format(ModuleAddress) & " - " & Format(ADDLAMPVALUE + idx_X * 8 + 6)
+                        lblStatus.Text = LMsg(46) & Format(ModuleAddress) & " - " & Format(ADDLAMPVALUE + idx_X * 8 + 6)
                         If Not ProgramDFOUTXEEPROM(ModuleAddress, ADDLAMPVALUE + idx_X * 8 + 6, DFDALI64XEEPROM(idx_X * 8 + 6), lblStatus) Then GoTo Ko
-                        lblStatus.Text = LMsg(STORE_DTR_FADE_TIME) & Format(ModuleAddress) & " - " & Format(ADDLAMPVALUE + idx_X * 8 + 7)
+                        lblStatus.Text = LMsg(46) & Format(ModuleAddress) & " - " & Format(ADDLAMPVALUE + idx_X * 8 + 7)
                         If Not ProgramDFOUTXEEPROM(ModuleAddress, ADDLAMPVALUE + idx_X * 8 + 7, DFDALI64XEEPROM(idx_X * 8 + 7), lblStatus) Then GoTo Ko
                     Next idx_X
-                    If Not ProgramDFOUTEEPROM(ModuleAddress, NROWSCMD, &HA5, lblStatus) Then GoTo Ko
+                    If Not ProgramDFOUTEEPROM(ModuleAddress, 15, &HA5, lblStatus) Then GoTo Ko
                     lblStatus.Text = LMsg(2)
                 End If
                 Call SetDFOUT(16, ModuleAddress, 0, CMD_POLLON)
@@ -540,21 +540,21 @@ Partial Public Class frmDFDALI64Cfg
                 WaitFor(250)
                 If FillEEPROM() Then
                     ' Set Modulle Configuration to 0
-                    If Not ProgramDFOUTEEPROM(ModuleAddress, NROWSCMD, 0, lblStatus) Then GoTo Ko1
+                    If Not ProgramDFOUTEEPROM(ModuleAddress, 15, 0, lblStatus) Then GoTo Ko1
                     For idx = 0 To 59
-                        lblStatus.Text = LMsg(STORE_DTR_FADE_TIME) & Format(ModuleAddress) & " - " & Format(16 + idx * 4 + 0)
+                        lblStatus.Text = LMsg(46) & Format(ModuleAddress) & " - " & Format(16 + idx * 4 + 0)
                         ' EEPROM addresses 16..255 (60 passes of 4 bytes) map one to one onto
                         ' DFDALI64EEPROM indexes. For example, idx 59 and byte 3 give 16 + 236 + 3
                         ' = 255.
                         If Not ProgramDFOUTEEPROM(ModuleAddress, 16 + idx * 4 + 0, DFDALI64EEPROM(16 + idx * 4 + 0), lblStatus) Then GoTo Ko1
-                        lblStatus.Text = LMsg(STORE_DTR_FADE_TIME) & Format(ModuleAddress) & " - " & Format(16 + idx * 4 + 1)
+                        lblStatus.Text = LMsg(46) & Format(ModuleAddress) & " - " & Format(16 + idx * 4 + 1)
                         If Not ProgramDFOUTEEPROM(ModuleAddress, 16 + idx * 4 + 1, DFDALI64EEPROM(16 + idx * 4 + 1), lblStatus) Then GoTo Ko1
-                        lblStatus.Text = LMsg(STORE_DTR_FADE_TIME) & Format(ModuleAddress) & " - " & Format(16 + idx * 4 + 2)
+                        lblStatus.Text = LMsg(46) & Format(ModuleAddress) & " - " & Format(16 + idx * 4 + 2)
                         If Not ProgramDFOUTEEPROM(ModuleAddress, 16 + idx * 4 + 2, DFDALI64EEPROM(16 + idx * 4 + 2), lblStatus) Then GoTo Ko1
-                        lblStatus.Text = LMsg(STORE_DTR_FADE_TIME) & Format(ModuleAddress) & " - " & Format(16 + idx * 4 + 3)
+                        lblStatus.Text = LMsg(46) & Format(ModuleAddress) & " - " & Format(16 + idx * 4 + 3)
                         If Not ProgramDFOUTEEPROM(ModuleAddress, 16 + idx * 4 + 3, DFDALI64EEPROM(16 + idx * 4 + 3), lblStatus) Then GoTo Ko1
                     Next idx
-                    If Not ProgramDFOUTEEPROM(ModuleAddress, NROWSCMD, &HA5, lblStatus) Then GoTo Ko1
+                    If Not ProgramDFOUTEEPROM(ModuleAddress, 15, &HA5, lblStatus) Then GoTo Ko1
                     lblStatus.Text = LMsg(2)
                 Else
                     ' Unlike action 2, a false return from FillEEPROM is reported as an error.
@@ -605,7 +605,7 @@ Partial Public Class frmDFDALI64Cfg
                 ' CMD_NOP is used here as a bit mask. The module's current value of that bit is
                 ' copied into chkReg and into DFDALI64EEPROM(1), and the else branch clears bit 7
                 ' with &H7F.
-                If DXPDriver.clsDriver.RxData(3) And CMD_NOP Then
+                If DXPDriver.clsDriver.RxData(3) And &H80 Then
                     chkReg.Checked = True
                     DFDALI64EEPROM(1) = DFDALI64EEPROM(1) Or CMD_NOP
                 Else
@@ -618,7 +618,7 @@ Partial Public Class frmDFDALI64Cfg
                     ' DFDALI64EEPROM(2) afterwards.
                     If Not ProgramDFOUTEEPROM(ModuleAddress, 2, 0, lblStatus) Then GoTo Ko
                     For idx = 0 To NROWSCMD
-                        lblStatus.Text = LMsg(STORE_DTR_FADE_TIME) & Format(ModuleAddress) & " - " & Format(496 + idx)
+                        lblStatus.Text = LMsg(46) & Format(ModuleAddress) & " - " & Format(496 + idx)
                         ' Device address and table index differ by 256. For example, idx 0 writes
                         ' entry 240 to address 496. Action 7 reads back with the same mapping.
                         If Not ProgramDFOUTXEEPROM(ModuleAddress, 496 + idx, (DFDALI64XEEPROM(240 + idx)), lblStatus) Then GoTo Ko
@@ -653,23 +653,23 @@ Partial Public Class frmDFDALI64Cfg
                 Call SetDFOUT(16, ModuleAddress, 0, CMD_POLLOFF)
                 WaitFor(250)
                 If FillXEEPROM(False) Then
-                    If Not ProgramDFOUTEEPROM(ModuleAddress, NROWSCMD, 0, lblStatus) Then GoTo Ko0
-                    lblStatus.Text = LMsg(STORE_DTR_FADE_TIME) & Format(ModuleAddress) & " - " & Format(48 * 8)
+                    If Not ProgramDFOUTEEPROM(ModuleAddress, 15, 0, lblStatus) Then GoTo Ko0
+                    lblStatus.Text = LMsg(46) & Format(ModuleAddress) & " - " & Format(48 * 8)
                     ' Device bytes 384 and 385 are zeroed. The pairs from 386 upward come from the
                     ' table starting at CMD_GROUP2, so idx 0 gives addresses 386 and 387.
                     If Not ProgramDFOUTXEEPROM(ModuleAddress, 48 * 8, 0, lblStatus) Then GoTo Ko0
-                    lblStatus.Text = LMsg(STORE_DTR_FADE_TIME) & Format(ModuleAddress) & " - " & Format(48 * 8 + 1)
+                    lblStatus.Text = LMsg(46) & Format(ModuleAddress) & " - " & Format(48 * 8 + 1)
                     If Not ProgramDFOUTXEEPROM(ModuleAddress, 48 * 8 + 1, 0, lblStatus) Then GoTo Ko0
 
                     For idx = 0 To NROWSCMD
-                        lblStatus.Text = LMsg(STORE_DTR_FADE_TIME) & Format(ModuleAddress) & " - " & Format(386 + 2 * idx + 0)
+                        lblStatus.Text = LMsg(46) & Format(ModuleAddress) & " - " & Format(386 + 2 * idx + 0)
                         If Not ProgramDFOUTXEEPROM(ModuleAddress, 386 + 2 * idx + 0, DFDALI64XEEPROM(CMD_GROUP2 + 2 * idx + 0), lblStatus) Then GoTo Ko0
-                        lblStatus.Text = LMsg(STORE_DTR_FADE_TIME) & Format(ModuleAddress) & " - " & Format(386 + 2 * idx + 1)
+                        lblStatus.Text = LMsg(46) & Format(ModuleAddress) & " - " & Format(386 + 2 * idx + 1)
                         If Not ProgramDFOUTXEEPROM(ModuleAddress, 386 + 2 * idx + 1, DFDALI64XEEPROM(CMD_GROUP2 + 2 * idx + 1), lblStatus) Then GoTo Ko0
                     Next idx
 
                     ' Save settings
-                    If Not ProgramDFOUTEEPROM(ModuleAddress, NROWSCMD, &HA5, lblStatus) Then GoTo Ko0
+                    If Not ProgramDFOUTEEPROM(ModuleAddress, 15, &HA5, lblStatus) Then GoTo Ko0
                     If Not ResetDFOUT(ModuleAddress, lblStatus) Then GoTo Ko0
                     lblStatus.Text = LMsg(2)
                 End If

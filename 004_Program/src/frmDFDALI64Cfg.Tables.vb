@@ -101,11 +101,11 @@ Partial Public Class frmDFDALI64Cfg
                     dgvIV.Item(Col1 + 2, Add).Value = ""
                     dgvIV.Item(Col1 + 3, Add).Value = ""
                 Else
-                    If (DFDALI64EEPROM(16 + 4 * row + 1) And CMD_NOP) Then str = "!" Else str = ""
+                    If (DFDALI64EEPROM(16 + 4 * row + 1) And &H80) Then str = "!" Else str = ""
                     str = str & Format(DFDALI64EEPROM(16 + 4 * row), "")
-                    str = str & "." & Format((DFDALI64EEPROM(16 + 4 * row + 1) And NROWSCMD) + 1, "")
+                    str = str & "." & Format((DFDALI64EEPROM(16 + 4 * row + 1) And &HF) + 1, "")
                     dgvIV.Item(Col1 + 0, Add).Value = str
-                    Select Case DFDALI64EEPROM(16 + 4 * row + 1) And CMD_POLLOFF
+                    Select Case DFDALI64EEPROM(16 + 4 * row + 1) And &H70
                         Case 16 : str = "M"
                         Case 32 : str = "U"
                         Case 48 : str = "D"
@@ -132,7 +132,7 @@ Partial Public Class frmDFDALI64Cfg
                         ElseIf str = "P" Then
                             dgvIV.Item(Col1 + 3, Add).Value = Format(DFDALI64EEPROM(16 + 4 * row + 3))
                         ElseIf str = "R" Or str = "S" Then
-                            dgvIV.Item(Col1 + 3, Add).Value = Format((DFDALI64EEPROM(16 + 4 * row + 3) And NROWSCMD) + 1)
+                            dgvIV.Item(Col1 + 3, Add).Value = Format((DFDALI64EEPROM(16 + 4 * row + 3) And &HF) + 1)
                         End If
                     Else
                         dgvIV.Item(Col1 + 2, Add).Value = ""
@@ -146,7 +146,7 @@ Partial Public Class frmDFDALI64Cfg
                 ' the row is empty.
                 If DFDALI64XEEPROM(CMD_GROUP2 + (row * 2)) <> 0 Then
                     dgvReg.Item(0, row).Value = DFDALI64XEEPROM(CMD_GROUP2 + (row * 2))
-                    dgvReg.Item(1, row).Value = DFDALI64XEEPROM(CMD_GROUP3 + (row * 2)) And CMD_MONO
+                    dgvReg.Item(1, row).Value = DFDALI64XEEPROM(131 + (row * 2)) And &H7F
                 Else
                     dgvReg.Item(0, row).Value = ""
                     dgvReg.Item(1, row).Value = ""
@@ -323,7 +323,7 @@ Label1:
             For row = 0 To NROWSCMD
                 If dgvReg.Item(0, row).Value.ToString <> "" Then
                     DFDALI64XEEPROM(CMD_GROUP2 + (row * 2)) = CByte(dgvReg.Item(0, row).Value)
-                    DFDALI64XEEPROM(CMD_GROUP3 + (row * 2)) = CByte(dgvReg.Item(1, row).Value) + CMD_NOP
+                    DFDALI64XEEPROM(131 + (row * 2)) = CByte(dgvReg.Item(1, row).Value) + CMD_NOP
                 Else
                     ' An empty register row zeroes both of its bytes.
                     For col = 0 To 1
