@@ -104,7 +104,7 @@ Partial Public Class DaliConfigForm
     ' gives 6). Checked toggle gives &H21 to &H40 (tag 5 gives 38).
     N = CInt(DirectCast(sender, Button).Tag)
 
-    If ToggleCheckBox33.Checked = True Then
+    If chk33.Checked = True Then
       If (N = STORE_DTR_SCENE) Then
         V2 = CByte(Val(txtNewAdd32.Text))
       Else
@@ -128,7 +128,7 @@ Partial Public Class DaliConfigForm
 
     N = CInt(DirectCast(sender, Button).Tag)
 
-    If ToggleCheckBox33.Checked = True Then
+    If chk33.Checked = True Then
       If (N = STORE_DTR_SCENE) Then
         V2 = CByte(Val(txtNewAdd32.Text))
       Else

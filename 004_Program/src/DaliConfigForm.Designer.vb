@@ -28,7 +28,7 @@ Partial Class DaliConfigForm
         Me.linAddress2 = New Microsoft.VisualBasic.PowerPacks.LineShape
         Me.linAddress1 = New Microsoft.VisualBasic.PowerPacks.LineShape
         Me.tpgMapping = New System.Windows.Forms.TabPage
-        Me.ToggleCheckBox33 = New System.Windows.Forms.CheckBox
+        Me.chk33 = New System.Windows.Forms.CheckBox
         Me.btnAllOn0 = New System.Windows.Forms.Button
         Me.btnAllOff0 = New System.Windows.Forms.Button
         Me.txtNewAdd32 = New System.Windows.Forms.TextBox
@@ -741,7 +741,7 @@ Partial Class DaliConfigForm
         '
         'tpgMapping
         '
-        Me.tpgMapping.Controls.Add(Me.ToggleCheckBox33)
+        Me.tpgMapping.Controls.Add(Me.chk33)
         Me.tpgMapping.Controls.Add(Me.btnAllOn0)
         Me.tpgMapping.Controls.Add(Me.btnAllOff0)
         Me.tpgMapping.Controls.Add(Me.txtNewAdd32)
@@ -956,16 +956,16 @@ Partial Class DaliConfigForm
         Me.tpgMapping.Text = "Mapping"
         Me.tpgMapping.UseVisualStyleBackColor = True
         '
-        'ToggleCheckBox33
+        'chk33
         '
-        Me.ToggleCheckBox33.AutoSize = True
-        Me.ToggleCheckBox33.Location = New System.Drawing.Point(40, 12)
-        Me.ToggleCheckBox33.Name = "chk33"
-        Me.ToggleCheckBox33.Size = New System.Drawing.Size(53, 17)
-        Me.ToggleCheckBox33.TabIndex = 13
-        Me.ToggleCheckBox33.Text = "33-64"
-        Me.ToggleCheckBox33.UseVisualStyleBackColor = True
-        Me.ToggleCheckBox33.Visible = False
+        Me.chk33.AutoSize = True
+        Me.chk33.Location = New System.Drawing.Point(40, 12)
+        Me.chk33.Name = "chk33"
+        Me.chk33.Size = New System.Drawing.Size(53, 17)
+        Me.chk33.TabIndex = 13
+        Me.chk33.Text = "33-64"
+        Me.chk33.UseVisualStyleBackColor = True
+        Me.chk33.Visible = False
         '
         'btnAllOn0
         '

@@ -39,7 +39,7 @@ Partial Class DaliConfigForm
     Friend WithEvents lblRemap32 As System.Windows.Forms.Label
     Friend WithEvents chkMap32 As System.Windows.Forms.CheckBox
     Friend WithEvents txtOldAdd32 As System.Windows.Forms.TextBox
-    Friend WithEvents ToggleCheckBox33 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk33 As System.Windows.Forms.CheckBox
     Friend WithEvents btnAllOn0 As System.Windows.Forms.Button
     Friend WithEvents btnAllOff0 As System.Windows.Forms.Button
     Friend WithEvents btnSend2 As System.Windows.Forms.Button

@@ -61,8 +61,8 @@ Partial Public Class DaliConfigForm
     ''' <summary>
     ''' Switches the old-address column between the 33..64 range and the normal 1..32 range.
     ''' </summary>
-    Private Sub chk33_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles ToggleCheckBox33.CheckedChanged
-        If ToggleCheckBox33.Checked = True Then
+    Private Sub chk33_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles chk33.CheckedChanged
+        If chk33.Checked = True Then
             Dim I As Integer
             ' Each TextBox whose name starts with txtOldAdd carries its index 0 to 31 in Tag. CInt
             ' on the Tag means every such box needs a numeric Tag.
@@ -217,10 +217,10 @@ Partial Public Class DaliConfigForm
         End If
     End Sub
     Private Sub frmDALICfg_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
-        ' Testing shows the extra mapping row (index 32), ToggleCheckBox33, the 64 buttons and
+        ' Testing shows the extra mapping row (index 32), chk33, the 64 buttons and
         ' chkReg. Otherwise they keep the visibility set in the designer.
         If Testing Then
-            ToggleCheckBox33.Visible = True
+            chk33.Visible = True
             btnOff64.Visible = True
             btnOn64.Visible = True
             txtOldAdd32.Visible = True

@@ -424,8 +424,8 @@ Partial Class frmDFDALI64Cfg
         Me.tpgGroups = New System.Windows.Forms.TabPage
         Me.btnSend3 = New System.Windows.Forms.Button
         Me.btnMemorize = New System.Windows.Forms.Button
-        Me.ActionButton3364 = New System.Windows.Forms.Button
-        Me.ActionButton132 = New System.Windows.Forms.Button
+        Me.btn3364 = New System.Windows.Forms.Button
+        Me.btn132 = New System.Windows.Forms.Button
         Me.lblGroups = New System.Windows.Forms.Label
         Me.lblBallast = New System.Windows.Forms.Label
         Me.btnGrpOn15 = New System.Windows.Forms.Button

@@ -6,12 +6,12 @@ Imports DXPDriver
 Partial Public Class frmDFDALI64Cfg
     Inherits System.Windows.Forms.Form
 
-    Private Sub btn132_Click(sender As System.Object, e As System.EventArgs) Handles ActionButton132.Click
+    Private Sub btn132_Click(sender As System.Object, e As System.EventArgs) Handles btn132.Click
         dgvGroup.FirstDisplayedScrollingColumnIndex = 0
         is3364 = False
     End Sub
 
-    Private Sub btn3364_Click(sender As System.Object, e As System.EventArgs) Handles ActionButton3364.Click
+    Private Sub btn3364_Click(sender As System.Object, e As System.EventArgs) Handles btn3364.Click
         dgvGroup.FirstDisplayedScrollingColumnIndex = 33
         is3364 = True
     End Sub

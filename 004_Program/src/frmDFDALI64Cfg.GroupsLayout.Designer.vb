@@ -332,8 +332,8 @@ Partial Class frmDFDALI64Cfg
         '
         Me.tpgGroups.Controls.Add(Me.btnSend3)
         Me.tpgGroups.Controls.Add(Me.btnMemorize)
-        Me.tpgGroups.Controls.Add(Me.ActionButton3364)
-        Me.tpgGroups.Controls.Add(Me.ActionButton132)
+        Me.tpgGroups.Controls.Add(Me.btn3364)
+        Me.tpgGroups.Controls.Add(Me.btn132)
         Me.tpgGroups.Controls.Add(Me.lblGroups)
         Me.tpgGroups.Controls.Add(Me.lblBallast)
         Me.tpgGroups.Controls.Add(Me.btnGrpOn15)
@@ -467,23 +467,23 @@ Partial Class frmDFDALI64Cfg
         Me.btnMemorize.UseVisualStyleBackColor = True
         Me.btnMemorize.Visible = False
         '
-        'ActionButton3364
+        'btn3364
         '
-        Me.ActionButton3364.Location = New System.Drawing.Point(691, 413)
-        Me.ActionButton3364.Name = "ActionButton3364"
-        Me.ActionButton3364.Size = New System.Drawing.Size(75, 23)
-        Me.ActionButton3364.TabIndex = 26
-        Me.ActionButton3364.Text = "33 - 64"
-        Me.ActionButton3364.UseVisualStyleBackColor = True
+        Me.btn3364.Location = New System.Drawing.Point(691, 413)
+        Me.btn3364.Name = "btn3364"
+        Me.btn3364.Size = New System.Drawing.Size(75, 23)
+        Me.btn3364.TabIndex = 26
+        Me.btn3364.Text = "33 - 64"
+        Me.btn3364.UseVisualStyleBackColor = True
         '
-        'ActionButton132
+        'btn132
         '
-        Me.ActionButton132.Location = New System.Drawing.Point(610, 413)
-        Me.ActionButton132.Name = "ActionButton132"
-        Me.ActionButton132.Size = New System.Drawing.Size(75, 23)
-        Me.ActionButton132.TabIndex = 25
-        Me.ActionButton132.Text = "1 - 32"
-        Me.ActionButton132.UseVisualStyleBackColor = True
+        Me.btn132.Location = New System.Drawing.Point(610, 413)
+        Me.btn132.Name = "btn132"
+        Me.btn132.Size = New System.Drawing.Size(75, 23)
+        Me.btn132.TabIndex = 25
+        Me.btn132.Text = "1 - 32"
+        Me.btn132.UseVisualStyleBackColor = True
         '
         'lblGroups
         '

@@ -21,8 +21,8 @@ Partial Class frmDFDALI64Cfg
     Friend WithEvents btnOn54 As System.Windows.Forms.Button
     Friend WithEvents txtOldAdd47 As System.Windows.Forms.TextBox
     Friend WithEvents txtOldAdd55 As System.Windows.Forms.TextBox
-    Friend WithEvents ActionButton3364 As System.Windows.Forms.Button
-    Friend WithEvents ActionButton132 As System.Windows.Forms.Button
+    Friend WithEvents btn3364 As System.Windows.Forms.Button
+    Friend WithEvents btn132 As System.Windows.Forms.Button
     Friend WithEvents btnMemorize As System.Windows.Forms.Button
     Friend WithEvents DataGridViewTextBoxColumn1 As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents Column2 As System.Windows.Forms.DataGridViewTextBoxColumn
