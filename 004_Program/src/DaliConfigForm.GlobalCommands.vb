@@ -25,6 +25,36 @@ Partial Public Class DaliConfigForm
 			End Try
 		End If
 	End Sub
+
+	''' <summary>
+	''' Sets Destination and ByteH for the broadcast, group or single option. When the group or
+	''' single box holds no number it resets the cursor and status, shows the error and returns
+	''' False before any frame is sent.
+	''' </summary>
+	Private Function SetDestination() As Boolean
+		Try
+			If (optBroadcast.Checked = True) Then
+				Destination = 0
+				ByteH = BROADCAST
+			ElseIf (optGroup.Checked = True) Then
+				Destination = CByte(CInt(txtGroup.Text) - 1 + CMD_GROUP1)
+				' Group g gives Destination g-1+CMD_GROUP1 and address byte 128+2g-1 with the low bit
+				' set, e.g. group 1 -> 129, group 16 -> 159.
+				ByteH = 128 + (2 * CInt(txtGroup.Text) - 1)
+			ElseIf (optSingle.Checked = True) Then
+				Destination = CByte(CInt(txtSingle.Text) - 1 + 1)
+				' Single address n gives address byte 2n-1, e.g. 1 -> 1, 10 -> 19, while Destination
+				' is n itself. CByte throws above 255.
+				ByteH = 2 * CInt(txtSingle.Text) - 1
+			End If
+		Catch ex As Exception
+			Cursor = System.Windows.Forms.Cursors.Default
+			lblStatus.Text = ""
+			MsgBox(ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.SystemModal, Me.Text)
+			Return False
+		End Try
+		Return True
+	End Function
 	
 	
 	Private Sub btnMin_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMin.Click
@@ -53,28 +83,7 @@ Partial Public Class DaliConfigForm
 		
 		' If no option is checked, Destination and ByteH keep whatever they held from the previous
 		' command.
-		Try
-		If (optBroadcast.Checked = True) Then
-			Destination = 0
-			ByteH = BROADCAST
-		ElseIf (optGroup.Checked = True) Then
-			Destination = CByte(CInt(txtGroup.Text) - 1 + CMD_GROUP1)
-			' Group g gives Destination g-1+CMD_GROUP1 and address byte 128+2g-1 with the low bit
-			' set, e.g. group 1 -> 129, group 16 -> 159. Text that is not a number makes CInt
-			' throw before any frame is sent.
-			ByteH = 128 + (2 * CInt(txtGroup.Text) - 1)
-		ElseIf (optSingle.Checked = True) Then
-			Destination = CByte(CInt(txtSingle.Text) - 1 + 1)
-			' Single address n gives address byte 2n-1, e.g. 1 -> 1, 10 -> 19, while Destination
-			' is n itself. CByte throws above 255.
-			ByteH = 2 * CInt(txtSingle.Text) - 1
-		End If
-		Catch ex As Exception
-			Cursor = System.Windows.Forms.Cursors.Default
-			lblStatus.Text = ""
-			MsgBox(ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.SystemModal, Me.Text)
-			Exit Sub
-		End Try
+		If Not SetDestination() Then Exit Sub
 		
 		' With the box checked, command 137 goes straight to Destination in one frame, txtMin is
 		' ignored, and the value-and-store sequence below is skipped.
@@ -150,23 +159,7 @@ ErrHandler:
 		lblStatus.Text = LMsg(182) 'Sending command...
 		WaitFor(250)
 		
-		Try
-		If (optBroadcast.Checked = True) Then
-			Destination = 0
-			ByteH = BROADCAST
-		ElseIf (optGroup.Checked = True) Then
-			Destination = CByte(CInt(txtGroup.Text) - 1 + CMD_GROUP1)
-			ByteH = 128 + (2 * CInt(txtGroup.Text) - 1)
-		ElseIf (optSingle.Checked = True) Then
-			Destination = CByte(CInt(txtSingle.Text) - 1 + 1)
-			ByteH = 2 * CInt(txtSingle.Text) - 1
-		End If
-		Catch ex As Exception
-			Cursor = System.Windows.Forms.Cursors.Default
-			lblStatus.Text = ""
-			MsgBox(ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.SystemModal, Me.Text)
-			Exit Sub
-		End Try
+		If Not SetDestination() Then Exit Sub
 		
 		If (chkMax.Checked) Then
 			If Not SetDFOUT(&H10, ModuleAddress, Destination, 138) Then
@@ -233,23 +226,7 @@ ErrHandler:
 		lblStatus.Text = LMsg(182) 'Sending command...
 		WaitFor(250)
 		
-		Try
-		If (optBroadcast.Checked = True) Then
-			Destination = 0
-			ByteH = BROADCAST
-		ElseIf (optGroup.Checked = True) Then
-			Destination = CByte(CInt(txtGroup.Text) - 1 + CMD_GROUP1)
-			ByteH = 128 + (2 * CInt(txtGroup.Text) - 1)
-		ElseIf (optSingle.Checked = True) Then
-			Destination = CByte(CInt(txtSingle.Text) - 1 + 1)
-			ByteH = 2 * CInt(txtSingle.Text) - 1
-		End If
-		Catch ex As Exception
-			Cursor = System.Windows.Forms.Cursors.Default
-			lblStatus.Text = ""
-			MsgBox(ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.SystemModal, Me.Text)
-			Exit Sub
-		End Try
+		If Not SetDestination() Then Exit Sub
 		
 		If Not SetDFOUT(&H10, ModuleAddress, CMD_GENERICH, &HA3) Then
 			GoTo ErrHandler
@@ -314,23 +291,7 @@ ErrHandler:
 		lblStatus.Text = LMsg(182) 'Sending command...
 		WaitFor(250)
 		
-		Try
-		If (optBroadcast.Checked = True) Then
-			Destination = 0
-			ByteH = BROADCAST
-		ElseIf (optGroup.Checked = True) Then
-			Destination = CByte(CInt(txtGroup.Text) - 1 + CMD_GROUP1)
-			ByteH = 128 + (2 * CInt(txtGroup.Text) - 1)
-		ElseIf (optSingle.Checked = True) Then
-			Destination = CByte(CInt(txtSingle.Text) - 1 + 1)
-			ByteH = 2 * CInt(txtSingle.Text) - 1
-		End If
-		Catch ex As Exception
-			Cursor = System.Windows.Forms.Cursors.Default
-			lblStatus.Text = ""
-			MsgBox(ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.SystemModal, Me.Text)
-			Exit Sub
-		End Try
+		If Not SetDestination() Then Exit Sub
 		
 		If Not SetDFOUT(&H10, ModuleAddress, CMD_GENERICH, &HA3) Then
 			GoTo ErrHandler
@@ -383,23 +344,7 @@ ErrHandler:
 		lblStatus.Text = LMsg(182) 'Sending command...
 		WaitFor(250)
 		
-		Try
-		If (optBroadcast.Checked = True) Then
-			Destination = 0
-			ByteH = BROADCAST
-		ElseIf (optGroup.Checked = True) Then
-			Destination = CByte(CInt(txtGroup.Text) - 1 + CMD_GROUP1)
-			ByteH = 128 + (2 * CInt(txtGroup.Text) - 1)
-		ElseIf (optSingle.Checked = True) Then
-			Destination = CByte(CInt(txtSingle.Text) - 1 + 1)
-			ByteH = 2 * CInt(txtSingle.Text) - 1
-		End If
-		Catch ex As Exception
-			Cursor = System.Windows.Forms.Cursors.Default
-			lblStatus.Text = ""
-			MsgBox(ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.SystemModal, Me.Text)
-			Exit Sub
-		End Try
+		If Not SetDestination() Then Exit Sub
 		
 		If Not SetDFOUT(&H10, ModuleAddress, CMD_GENERICH, &HA3) Then
 			GoTo ErrHandler
@@ -462,23 +407,7 @@ ErrHandler:
 		lblStatus.Text = LMsg(182) 'Sending command...
 		WaitFor(250)
 		
-		Try
-		If (optBroadcast.Checked = True) Then
-			Destination = 0
-			ByteH = BROADCAST
-		ElseIf (optGroup.Checked = True) Then
-			Destination = CByte(CInt(txtGroup.Text) - 1 + CMD_GROUP1)
-			ByteH = 128 + (2 * CInt(txtGroup.Text) - 1)
-		ElseIf (optSingle.Checked = True) Then
-			Destination = CByte(CInt(txtSingle.Text) - 1 + 1)
-			ByteH = 2 * CInt(txtSingle.Text) - 1
-		End If
-		Catch ex As Exception
-			Cursor = System.Windows.Forms.Cursors.Default
-			lblStatus.Text = ""
-			MsgBox(ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.SystemModal, Me.Text)
-			Exit Sub
-		End Try
+		If Not SetDestination() Then Exit Sub
 		
 		If Not SetDFOUT(&H10, ModuleAddress, CMD_GENERICH, &HA3) Then
 			GoTo ErrHandler

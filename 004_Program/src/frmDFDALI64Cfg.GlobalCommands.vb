@@ -16,6 +16,28 @@ Partial Public Class frmDFDALI64Cfg
         is3364 = True
     End Sub
 
+    ''' <summary>
+    ''' Sets Destination and ByteH for the broadcast, group or single option. Returns False when
+    ''' the group or single box holds no number; with no option checked both keep their values.
+    ''' </summary>
+    Private Function SetDestination() As Boolean
+        Try
+            If optBroadcast.Checked Then
+                Destination = 0
+                ByteH = BROADCAST
+            ElseIf optGroup.Checked Then
+                Destination = (CInt((txtGroup.Text)) - 1) + CMD_GROUP1
+                ByteH = CMD_NOP + 2 * CInt((txtGroup.Text)) - 1
+            ElseIf optSingle.Checked Then
+                Destination = (CInt(txtSingle.Text) - 1) + 1
+                ByteH = 2 * CInt(txtSingle.Text) - 1
+            End If
+        Catch ex As Exception
+            Return False
+        End Try
+        Return True
+    End Function
+
     Private Sub btnMin_Click(sender As System.Object, e As System.EventArgs) Handles btnMin.Click
         Dim Ans As Integer
 
@@ -35,20 +57,7 @@ Partial Public Class frmDFDALI64Cfg
         Me.Cursor = Cursors.WaitCursor
         lblStatus.Text = LMsg(182)
         WaitFor(250)
-        Try
-            If optBroadcast.Checked Then
-                Destination = 0
-                ByteH = BROADCAST
-            ElseIf optGroup.Checked Then
-                Destination = (CInt((txtGroup.Text)) - 1) + CMD_GROUP1
-                ByteH = CMD_NOP + 2 * CInt((txtGroup.Text)) - 1
-            ElseIf optSingle.Checked Then
-                Destination = (CInt(txtSingle.Text) - 1) + 1
-                ByteH = 2 * CInt(txtSingle.Text) - 1
-            End If
-        Catch ex As Exception
-            GoTo Err
-        End Try
+        If Not SetDestination() Then GoTo Err
         If chkMin.Checked Then
             If Not SetDFOUT(16, ModuleAddress, Destination, 137) Then GoTo Err
         Else
@@ -95,20 +104,7 @@ Err:    MsgBox(LMsg(88), MsgBoxStyle.SystemModal + MsgBoxStyle.Critical, Me.Text
         Me.Cursor = Cursors.WaitCursor
         lblStatus.Text = LMsg(182)
         WaitFor(250)
-        Try
-            If optBroadcast.Checked Then
-                Destination = 0
-                ByteH = BROADCAST
-            ElseIf optGroup.Checked Then
-                Destination = (CInt((txtGroup.Text)) - 1) + CMD_GROUP1
-                ByteH = CMD_NOP + 2 * CInt((txtGroup.Text)) - 1
-            ElseIf optSingle.Checked Then
-                Destination = (CInt(txtSingle.Text) - 1) + 1
-                ByteH = 2 * CInt(txtSingle.Text) - 1
-            End If
-        Catch ex As Exception
-            GoTo Err
-        End Try
+        If Not SetDestination() Then GoTo Err
         If chkMax.Checked Then
             If Not SetDFOUT(16, ModuleAddress, Destination, 138) Then GoTo Err
         Else
@@ -154,20 +150,7 @@ Err:    MsgBox(LMsg(88), MsgBoxStyle.SystemModal + MsgBoxStyle.Critical, Me.Text
         Me.Cursor = Cursors.WaitCursor
         lblStatus.Text = LMsg(182)
         WaitFor(250)
-        Try
-            If optBroadcast.Checked Then
-                Destination = 0
-                ByteH = BROADCAST
-            ElseIf optGroup.Checked Then
-                Destination = (CInt((txtGroup.Text)) - 1) + CMD_GROUP1
-                ByteH = CMD_NOP + 2 * CInt((txtGroup.Text)) - 1
-            ElseIf optSingle.Checked Then
-                Destination = (CInt(txtSingle.Text) - 1) + 1
-                ByteH = 2 * CInt(txtSingle.Text) - 1
-            End If
-        Catch ex As Exception
-            GoTo Err
-        End Try
+        If Not SetDestination() Then GoTo Err
         If Not SetDFOUT(16, ModuleAddress, CMD_GENERICH, 163) Then GoTo Err
         WaitFor(250)
         If Val(txtBusF.Text) = 0 Then
@@ -212,20 +195,7 @@ Err:    MsgBox(LMsg(88), MsgBoxStyle.SystemModal + MsgBoxStyle.Critical, Me.Text
         Me.Cursor = Cursors.WaitCursor
         lblStatus.Text = LMsg(182)
         WaitFor(250)
-        Try
-            If optBroadcast.Checked Then
-                Destination = 0
-                ByteH = BROADCAST
-            ElseIf optGroup.Checked Then
-                Destination = (CInt((txtGroup.Text)) - 1) + CMD_GROUP1
-                ByteH = CMD_NOP + 2 * CInt((txtGroup.Text)) - 1
-            ElseIf optSingle.Checked Then
-                Destination = (CInt(txtSingle.Text) - 1) + 1
-                ByteH = 2 * CInt(txtSingle.Text) - 1
-            End If
-        Catch ex As Exception
-            GoTo Err
-        End Try
+        If Not SetDestination() Then GoTo Err
         If Not SetDFOUT(16, ModuleAddress, CMD_GENERICH, 163) Then GoTo Err
         WaitFor(250)
         ByteL = FadeTime(cmbRamp.SelectedIndex)
@@ -263,20 +233,7 @@ Err:    MsgBox(LMsg(88), MsgBoxStyle.SystemModal + MsgBoxStyle.Critical, Me.Text
         Me.Cursor = Cursors.WaitCursor
         lblStatus.Text = LMsg(182)
         WaitFor(250)
-        Try
-            If optBroadcast.Checked Then
-                Destination = 0
-                ByteH = BROADCAST
-            ElseIf optGroup.Checked Then
-                Destination = (CInt((txtGroup.Text)) - 1) + CMD_GROUP1
-                ByteH = CMD_NOP + 2 * CInt((txtGroup.Text)) - 1
-            ElseIf optSingle.Checked Then
-                Destination = (CInt(txtSingle.Text) - 1) + 1
-                ByteH = 2 * CInt(txtSingle.Text) - 1
-            End If
-        Catch ex As Exception
-            GoTo Err
-        End Try
+        If Not SetDestination() Then GoTo Err
         If Not SetDFOUT(16, ModuleAddress, CMD_GENERICH, 163) Then GoTo Err
         WaitFor(250)
         If Val(txtPowerOn.Text) = 0 Then
@@ -323,20 +280,7 @@ Err:    MsgBox(LMsg(88), MsgBoxStyle.SystemModal + MsgBoxStyle.Critical, Me.Text
         Me.Cursor = Cursors.WaitCursor
         lblStatus.Text = LMsg(182)
         WaitFor(250)
-        Try
-            If optBroadcast.Checked Then
-                Destination = 0
-                ByteH = BROADCAST
-            ElseIf optGroup.Checked Then
-                Destination = (CInt((txtGroup.Text)) - 1) + CMD_GROUP1
-                ByteH = CMD_NOP + 2 * CInt((txtGroup.Text)) - 1
-            ElseIf optSingle.Checked Then
-                Destination = (CInt(txtSingle.Text) - 1) + 1
-                ByteH = 2 * CInt(txtSingle.Text) - 1
-            End If
-        Catch ex As Exception
-            GoTo Err
-        End Try
+        If Not SetDestination() Then GoTo Err
         If Not SetDFOUT(16, ModuleAddress, CMD_GENERICH, 163) Then GoTo Err
         WaitFor(250)
         Dim txtMemory As TextBox = Nothing
