@@ -149,6 +149,24 @@ Public Function ClockPreProcess(ByRef Equation As String) As Boolean
       Loop Until ExitLoop = True
    Next li
          
+   'days in english with 3 chars from MON to SUN
+   days(1) = "MON"
+   days(2) = "TUE"
+   days(3) = "WED"
+   days(4) = "THU"
+   days(5) = "FRI"
+   days(6) = "SAT"
+   days(7) = "SUN"
+   For li = 1 To 7
+      Do
+         pos = InStr(Equation, days(li))
+         ExitLoop = pos = 0
+         If Not (ExitLoop) Then
+            Equation = LeftStr(Equation, pos - 1) & Format(li, "") & RightStr(Equation, Len(Equation) - pos - 2)
+         End If
+      Loop Until ExitLoop = True
+   Next li
+         
    'days in italian with 2 chars from LUN to DOM
    days(1) = "LU"
    days(2) = "MA"
@@ -169,24 +187,6 @@ Public Function ClockPreProcess(ByRef Equation As String) As Boolean
       Loop Until ExitLoop = True
    Next li
    
-   'days in english with 3 chars from MON to SUN
-   days(1) = "MON"
-   days(2) = "TUE"
-   days(3) = "WED"
-   days(4) = "THU"
-   days(5) = "FRI"
-   days(6) = "SAT"
-   days(7) = "SUN"
-   For li = 1 To 7
-      Do
-         pos = InStr(Equation, days(li))
-         ExitLoop = pos = 0
-         If Not (ExitLoop) Then
-            Equation = LeftStr(Equation, pos - 1) & Format(li, "") & RightStr(Equation, Len(Equation) - pos - 2)
-         End If
-      Loop Until ExitLoop = True
-   Next li
-         
    'days in english with 2 chars from MON to SUN
    days(1) = "MO"
    days(2) = "TU"
