@@ -45,11 +45,12 @@ Public Class LorvoNiaTests
         ' Each virtual module is listed once.
         Dim v As String = res.Substring(res.IndexOf(modLanguage.LMsg(17)))
         Assert.Equal(1, v.Split(New String() {" V10 "}, StringSplitOptions.None).Length - 1)
-        ' SAT and SUN give the image of SAB and DOM.
+        ' SAT and SUN give the image of SAB and DOM; a continued line before [MACRO] compiles
+        ' without the header.
         Dim img(255) As Byte
         clsCompiler.Compile(WriteSource("DF4I = ( I1 )" & vbCrLf & "DF4R = ( O2 )" & vbCrLf & "O2.1 = CLOCK( SAB:08:00, DOM:17:30 )" & vbCrLf & "O2.2 = I1.1" & vbCrLf), False)
         For i As Integer = 0 To 255 : img(i) = clsCompiler.DFOUTMemory(2, i) : Next
-        clsCompiler.Compile(WriteSource("DF4I = ( I1 )" & vbCrLf & "DF4R = ( O2 )" & vbCrLf & "O2.1 = CLOCK( SAT:08:00, SUN:17:30 )" & vbCrLf & "O2.2 = I1.1" & vbCrLf), False)
+        clsCompiler.Compile(WriteSource("DF4I = ( I1 )" & vbCrLf & "DF4R = ( O2 )" & vbCrLf & "O2.1 = CLOCK( SAT:08:00, SUN:17:30 )" & vbCrLf & "O2.2 = I1.1 \" & vbCrLf & "[MACRO]" & vbCrLf & "some text" & vbCrLf), False)
         Assert.Equal(0, clsCompiler.CompilerError())
         For i As Integer = 0 To 255
             Assert.True(img(i) = clsCompiler.DFOUTMemory(2, i), "O2 byte " & i)

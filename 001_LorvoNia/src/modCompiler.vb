@@ -79,8 +79,11 @@ Module modCompiler
                             Section = "[EQUATION]"
                             DCPIDEOffset = LineCounter
                         End If
+                        ' A header of a section that is not compiled ends the pieces and is
+                        ' dropped itself, so the pieces are compiled as at end of file.
                         If Section <> "[ME]" And Section <> "[BDTOOLS]" And Section <> "[CONF]" Then
-                            Continue Do
+                            Line = ""
+                            Exit Do
                         End If
                         Line = CompactLine(Line)
                     Loop
