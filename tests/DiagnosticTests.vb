@@ -46,6 +46,14 @@ Public Class DiagnosticTests
             CType(Ctl(f, "txtMessage"), TextBox).Text = "60C80E33"
             CType(Ctl(f, "btnSend"), Button).PerformClick()
             Assert.Equal("000000F0", CType(Ctl(f, "txtAck"), TextBox).Text)
+
+            ' DFCK 1 extended memory 1A5 (421): the unit digit carries the offset of 2 and the DFCK answers.
+            CType(Ctl(f, "txtMemAddress"), TextBox).Text = "421"
+            CType(Ctl(f, "txtMemData"), TextBox).Text = "00"
+            CType(Ctl(f, "opt45"), RadioButton).Checked = True
+            Assert.Equal("4531A500", CType(Ctl(f, "txtMessage"), TextBox).Text)
+            CType(Ctl(f, "btnSend"), Button).PerformClick()
+            Assert.Equal("C531A500", CType(Ctl(f, "txtAck"), TextBox).Text)
         Finally
             f.Close()
         End Try

@@ -94,7 +94,7 @@ Partial Public Class frmMessage
             Case &H45, &H55
                 ' SET CAN ANALOG INPUT
                 txtMessage.Text = txtMessage.Text _
-                                  & RightStr("2" & Hex(Val(txtAddress.Text)), 1) _
+                                  & RightStr("0" & Hex(2 + Val(txtAddress.Text)), 1) _
                                   & RightStr("0" & Hex((CInt(Val(txtMemAddress.Text)) And &HF00) \ 256), 1) _
                                   & RightStr("00" & Hex(CInt(Val(txtMemAddress.Text)) And &HFF), 2) _
                                   & RightStr("00" & txtMemData.Text, 2)
