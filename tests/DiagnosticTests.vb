@@ -54,6 +54,10 @@ Public Class DiagnosticTests
             Assert.Equal("4531A500", CType(Ctl(f, "txtMessage"), TextBox).Text)
             CType(Ctl(f, "btnSend"), Button).PerformClick()
             Assert.Equal("C531A500", CType(Ctl(f, "txtAck"), TextBox).Text)
+            ' A small memory address keeps its low byte.
+            CType(Ctl(f, "txtMemAddress"), TextBox).Text = "5"
+            CType(Ctl(f, "opt58"), RadioButton).Checked = True
+            Assert.Equal("58010500", CType(Ctl(f, "txtMessage"), TextBox).Text)
         Finally
             f.Close()
         End Try

@@ -157,7 +157,7 @@ Partial Public Class frmMessage
             Case &H58, &H59         ' SEND ANALOG
                 txtMessage.Text = txtMessage.Text _
                                   & RightStr("00" & Hex(Val(txtAddress.Text)), 2) _
-                                  & RightStr("00" & Hex((CInt(Val(txtMemAddress.Text)) And &HFF00) \ 256), 2) _
+                                  & RightStr("00" & Hex(CInt(Val(txtMemAddress.Text)) And &HFF), 2) _
                                   & RightStr("00" & txtMemData.Text, 2)
             Case &H60, &H61
                 txtMessage.Text = txtMessage.Text _
