@@ -58,6 +58,9 @@ Public Class DiagnosticTests
             CType(Ctl(f, "txtMemAddress"), TextBox).Text = "5"
             CType(Ctl(f, "opt58"), RadioButton).Checked = True
             Assert.Equal("58010500", CType(Ctl(f, "txtMessage"), TextBox).Text)
+            ' The boot codes have the filler digit: eight digits.
+            CType(Ctl(f, "opt72"), RadioButton).Checked = True
+            Assert.Equal("72330000", CType(Ctl(f, "txtMessage"), TextBox).Text)
         Finally
             f.Close()
         End Try

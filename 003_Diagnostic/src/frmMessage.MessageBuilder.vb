@@ -230,14 +230,17 @@ Partial Public Class frmMessage
             Case &H72
                 txtMessage.Text = txtMessage.Text _
                                   & RightStr("0" & Hex(2 + Val(txtAddress.Text)), 1) _
+                                  & "3" _
                                   & RightStr("0000" & txtMemData.Text, 4)
             Case &H73
                 txtMessage.Text = txtMessage.Text _
                                   & RightStr("0" & Hex(4 + Val(txtAddress.Text)), 1) _
+                                  & "3" _
                                   & RightStr("0000" & txtMemData.Text, 4)
             Case &H74               ' RAP SET
                 txtMessage.Text = txtMessage.Text _
                                   & RightStr("0" & Hex(Val(txtAddress.Text)), 1) _
+                                  & "3" _
                                   & RightStr("0000" & txtMemData.Text, 4)
             Case &HF0
                 txtMessage.Text = txtMessage.Text _
