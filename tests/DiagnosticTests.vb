@@ -61,6 +61,9 @@ Public Class DiagnosticTests
             ' The boot codes have the filler digit: eight digits.
             CType(Ctl(f, "opt72"), RadioButton).Checked = True
             Assert.Equal("72330000", CType(Ctl(f, "txtMessage"), TextBox).Text)
+            ' The boxes that a code's message reads are open to the user.
+            CType(Ctl(f, "opt20"), RadioButton).Checked = True
+            Assert.True(CType(Ctl(f, "txtMemData"), TextBox).Enabled)
         Finally
             f.Close()
         End Try

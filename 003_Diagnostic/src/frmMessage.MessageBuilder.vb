@@ -21,8 +21,8 @@ Partial Public Class frmMessage
 
     ''' <summary>
     ''' lData limits how many characters the data box accepts, matching the width its text takes in
-    ''' the message: 4 for the relay codes, 2 for the one-byte data codes. The default 0 is passed
-    ''' when the data box is disabled.
+    ''' the message: 4 for the relay codes and code 20, 2 for the one-byte data codes. The default 0
+    ''' is passed when the data box is disabled.
     ''' </summary>
     Private Sub EnableMemory(ByVal bAddress As Boolean, ByVal bData As Boolean, _
                              Optional ByVal lData As Integer = 0)
@@ -375,7 +375,7 @@ Partial Public Class frmMessage
     Private Sub opt20_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) _
             Handles opt20.CheckedChanged
         ShowPanels(True, False, False, False)
-        EnableMemory(False, False)
+        EnableMemory(False, True, 4)
         BuildMessage(CInt(Val("&H" & MidStr(CType(sender, RadioButton).Name, 4, 2))))
     End Sub
 
