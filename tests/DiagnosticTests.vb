@@ -64,6 +64,8 @@ Public Class DiagnosticTests
             ' The boxes that a code's message reads are open to the user.
             CType(Ctl(f, "opt20"), RadioButton).Checked = True
             Assert.True(CType(Ctl(f, "txtMemData"), TextBox).Enabled)
+            CType(Ctl(f, "opt33"), RadioButton).Checked = True
+            Assert.True(CType(Ctl(f, "txtMemAddress"), TextBox).Enabled)
         Finally
             f.Close()
         End Try

@@ -418,7 +418,7 @@ Partial Public Class frmMessage
     Private Sub opt33_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) _
             Handles opt33.CheckedChanged
         ShowPanels(True, False, False, False)
-        EnableMemory(False, False)
+        EnableMemory(True, False)
         BuildMessage(CInt(Val("&H" & MidStr(CType(sender, RadioButton).Name, 4, 2))))
     End Sub
 
