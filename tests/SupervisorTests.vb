@@ -575,6 +575,20 @@ Public Class SupervisorTests
     ' B0 for an address no group polls is ignored.
     reply(5, &HB0, 5, 0, 1)
     Assert.Equal(CUShort(0), modPublic.Map(5).Inp.Status)
+    ' An output fault at the last address of a DFCT (five outputs) or a DFTZ (four) marks that
+    ' output; a ticked DFCC2's output fault marks its outputs.
+    grp.AddModule(150, &H9F)
+    grp.AddModule(160, &H59)
+    grp.AddModule(200, 185)
+    grp.DFXX(3).Checked(1) = True
+    For n As Integer = 1 To 4
+      reply(256 + 154, 0, 0, 0, &HF0)
+      reply(256 + 163, 0, 0, 0, &HF0)
+      reply(256 + 200, 0, 0, 0, &HF0)
+    Next
+    Assert.Equal(Color.Red, Field(grp.DFXX(1), "shpModule8").BackColor)
+    Assert.Equal(Color.Red, Field(grp.DFXX(2), "shpModule7").BackColor)
+    Assert.Equal(Color.Red, Field(grp.DFXX(3), "shpModule2").BackColor)
 
     ' The clock and meter values are kept even with no group open (the monitors read them).
     grp.IsModified = False

@@ -98,11 +98,11 @@ Partial Public Class frmGroup
 
                 Dim tmpByte As Object = Me.DFXX(i).ID
 
-                If (tmpByte = &H22 Or tmpByte = &H42 Or tmpByte = &H52 Or tmpByte = &H13 Or tmpByte = &H23 Or tmpByte = &H33 Or tmpByte = &H63 Or tmpByte = &H43 Or tmpByte = &H53 Or tmpByte = &HF3 Or tmpByte = &H24 Or tmpByte = &H34 Or tmpByte = &H93 Or tmpByte = &H75 Or tmpByte = &H82 Or tmpByte = &H44 Or tmpByte = &H3F Or tmpByte = &HA3 Or tmpByte = &HB3 Or tmpByte = &H83 Or tmpByte = &HD9 Or tmpByte = &H39 Or tmpByte = &H20 Or tmpByte = &H89 Or tmpByte = &H49 Or tmpByte = &HA Or tmpByte = &H1A Or tmpByte = &H4A Or tmpByte = &H5A) Then
+                If (tmpByte = &H22 Or tmpByte = &H42 Or tmpByte = &H52 Or tmpByte = &H13 Or tmpByte = &H23 Or tmpByte = &H33 Or tmpByte = &H63 Or tmpByte = &H43 Or tmpByte = &H53 Or tmpByte = &HF3 Or tmpByte = &H24 Or tmpByte = &H34 Or tmpByte = &H93 Or tmpByte = &H75 Or tmpByte = &H82 Or tmpByte = &H44 Or tmpByte = &H3F Or tmpByte = &HA3 Or tmpByte = &HB3 Or tmpByte = &H83 Or tmpByte = &HD9 Or tmpByte = &H39 Or tmpByte = &H20 Or tmpByte = &H89 Or tmpByte = &HA Or tmpByte = &H1A Or tmpByte = &H4A Or tmpByte = &H5A) Then
                     If temp = a Then
                         Me.DFXX(i).SetDiagnostic(Map(a).Out.Fail, a, t)
                     End If
-                ElseIf (tmpByte = &HE5 Or tmpByte = &HF5) Then
+                ElseIf (tmpByte = &H49 Or tmpByte = &HB9 Or tmpByte = &HE5 Or tmpByte = &HF5) Then
                     If Me.DFXX(i).Checked(1) Then
                         'first address
                         If a = Me.DFXX(i).Address Then
@@ -121,8 +121,12 @@ Partial Public Class frmGroup
                     If (a >= Me.DFXX(i).Address And a < (Me.DFXX(i).Address + 3)) Then
                         Me.DFXX(i).SetDiagnostic(Map(a).Out.Fail, a, t)
                     End If
-                ElseIf (tmpByte = &H9F Or tmpByte = &H99 Or tmpByte = &H8A Or tmpByte = &H9A Or tmpByte = &H69 Or tmpByte = &H59 Or tmpByte = &H2A Or tmpByte = &H3A Or tmpByte = &HC5 Or tmpByte = &HD5) Then
-                    If (a >= Me.DFXX(i).Address And a < (Me.DFXX(i).Address + 2)) Then
+                ElseIf (tmpByte = &H69 Or tmpByte = &H59) Then
+                    If (a >= Me.DFXX(i).Address And a < (Me.DFXX(i).Address + 4)) Then
+                        Me.DFXX(i).SetDiagnostic(Map(a).Out.Fail, a, t)
+                    End If
+                ElseIf (tmpByte = &H9F Or tmpByte = &H99 Or tmpByte = &H8A Or tmpByte = &H9A Or tmpByte = &H2A Or tmpByte = &H3A Or tmpByte = &HC5 Or tmpByte = &HD5) Then
+                    If (a >= Me.DFXX(i).Address And a < (Me.DFXX(i).Address + 5)) Then
                         Me.DFXX(i).SetDiagnostic(Map(a).Out.Fail, a, t)
                     End If
 
