@@ -433,6 +433,18 @@ Public Class SupervisorTests
     Item("smnuWindowsTileHorizontal").PerformClick()
     Assert.Equal(0, Math.Min(g1.Top, g2.Top))
     Assert.Equal(Math.Min(g1.Top, g2.Top) + If(g1.Top < g2.Top, g1.Height, g2.Height), Math.Max(g1.Top, g2.Top))
+    ' In a narrowed window, dragging the scroll bar's thumb fully to the right shows the last of
+    ' many modules.
+    g1.Width = 120
+    For a As Integer = 73 To 192
+      g1.AddModule(CByte(a), &H42)
+    Next
+    Dim scr As Object = Field(g1, "scrGroup"), thumb As Object = Field(scr, "pctCursor")
+    Raise(scr, "pctCursor_MouseDown", thumb, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
+    Raise(scr, "pctCursor_MouseMove", thumb, New MouseEventArgs(MouseButtons.Left, 0, 5000, 0, 0))
+    Raise(scr, "pctCursor_MouseUp", thumb, New MouseEventArgs(MouseButtons.Left, 1, 5000, 0, 0))
+    Assert.Equal(120, scr.Value)
+    Assert.Equal(-g1.DFXX(120).Left, Field(g1, "pnlGroup").Left)
     Item("smnuCommDisable").PerformClick()
     Assert.False(DXPDriver.clsDriver.PortOpen)
     DXPDriver.clsDriver.ComSettings = "COM1:115200,N,8,1"

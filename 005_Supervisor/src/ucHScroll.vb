@@ -176,9 +176,10 @@ Public Class ucHScroll
                         pctCursor.Left = pctCursor.Left + dist
                     End If
                 End If
-                ' Reverse of the Value mapping. With RangeStart 15, RangeWidth 168 and range 0 to
-                ' 99, a thumb at Left 99 gives 84 * 100 \ 168 = 50.
-                Dim o As Integer = ((pctCursor.Left - RangeStart) * (MyMax - MyMin + 1)) \ RangeWidth + MyMin
+                ' The thumb's travel, RangeWidth less its width, spans the range. With RangeStart
+                ' 15, RangeWidth 168, a 35-wide thumb and range 0 to 99, a thumb at the far right,
+                ' Left 148, gives 133 * 99 \ 133 = 99.
+                Dim o As Integer = ((pctCursor.Left - RangeStart) * (MyMax - MyMin)) \ (RangeWidth - pctCursor.Width) + MyMin
                 If o <> MyValue Then
                     ' Assigned to the field, not to Value, so the thumb is not snapped back while
                     ' it is being dragged.
