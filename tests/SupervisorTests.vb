@@ -284,6 +284,23 @@ Public Class SupervisorTests
       If FindModule(g, &H42, 72) IsNot Nothing Then found += 1
     Next
     Assert.Equal(2, found)
+
+    ' A DFRHT added to the map takes the names of its points when the program that defines them
+    ' is compiled (the Editor's Compile then sets the descriptions).
+    Dim grp As frmGroup = Groups(0)
+    grp.AddModule(10, 232)
+    Dim rht As Object = grp.DFXX(grp.DFXXNum - 1)
+    IO.File.WriteAllText(equ, "DF4I = ( I1 )" & vbCrLf & "DEFINE DRY I13.1" & vbCrLf & "DEFINE ICE I13.2" & vbCrLf & "DEFINE SETP O11.1" & vbCrLf & "O72.1 = I1.1" & vbCrLf)
+    Try
+      LorvoNia.clsCompiler.Compile(equ)
+    Finally
+      IO.File.Delete(equ)
+    End Try
+    clsSupervisor.SetDescriptions()
+    Assert.Equal("DRY", rht.Description(5))
+    Assert.Equal("ICE", rht.Description(6))
+    Assert.Equal("SETP", rht.Description(14))
+    grp.IsModified = False
   End Sub
 
   ' S4: Tools > From field (fast) scans the sample bus; From field (full) also reads the memories

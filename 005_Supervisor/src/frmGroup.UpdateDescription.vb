@@ -383,6 +383,20 @@ Partial Public Class frmGroup
 
             Case 232
                 If a > 252 Then Exit Select
+                ' Points 1 and 2 of line a + 3 go to slots 5 and 6.
+                For u = 1 To 2
+                    If clsCompiler.UserDefine(a + 3, u, 0) <> "" Then
+                        NewDFXX.Description(u + 4) = clsCompiler.UserDefine(a + 3, u, 0)
+                    End If
+                Next
+
+                ' Output point 1 of lines a and a + 1 goes to slots 13 and 14.
+                For u = 1 To 2
+                    If clsCompiler.UserDefine(a + u - 1, 1, 1) <> "" Then
+                        NewDFXX.Description(u + 12) = clsCompiler.UserDefine(a + u - 1, 1, 1)
+                    End If
+                Next
+
             Case 191 ' AV ROUTER 4
                 ' Lines a to a + 3 are read, so a must be 252 or lower.
                 If a > 252 Then Exit Select
