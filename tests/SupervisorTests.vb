@@ -300,6 +300,9 @@ Public Class SupervisorTests
     Assert.Equal("DRY", rht.Description(5))
     Assert.Equal("ICE", rht.Description(6))
     Assert.Equal("SETP", rht.Description(14))
+    ' Opening the map names the same slots.
+    grp.InitDescription(rht, 10, 232)
+    Assert.Equal("ICE", rht.Description(6))
     grp.IsModified = False
   End Sub
 

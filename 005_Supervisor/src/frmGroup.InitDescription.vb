@@ -537,8 +537,8 @@ Partial Public Class frmGroup
 					If LorvoNia.clsCompiler.UserDefine(a + 3, 1, 0) <> "" Then
 						NewDFXX.Description(5) = LorvoNia.clsCompiler.UserDefine(a + 3, 1, 0)
 					End If
-					If LorvoNia.clsCompiler.UserDefine(a + 3, 1, 0) <> "" Then
-						NewDFXX.Description(6) = LorvoNia.clsCompiler.UserDefine(a + 3, 1, 0)
+					If LorvoNia.clsCompiler.UserDefine(a + 3, 2, 0) <> "" Then
+						NewDFXX.Description(6) = LorvoNia.clsCompiler.UserDefine(a + 3, 2, 0)
 					End If
 					' Slots 13 and 14 take output point 1 of addresses a and a+1. Defaults go
 					' first so a user name can replace them.
