@@ -7,6 +7,7 @@ Partial Public Class DaliConfigForm
     ''' </summary>
     Private Sub btnSend_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSend0.Click, btnSend1.Click, btnSend2.Click, btnSend4.Click, btnSend5.Click, btnSend7.Click, btnSend6.Click
         Dim DupAdd As Integer = 0
+        Dim WaitStart As Integer
         ' If the port is still closed after the driver dialog, the handler exits without taking
         ' the lock.
         If DXPDriver.clsDriver.PortOpen = False Then
@@ -46,21 +47,26 @@ Partial Public Class DaliConfigForm
                     SetDFOUT(16, ModuleAddress, CMD_SETADD, 0)
                     WaitFor(250)
                     ' IMemory(32) is set to BROADCAST so the loop can detect when the monitor tick
-                    ' stores a different value. The loop has no count or time limit. It ends only
-                    ' when that happens, polling every 250 ms.
+                    ' stores a different value, polling every 250 ms. DALI ballasts leave the
+                    ' addressing state 15 minutes after it starts, so a monitor still at BROADCAST
+                    ' after that ends the wait at Error3.
                     IMemory(32) = BROADCAST
+                    WaitStart = TickCount()
                     Do
                         WaitFor(250)
                         tmrMonitor_Tick(sender, e)
-                    Loop While IMemory(32) = BROADCAST
+                    Loop While IMemory(32) = BROADCAST And TickCount() - WaitStart < 900000
+                    If IMemory(32) = BROADCAST Then GoTo Error3
                 ElseIf optAddress1.Checked Then
                     SetDFOUT(16, ModuleAddress, CMD_SETADD, BROADCAST)
                     WaitFor(250)
                     IMemory(32) = BROADCAST
+                    WaitStart = TickCount()
                     Do
                         WaitFor(250)
                         tmrMonitor_Tick(sender, e)
-                    Loop While IMemory(32) = BROADCAST
+                    Loop While IMemory(32) = BROADCAST And TickCount() - WaitStart < 900000
+                    If IMemory(32) = BROADCAST Then GoTo Error3
                 ElseIf optAddress2.Checked Then
                     SetDFOUT(16, ModuleAddress, CMD_RESETADD, BROADCAST)
                 ElseIf optAddress3.Checked Then

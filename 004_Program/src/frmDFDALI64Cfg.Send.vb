@@ -13,6 +13,7 @@ Partial Public Class frmDFDALI64Cfg
 
         Dim Response As Integer
         Dim Ballast As Integer
+        Dim WaitStart As Integer
         Response = MsgBox(LMsg(85), MsgBoxStyle.SystemModal + MsgBoxStyle.Question + MsgBoxStyle.YesNo, Me.Text)
         If Response <> vbYes Then Exit Sub
         lblStatus.Text = ""
@@ -47,21 +48,26 @@ Partial Public Class frmDFDALI64Cfg
                     WaitFor(250)
                     IMemory(17) = BROADCAST
                     ' IMemory(17) was preset to BROADCAST, so this waits until a monitor tick
-                    ' stores another value. The loop has no other way out and blocks the UI thread
-                    ' while it waits.
+                    ' stores another value. DALI ballasts leave the addressing state 15 minutes
+                    ' after it starts, so a monitor still at BROADCAST after that ends the wait at
+                    ' Ko5. Each wait below does the same.
+                    WaitStart = TickCount()
                     Do
                         WaitFor(250)
                         Call tmrMonitor_Tick(sender, e)
-                    Loop While IMemory(17) = BROADCAST
+                    Loop While IMemory(17) = BROADCAST And TickCount() - WaitStart < 900000
+                    If IMemory(17) = BROADCAST Then GoTo Ko5
                 ElseIf optAddress1.Checked = True Then
                     ' Case 1 : SET ADD BROADCAST, BROADCAST
                     Call SetDFOUT(16, ModuleAddress, CMD_SETADD, BROADCAST)
                     WaitFor(250)
                     IMemory(17) = BROADCAST
+                    WaitStart = TickCount()
                     Do
                         WaitFor(250)
                         Call tmrMonitor_Tick(sender, e)
-                    Loop While IMemory(17) = BROADCAST
+                    Loop While IMemory(17) = BROADCAST And TickCount() - WaitStart < 900000
+                    If IMemory(17) = BROADCAST Then GoTo Ko5
                 ElseIf optAddress2.Checked = True Then
                     ' Case 2 : RESET ADD, BROADCAST
                     Call SetDFOUT(16, ModuleAddress, CMD_RESETADD, BROADCAST)
@@ -358,10 +364,12 @@ Partial Public Class frmDFDALI64Cfg
 
                         WaitFor(250)
                         IMemory(17) = BROADCAST
+                        WaitStart = TickCount()
                         Do
                             WaitFor(250)
                             Call tmrMonitor_Tick(sender, e)
-                        Loop While IMemory(17) = BROADCAST
+                        Loop While IMemory(17) = BROADCAST And TickCount() - WaitStart < 900000
+                        If IMemory(17) = BROADCAST Then GoTo Ko5
 
                     Case 1 ' STORE DTR TO OLDADD 
                         Console.WriteLine("F1: 0 --> {0}", NewAdd(Ballast))
@@ -371,10 +379,12 @@ Partial Public Class frmDFDALI64Cfg
 
                         WaitFor(250)
                         IMemory(17) = BROADCAST
+                        WaitStart = TickCount()
                         Do
                             WaitFor(250)
                             Call tmrMonitor_Tick(sender, e)
-                        Loop While IMemory(17) = BROADCAST
+                        Loop While IMemory(17) = BROADCAST And TickCount() - WaitStart < 900000
+                        If IMemory(17) = BROADCAST Then GoTo Ko5
 
                         OldAdd(Ballast) = NewAdd(Ballast)
                         Console.Write("       ")
@@ -417,10 +427,12 @@ Partial Public Class frmDFDALI64Cfg
 
                         WaitFor(250)
                         IMemory(17) = BROADCAST
+                        WaitStart = TickCount()
                         Do
                             WaitFor(250)
                             Call tmrMonitor_Tick(sender, e)
-                        Loop While IMemory(17) = BROADCAST
+                        Loop While IMemory(17) = BROADCAST And TickCount() - WaitStart < 900000
+                        If IMemory(17) = BROADCAST Then GoTo Ko5
                         OldAdd(Ballast) = NewAdd(Ballast)
                         Console.Write("       ")
                         For i = 0 To OutMapNo
@@ -720,6 +732,13 @@ Ko0:
         Call SetDFOUT(16, ModuleAddress, 0, CMD_POLLON)
         WaitFor(250)
         MsgBox(LMsg(117), MsgBoxStyle.SystemModal + MsgBoxStyle.Critical, Me.Text)
+        GoTo Ko2
+
+' No ballast answered an address command: polling was turned off, so it is turned back on.
+Ko5:
+        Call SetDFOUT(16, ModuleAddress, 0, CMD_POLLON)
+        WaitFor(250)
+        MsgBox(LMsg(86), MsgBoxStyle.SystemModal + MsgBoxStyle.Critical, Me.Text)
         GoTo Ko2
 
 ' The message shows the duplicated new address held in Ballast.
