@@ -290,6 +290,15 @@ Public Class ProgramConfigTests
             Assert.Equal("Missing point", Status(f))
             iv(0, 0).Value = ""
             tabs.SelectedIndex = shown
+            ' A blank address reads no module; the lock goes back to its owner, or is released by a poll.
+            Ctl(f, "txtAdd").Text = ""
+            DXPDriver.clsDriver.Locked = New IntPtr(1)
+            Click(f, "btnID")
+            Assert.Equal(New IntPtr(1), DXPDriver.clsDriver.Locked)
+            Assert.Equal("No answer from module 0", Status(f))
+            Handler(f, "tmrPoll_Tick", f, EventArgs.Empty)
+            Assert.Equal(IntPtr.Zero, DXPDriver.clsDriver.Locked)
+            Ctl(f, "txtAdd").Text = "93"
         Finally
             EditorEvents(False)
         End Try

@@ -719,7 +719,7 @@ Partial Public Class frmDFDALI64Cfg
 
         ' The address is taken from the box text at every poll, so it uses whatever the box holds
         ' at that moment.
-        ModuleAddress = txtAdd.Text
+        ModuleAddress = Val(txtAdd.Text)
 
         ' *********************  Use LampFault status bit to reduce poll time ***********************
         ' reads status - LampFault

@@ -24,7 +24,7 @@ Partial Public Class frmDFDALI64Cfg
         ' to Ko4.
         clsDriver.Locked = Me.Handle
         MaxRetry = clsDriver.SetRetry() ' set default value of MAXRETRY
-        ModuleAddress = txtAdd.Text
+        ModuleAddress = Val(txtAdd.Text)
         ' Jumps past Ko2 because the cursor has not been changed yet, but the lock is still
         ' released.
         If Not ReadID(ModuleAddress, 111, 179, lblStatus) Then GoTo Ko4

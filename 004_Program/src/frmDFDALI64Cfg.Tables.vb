@@ -474,7 +474,7 @@ Label1:
         MAddress = Locked
         Locked = Me.Handle
         MaxRetry = SetRetry()
-        ModuleAddress = CByte(txtAdd.Text)
+        ModuleAddress = Val(txtAdd.Text)
         If ReadID(ModuleAddress, &H6F, &HB3, lblStatus) Then
             ' The high nibble of RxData(3) is the major version in decimal and the low nibble
             ' the minor in hex. For example, &H2A shows "2.A".
