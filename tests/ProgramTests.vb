@@ -376,7 +376,21 @@ Public Class ProgramTests
         clsProgram.frmDALI.Hide()
         clsProgram.ShowDFDALI64()
         RoundTripTo("", clsProgram.frmDALI64, "93", "chkAddress", "1", "0", "chkAddress1", "1", "0", "chkReg", "1", "0")
-        clsProgram.frmDALI64.Hide()
+        ' Load takes a file shorter than the one Save writes: what it holds, the other cells empty.
+        Dim file As String = TempFile(".dali")
+        IO.File.WriteAllBytes(file, New Byte() {1, 0, 1})
+        For Each f As Form In New Form() {clsProgram.frmDALI, clsProgram.frmDALI64}
+            f.Show()
+            Dim grid As DataGridView = CType(Ctl(f, "dgvGroup"), DataGridView)
+            Dim tabs As TabControl = CType(Ctl(f, "tpgGroups").Parent, TabControl)
+            tabs.SelectedTab = CType(Ctl(f, "tpgGroups"), TabPage)
+            grid(1, 0).Value = "X" : grid(5, 3).Value = "X"
+            ClickWithFile(f, "btnLoad", "dlgOpen", file)
+            Assert.Equal(New Object() {"X", "", "X", ""}, New Object() {grid(0, 0).Value, grid(1, 0).Value, grid(2, 0).Value, grid(5, 3).Value})
+            tabs.SelectedIndex = 0
+            f.Hide()
+        Next
+        IO.File.Delete(file)
     End Sub
 
     <Fact>

@@ -50,10 +50,11 @@ Partial Public Class DaliConfigForm
       If dlgOpen.FileName = "" Then Exit Sub
       Dim strm As New FileStream(dlgOpen.FileName, FileMode.Open)
       Dim rr As New BinaryReader(strm)
-      ' ReadBytes replaces LMem with an array as long as the file. A file shorter than 512 bytes
-      ' raises an index error in the loop below.
+      ' ReadBytes replaces LMem with an array as long as the file. A file shorter than the 512
+      ' bytes btnSave writes is padded with 0, so its missing cells are shown empty.
       LMem = rr.ReadBytes(strm.Length)
       rr.Close()
+      If LMem.Length < 512 Then ReDim Preserve LMem(511)
 
       ' Carica il tutto nella matrice di mapping
       For n = 0 To NROWSCMD

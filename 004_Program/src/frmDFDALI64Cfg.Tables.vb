@@ -500,11 +500,13 @@ Label1:
             ' ReadBytes replaces the array, so its declared size does not limit the file.
             val = BR.ReadBytes(CInt(FileRead.Length))
             BR.Close()
+            ' A file shorter than the 1024 bytes btnSave writes is padded with 0, so its missing
+            ' cells are shown empty.
+            If val.Length < STORE_DTR_SCENE * (NROWSCMD + 1) Then ReDim Preserve val(STORE_DTR_SCENE * (NROWSCMD + 1) - 1)
             For row = 0 To NROWSCMD
                 For col = 0 To 63
                     ' Each row takes STORE_DTR_SCENE bytes in the file and only its first 64
-                    ' are read. A shorter file raises an index error part way through, leaving
-                    ' earlier rows already changed.
+                    ' are read.
                     If val((row * STORE_DTR_SCENE) + col) = 0 Then
                         dgvGroup.Item(col, row).Value = ""
                     Else
