@@ -158,6 +158,30 @@ Public Class ProgramTests
         RoundTrip(clsProgram.frmAM2, "25", "optCH2PT100", "1", "0")
         clsProgram.ShowDFIGLASS()
         RoundTrip(clsProgram.frmIGLASS, "13", "optBuzzerOFF", "1", "0", "txtOffset", "-1.0", "")
+        ' A panel before version 3 whose poll word has the startup bit (2048) gets register 3 bit &H40.
+        ' The bus file holds only that panel; the driver dialog's OK loads it, and the sample bus after.
+        Dim bus As String = TempFile(".bus")
+        IO.File.WriteAllLines(bus, New String() {"13 IN &HD9 &H21", "13 OUT &HD9 &H21 &H0800"})
+        Dim reload As Action(Of String) = Sub(p)
+                                               Environment.SetEnvironmentVariable("DXPDRIVER_BUS", p)
+                                               Dim t As New Timer With {.Interval = 100}
+                                               AddHandler t.Tick, Sub()
+                                                                      For Each d As Form In Application.OpenForms
+                                                                          If d.Text.StartsWith("DXPDriver") Then t.Stop() : CType(d.AcceptButton, Button).PerformClick() : Return
+                                                                      Next
+                                                                  End Sub
+                                               t.Start()
+                                               DXPDriver.clsDriver.ShowDriver()
+                                               t.Dispose()
+                                           End Sub
+        reload(bus)
+        Click(clsProgram.frmIGLASS, "btnProgram")
+        Assert.Equal(DONE, Status(clsProgram.frmIGLASS))
+        DXPDriver.clsDriver.Transmit(&H60, 13, 3, 0)
+        DXPDriver.clsDriver.Process()
+        reload(Nothing)
+        IO.File.Delete(bus)
+        Assert.Equal(&H40, CInt(DXPDriver.clsDriver.RxData(3)))
         clsProgram.ShowDFIGLASSCT()
         RoundTrip(clsProgram.frmIGLASSCT, "16", "txtThreshold1", "25.0", "", "optBuzzerON", "1", "0")
         clsProgram.ShowDFRHT()

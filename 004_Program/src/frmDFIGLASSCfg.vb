@@ -260,7 +260,7 @@ EndSub:
         Else
             'configure module: polling time, startup mode and last mode
             TmpByte = ModData And &H3F
-            If (ModData And 4096) <> 0 Then TmpByte = TmpByte Or &H40
+            If (ModData And 2048) <> 0 Then TmpByte = TmpByte Or &H40
             If (ModData And 8192) <> 0 Then TmpByte = TmpByte Or &H80
             If (ProgramDFINEEPROM(ModAdd, 3, TmpByte, lblStatus) = False) Then GoTo EndSub
         End If
