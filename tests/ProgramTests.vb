@@ -182,6 +182,10 @@ Public Class ProgramTests
         reload(Nothing)
         IO.File.Delete(bus)
         Assert.Equal(&H40, CInt(DXPDriver.clsDriver.RxData(3)))
+        ' A blank address (the box left empty, then Alt+R) reads no module and releases the lock.
+        Ctl(clsProgram.frmIGLASS, "txtAdd").Text = ""
+        Click(clsProgram.frmIGLASS, "btnRead")
+        Assert.Equal(IntPtr.Zero, DXPDriver.clsDriver.Locked)
         clsProgram.ShowDFIGLASSCT()
         RoundTrip(clsProgram.frmIGLASSCT, "16", "txtThreshold1", "25.0", "", "optBuzzerON", "1", "0")
         clsProgram.ShowDFRHT()

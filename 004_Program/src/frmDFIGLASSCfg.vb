@@ -90,7 +90,7 @@ EndSub:
         clsDriver.WaitPendingRx()          'Connection of piuDFIN to external bus: if there is any response we must wait...
         clsDriver.Locked = Me.Handle
         MaxRetry = clsDriver.SetRetry()
-        ModAdd = CByte(txtAdd.Text)
+        ModAdd = CByte(Val(txtAdd.Text))
 
         If ReadID(ModAdd, &H6E, &H39, lblStatus) = True Then
             ' High nibble is the major version, low nibble the minor in hex: &H31 shows "3.1".
@@ -115,7 +115,7 @@ EndSub:
         clsDriver.WaitPendingRx()          'Connection of piuDFIN to external bus: if there is any response we must wait...
         clsDriver.Locked = Me.Handle
         MaxRetry = clsDriver.SetRetry()
-        ModAdd = CByte(txtAdd.Text)
+        ModAdd = CByte(Val(txtAdd.Text))
 
         If ReadID(ModAdd, &H6E, &H39, lblStatus) = False Then
             If ReadID(ModAdd, &H6E, &HD9, lblStatus) = False Then GoTo EndSub
@@ -197,7 +197,7 @@ EndSub:
         clsDriver.WaitPendingRx()          'Connection of piuDFIN to external bus: if there is any response we must wait...
         clsDriver.Locked = Me.Handle
         MaxRetry = clsDriver.SetRetry()
-        ModAdd = CByte(txtAdd.Text)
+        ModAdd = CByte(Val(txtAdd.Text))
 
         If ReadID(ModAdd, &H6E, &H39, lblStatus) = False Then
             If ReadID(ModAdd, &H6E, &HD9, lblStatus) = False Then GoTo EndSub
