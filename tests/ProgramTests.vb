@@ -201,6 +201,10 @@ Public Class ProgramTests
     Public Sub Motors_TP_8RIT_ReadChangeProgramReadBack()
         clsProgram.ShowDFTP()
         RoundTrip(clsProgram.frmTP, "78", "txtOpenM1", "12.5", "", "txtCloseM2", "20.0", "")
+        ' A blank address (the box left empty, then Alt+R) reads no module and releases the lock.
+        Ctl(clsProgram.frmTP, "txtAdd").Text = ""
+        Click(clsProgram.frmTP, "btnRead")
+        Assert.Equal(IntPtr.Zero, DXPDriver.clsDriver.Locked)
         clsProgram.ShowDF8RIT(10)
         RoundTrip(clsProgram.frmRIT, "75", "chkM3", "1", "0", "txtOpenM3", "15.0", "")
         clsProgram.frmTP.Hide()

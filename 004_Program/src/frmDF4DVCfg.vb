@@ -31,7 +31,7 @@ Public Class frmDF4DVCfg
         MaxRetry = DXPDriver.clsDriver.SetRetry
 
         ' The txtAdd LostFocus clamp keeps this within 1..255, so CByte does not overflow.
-        IDCode = CByte(txtAdd.Text)
+        IDCode = CByte(Val(txtAdd.Text))
         ' The second ID request is sent only if the first fails. The version comes from whichever
         ' reply succeeded.
         If ReadID(IDCode, &H6F, &HE3, lblStatus) Then
@@ -84,7 +84,7 @@ Public Class frmDF4DVCfg
         DXPDriver.clsDriver.Locked = Me.Handle
         MaxRetry = DXPDriver.clsDriver.SetRetry
         'Read ID/version
-        IDCode = CByte(txtAdd.Text)
+        IDCode = CByte(Val(txtAdd.Text))
         If Not ReadID(IDCode, &H6F, &HE3, lblStatus) Then
             If Not ReadID(IDCode, &H6F, &HD3, lblStatus) Then
                 ' If no ID reply comes, nothing is read from EEPROM.
@@ -164,7 +164,7 @@ EndRD:
         MaxRetry = DXPDriver.clsDriver.SetRetry
         ' Every field is converted with CByte, so each must hold digits in 0..255 when Program is
         ' pressed.
-        IDCode = CByte(txtAdd.Text)
+        IDCode = CByte(Val(txtAdd.Text))
 
         ' The module must answer an ID request before anything is written.
         If Not ReadID(CByte(IDCode + I), &H6F, &HE3, lblStatus) Then

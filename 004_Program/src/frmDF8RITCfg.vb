@@ -29,7 +29,7 @@ Public Class frmDF8RITCfg
         clsDriver.Locked = Me.Handle
         MaxRetry = clsDriver.SetRetry
 
-        Dim Add As Byte = txtAdd.Text
+        Dim Add As Byte = Val(txtAdd.Text)
         ' Both targets use 111; only the expected identity passed to ReadID differs.
         If TargetId = 74 Then
             If Not ReadID(Add, 111, 74, lblStatus) Then GoTo L0
@@ -84,7 +84,7 @@ L0:
         txtTimeoutM4.Text = ""
         txtStepM4.Text = ""
 
-        Add = txtAdd.Text
+        Add = Val(txtAdd.Text)
         If TargetId = 74 Then
             If Not ReadID(Add, 111, 74, lblStatus) Then GoTo L0
         Else
@@ -212,7 +212,7 @@ L0:
         MaxRetry = clsDriver.SetRetry
 
         lblStatus.Text = ""
-        Add = txtAdd.Text
+        Add = Val(txtAdd.Text)
         If TargetId = 74 Then
             If Not ReadID(Add, 111, 74, lblStatus) Then GoTo L0
         Else

@@ -19,7 +19,7 @@ Public Class frmDFAICfg
         clsDriver.Locked = Me.Handle
 
         MaxRetry = clsDriver.SetRetry
-        Add = CByte(txtAdd.Text)
+        Add = CByte(Val(txtAdd.Text))
 
         If ReadID(Add, &H6E, &H88, lblStatus) Then
             ' The high nibble of RxData(3) is shown as major and the low nibble in hex as minor,
@@ -39,7 +39,7 @@ Public Class frmDFAICfg
         clsDriver.Locked = Me.Handle
 
         MaxRetry = clsDriver.SetRetry
-        Add = CByte(txtAdd.Text)
+        Add = CByte(Val(txtAdd.Text))
 
         If ReadID(Add, &H6E, &H88, lblStatus) Then
             ' Location 1 is the same one btnProgram writes.
@@ -70,7 +70,7 @@ Clean:
         clsDriver.Locked = Me.Handle
 
         MaxRetry = clsDriver.SetRetry
-        Add = CByte(txtAdd.Text)
+        Add = CByte(Val(txtAdd.Text))
         If ReadID(Add, &H6E, &H88, lblStatus) = False Then GoTo Clean
 
         ' This uses the same bit layout btnRead decodes, so both inputs at 0÷5V give Cfg = 3.

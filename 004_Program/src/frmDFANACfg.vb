@@ -418,7 +418,7 @@ Public Class frmDFANACfg
         clsDriver.Locked = Me.Handle
         MaxRetry = clsDriver.SetRetry()
 
-        If ReadID(CType(txtAdd.Text, Byte), &H6E, &H79, lblStatus) Then
+        If ReadID(CType(Val(txtAdd.Text), Byte), &H6E, &H79, lblStatus) Then
             ' The high nibble is shown in decimal and the low one in hex, so 0x23 gives "2.3" and
             ' 0x1A gives "1.A".
             lblStatus.Text = "DFANA" & " - Ver.: " & Format(clsDriver.RxData(3) \ 16) & "." & Hex(clsDriver.RxData(3) Mod 16)
@@ -444,7 +444,7 @@ Public Class frmDFANACfg
         clsDriver.Locked = Me.Handle
         MaxRetry = clsDriver.SetRetry()
 
-        Dim nMod As Byte = CType(txtAdd.Text, Byte)
+        Dim nMod As Byte = CType(Val(txtAdd.Text), Byte)
         If ReadID(nMod, &H6F, &H89, lblStatus) Then
             Cursor.Current = Cursors.WaitCursor
             SetDFOUT(16, nMod, 0, 17)
@@ -469,7 +469,7 @@ Public Class frmDFANACfg
         ' out.
         WaitFor(900)
 
-        Dim nMod As Byte = CType(txtAdd.Text, Byte)
+        Dim nMod As Byte = CType(Val(txtAdd.Text), Byte)
         If ReadID(nMod, &H6F, &H89, lblStatus) Then
             SetDFOUT(16, nMod, 0, 16)
         End If
@@ -492,7 +492,7 @@ Public Class frmDFANACfg
         clsDriver.Locked = Me.Handle
         MaxRetry = clsDriver.SetRetry()
 
-        Dim nMod As Byte = CType(txtAdd.Text, Byte)
+        Dim nMod As Byte = CType(Val(txtAdd.Text), Byte)
         If ReadID(nMod, &H6F, &H89, lblStatus) Then
             Cursor.Current = Cursors.WaitCursor
             SetDFOUT(16, nMod, 0, 34)
@@ -515,7 +515,7 @@ Public Class frmDFANACfg
 
         WaitFor(900)
 
-        Dim nMod As Byte = CType(txtAdd.Text, Byte)
+        Dim nMod As Byte = CType(Val(txtAdd.Text), Byte)
         If ReadID(nMod, &H6F, &H89, lblStatus) Then
             SetDFOUT(16, nMod, 0, 32)
         End If
@@ -537,7 +537,7 @@ Public Class frmDFANACfg
         clsDriver.Locked = Me.Handle
         MaxRetry = clsDriver.SetRetry()
 
-        Dim nMod As Byte = CType(txtAdd.Text, Byte)
+        Dim nMod As Byte = CType(Val(txtAdd.Text), Byte)
 
         ' Checks the module's identity before any byte is written.
         If Not ReadID(nMod, &H6E, &H79, lblStatus) Then GoTo Unlock
@@ -582,7 +582,7 @@ Unlock:
         clsDriver.Locked = Me.Handle
         MaxRetry = clsDriver.SetRetry()
 
-        Dim nMod As Byte = CType(txtAdd.Text, Byte)
+        Dim nMod As Byte = CType(Val(txtAdd.Text), Byte)
 
         If Not ReadID(nMod, &H6E, &H79, lblStatus) Then GoTo Unlock
 
@@ -742,7 +742,7 @@ Unlock:
 
     Private Sub txtAdd_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtAdd.LostFocus
         ' Empty text gives Val = 0 and becomes "1". The upper limit keeps the highest caption at
-        ' 235 + 16 + 3 = 254. The handlers' CType(txtAdd.Text, Byte) relies on this clamp.
+        ' 235 + 16 + 3 = 254. The handlers' CType(Val(txtAdd.Text), Byte) relies on this clamp.
         If Val(txtAdd.Text) < 1 Then txtAdd.Text = "1"
         If Val(txtAdd.Text) > 235 Then txtAdd.Text = "235"
         ModuleAddress = CType(Val(txtAdd.Text), Byte)

@@ -511,7 +511,7 @@ Public Class frmDFANAMCfg
 
         MaxRetry = clsDriver.SetRetry()
 
-        If ReadID(CByte(txtAdd.Text), DFANAMTYPE, DFANAMVER, lblStatus) = True Then
+        If ReadID(CByte(Val(txtAdd.Text)), DFANAMTYPE, DFANAMVER, lblStatus) = True Then
             ' The high nibble is printed in decimal and the low nibble in hex, so &H2A shows
             ' "2.A".
             lblStatus.Text = "DFANA-M - " & LMsg(LMsgNum.LMSG_VER) & ": " & Format(clsDriver.RxData(3) \ 16, "") & "." & Hex(clsDriver.RxData(3) Mod 16)
@@ -733,8 +733,8 @@ Public Class frmDFANAMCfg
 
         MaxRetry = clsDriver.SetRetry()
 
-        ' CByte throws on empty or non-numeric text; txtAdd_LostFocus clamps the box to 1..255.
-        Address = CByte(txtAdd.Text)
+        ' Val reads empty or non-numeric text as 0; txtAdd_LostFocus clamps the box to 1..255.
+        Address = CByte(Val(txtAdd.Text))
 
         ' Download
         If ReadID(Address, 110, 229, lblStatus) = False Then
@@ -793,7 +793,7 @@ exitout:
 
         MaxRetry = clsDriver.SetRetry()
 
-        Address = CByte(txtAdd.Text)
+        Address = CByte(Val(txtAdd.Text))
 
         ' Download
         If ReadID(Address, DFANAMTYPE, DFANAMVER, lblStatus) = False Then
@@ -839,7 +839,7 @@ exitout:
 
         MaxRetry = clsDriver.SetRetry()
 
-        Address = CByte(txtAdd.Text)
+        Address = CByte(Val(txtAdd.Text))
 
         ' Download
         If ReadID(Address, 111, 229, lblStatus) = False Then
@@ -876,7 +876,7 @@ exitout:
         ' repeats the port and ID checks; if they fail, the clear is not sent.
         WaitFor(900)
 
-        Address = CByte(txtAdd.Text)
+        Address = CByte(Val(txtAdd.Text))
 
         ' Download
         If ReadID(Address, 111, 229, lblStatus) = False Then
@@ -907,7 +907,7 @@ exitout:
 
         MaxRetry = clsDriver.SetRetry()
 
-        Address = CByte(txtAdd.Text)
+        Address = CByte(Val(txtAdd.Text))
 
         ' Download
         If ReadID(Address, 111, 229, lblStatus) = False Then
@@ -938,7 +938,7 @@ exitout:
         MaxRetry = clsDriver.SetRetry()
         WaitFor(900)
 
-        Address = CByte(txtAdd.Text)
+        Address = CByte(Val(txtAdd.Text))
 
         ' Download
         If ReadID(Address, 111, 229, lblStatus) = False Then

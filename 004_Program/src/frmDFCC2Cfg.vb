@@ -231,7 +231,7 @@ Done:
         clsDriver.Locked = Me.Handle
         MaxRetry = clsDriver.SetRetry()
 
-        If ReadID(Me.txtAdd.Text, CByte(110), CByte(185), Me.lblStatus) Then
+        If ReadID(Val(Me.txtAdd.Text), CByte(110), CByte(185), Me.lblStatus) Then
             ' High nibble is shown in decimal and low nibble in hex: a reply byte of &H1A shows
             ' "1.A".
             Me.lblStatus.Text = "DFCC2 - Ver.: " & Format(clsDriver.get_RxData(3) \ 16) & "." & Hex(clsDriver.get_RxData(3) Mod 16)

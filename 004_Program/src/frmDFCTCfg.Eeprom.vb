@@ -275,7 +275,7 @@ SetError:
 
         MaxRetry = clsDriver.SetRetry                          'setup request
 
-        add = txtAdd.Text
+        add = Val(txtAdd.Text)
 
         If TargetId = 159 Then
             If ReadID(add, 110, 159, lblStatus) Then
@@ -326,7 +326,7 @@ SetError:
 
         MaxRetry = clsDriver.SetRetry                          'setup request
 
-        add = txtAdd.Text
+        add = Val(txtAdd.Text)
 
         If TargetId = 159 Then
             If Not ReadID(add, 110, 159, lblStatus) Then GoTo REnd
@@ -391,7 +391,7 @@ REnd:
 
         MaxRetry = clsDriver.SetRetry                          'setup request
 
-        add = txtAdd.Text
+        add = Val(txtAdd.Text)
 
         ' The buffer is rebuilt from the form first, so invalid input mappings stop the handler
         ' before anything is written to the unit.

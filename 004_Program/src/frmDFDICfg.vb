@@ -27,7 +27,7 @@ Public Class frmDFDICfg
 
     MaxRetry = clsDriver.SetRetry()
 
-    ModAdd = txtAdd.Text
+    ModAdd = Val(txtAdd.Text)
 
     If ReadID(ModAdd, &H6F, &H43, lblStatus) Then
       ' Version byte: high nibble is the major number in decimal, low nibble the minor in hex,
@@ -65,7 +65,7 @@ Public Class frmDFDICfg
 
     MaxRetry = clsDriver.SetRetry()
 
-    ModAdd = txtAdd.Text
+    ModAdd = Val(txtAdd.Text)
 
     ' First ID to answer wins, tried as DFDI2, DFDI2B, then DFDI. The same order is used in
     ' btnID_Click and btnProgram_Click.
@@ -163,7 +163,7 @@ ReadEnd:
 
     MaxRetry = clsDriver.SetRetry()
 
-    ModAdd = txtAdd.Text
+    ModAdd = Val(txtAdd.Text)
 
     ' Runs at least once. Without Multi it stops after the first module.
     Do

@@ -15,7 +15,7 @@ Public Class frmDFDIMCfg
         clsDriver.WaitPendingRx()
         clsDriver.Locked = Me.Handle 'Lock Driver
         MaxRetry = clsDriver.SetRetry()
-        RxID = txtAdd.Text
+        RxID = Val(txtAdd.Text)
         If ReadID(RxID, 111, 99, lblStatus) Then
             ' The high nibble is shown as a decimal major number and the low nibble as a hex
             ' digit, so a byte of &H1A reads "1.A".
@@ -40,7 +40,7 @@ Public Class frmDFDIMCfg
         clsDriver.WaitPendingRx() 'Wait for all pending receptions
         clsDriver.Locked = Me.Handle 'Lock Driver
         MaxRetry = clsDriver.SetRetry() 'Take the retry number
-        RxID = txtAdd.Text
+        RxID = Val(txtAdd.Text)
         If Not ReadID(RxID, 111, 99, lblStatus) Then GoTo Out
         IDCode = 99
         ' The EEPROM locations are 11 ramp, 7 minimum, 13 maximum, 3 one-touch, 4 options and 8
@@ -120,7 +120,7 @@ Out:    clsDriver.Locked = Owner 'Reset Driver
         If txtRamp.Text = "" Or txtMin.Text = "" Or txtMax.Text = "" Or txtOneTouch.Text = "" Then Exit Sub
         B = 0 : clsDriver.WaitPendingRx() 'Wait for all pending receptions
         clsDriver.Locked = Me.Handle : MaxRetry = clsDriver.SetRetry()    'Take the retry number
-        RxID = txtAdd.Text
+        RxID = Val(txtAdd.Text)
         Do
             ' The loop stops before the address passes 255, the highest value a Byte address can
             ' hold.

@@ -30,7 +30,7 @@ Public Class frmDFDMCfg
         MaxRetry = DXPDriver.clsDriver.SetRetry
         ' The conversion relies on the digit-only key filter and the 1..255 clamp applied to
         ' txtAdd.
-        Dim Add As Byte = CType(txtAdd.Text, Byte)
+        Dim Add As Byte = CType(Val(txtAdd.Text), Byte)
         If ReadID(Add, 111, 19, Me.lblStatus) Then
             ' The version byte holds the major number in its high nibble and the minor number, in
             ' hex, in its low nibble. For example, 0x2A shows as "2.A".
@@ -67,7 +67,7 @@ Public Class frmDFDMCfg
         DXPDriver.clsDriver.Locked = Me.Handle
 
         MaxRetry = DXPDriver.clsDriver.SetRetry
-        Dim Add As Byte = CType(txtAdd.Text, Byte)
+        Dim Add As Byte = CType(Val(txtAdd.Text), Byte)
         If ReadID(Add, 111, 19, Me.lblStatus) = False Then
             If ReadID(Add, 111, 35, Me.lblStatus) = False Then
                 If ReadID(Add, 111, 243, Me.lblStatus) = False Then
@@ -167,7 +167,7 @@ Done:
         DXPDriver.clsDriver.Locked = Me.Handle
 
         MaxRetry = DXPDriver.clsDriver.SetRetry
-        Dim Add As Byte = CType(txtAdd.Text, Byte)
+        Dim Add As Byte = CType(Val(txtAdd.Text), Byte)
 
         Do
             ' Add is a Byte but Index is an Integer, so the sum is computed as an Integer.

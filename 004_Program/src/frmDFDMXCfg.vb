@@ -39,7 +39,7 @@ Public Class frmDFDMXCfg
     ''' <summary>Builds the module image from the address box, DMXBuffer and DMXMask.</summary>
     Private Sub UpdateEEPROM()
         Dim i As Integer
-        DFDMXEEPROM(0) = CByte(txtAdd.Text)
+        DFDMXEEPROM(0) = CByte(Val(txtAdd.Text))
         DFDMXEEPROM(14) = DFDMXID
         For i = 0 To 63
             DFDMXEEPROM(ADDLEVEL + i) = DMXBuffer(i)
@@ -58,7 +58,7 @@ Public Class frmDFDMXCfg
         clsDriver.WaitPendingRx()
         clsDriver.Locked = Me.Handle
         MaxRetry = clsDriver.SetRetry()
-        If ReadID(CByte(txtAdd.Text), &H6F, DFDMXID, lblStatus) Then lblStatus.Text = LMsg(LMsgNum.LMSG_DFDMX) & " - Ver.: " & Format(clsDriver.RxData(3) \ 16) & "." & Hex(clsDriver.RxData(3) Mod 16)
+        If ReadID(CByte(Val(txtAdd.Text)), &H6F, DFDMXID, lblStatus) Then lblStatus.Text = LMsg(LMsgNum.LMSG_DFDMX) & " - Ver.: " & Format(clsDriver.RxData(3) \ 16) & "." & Hex(clsDriver.RxData(3) Mod 16)
         clsDriver.Locked = Nothing
     End Sub
 
@@ -75,7 +75,7 @@ Public Class frmDFDMXCfg
         clsDriver.Locked = Me.Handle
         MaxRetry = clsDriver.SetRetry()
 
-        a = CByte(txtAdd.Text)
+        a = CByte(Val(txtAdd.Text))
         If Not ReadID(a, &H6F, DFDMXID, lblStatus) Then GoTo L01
         ' A failed read leaves the form as it was.
         For i = 0 To ADDMASK + 7
@@ -103,7 +103,7 @@ L01:
         clsDriver.Locked = Me.Handle
         MaxRetry = clsDriver.SetRetry()
 
-        a = CByte(txtAdd.Text)
+        a = CByte(Val(txtAdd.Text))
         If Not ReadID(a, &H6F, DFDMXID, lblStatus) Then GoTo L01
         UpdateEEPROM()
         ' The memory is disabled while the levels and the mask are written, then enabled with

@@ -27,7 +27,7 @@ Public Class frmDFIGLASSCTCfg
         MaxRetry = clsDriver.SetRetry
 
         With Me
-            Dim Add As Byte = CByte(.txtAdd.Text)
+            Dim Add As Byte = CByte(Val(.txtAdd.Text))
             If ReadID(Add, 110, 106, .lblStatus) = False Then
                 GoTo Timeout
             End If
@@ -63,7 +63,7 @@ Timeout:
         MaxRetry = clsDriver.SetRetry
 
         With Me
-            Dim Add As Byte = CByte(.txtAdd.Text)
+            Dim Add As Byte = CByte(Val(.txtAdd.Text))
             If ReadID(Add, 110, 106, .lblStatus) Then
                 ' The high nibble is shown in decimal and the low nibble in hex, so &H1A reads
                 ' "1.A".
@@ -89,7 +89,7 @@ Timeout:
 
         With Me
             Dim i As Integer
-            Dim Add As Byte = CByte(.txtAdd.Text)
+            Dim Add As Byte = CByte(Val(.txtAdd.Text))
 
             ' The boxes are cleared first, so a read that stops partway leaves them empty instead
             ' of showing another module's values.
@@ -246,7 +246,7 @@ Timeout:
 
         With Me
             Dim i As Integer
-            Dim Add As Byte = CByte(.txtAdd.Text)
+            Dim Add As Byte = CByte(Val(.txtAdd.Text))
             Dim d As Byte
             If ReadID(Add, 110, 106, .lblStatus) = False Then
                 GoTo Timeout

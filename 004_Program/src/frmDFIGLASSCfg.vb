@@ -31,7 +31,7 @@ Public Class frmDFIGLASSCfg
         clsDriver.WaitPendingRx()          'Connection of piuDFIN to external bus: if there is any response we must wait...
         clsDriver.Locked = Me.Handle
         MaxRetry = clsDriver.SetRetry()
-        ModAdd = CByte(txtAdd.Text)
+        ModAdd = CByte(Val(txtAdd.Text))
 
         If ReadID(ModAdd, &H6E, &H39, lblStatus) = False _
         Then

@@ -88,7 +88,7 @@ Public Class frmDFIRCfg
 
         MaxRetry = SetRetry()
 
-        m_Add = CByte(txtAdd.Text)
+        m_Add = CByte(Val(txtAdd.Text))
 
         If ReadID(m_Add, &H6E, &H15, lblStatus) Then
             ' Each step runs only if the previous one succeeded, so the module is reset only after

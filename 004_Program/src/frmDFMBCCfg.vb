@@ -290,7 +290,7 @@ LAddressError:
         clsDriver.WaitPendingRx()
         clsDriver.Locked = Me.Handle
         MaxRetry = clsDriver.SetRetry()
-        ModuleAddress = CType(txtAdd.Text, Byte)
+        ModuleAddress = CType(Val(txtAdd.Text), Byte)
         If ReadID(ModuleAddress, 111, 138, lblStatus) Then
             ' The high nibble is shown in decimal and the low nibble in hex. Example: &H1A shows
             ' "1.A".
@@ -310,7 +310,7 @@ LAddressError:
         clsDriver.Locked = Me.Handle
         MaxRetry = clsDriver.SetRetry()
 
-        addr = CType(txtAdd.Text, Byte)
+        addr = CType(Val(txtAdd.Text), Byte)
         If Not ReadID(addr, 110, 138, lblStatus) Then GoTo LError
         ' Bytes are read one at a time up to &H8F, the end of unit 4's map. A failure leaves the
         ' array partly updated and the form is not refreshed.
@@ -344,7 +344,7 @@ LError:
         clsDriver.Locked = Me.Handle
         MaxRetry = clsDriver.SetRetry()
 
-        addr = CType(txtAdd.Text, Byte)
+        addr = CType(Val(txtAdd.Text), Byte)
         ' The form is validated before any bus traffic, so an invalid grid sends nothing.
         If Not UpdateEeprom() Then GoTo LError
         If Not ReadID(addr, 110, 138, lblStatus) Then GoTo LError

@@ -26,7 +26,7 @@ Public Class frmDFMETEOCfg
 
         MaxRetry = SetRetry()
 
-        Add = txtAdd.Text
+        Add = Val(txtAdd.Text)
 
         If ReadID(Add, 110, 191, lblStatus) Then
             ' The high nibble is the major version and the low nibble is the minor version in hex.
@@ -73,7 +73,7 @@ Public Class frmDFMETEOCfg
         chkWindSpeed.Checked = False
         chkOutput.Checked = False
 
-        Add = txtAdd.Text
+        Add = Val(txtAdd.Text)
 
         If Not ReadID(Add, 110, 191, lblStatus) Then
             GoTo ErrHandler
@@ -185,7 +185,7 @@ ExitSub:
         wr(10) = (CPoint(txtWindSpeedSet.Text) * 10 And &HFF00) \ 256
         wr(11) = CPoint(txtWindSpeedSet.Text) * 10 And &HFF&
 
-        Add = txtAdd.Text
+        Add = Val(txtAdd.Text)
 
         If Not ReadID(Add, 110, 191, lblStatus) Then
             GoTo ErrHandler

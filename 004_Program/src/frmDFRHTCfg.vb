@@ -15,7 +15,7 @@ Public Class frmDFRHTCfg
         DXPDriver.clsDriver.WaitPendingRx()
         DXPDriver.clsDriver.Locked = Me.Handle
         MaxRetry = DXPDriver.clsDriver.SetRetry()
-        address = txtAdd.Text
+        address = Val(txtAdd.Text)
         If modPublic.ReadID(address, 110, 232, lblStatus) Then
             ' The high nibble of the version byte is shown in decimal and the low nibble in hex.
             ' For example, &H12 shows as "1.2".
@@ -48,7 +48,7 @@ Public Class frmDFRHTCfg
         ' goes through Saida, which releases the lock.
         DXPDriver.clsDriver.Locked = Me.Handle
         MaxRetry = DXPDriver.clsDriver.SetRetry()
-        address = txtAdd.Text
+        address = Val(txtAdd.Text)
         If Not modPublic.ReadID(address, 110, 232, lblStatus) Then GoTo Saida
         ' Memory positions run from 1 to 9, so ee(0) is never used. Any failed read stops the loop
         ' and leaves the fields blank.
@@ -109,7 +109,7 @@ Saida:
         DXPDriver.clsDriver.WaitPendingRx()
         DXPDriver.clsDriver.Locked = Me.Handle
         MaxRetry = DXPDriver.clsDriver.SetRetry()
-        address = txtAdd.Text
+        address = Val(txtAdd.Text)
         If Not modPublic.ReadID(address, 110, 232, lblStatus) Then GoTo Saida
         ' The reset runs only after all nine bytes have been written. A failed write skips the
         ' reset.

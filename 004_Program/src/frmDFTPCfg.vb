@@ -23,7 +23,7 @@ Public Class frmDFTPCfg
         Locked = Me.Handle
         MaxRetry = SetRetry()
 
-        Address = CByte(txtAdd.Text)
+        Address = CByte(Val(txtAdd.Text))
 
         ' Tries the three module type codes in turn and stops at the first that answers. RxData(3)
         ' packs the version as high nibble and low nibble, e.g. 35 (&H23) shows as "2.3".
@@ -61,7 +61,7 @@ Public Class frmDFTPCfg
         txtCloseM2.Text = ""
         txtTimeoutM2.Text = ""
 
-        Address = CByte(txtAdd.Text)
+        Address = CByte(Val(txtAdd.Text))
         ' Nothing is read unless the address answers one of the three type codes. The timing boxes
         ' stay blank on failure.
         If Not ReadID(Address, 111, 36, lblStatus) Then
@@ -150,7 +150,7 @@ Endsub:
         MaxRetry = SetRetry()
         lblStatus.Text = ""
 
-        Address = CByte(txtAdd.Text)
+        Address = CByte(Val(txtAdd.Text))
         If Not ReadID(Address, 111, 36, lblStatus) Then
             If Not ReadID(Address, 111, 68, lblStatus) Then
                 If Not ReadID(Address, 111, 52, lblStatus) Then

@@ -353,7 +353,7 @@ VaLoRrAnGiNg:
         DXPDriver.clsDriver.WaitPendingRx()
         DXPDriver.clsDriver.Locked = MyBase.Handle
         MaxRetry = DXPDriver.clsDriver.SetRetry()
-        nAdd = CByte(txtAdd.Text)
+        nAdd = CByte(Val(txtAdd.Text))
         ' The version byte is shown as the high nibble in decimal, a dot, then the low nibble in
         ' hex, e.g. &H1A shows "1.A".
         If ReadID(nAdd, &H6E, &H59, lblStatus) Then lblStatus.Text = "DFTZ - Ver.: " & Format(DXPDriver.clsDriver.RxData(3) \ 16, "") & "." & Hex(DXPDriver.clsDriver.RxData(3) Mod 16)
@@ -376,7 +376,7 @@ VaLoRrAnGiNg:
         DXPDriver.clsDriver.WaitPendingRx()
         DXPDriver.clsDriver.Locked = MyBase.Handle
         MaxRetry = DXPDriver.clsDriver.SetRetry()
-        nAdd = CByte(txtAdd.Text)
+        nAdd = CByte(Val(txtAdd.Text))
         ' legge l'ID e la versione
         If Not ReadID(nAdd, &H6E, &H59, lblStatus) Then
             Call EnableButton(True)
@@ -414,7 +414,7 @@ RoUtInEeXiT:
         DXPDriver.clsDriver.WaitPendingRx()
         DXPDriver.clsDriver.Locked = MyBase.Handle
         MaxRetry = DXPDriver.clsDriver.SetRetry()
-        nAdd = CByte(txtAdd.Text)
+        nAdd = CByte(Val(txtAdd.Text))
 
         ' Runs before any transfer so the array matches the form. Invalid recall text aborts
         ' before anything is sent.

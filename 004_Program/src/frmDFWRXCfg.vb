@@ -342,7 +342,7 @@ Public Class frmDFWRXCfg
         MaxRetry = SetRetry()
 
         tmrPoll.Enabled = False
-        ModAdd = txtAdd.Text
+        ModAdd = Val(txtAdd.Text)
         If ReadID(ModAdd, 110, 161, lblStatus) Then
             ' High nibble is shown in decimal and low nibble in hex. Example: &H1A shows "1.A".
             lblStatus.Text = "DFWRX - Ver.: " & Format$(RxData(3) \ 16, "") & "." & Hex(RxData(3) Mod 16)
@@ -367,7 +367,7 @@ Public Class frmDFWRXCfg
         Locked = Me.Handle
         MaxRetry = SetRetry()
 
-        ModAdd = txtAdd.Text
+        ModAdd = Val(txtAdd.Text)
         If ReadID(ModAdd, 110, 161, lblStatus) = False Then GoTo Pend
 
         For index = 0 To 31
@@ -398,7 +398,7 @@ Pend:
         Locked = Me.Handle
         MaxRetry = SetRetry()
 
-        ModAdd = txtAdd.Text
+        ModAdd = Val(txtAdd.Text)
         If ReadID(ModAdd, 110, 161, lblStatus) = False Then GoTo Pend
 
         'EEPROM configuration:
@@ -443,7 +443,7 @@ Pend:
             WaitPendingRx()
             Locked = Me.Handle
             MaxRetry = SetRetry()
-            ModAdd = txtAdd.Text
+            ModAdd = Val(txtAdd.Text)
             If ReadID(ModAdd, 110, 161, lblStatus) = False Then GoTo Pend
 
             'EEPROM configuration:
@@ -481,7 +481,7 @@ Pend:
             WaitPendingRx()
             Locked = Me.Handle
             MaxRetry = SetRetry()
-            ModAdd = txtAdd.Text
+            ModAdd = Val(txtAdd.Text)
             If ReadID(ModAdd, 110, 161, lblStatus) = False Then GoTo Pend
 
             'EEPROM configuration:
@@ -538,7 +538,7 @@ Pend:
         MaxRetry = SetRetry()
         tmrPoll.Enabled = False
 
-        ModAdd = txtAdd.Text
+        ModAdd = Val(txtAdd.Text)
         If ReadID(ModAdd, 110, 161, lblStatus) = False Then GoTo Pend
         ' Only this one byte is written, and no reset follows, unlike Program.
         If ProgramDFINEEPROM(ModAdd, &HF, &HA5, lblStatus) = False Then GoTo Pend
@@ -560,7 +560,7 @@ Pend:
         MaxRetry = SetRetry()
         tmrPoll.Enabled = False
 
-        ModAdd = txtAdd.Text
+        ModAdd = Val(txtAdd.Text)
         If ReadID(ModAdd, 110, 161, lblStatus) = False Then GoTo Pend
         If ResetDFIN(ModAdd, lblStatus) = False Then GoTo Pend
 
@@ -740,7 +740,7 @@ Pend:
         If lblAcq.Text = "" Or tmrPoll.Interval = 3000 Then
             tmrPoll.Interval = 100
             'gets current module address:
-            ModAdd = txtAdd.Text
+            ModAdd = Val(txtAdd.Text)
             'address of master module is never polled:
             If ModAdd <> 0 Then
                 'saves total number of transmitters in memory:
@@ -773,7 +773,7 @@ Pend:
                     DFWRXAddress = 0
 
                     'reads the last acquired serials at bytes from 210 to 219:
-                    ModAdd = txtAdd.Text
+                    ModAdd = Val(txtAdd.Text)
                     For x = 210 To 219
                         ' Any failed byte leaves the serials grid unchanged for this sweep, though
                         ' earlier bytes in DFWRRAM are already overwritten.
