@@ -47,15 +47,14 @@ Partial Public Class DaliConfigForm
                     SetDFOUT(16, ModuleAddress, CMD_SETADD, 0)
                     WaitFor(250)
                     ' IMemory(32) is set to BROADCAST so the loop can detect when the monitor tick
-                    ' stores a different value, polling every 250 ms. DALI ballasts leave the
-                    ' addressing state 15 minutes after it starts, so a monitor still at BROADCAST
-                    ' after that ends the wait at Error3.
+                    ' stores a different value, polling every 250 ms. A monitor still at BROADCAST
+                    ' after ADDRESS_WAIT_MS ends the wait at Error3.
                     IMemory(32) = BROADCAST
                     WaitStart = TickCount()
                     Do
                         WaitFor(250)
                         tmrMonitor_Tick(sender, e)
-                    Loop While IMemory(32) = BROADCAST And TickCount() - WaitStart < 900000
+                    Loop While IMemory(32) = BROADCAST And TickCount() - WaitStart < ADDRESS_WAIT_MS
                     If IMemory(32) = BROADCAST Then GoTo Error3
                 ElseIf optAddress1.Checked Then
                     SetDFOUT(16, ModuleAddress, CMD_SETADD, BROADCAST)
@@ -65,7 +64,7 @@ Partial Public Class DaliConfigForm
                     Do
                         WaitFor(250)
                         tmrMonitor_Tick(sender, e)
-                    Loop While IMemory(32) = BROADCAST And TickCount() - WaitStart < 900000
+                    Loop While IMemory(32) = BROADCAST And TickCount() - WaitStart < ADDRESS_WAIT_MS
                     If IMemory(32) = BROADCAST Then GoTo Error3
                 ElseIf optAddress2.Checked Then
                     SetDFOUT(16, ModuleAddress, CMD_RESETADD, BROADCAST)

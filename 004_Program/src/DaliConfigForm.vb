@@ -55,6 +55,11 @@ Partial Public Class DaliConfigForm
     ''' error.
     ''' </summary>
     Private Const BROADCAST = 255
+    ''' <summary>
+    ''' DALI ballasts leave the addressing state 15 minutes after it starts, so a set-address wait
+    ''' ends after that many milliseconds.
+    ''' </summary>
+    Private Const ADDRESS_WAIT_MS = 900000
     Private Const ADDINPUTSTATUS = 128
     ''' <summary>
     ''' ADDLAMPVALUE (256) and ADDMONITOR (288) are outside the Byte range, so any sum that uses

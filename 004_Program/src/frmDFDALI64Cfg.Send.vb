@@ -48,14 +48,13 @@ Partial Public Class frmDFDALI64Cfg
                     WaitFor(250)
                     IMemory(17) = BROADCAST
                     ' IMemory(17) was preset to BROADCAST, so this waits until a monitor tick
-                    ' stores another value. DALI ballasts leave the addressing state 15 minutes
-                    ' after it starts, so a monitor still at BROADCAST after that ends the wait at
-                    ' Ko5. Each wait below does the same.
+                    ' stores another value. A monitor still at BROADCAST after ADDRESS_WAIT_MS
+                    ' ends the wait at Ko5. Each wait below does the same.
                     WaitStart = TickCount()
                     Do
                         WaitFor(250)
                         Call tmrMonitor_Tick(sender, e)
-                    Loop While IMemory(17) = BROADCAST And TickCount() - WaitStart < 900000
+                    Loop While IMemory(17) = BROADCAST And TickCount() - WaitStart < ADDRESS_WAIT_MS
                     If IMemory(17) = BROADCAST Then GoTo Ko5
                 ElseIf optAddress1.Checked = True Then
                     ' Case 1 : SET ADD BROADCAST, BROADCAST
@@ -66,7 +65,7 @@ Partial Public Class frmDFDALI64Cfg
                     Do
                         WaitFor(250)
                         Call tmrMonitor_Tick(sender, e)
-                    Loop While IMemory(17) = BROADCAST And TickCount() - WaitStart < 900000
+                    Loop While IMemory(17) = BROADCAST And TickCount() - WaitStart < ADDRESS_WAIT_MS
                     If IMemory(17) = BROADCAST Then GoTo Ko5
                 ElseIf optAddress2.Checked = True Then
                     ' Case 2 : RESET ADD, BROADCAST
@@ -368,7 +367,7 @@ Partial Public Class frmDFDALI64Cfg
                         Do
                             WaitFor(250)
                             Call tmrMonitor_Tick(sender, e)
-                        Loop While IMemory(17) = BROADCAST And TickCount() - WaitStart < 900000
+                        Loop While IMemory(17) = BROADCAST And TickCount() - WaitStart < ADDRESS_WAIT_MS
                         If IMemory(17) = BROADCAST Then GoTo Ko5
 
                     Case 1 ' STORE DTR TO OLDADD 
@@ -383,7 +382,7 @@ Partial Public Class frmDFDALI64Cfg
                         Do
                             WaitFor(250)
                             Call tmrMonitor_Tick(sender, e)
-                        Loop While IMemory(17) = BROADCAST And TickCount() - WaitStart < 900000
+                        Loop While IMemory(17) = BROADCAST And TickCount() - WaitStart < ADDRESS_WAIT_MS
                         If IMemory(17) = BROADCAST Then GoTo Ko5
 
                         OldAdd(Ballast) = NewAdd(Ballast)
@@ -431,7 +430,7 @@ Partial Public Class frmDFDALI64Cfg
                         Do
                             WaitFor(250)
                             Call tmrMonitor_Tick(sender, e)
-                        Loop While IMemory(17) = BROADCAST And TickCount() - WaitStart < 900000
+                        Loop While IMemory(17) = BROADCAST And TickCount() - WaitStart < ADDRESS_WAIT_MS
                         If IMemory(17) = BROADCAST Then GoTo Ko5
                         OldAdd(Ballast) = NewAdd(Ballast)
                         Console.Write("       ")

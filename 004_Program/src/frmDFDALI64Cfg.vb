@@ -156,6 +156,11 @@ Partial Public Class frmDFDALI64Cfg
     ''' &amp;HFF is the largest value a Byte can hold, so BROADCAST still fits Destination.
     ''' </summary>
     Private Const BROADCAST As Integer = &HFF
+    ''' <summary>
+    ''' DALI ballasts leave the addressing state 15 minutes after it starts, so a set-address wait
+    ''' ends after that many milliseconds.
+    ''' </summary>
+    Private Const ADDRESS_WAIT_MS As Integer = 900000
     Private Const ADDINPUTSTATUS As Integer = &H60
     ''' <summary>
     ''' ADDLAMPVALUE, ADDNBALLAST and ADDMONITOR are all above 255, so none of them fits a Byte
